@@ -1,0 +1,52 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnPrint As System.Windows.Forms.Button
+    Friend WithEvents Label180 As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxAdvanced As System.Windows.Forms.GroupBox
+    Friend WithEvents lnkPopulateStreets As System.Windows.Forms.LinkLabel
+    Friend WithEvents cboSuburb As System.Windows.Forms.ComboBox
+    Friend WithEvents cboStreet As System.Windows.Forms.ComboBox
+    Friend WithEvents t_no As System.Windows.Forms.TextBox
+    Friend WithEvents t_postcode As System.Windows.Forms.TextBox
+    Friend WithEvents cboType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label175 As System.Windows.Forms.Label
+    Friend WithEvents Label176 As System.Windows.Forms.Label
+    Friend WithEvents Label177 As System.Windows.Forms.Label
+    Friend WithEvents lnkValidate As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label178 As System.Windows.Forms.Label
+    Friend WithEvents Label179 As System.Windows.Forms.Label
+    Friend WithEvents Label181 As System.Windows.Forms.Label
+    Friend WithEvents Label182 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents Button29 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button41 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button40 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button22 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button21 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button23 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button7 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button8 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button20 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button24 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button6 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button9 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button19 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button1 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button16 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button31 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button5 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button32 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button10 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button33 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button18 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button34 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button15 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button35 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button4 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button36 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button11 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button37 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button17 As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button38 As System.Windows.Forms.Button
+End Class

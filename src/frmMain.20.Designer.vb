@@ -1,0 +1,55 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btn100Dollars_2 As System.Windows.Forms.Button
+    Friend WithEvents btn100Dollars As System.Windows.Forms.Button
+    Friend WithEvents pnlHideKeyboardCustomize As System.Windows.Forms.Panel
+    Friend WithEvents pnlHideSplit As System.Windows.Forms.Panel
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents panelToHidePayTable As System.Windows.Forms.Panel
+    Friend WithEvents presetDiscount2 As System.Windows.Forms.Button
+    Friend WithEvents presetDiscount8 As System.Windows.Forms.Button
+    Friend WithEvents presetDiscount7 As System.Windows.Forms.Button
+    Friend WithEvents presetDiscount6 As System.Windows.Forms.Button
+    Friend WithEvents presetDiscount12 As System.Windows.Forms.Button
+    Friend WithEvents presetDiscount4 As System.Windows.Forms.Button
+    Friend WithEvents presetDiscount1 As System.Windows.Forms.Button
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents presetDiscount10 As System.Windows.Forms.Button
+    Friend WithEvents presetDiscount9 As System.Windows.Forms.Button
+    Friend WithEvents presetDiscount5 As System.Windows.Forms.Button
+    Friend WithEvents presetDiscount11 As System.Windows.Forms.Button
+    Friend WithEvents presetDiscount3 As System.Windows.Forms.Button
+    Friend WithEvents btnCancelDiscountForTA As System.Windows.Forms.Button
+    Friend WithEvents btnReasonTill_10 As System.Windows.Forms.Button
+    Friend WithEvents btnReasonTill_9 As System.Windows.Forms.Button
+    Friend WithEvents btnReasonTill_5 As System.Windows.Forms.Button
+    Friend WithEvents btnReasonTill_11 As System.Windows.Forms.Button
+    Friend WithEvents btnReasonTill_3 As System.Windows.Forms.Button
+    Friend WithEvents btnReasonTill_2 As System.Windows.Forms.Button
+    Friend WithEvents btnReasonTill_8 As System.Windows.Forms.Button
+    Friend WithEvents btnReasonTill_7 As System.Windows.Forms.Button
+    Friend WithEvents btnReasonTill_6 As System.Windows.Forms.Button
+    Friend WithEvents btnReasonTill_12 As System.Windows.Forms.Button
+    Friend WithEvents btnReasonTill_4 As System.Windows.Forms.Button
+    Friend WithEvents btnReasonTill_1 As System.Windows.Forms.Button
+    Friend WithEvents btnCalculatorEqual As System.Windows.Forms.Button
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents btnReservationDown As System.Windows.Forms.Button
+    Friend WithEvents btnReservationUp As System.Windows.Forms.Button
+    Friend WithEvents addNewCustomer_Button44 As System.Windows.Forms.Button
+    Friend WithEvents customize_t_product As System.Windows.Forms.TextBox
+    Friend WithEvents xPanel_Times As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents btnTimes_Exit As System.Windows.Forms.Button
+    Friend WithEvents btnGroupee_2 As System.Windows.Forms.Button
+    Friend WithEvents xPanel_ClocksApp As System.Windows.Forms.Panel
+    Friend WithEvents lnkSupportReply As System.Windows.Forms.LinkLabel
+End Class

@@ -1,0 +1,57 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tbl160 As System.Windows.Forms.Button
+    Friend WithEvents tbl159 As System.Windows.Forms.Button
+    Friend WithEvents tbl158 As System.Windows.Forms.Button
+    Friend WithEvents tbl157 As System.Windows.Forms.Button
+    Friend WithEvents tbl156 As System.Windows.Forms.Button
+    Friend WithEvents tbl155 As System.Windows.Forms.Button
+    Friend WithEvents tbl154 As System.Windows.Forms.Button
+    Friend WithEvents tbl153 As System.Windows.Forms.Button
+    Friend WithEvents tbl170 As System.Windows.Forms.Button
+    Friend WithEvents tbl169 As System.Windows.Forms.Button
+    Friend WithEvents tbl168 As System.Windows.Forms.Button
+    Friend WithEvents tbl167 As System.Windows.Forms.Button
+    Friend WithEvents tbl166 As System.Windows.Forms.Button
+    Friend WithEvents tbl165 As System.Windows.Forms.Button
+    Friend WithEvents tbl164 As System.Windows.Forms.Button
+    Friend WithEvents tbl163 As System.Windows.Forms.Button
+    Friend WithEvents tbl162 As System.Windows.Forms.Button
+    Friend WithEvents tbl161 As System.Windows.Forms.Button
+    Friend WithEvents tbl180 As System.Windows.Forms.Button
+    Friend WithEvents tbl179 As System.Windows.Forms.Button
+    Friend WithEvents tbl178 As System.Windows.Forms.Button
+    Friend WithEvents tbl177 As System.Windows.Forms.Button
+    Friend WithEvents tbl176 As System.Windows.Forms.Button
+    Friend WithEvents tbl175 As System.Windows.Forms.Button
+    Friend WithEvents tbl174 As System.Windows.Forms.Button
+    Friend WithEvents tbl173 As System.Windows.Forms.Button
+    Friend WithEvents tbl172 As System.Windows.Forms.Button
+    Friend WithEvents tbl171 As System.Windows.Forms.Button
+    Friend WithEvents tbl190 As System.Windows.Forms.Button
+    Friend WithEvents tbl189 As System.Windows.Forms.Button
+    Friend WithEvents tbl188 As System.Windows.Forms.Button
+    Friend WithEvents tbl187 As System.Windows.Forms.Button
+    Friend WithEvents tbl186 As System.Windows.Forms.Button
+    Friend WithEvents tbl185 As System.Windows.Forms.Button
+    Friend WithEvents tbl184 As System.Windows.Forms.Button
+    Friend WithEvents tbl183 As System.Windows.Forms.Button
+    Friend WithEvents tbl182 As System.Windows.Forms.Button
+    Friend WithEvents tbl181 As System.Windows.Forms.Button
+    Friend WithEvents tbl200 As System.Windows.Forms.Button
+    Friend WithEvents tbl199 As System.Windows.Forms.Button
+    Friend WithEvents tbl198 As System.Windows.Forms.Button
+    Friend WithEvents tbl197 As System.Windows.Forms.Button
+    Friend WithEvents tbl196 As System.Windows.Forms.Button
+    Friend WithEvents tbl195 As System.Windows.Forms.Button
+    Friend WithEvents tbl194 As System.Windows.Forms.Button
+    Friend WithEvents tbl193 As System.Windows.Forms.Button
+    Friend WithEvents tbl192 As System.Windows.Forms.Button
+    Friend WithEvents tbl191 As System.Windows.Forms.Button
+    Friend WithEvents lblTrialDays As System.Windows.Forms.Label
+    Friend WithEvents lnkAddDays As System.Windows.Forms.LinkLabel
+    Friend WithEvents xPanel_extendTrial As System.Windows.Forms.Panel
+    Friend WithEvents Panel31 As System.Windows.Forms.Panel
+    Friend WithEvents Panel32 As System.Windows.Forms.Panel
+End Class
