@@ -1,0 +1,3 @@
+Public Class frmStartup
+
+End Class
