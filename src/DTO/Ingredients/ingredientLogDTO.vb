@@ -1,0 +1,5 @@
+Namespace DTO.Ingredients
+Public Class ingredientLogDTO
+
+End Class
+End Namespace

@@ -1,0 +1,5 @@
+Namespace DTO.Page5
+Public Class page5StaffReport
+
+End Class
+End Namespace

@@ -1,0 +1,5 @@
+Namespace DTO.Printing
+Public Class chefReportDTO
+
+End Class
+End Namespace

@@ -1,0 +1,5 @@
+Namespace DTO.Reservations
+Public Class reservationReportNewDTO
+
+End Class
+End Namespace

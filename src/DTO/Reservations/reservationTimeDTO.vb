@@ -1,0 +1,5 @@
+Namespace DTO.Reservations
+Public Class reservationTimeDTO
+
+End Class
+End Namespace

@@ -1,0 +1,5 @@
+Namespace DTO.Reservations
+Public Class reservationViewDTO
+
+End Class
+End Namespace

@@ -1,0 +1,5 @@
+Namespace DTO.Reservations
+Public Class searchReservationDTO
+
+End Class
+End Namespace

@@ -1,0 +1,5 @@
+Namespace DTO.SimplyTouchForTakeaway
+Public Class happyHourDTO
+
+End Class
+End Namespace

@@ -1,0 +1,5 @@
+Namespace DTO.SimplyTouchForTakeaway
+Public Class otherSettingsDTO
+
+End Class
+End Namespace

@@ -1,0 +1,5 @@
+Namespace DTO.SimplyTouchForTakeaway
+Public Class tableNamesDTO
+
+End Class
+End Namespace

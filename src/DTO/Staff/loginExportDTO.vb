@@ -1,0 +1,5 @@
+Namespace DTO.Staff
+Public Class loginExportDTO
+
+End Class
+End Namespace

@@ -1,0 +1,5 @@
+Namespace DTO.Staff
+Public Class staffRosterDTO
+
+End Class
+End Namespace

@@ -1,0 +1,5 @@
+Namespace DTO.Staff
+Public Class staffRosterExportDTO
+
+End Class
+End Namespace

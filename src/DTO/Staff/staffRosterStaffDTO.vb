@@ -1,0 +1,5 @@
+Namespace DTO.Staff
+Public Class staffRosterStaffDTO
+
+End Class
+End Namespace

@@ -1,0 +1,5 @@
+Namespace DTO
+Public Class callaviaDTO
+
+End Class
+End Namespace
