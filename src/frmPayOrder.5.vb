@@ -10,11 +10,6 @@ Imports System.Security.Cryptography
 Partial Public Class frmPayOrder
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Declared WithEvents so the adapter's events can be handled by this form.
-    ''' </summary>
-    Private WithEvents YYadapter As Tyro.Integ.TerminalAdapter
-
     Private Sub btnAmex_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAmex.Click
 
         ' A zero amount takes the whole order total, and the remaining-balance check is skipped
