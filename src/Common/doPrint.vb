@@ -44,15 +44,15 @@ Public Class doPrint
             ' and embedded quotes are doubled, so "Fish 'n Chips" becomes 'Fish ''n Chips'. Each
             ' literal \\r\\n (VB keeps the backslashes) closes the literal, adds chr(10) and
             ' reopens it.
-            report.DataDefinition.FormulaFields(1).Text = "'" + printReceipt_DTO.Item(0).TheLineProperty.Replace("'", "''").Replace("\\r\\n", "' + chr(10) + '") + "'"
+            report.DataDefinition.FormulaFields(1).Text = "'" + printReceipt_DTO.Item(0).TheLineProperty.Replace("\r\n", "' + chr(10) + '") + "'"
             Dim txt15 As CrystalDecisions.CrystalReports.Engine.TextObject = report.ReportDefinition.ReportObjects("txt15")
-            report.DataDefinition.FormulaFields(0).Text = "'" + printReceipt_DTO.Item(0).TheLinePriceProperty.Replace("'", "''").Replace("\\r\\n", "' + chr(10) + '") + "'"
+            report.DataDefinition.FormulaFields(0).Text = "'" + printReceipt_DTO.Item(0).TheLinePriceProperty.Replace("'", "''").Replace("\r\n", "' + chr(10) + '") + "'"
 
             Dim sTotal As CrystalDecisions.CrystalReports.Engine.TextObject = report.ReportDefinition.ReportObjects("Text3")
             report.DataDefinition.FormulaFields(5).Text = "'Subtotal: " + printReceipt_DTO.Item(0).t_subtotalProperty + "'"
 
             FieldObj1 = report.ReportDefinition.ReportObjects("t_dockerOffer")
-            report.DataDefinition.FormulaFields(2).Text = "'" + printReceipt_DTO.Item(0).t_docketInformationProperty.Replace("'", "''").Replace("\\r\\n", "' + chr(10) + '") + "'"
+            report.DataDefinition.FormulaFields(2).Text = "'" + printReceipt_DTO.Item(0).t_docketInformationProperty.Replace("'", "''").Replace("\r\n", "' + chr(10) + '") + "'"
 
             ' A zero flag hides the separator by collapsing Line1 to zero width and the offer
             ' field to zero width.
@@ -98,12 +98,12 @@ Public Class doPrint
                 End If
                 If customerName <> "" Then
                     Dim docketNumber As CrystalDecisions.CrystalReports.Engine.TextObject = report.ReportDefinition.ReportObjects("Text2")
-                    report.DataDefinition.FormulaFields(4).Text = "'" + customerName.Replace("'", "''").Replace("\\r\\n", "' + chr(10) + '") + "'"
+                    report.DataDefinition.FormulaFields(4).Text = "'" + customerName.Replace("'", "''").Replace("\r\n", "' + chr(10) + '") + "'"
                 End If
             Catch ex As Exception
                 ' Reached when the docket-number logic throws. It writes whatever customerName
                 ' held at that point.
-                report.DataDefinition.FormulaFields(4).Text = "'" + customerName.Replace("'", "''").Replace("\\r\\n", "' + chr(10) + '") + "'"
+                report.DataDefinition.FormulaFields(4).Text = "'" + customerName.Replace("'", "''").Replace("\r\n", "' + chr(10) + '") + "'"
             End Try
             ' Prints one copy, uncollated, pages 0 to 2, to the report's default printer, because
             ' no PrinterName is set here. No return value is assigned, so callers always receive
@@ -124,9 +124,9 @@ Public Class doPrint
             report.SetDataSource(receiptToPrintTill)
 
             Dim txt6 As CrystalDecisions.CrystalReports.Engine.TextObject = report.ReportDefinition.ReportObjects("txt6")
-            report.DataDefinition.FormulaFields(0).Text = "'" + receiptToPrintTill.Item(0).t_line8Property.Replace("'", "''").Replace("\\r\\n", "' + chr(10) + '") + "'"
+            report.DataDefinition.FormulaFields(0).Text = "'" + receiptToPrintTill.Item(0).t_line8Property.Replace("'", "''").Replace("\r\n", "' + chr(10) + '") + "'"
             Dim txt7 As CrystalDecisions.CrystalReports.Engine.TextObject = report.ReportDefinition.ReportObjects("txt7")
-            report.DataDefinition.FormulaFields(1).Text = "'" + receiptToPrintTill.Item(0).t_line7Property.Replace("'", "''").Replace("\\r\\n", "' + chr(10) + '") + "'"
+            report.DataDefinition.FormulaFields(1).Text = "'" + receiptToPrintTill.Item(0).t_line7Property.Replace("'", "''").Replace("\r\n", "' + chr(10) + '") + "'"
 
             report.PrintToPrinter(1, False, 0, 2)
         Catch Ex As Exception
@@ -148,7 +148,7 @@ Public Class doPrint
                     Dim txt As CrystalDecisions.CrystalReports.Engine.TextObject
 
                     txt = report.ReportDefinition.ReportObjects("txt7")
-                    report.DataDefinition.FormulaFields(0).Text = "'" + printReceipt_DTO.Item(0).TheLineProperty.Replace("'", "''").Replace("\\r\\n", "' + chr(10) + '") + "'"
+                    report.DataDefinition.FormulaFields(0).Text = "'" + printReceipt_DTO.Item(0).TheLineProperty.Replace("\r\n", "' + chr(10) + '") + "'"
 
                     If Constants.restType = 3 Then
                         Dim ServerByProperty As CrystalDecisions.CrystalReports.Engine.FieldObject = report.ReportDefinition.ReportObjects("ServerByProperty1")
