@@ -276,11 +276,11 @@ Partial Public Class orderDAOImpl : Implements orderDAO
             ' For a business name containing the checked text, takeaway numbers starting with 95
             ' to 99 are ignored. The LIKE patterns also drop longer numbers with those first
             ' digits, e.g. 950.
-            sqlQuery = "Select top 1 isnull(t_orderNotes,'') as t_orderNotes from orders where t_show = 1 and t_orderNotes like '%TAKEAWAY: %' and year(t_date) = '" & Year(Now) & "' and month(t_date) = '" & Month(Now) & "' and day(t_date) = '" & Day(Now) & "' and t_orderNotes not like '%TAKEAWAY: 95%' and t_orderNotes not like '%TAKEAWAY: 96%' and t_orderNotes not like '%TAKEAWAY: 97%' and t_orderNotes not like '%TAKEAWAY: 98%' and t_orderNotes not like '%TAKEAWAY: 99%' order by t_orderID DESC"
+            sqlQuery = "Select top 1 isnull(t_orderNotes,'') as t_orderNotes from orders where t_show = 1 and t_orderNotes like '%TAKEAWAY: %' and year(t_date) = '" & Year(Now) & "' and month(t_date) = '" & Month(Now) & "' and day(t_date) = '" & DateAndTime.Day(Now) & "' and t_orderNotes not like '%TAKEAWAY: 95%' and t_orderNotes not like '%TAKEAWAY: 96%' and t_orderNotes not like '%TAKEAWAY: 97%' and t_orderNotes not like '%TAKEAWAY: 98%' and t_orderNotes not like '%TAKEAWAY: 99%' order by t_orderID DESC"
         Else
             ' "Today" is the client's clock, not the server's. The latest order is the highest
             ' t_orderID, not the latest t_date. Returns "" when none is found.
-            sqlQuery = "Select top 1 isnull(t_orderNotes,'') as t_orderNotes from orders where t_show = 1 and t_orderNotes like '%TAKEAWAY: %' and year(t_date) = '" & Year(Now) & "' and month(t_date) = '" & Month(Now) & "' and day(t_date) = '" & Day(Now) & "' order by t_orderID DESC"
+            sqlQuery = "Select top 1 isnull(t_orderNotes,'') as t_orderNotes from orders where t_show = 1 and t_orderNotes like '%TAKEAWAY: %' and year(t_date) = '" & Year(Now) & "' and month(t_date) = '" & Month(Now) & "' and day(t_date) = '" & DateAndTime.Day(Now) & "' order by t_orderID DESC"
         End If
 
         Dim sqlCommand = New SqlClient.SqlCommand(sqlQuery, DBConnection)
@@ -318,7 +318,7 @@ Partial Public Class orderDAOImpl : Implements orderDAO
         sqlQuery += vbNewLine & "where XX.t_orderID = YY.t_orderID"
         sqlQuery += vbNewLine & ") A left join "
         'Check if bill has been printed
-        sqlQuery += vbNewLine & "(SELECT DISTINCT ID, datePrinted, tableName as isPrinted FROM billPrintLog t1 WHERE year(datePrinted) = " & Year(Now) & " and month(datePrinted) = " & Month(Now) & " and day(datePrinted) = " & Day(Now) & " and ID IN (SELECT TOP 1 ID FROM billPrintLog t2 WHERE t2.tableName = t1.tableName ORDER BY ID DESC)) B"
+        sqlQuery += vbNewLine & "(SELECT DISTINCT ID, datePrinted, tableName as isPrinted FROM billPrintLog t1 WHERE year(datePrinted) = " & Year(Now) & " and month(datePrinted) = " & Month(Now) & " and day(datePrinted) = " & DateAndTime.Day(Now) & " and ID IN (SELECT TOP 1 ID FROM billPrintLog t2 WHERE t2.tableName = t1.tableName ORDER BY ID DESC)) B"
         ' A print counts only if it is later than the table's earliest open order, so a bill
         ' printed before new orders came in shows as unprinted. COLLATE on both sides lets the
         ' names compare even if the two columns use different collations.

@@ -1184,7 +1184,7 @@ Namespace DAO.Product
         End Function
 
         Public Function wasItemSoldToday(ByVal productID As Integer) As Integer Implements productDAO.wasItemSoldToday
-            Dim command As String = "Select count(*) as totalCount from orderItems where t_productID = " & productID & " and t_orderID in (select t_orderID from orders where year(t_date) = " & Year(Now()) & " and month(t_date) = " & Month(Now()) & " and day(t_date) = " & Day(Now()) & ")"
+            Dim command As String = "Select count(*) as totalCount from orderItems where t_productID = " & productID & " and t_orderID in (select t_orderID from orders where year(t_date) = " & Year(Now()) & " and month(t_date) = " & Month(Now()) & " and day(t_date) = " & DateAndTime.Day(Now()) & ")"
             Dim theCommand As New SqlClient.SqlCommand(command, DBConnection)
             Dim theReader As SqlClient.SqlDataReader
             Dim theWeight As Double = 0
