@@ -137,23 +137,20 @@ Namespace DAO.simplyTouchForTakeaway
             Constants.otherSettings.t_page_3Property = s.t_page_3Property
             Constants.otherSettings.t_page_4Property = s.t_page_4Property
             Constants.restType = s.t_restTypeProperty
-            Dim names As New List(Of String)
-            Dim displays As New List(Of Integer)
-            Dim cmd As New SqlCommand("select isnull(t_name,'') as t_name, isnull(t_isDisplay,0) as t_isDisplay from printerNames order by ID", DBConnection)
+            ' Rows 1 to 8 fill the eight printer slots; slots without a row keep their value.
+            Dim cmd As New SqlCommand("select ID, isnull(t_name,'') as t_name, isnull(t_isDisplay,0) as t_isDisplay from printerNames where ID between 1 and 8 order by ID", DBConnection)
             Try
                 DBConnection.Open()
                 Dim r As SqlDataReader = cmd.ExecuteReader()
                 While r.Read()
-                    names.Add(r("t_name"))
-                    displays.Add(CInt(r("t_isDisplay")))
+                    Constants.printerNames(CInt(r("ID")) - 1) = r("t_name")
+                    Constants.isPrinterDisplay(CInt(r("ID")) - 1) = CInt(r("t_isDisplay"))
                 End While
             Catch ex As Exception
                 insertError("S4 " & ex.Message)
             Finally
                 DBConnection.Close()
             End Try
-            Constants.printerNames = names
-            Constants.isPrinterDisplay = displays
             Return 1
         End Function
 
@@ -426,7 +423,6 @@ Namespace DAO.simplyTouchForTakeaway
                 Dim r As SqlDataReader = cmd.ExecuteReader()
                 While r.Read()
                     Dim f As New floorMapDTO
-                    f.tableNumberProperty = CInt(r("tableNumber"))
                     f.theXProperty = CInt(r("theX"))
                     f.theYProperty = CInt(r("theY"))
                     f.t_levelProperty = CInt(r("t_level"))
