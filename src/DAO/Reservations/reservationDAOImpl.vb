@@ -1,0 +1,104 @@
+Imports System.Data.SqlClient
+Imports JALRATIX.DAO.simplyTouchForTakeaway
+Imports JALRATIX.DTO.Reservations
+Imports JALRATIX.Common
+
+Namespace DAO.Reservations
+    Public Class reservationDAOImpl
+
+        Public errorDAO As simplyTouchDAOImpl = New simplyTouchDAOImpl
+        Private DBConnection As New SqlConnection(Constants.dbConnectionString)
+
+        Private Sub addToday(ByVal cmd As SqlCommand)
+            cmd.Parameters.AddWithValue("@year", Now.Year)
+            cmd.Parameters.AddWithValue("@month", Now.Month)
+            cmd.Parameters.AddWithValue("@day", Now.Day)
+        End Sub
+
+        ''' <summary>
+        ''' Tables booked today in the half-hour slots theSQL names (e.g. "t_14_half = 1 or t_15 = 1").
+        ''' </summary>
+        Function getBookedTablesSoon(ByVal theSQL As String) As List(Of Integer)
+            Dim cmd As New SqlCommand("select distinct T.tableID from reservationTime T, reservations R where T.reservationID = R.ID and R.t_show = 1 and T.t_year = @year and T.t_month = @month and T.t_day = @day and (" & theSQL & ")", DBConnection)
+            addToday(cmd)
+            Dim theList As New List(Of Integer)
+            Try
+                DBConnection.Open()
+                Dim r As SqlDataReader = cmd.ExecuteReader()
+                While r.Read()
+                    theList.Add(CInt(r("tableID")))
+                End While
+            Catch ex As Exception
+                errorDAO.insertError("R1 " & ex.Message)
+            Finally
+                DBConnection.Close()
+            End Try
+            Return theList
+        End Function
+
+        ''' <summary>
+        ''' The name booked on the table today in slot theSQL (a column such as "t_14_half"), or "".
+        ''' </summary>
+        Function isAvailableNow(ByVal tableID As Integer, ByVal theSQL As String) As String
+            Dim cmd As New SqlCommand("select top 1 isnull(C.t_name, '') as t_name from reservationTime T, reservations R, reservationContact C where T.reservationID = R.ID and C.reservationID = R.ID and R.t_show = 1 and T.tableID = @tableID and T.t_year = @year and T.t_month = @month and T.t_day = @day and T." & theSQL & " = 1", DBConnection)
+            cmd.Parameters.AddWithValue("@tableID", tableID)
+            addToday(cmd)
+            Dim theName As String = ""
+            Try
+                DBConnection.Open()
+                Dim r As SqlDataReader = cmd.ExecuteReader()
+                If r.Read() Then theName = r("t_name")
+            Catch ex As Exception
+                errorDAO.insertError("R2 " & ex.Message)
+            Finally
+                DBConnection.Close()
+            End Try
+            Return theName
+        End Function
+
+        ''' <summary>
+        ''' The day's bookings for the home page, by start time. t_isdue: 1 not seated, 2 gone
+        ''' (seated and past its end), 0 seated.
+        ''' </summary>
+        Function getReservationsHomepage(ByVal theYear As Integer, ByVal theMonth As Integer, ByVal theDay As Integer) As List(Of reservationPanelHomepageDTO)
+            Dim cmd As New SqlCommand("select R.ID, isnull(N.t_name, CAST(R.tableID as varchar(10))) as t_table, R.t_date, isnull(R.t_duration, 0) as t_duration, isnull(R.t_notes, '') as t_notes, isnull(R.isArrived, 0) as isArrived, isnull(R.t_seated, 0) as t_seated, isnull(C.t_name, '') as t_name, isnull(C.t_covers, 0) as t_covers " &
+                "from reservations R left join reservationContact C on C.reservationID = R.ID left join tableNames N on N.tableID = R.tableID where R.t_show = 1 and R.t_year = @year and R.t_month = @month and R.t_day = @day order by R.t_date, R.ID", DBConnection)
+            cmd.Parameters.AddWithValue("@year", theYear)
+            cmd.Parameters.AddWithValue("@month", theMonth)
+            cmd.Parameters.AddWithValue("@day", theDay)
+            Dim theList As New List(Of reservationPanelHomepageDTO)
+            Try
+                DBConnection.Open()
+                Dim r As SqlDataReader = cmd.ExecuteReader()
+                While r.Read()
+                    Dim startTime As Date = CDate(r("t_date"))
+                    Dim endTime As Date = startTime.AddHours(CDbl(r("t_duration")))
+                    Dim h As New reservationPanelHomepageDTO
+                    h.t_tableProperty = CStr(r("t_table"))
+                    h.t_timeProperty = startTime.ToString("HH:mm:ss")
+                    h.t_coversProperty = CStr(r("t_covers"))
+                    h.t_nameProperty = r("t_name")
+                    h.t_notesProperty = r("t_notes")
+                    h.t_startingProperty = startTime.Hour * 100 + startTime.Minute
+                    h.t_endProperty = endTime.Hour * 100 + endTime.Minute
+                    If CInt(r("t_seated")) = 0 Then
+                        h.t_isdueProperty = 1
+                    ElseIf endTime < Now Then
+                        h.t_isdueProperty = 2
+                    Else
+                        h.t_isdueProperty = 0
+                    End If
+                    h.t_bookingIDProperty = CInt(r("ID"))
+                    h.t_isArrivedProperty = CInt(r("isArrived"))
+                    theList.Add(h)
+                End While
+            Catch ex As Exception
+                errorDAO.insertError("R3 " & ex.Message)
+            Finally
+                DBConnection.Close()
+            End Try
+            Return theList
+        End Function
+
+    End Class
+End Namespace
