@@ -134,7 +134,7 @@ Namespace DAO.Cache
             Dim key As String = If(popupCategory, "")
             SyncLock popups
                 If popups.ContainsKey(key) Then Return popups(key)
-                Dim cmd As New SqlCommand("select ID, isnull(t_name, '') as t_name, isnull(t_extra, 0) as t_extra, isnull(t_color, 0) as t_color, isnull(t_loop, 0) as t_loop from popupSubCategories where t_popupCategory = @category order by ID", DBConnection)
+                Dim cmd As New SqlCommand("select ID, isnull(t_name, '') as t_name, isnull(t_extra, 0) as t_extra, isnull(t_color, 0) as t_color, isnull(t_loop, 0) as t_loop from popups where t_popupCategory = @category order by ID", DBConnection)
                 cmd.Parameters.AddWithValue("@category", key)
                 Dim theList As New List(Of DTO.Popups.popupDTO)
                 Try

@@ -9,7 +9,7 @@ Namespace DAO.Customer
         Public errorDAO As simplyTouchDAOImpl = New simplyTouchDAOImpl
         Private DBConnection As New SqlConnection(Constants.dbConnectionString)
 
-        Friend Const customerColumns As String = "t_customerID, isnull(t_name,'') as t_name, isnull(t_surname,'') as t_surname, isnull(t_company,'') as t_company, isnull(t_salut,'') as t_salut, isnull(t_email,'') as t_email, isnull(t_phone,'') as t_phone, isnull(t_mobile,'') as t_mobile, isnull(t_fax,'') as t_fax, isnull(t_notes,'') as t_notes, isnull(t_add1_1,'') as t_add1_1, isnull(t_add2_1,'') as t_add2_1, isnull(t_add3_1,'') as t_add3_1, isnull(t_city_1,'') as t_city_1, isnull(t_postcode_1,'') as t_postcode_1, isnull(t_region_1,'') as t_region_1, isnull(t_country_1,'') as t_country_1, isnull(t_day,1) as t_day, isnull(t_month,1) as t_month, isnull(t_year,1940) as t_year, isnull(t_show,1) as t_show, isnull(t_loyaltyID,0) as t_loyaltyID, isnull(t_loyaltyDiscount,'') as t_loyaltyDiscount, isnull(t_account,0) as t_account"
+        Friend Const customerColumns As String = "t_customerID, isnull(t_name,'') as t_name, isnull(t_surname,'') as t_surname, isnull(t_company,'') as t_company, isnull(t_salut,'') as t_salut, isnull(t_email,'') as t_email, isnull(t_phone,'') as t_phone, isnull(t_mobile,'') as t_mobile, isnull(t_add1_1,'') as t_add1_1, isnull(t_add2_1,'') as t_add2_1, isnull(t_add3_1,'') as t_add3_1, isnull(t_city_1,'') as t_city_1, isnull(t_postcode_1,'') as t_postcode_1, isnull(t_region_1,'') as t_region_1, isnull(t_country_1,'') as t_country_1, isnull(t_day,1) as t_day, isnull(t_month,1) as t_month, isnull(t_year,1940) as t_year, isnull(t_show,1) as t_show, isnull(t_loyaltyID,'0') as t_loyaltyID, isnull(t_loyaltyDiscount,'') as t_loyaltyDiscount, isnull(t_account,0) as t_account"
 
         Friend Shared Function readCustomers(ByVal cmd As SqlCommand, ByVal errorDAO As simplyTouchDAOImpl, ByVal errCode As String) As List(Of customerDTO)
             Dim theList As New List(Of customerDTO)
@@ -26,8 +26,6 @@ Namespace DAO.Customer
                     c.t_emailProperty = r("t_email")
                     c.t_phoneProperty = r("t_phone")
                     c.t_mobileProperty = r("t_mobile")
-                    c.t_faxProperty = r("t_fax")
-                    c.t_notesProperty = r("t_notes")
                     c.t_add1_1Property = r("t_add1_1")
                     c.t_add2_1Property = r("t_add2_1")
                     c.t_add3_1Property = r("t_add3_1")
@@ -39,7 +37,7 @@ Namespace DAO.Customer
                     c.t_monthProperty = CInt(r("t_month"))
                     c.t_yearProperty = CInt(r("t_year"))
                     c.t_showProperty = CInt(r("t_show"))
-                    c.t_loyaltyIDProperty = CInt(r("t_loyaltyID"))
+                    c.t_loyaltyIDProperty = CInt(Val(r("t_loyaltyID")))
                     c.t_loyaltyDiscountProperty = CStr(r("t_loyaltyDiscount"))
                     c.t_accountProperty = CInt(r("t_account"))
                     theList.Add(c)
@@ -109,8 +107,8 @@ Namespace DAO.Customer
         ''' 1 when the customer row was added.
         ''' </summary>
         Function addCustomer(ByVal customer As customerDTO, ByVal theSupplier As String) As Integer
-            Dim cmd As New SqlCommand("insert into customers (t_name, t_surname, t_company, t_salut, t_email, t_phone, t_mobile, t_fax, t_notes, t_add1_1, t_add2_1, t_add3_1, t_city_1, t_postcode_1, t_region_1, t_country_1, t_day, t_month, t_year, t_show, t_loyaltyID, t_loyaltyDiscount, t_account, t_date) " &
-                "values (@name, @surname, @company, @salut, @email, @phone, @mobile, @fax, @notes, @add1, @add2, @add3, @city, @postcode, @region, @country, @day, @month, @year, @show, @loyaltyID, @loyaltyDiscount, @account, {fn now()})")
+            Dim cmd As New SqlCommand("insert into customers (t_name, t_surname, t_company, t_salut, t_email, t_phone, t_mobile, t_add1_1, t_add2_1, t_add3_1, t_city_1, t_postcode_1, t_region_1, t_country_1, t_day, t_month, t_year, t_show, t_loyaltyID, t_loyaltyDiscount, t_account, t_date) " &
+                "values (@name, @surname, @company, @salut, @email, @phone, @mobile, @add1, @add2, @add3, @city, @postcode, @region, @country, @day, @month, @year, @show, @loyaltyID, @loyaltyDiscount, @account, {fn now()})")
             With cmd.Parameters
                 .AddWithValue("@name", If(customer.t_nameProperty, ""))
                 .AddWithValue("@surname", If(customer.t_surnameProperty, ""))
@@ -119,8 +117,6 @@ Namespace DAO.Customer
                 .AddWithValue("@email", If(customer.t_emailProperty, ""))
                 .AddWithValue("@phone", If(customer.t_phoneProperty, ""))
                 .AddWithValue("@mobile", If(customer.t_mobileProperty, ""))
-                .AddWithValue("@fax", If(customer.t_faxProperty, ""))
-                .AddWithValue("@notes", If(customer.t_notesProperty, ""))
                 .AddWithValue("@add1", If(customer.t_add1_1Property, ""))
                 .AddWithValue("@add2", If(customer.t_add2_1Property, ""))
                 .AddWithValue("@add3", If(customer.t_add3_1Property, ""))
@@ -132,7 +128,7 @@ Namespace DAO.Customer
                 .AddWithValue("@month", customer.t_monthProperty)
                 .AddWithValue("@year", customer.t_yearProperty)
                 .AddWithValue("@show", customer.t_showProperty)
-                .AddWithValue("@loyaltyID", customer.t_loyaltyIDProperty)
+                .AddWithValue("@loyaltyID", CStr(customer.t_loyaltyIDProperty))
                 .AddWithValue("@loyaltyDiscount", If(customer.t_loyaltyDiscountProperty, ""))
                 .AddWithValue("@account", customer.t_accountProperty)
             End With
@@ -144,7 +140,7 @@ Namespace DAO.Customer
         ''' </summary>
         Function isLoyaltyCardUnique(ByVal loyaltyID As Integer, ByVal customerID As Integer) As Integer
             Dim cmd As New SqlCommand("select count(*) from customers where t_show = 1 and t_loyaltyID = @loyaltyID and t_customerID <> @customerID")
-            cmd.Parameters.AddWithValue("@loyaltyID", CInt(loyaltyID))
+            cmd.Parameters.AddWithValue("@loyaltyID", CStr(loyaltyID))
             cmd.Parameters.AddWithValue("@customerID", customerID)
             Return CInt(readNumber(cmd, "CU4"))
         End Function

@@ -19,7 +19,7 @@ Namespace DAO.Reservations
         ''' Tables booked today in the half-hour slots theSQL names (e.g. "t_14_half = 1 or t_15 = 1").
         ''' </summary>
         Function getBookedTablesSoon(ByVal theSQL As String) As List(Of Integer)
-            Dim cmd As New SqlCommand("select distinct T.tableID from reservationTime T, reservations R where T.reservationID = R.ID and R.t_show = 1 and T.t_year = @year and T.t_month = @month and T.t_day = @day and (" & theSQL & ")", DBConnection)
+            Dim cmd As New SqlCommand("select distinct T.tableID from reservationTimes T, reservations R where T.reservationID = R.ID and R.t_show = 1 and T.t_year = @year and T.t_month = @month and T.t_day = @day and (" & theSQL & ")", DBConnection)
             addToday(cmd)
             Dim theList As New List(Of Integer)
             Try
@@ -40,7 +40,7 @@ Namespace DAO.Reservations
         ''' The name booked on the table today in slot theSQL (a column such as "t_14_half"), or "".
         ''' </summary>
         Function isAvailableNow(ByVal tableID As Integer, ByVal theSQL As String) As String
-            Dim cmd As New SqlCommand("select top 1 isnull(C.t_name, '') as t_name from reservationTime T, reservations R, reservationContact C where T.reservationID = R.ID and C.reservationID = R.ID and R.t_show = 1 and T.tableID = @tableID and T.t_year = @year and T.t_month = @month and T.t_day = @day and T." & theSQL & " = 1", DBConnection)
+            Dim cmd As New SqlCommand("select top 1 isnull(C.t_name, '') as t_name from reservationTimes T, reservations R, reservationContacts C where T.reservationID = R.ID and C.reservationID = R.ID and R.t_show = 1 and T.tableID = @tableID and T.t_year = @year and T.t_month = @month and T.t_day = @day and T." & theSQL & " = 1", DBConnection)
             cmd.Parameters.AddWithValue("@tableID", tableID)
             addToday(cmd)
             Dim theName As String = ""
@@ -61,8 +61,8 @@ Namespace DAO.Reservations
         ''' (seated and past its end), 0 seated.
         ''' </summary>
         Function getReservationsHomepage(ByVal theYear As Integer, ByVal theMonth As Integer, ByVal theDay As Integer) As List(Of reservationPanelHomepageDTO)
-            Dim cmd As New SqlCommand("select R.ID, isnull(N.t_name, CAST(R.tableID as varchar(10))) as t_table, R.t_date, isnull(R.t_duration, 0) as t_duration, isnull(R.t_notes, '') as t_notes, isnull(R.isArrived, 0) as isArrived, isnull(R.t_seated, 0) as t_seated, isnull(C.t_name, '') as t_name, isnull(C.t_covers, 0) as t_covers " &
-                "from reservations R left join reservationContact C on C.reservationID = R.ID left join tableNames N on N.tableID = R.tableID where R.t_show = 1 and R.t_year = @year and R.t_month = @month and R.t_day = @day order by R.t_date, R.ID", DBConnection)
+            Dim cmd As New SqlCommand("select R.ID, isnull(N.t_name, CAST(R.tableID as varchar(10))) as t_table, R.t_date, isnull(R.t_duration, 0) as t_duration, isnull(R.t_notes, '') as t_notes, isnull(R.isArrived, 0) as isArrived, isnull(R.isSeated, 0) as t_seated, isnull(C.t_name, '') as t_name, isnull(C.t_covers, 0) as t_covers " &
+                "from reservations R left join reservationContacts C on C.reservationID = R.ID left join tableNames N on N.tableID = R.tableID where R.t_show = 1 and R.t_year = @year and R.t_month = @month and R.t_day = @day order by R.t_date, R.ID", DBConnection)
             cmd.Parameters.AddWithValue("@year", theYear)
             cmd.Parameters.AddWithValue("@month", theMonth)
             cmd.Parameters.AddWithValue("@day", theDay)

@@ -37,7 +37,7 @@ Namespace DAO.simplyTouchForTakeaway
         End Function
 
         Function getOptions() As optionsDTO
-            Dim cmd As New SqlCommand("select top 1 isnull(t_printerName,'') as t_printerName, isnull(t_sentToPrinterBar,'') as t_sentToPrinterBar, isnull(t_sentToPrinterPizza,'') as t_sentToPrinterPizza, isnull(t_printerA,'') as t_printerA, isnull(t_printerB,'') as t_printerB, isnull(t_printerC,'') as t_printerC, isnull(t_printerD,'') as t_printerD, isnull(t_printerE,'') as t_printerE, isnull(alwaysPrint,0) as alwaysPrint, isnull(customerDisplay,0) as customerDisplay, isnull(isPCEftpos,0) as isPCEftpos, isnull(isTyro,0) as isTyro, isnull(outOfStockReminder,0) as outOfStockReminder, isnull(reLogout,0) as reLogout, isnull(staffDiscountNote,0) as staffDiscountNote, isnull(stockReminder,0) as stockReminder from options", DBConnection)
+            Dim cmd As New SqlCommand("select top 1 isnull(t_printerName,'') as t_printerName, isnull(t_sentToPrinterBar,'') as t_sentToPrinterBar, isnull(t_sentToPrinterPizza,'') as t_sentToPrinterPizza, isnull(t_printerA,'') as t_printerA, isnull(t_printerB,'') as t_printerB, isnull(t_printerC,'') as t_printerC, isnull(t_printerD,'') as t_printerD, isnull(t_printerE,'') as t_printerE, isnull(alwaysPrint,0) as alwaysPrint, isnull(customerDisplay,0) as customerDisplay, isnull(isPCEftpos,0) as isPCEftpos, isnull(isTyro,0) as isTyro, isnull(outOfStockReminder,0) as outOfStockReminder, isnull(reLogout,0) as reLogout, isnull(staffDiscountNote,0) as staffDiscountNote, isnull(stockReminder,0) as stockReminder, isnull(t_cashDrawer,'') as t_cashDrawer from options", DBConnection)
             Dim o As New optionsDTO
             o.T_cashDrawerProperty = ""
             Try
@@ -66,6 +66,7 @@ Namespace DAO.simplyTouchForTakeaway
                     o.reLogoutProperty = CInt(r("reLogout"))
                     o.staffDiscountNoteProperty = CInt(r("staffDiscountNote"))
                     o.stockReminderProperty = CInt(r("stockReminder"))
+                    If o.T_cashDrawerProperty = "" Then o.T_cashDrawerProperty = r("t_cashDrawer")
                 End If
             Catch ex As Exception
                 insertError("S1 " & ex.Message)
