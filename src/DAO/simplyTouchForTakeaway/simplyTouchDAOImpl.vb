@@ -348,11 +348,11 @@ Namespace DAO.simplyTouchForTakeaway
         End Function
 
         Function getVouchersRedeemed(ByVal startingDate As String) As List(Of printTillBalanceDTO)
-            Return getTillSection("select t_voucherID as label, sum(t_paid) as amount from payments where t_paymentMethod = 'Voucher' and t_datePaid > @fromDate group by t_voucherID", startingDate, "S16")
+            Return getTillSection("select isnull(t_voucherID, '') as label, sum(t_paid) as amount from payments where t_paymentMethod = 'Voucher' and t_datePaid > @fromDate group by t_voucherID", startingDate, "S16")
         End Function
 
         Function getENTReport(ByVal startingDate As String) As List(Of printTillBalanceDTO)
-            Return getTillSection("select isnull(CAST(t_discount_note as varchar(250)),'') as label, sum(t_discount)*-1 as amount from orders where t_show = 1 and t_discount <> 0 and t_date > @fromDate group by CAST(t_discount_note as varchar(250))", startingDate, "S17")
+            Return getTillSection("select isnull(CAST(t_discount_note as varchar(250)),'') as label, sum(t_discount) as amount from orders where t_show = 1 and t_discount > 0 and t_date > @fromDate group by CAST(t_discount_note as varchar(250))", startingDate, "S17")
         End Function
 
         Function getDeletedReport(ByVal startingDate As String) As List(Of printTillBalanceDTO)
