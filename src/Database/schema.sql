@@ -587,8 +587,7 @@ CREATE TABLE [options] (
     outOfStockReminder int NULL,
     stockReminder int NULL,
     reLogout int NULL,
-    staffDiscountNote int NULL,
-    t_password nvarchar(50) NULL
+    staffDiscountNote int NULL
 )
 GO
 
@@ -618,16 +617,13 @@ CREATE TABLE [happyHour] (
     t_day int NOT NULL PRIMARY KEY,
     t_from int NULL,
     t_to int NULL,
-    t_discount float NULL,
     isActive int NOT NULL DEFAULT 0
 )
 GO
 
 CREATE TABLE [scaleSettings] (
     ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    isActive int NOT NULL DEFAULT 0,
-    t_port nvarchar(20) NULL,
-    t_baudRate int NULL
+    isActive int NOT NULL DEFAULT 0
 )
 GO
 
