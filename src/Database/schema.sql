@@ -152,6 +152,7 @@ CREATE TABLE [staff] (
     t_show int NOT NULL DEFAULT 1,
     t_defaultCat int NULL,
     t_defaultSubCat int NULL,
+    t_defaultPage int NULL,
     t_defaultCat_2 int NULL,
     t_defaultSubCat_2 int NULL,
     t_from int NULL,
@@ -161,9 +162,10 @@ CREATE TABLE [staff] (
 )
 GO
 
-CREATE TABLE [clockTimes] (
+CREATE TABLE [staffClock] (
     ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     t_staffID int NULL,
+    t_staffName nvarchar(100) NULL,
     t_clockIn datetime NULL,
     t_clockOut datetime NULL
 )
@@ -220,6 +222,7 @@ CREATE TABLE [giftVouchers] (
     ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     t_voucherID nvarchar(50) NULL,
     t_amount float NULL,
+    t_paidBy nvarchar(50) NULL,
     t_staffID int NULL,
     t_date datetime NULL,
     t_used int NULL
@@ -529,7 +532,7 @@ CREATE TABLE [quickProducts] (
 GO
 
 CREATE TABLE [tableNames] (
-    tableNumber int NOT NULL PRIMARY KEY,
+    tableID int NOT NULL PRIMARY KEY,
     t_name nvarchar(50) NULL,
     t_level int NULL
 )
@@ -544,8 +547,8 @@ CREATE TABLE [floorMap] (
 )
 GO
 
-CREATE TABLE [floorMaps] (
-    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+CREATE TABLE [floorMapNames] (
+    theID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     t_nickname nvarchar(100) NULL
 )
 GO
@@ -560,7 +563,7 @@ CREATE TABLE [floorMapDetails] (
 )
 GO
 
-CREATE TABLE [invoice] (
+CREATE TABLE [invoiceDetails] (
     ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     t_businessName nvarchar(200) NULL,
     t_abn nvarchar(50) NULL,
@@ -599,6 +602,7 @@ CREATE TABLE [otherSettings] (
     t_page_2 nvarchar(50) NULL,
     t_page_3 nvarchar(50) NULL,
     t_page_4 nvarchar(50) NULL,
+    t_restType int NULL,
     t_inside nvarchar(50) NULL,
     t_outside nvarchar(50) NULL,
     t_upstairs nvarchar(50) NULL,
@@ -606,24 +610,26 @@ CREATE TABLE [otherSettings] (
 )
 GO
 
-CREATE TABLE [printerLabels] (
+CREATE TABLE [printerNames] (
     ID int NOT NULL PRIMARY KEY,
-    t_label nvarchar(100) NULL,
-    isPrinterDisplay int NOT NULL DEFAULT 0
+    t_name nvarchar(100) NULL,
+    t_isDisplay int NOT NULL DEFAULT 0
 )
 GO
 
 CREATE TABLE [happyHour] (
     t_day int NOT NULL PRIMARY KEY,
     t_from int NULL,
-    t_to int NULL,
-    isActive int NOT NULL DEFAULT 0
+    t_until int NULL,
+    t_active int NOT NULL DEFAULT 0
 )
 GO
 
 CREATE TABLE [scaleSettings] (
     ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    isActive int NOT NULL DEFAULT 0
+    isActive int NOT NULL DEFAULT 0,
+    t_port nvarchar(20) NULL,
+    t_baudRate int NULL
 )
 GO
 
