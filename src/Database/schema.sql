@@ -723,3 +723,28 @@ CREATE TABLE [kitchenDisplay] (
     t_date datetime NULL
 )
 GO
+
+CREATE TABLE [tyroTransactions] (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    t_amount float NULL,
+    t_status nvarchar(50) NULL,
+    t_result nvarchar(50) NULL,
+    t_auth_code nvarchar(50) NULL,
+    t_trans_ref nvarchar(100) NULL,
+    t_card_type nvarchar(50) NULL,
+    t_gen_trans_id nvarchar(100) NULL,
+    t_date datetime NULL
+)
+GO
+
+CREATE TABLE [kitchenMonitor] (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    t_orderID int NULL,
+    t_monitor int NULL,
+    t_item nvarchar(500) NULL,
+    t_qty float NULL,
+    tableName nvarchar(250) NULL,
+    staffName nvarchar(100) NULL,
+    t_date datetime NULL
+)
+GO
