@@ -8,7 +8,13 @@ Public Module Browser
 
     Public Sub Start(addrs As List(Of IPAddress), port As Integer)
         For Each a In addrs
-            Dim udp As New UdpClient(New IPEndPoint(a, 1434))
+            Dim udp As UdpClient
+            Try
+                udp = New UdpClient(New IPEndPoint(a, 1434))
+            Catch ex As SocketException
+                Console.Error.WriteLine($"UDP {a}:1434 is taken ({ex.Message}): no instance lookup there, TCP only")
+                Continue For
+            End Try
             Dim t As New Threading.Thread(Sub() Serve(udp, port)) With {.IsBackground = True}
             t.Start()
         Next
