@@ -129,6 +129,8 @@ Public Class DaoTests
 
     <Fact>
     Public Sub DeliveryStreetsBySuburb()
+        Dim fields As New DAO.DB.dbFieldsDAOImpl
+        If fields.checkDeliveryTable = 1 Then fields.createDeliveryTable()
         Sql("insert into deliveryAddress (t_postcode, t_suburb, t_street) values ('3999', 'Testvale', 'Long Road'); insert into deliveryAddress (t_postcode, t_suburb, t_street) values ('3999', 'Otherton', 'Short Lane')")
         Dim dao As New DAO.Order.deliveryAddressDAOImpl
         Assert.Equal(0, dao.checkIfDeliveryAddressExist)
