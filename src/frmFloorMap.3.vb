@@ -57,7 +57,7 @@ Partial Public Class frmFloorMap
     ''' <summary>
     ''' 114 minus 50 gives 64, the same number tbl114_MouseDown uses as currentTable.
     ''' </summary>
-    Private Sub tbl114_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbl114_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbl114.Click
         buttonSelected = 64
 
         resetAllTables()
@@ -172,7 +172,7 @@ Partial Public Class frmFloorMap
     ''' <summary>
     ''' 130 minus 50 gives 80.
     ''' </summary>
-    Private Sub tbl130_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbl130_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbl130.Click
         buttonSelected = 80
 
         resetAllTables()
@@ -242,7 +242,7 @@ Partial Public Class frmFloorMap
         tbl139.BackColor = Color.FromArgb(255, 192, 192)
     End Sub
 
-    Private Sub tbl140_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbl140_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbl140.Click
         buttonSelected = 90
 
         resetAllTables()
@@ -316,7 +316,7 @@ Partial Public Class frmFloorMap
     ''' This is the highest control in this range. 150 minus 50 gives 100, the largest selection
     ''' number set here.
     ''' </summary>
-    Private Sub tbl150_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbl150_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbl150.Click
         buttonSelected = 100
 
         resetAllTables()
@@ -861,7 +861,7 @@ Partial Public Class frmFloorMap
     ''' <summary>
     ''' 114 minus 50 gives 64, matching tbl114_Click.
     ''' </summary>
-    Private Sub tbl114_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub tbl114_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles tbl114.MouseDown
         If e.Clicks = 2 Then
             frmTableLevel.currentTable = 64
             frmTableLevel.ShowDialog()
