@@ -86,7 +86,7 @@ Partial Public Class frmFloorMap
     ''' </summary>
     Private Sub moveSelectedTable(ByVal x As Integer, ByVal y As Integer)
         If buttonSelected = 0 Then Exit Sub
-        Dim theTable As Button = getTableSelected()
+        Dim theTable As Button = allTables()(buttonSelected - 1)
         theTable.Location = New Point(Math.Min(Math.Max(theTable.Location.X + x, 0), 551), Math.Min(Math.Max(theTable.Location.Y + y, 0), 452))
         optionDAO.updateFloorMap(buttonSelected, theTable.Location.X, theTable.Location.Y)
     End Sub
