@@ -7,4 +7,6 @@ if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null; then
 fi
 export MONO_IOMAP=all
 dotnet build JALRATIX.slnx -nologo -v q
+. stubs/standins.sh
+standins_start "$(mktemp -d)"
 xvfb-run -a -s "-screen 0 1366x768x24" dotnet test JALRATIX.slnx --no-build -nologo
