@@ -55,6 +55,26 @@ Partial Class frmMain
     Friend WithEvents tbl48 As System.Windows.Forms.Button
     Friend WithEvents tbl49 As System.Windows.Forms.Button
     Friend WithEvents tbl50 As System.Windows.Forms.Button
+    Friend WithEvents tbl101 As System.Windows.Forms.Button
+    Friend WithEvents tbl102 As System.Windows.Forms.Button
+    Friend WithEvents tbl103 As System.Windows.Forms.Button
+    Friend WithEvents tbl104 As System.Windows.Forms.Button
+    Friend WithEvents tbl112 As System.Windows.Forms.Button
+    Friend WithEvents tbl113 As System.Windows.Forms.Button
+    Friend WithEvents tbl114 As System.Windows.Forms.Button
+    Friend WithEvents tbl115 As System.Windows.Forms.Button
+    Friend WithEvents tbl124 As System.Windows.Forms.Button
+    Friend WithEvents tbl125 As System.Windows.Forms.Button
+    Friend WithEvents tbl126 As System.Windows.Forms.Button
+    Friend WithEvents tbl127 As System.Windows.Forms.Button
+    Friend WithEvents tbl128 As System.Windows.Forms.Button
+    Friend WithEvents tbl129 As System.Windows.Forms.Button
+    Friend WithEvents tbl130 As System.Windows.Forms.Button
+    Friend WithEvents tbl138 As System.Windows.Forms.Button
+    Friend WithEvents tbl139 As System.Windows.Forms.Button
+    Friend WithEvents tbl140 As System.Windows.Forms.Button
+    Friend WithEvents tbl141 As System.Windows.Forms.Button
+    Friend WithEvents tbl150 As System.Windows.Forms.Button
     Friend WithEvents btn5Dollars As System.Windows.Forms.Button
     Friend WithEvents btn10Dollars As System.Windows.Forms.Button
     Friend WithEvents btn20Dollars As System.Windows.Forms.Button
@@ -381,6 +401,7 @@ Partial Class frmMain
         Me.btn115_Discount = New System.Windows.Forms.Button()
         Me.xPanel_PayTakeaway = New System.Windows.Forms.Panel()
         Me.inner_PayTakeaway = New System.Windows.Forms.Panel()
+        Me.btnCancelPayTakeaway = New System.Windows.Forms.Button()
         Me.btn5Cents = New System.Windows.Forms.PictureBox()
         Me.btn10Cents = New System.Windows.Forms.PictureBox()
         Me.btn20Cents = New System.Windows.Forms.PictureBox()
@@ -590,6 +611,7 @@ Partial Class frmMain
         Me.btnPrintOrder_1_OnlineLogs = New System.Windows.Forms.Button()
         Me.xPanel_SMSPro = New System.Windows.Forms.Panel()
         Me.inner_SMSPro = New System.Windows.Forms.Panel()
+        Me.btnCancelSMSPro = New System.Windows.Forms.Button()
         Me.xPanel_Separators = New System.Windows.Forms.Panel()
         Me.inner_Separators = New System.Windows.Forms.Panel()
         Me.btnExit_Separators = New System.Windows.Forms.Button()
@@ -695,6 +717,21 @@ Partial Class frmMain
         Me.t_isDeliveryNow = New System.Windows.Forms.CheckBox()
         Me.xPanel_InviteSMS = New System.Windows.Forms.Panel()
         Me.inner_InviteSMS = New System.Windows.Forms.Panel()
+        Me.btnSendInviteSMS = New System.Windows.Forms.Button()
+        Me.btnCancelInviteSMS = New System.Windows.Forms.Button()
+        Me.btn_Invite_Clear = New System.Windows.Forms.Button()
+        Me.lblInviteError = New System.Windows.Forms.Label()
+        Me.lblInviteNumber = New System.Windows.Forms.Label()
+        Me.btn_Invite_7 = New System.Windows.Forms.Button()
+        Me.btn_Invite_8 = New System.Windows.Forms.Button()
+        Me.btn_Invite_9 = New System.Windows.Forms.Button()
+        Me.btn_Invite_4 = New System.Windows.Forms.Button()
+        Me.btn_Invite_5 = New System.Windows.Forms.Button()
+        Me.btn_Invite_6 = New System.Windows.Forms.Button()
+        Me.btn_Invite_1 = New System.Windows.Forms.Button()
+        Me.btn_Invite_2 = New System.Windows.Forms.Button()
+        Me.btn_Invite_3 = New System.Windows.Forms.Button()
+        Me.btn_Invite_0 = New System.Windows.Forms.Button()
         Me.xPanel_Change = New System.Windows.Forms.Panel()
         Me.lblChange = New System.Windows.Forms.Label()
         Me.xPanel_popup = New System.Windows.Forms.Panel()
@@ -833,9 +870,15 @@ Partial Class frmMain
         Me.t_name = New System.Windows.Forms.TextBox()
         Me.btnGo = New System.Windows.Forms.Button()
         Me.xPanel_Trial = New System.Windows.Forms.Panel()
+        Me.lnkBuyNow = New System.Windows.Forms.LinkLabel()
         Me.panel_trial_2 = New System.Windows.Forms.TextBox()
         Me.panel_trial_1 = New System.Windows.Forms.TextBox()
+        Me.lblQuestion = New System.Windows.Forms.Label()
+        Me.btnOkayGotIt = New System.Windows.Forms.Button()
+        Me.lblHeader = New System.Windows.Forms.Label()
         Me.xPanel_Times = New System.Windows.Forms.Panel()
+        Me.btnCancel = New System.Windows.Forms.Button()
+        Me.btnTimes_Exit = New System.Windows.Forms.Button()
         Me.xPanel_extendTrial = New System.Windows.Forms.Panel()
         Me.lnkPayExtendTrial = New System.Windows.Forms.LinkLabel()
         Me.btnExtendTrial = New System.Windows.Forms.Button()
@@ -972,6 +1015,7 @@ Partial Class frmMain
         Me.lblStatic_Recall = New System.Windows.Forms.Label()
         Me.xPanel_TillExpenses = New System.Windows.Forms.Panel()
         Me.inner_TillExpenses = New System.Windows.Forms.Panel()
+        Me.btnCloseTillExpenses = New System.Windows.Forms.Button()
         Me.chkWages_TillExpenses = New System.Windows.Forms.CheckBox()
         Me.btn_7_TillExpenses = New System.Windows.Forms.Button()
         Me.btn_8_TillExpenses = New System.Windows.Forms.Button()
@@ -1028,6 +1072,7 @@ Partial Class frmMain
         Me.tillExpenseNote_Button13 = New System.Windows.Forms.Button()
         Me.xPanel_TillReport = New System.Windows.Forms.Panel()
         Me.inner_TillReport = New System.Windows.Forms.Panel()
+        Me.btnCloseTillReport = New System.Windows.Forms.Button()
         Me.btnDetailed_TillReport = New System.Windows.Forms.Button()
         Me.btnHelpCount_TillReport = New System.Windows.Forms.Button()
         Me.lnkOpenTables_TillReport = New System.Windows.Forms.LinkLabel()
@@ -1039,7 +1084,9 @@ Partial Class frmMain
         Me.chkAllReport_TillReport = New System.Windows.Forms.CheckBox()
         Me.xPanel_TillFloat = New System.Windows.Forms.Panel()
         Me.inner_TillFloat = New System.Windows.Forms.Panel()
+        Me.btnCloseTillFloat = New System.Windows.Forms.Button()
         Me.Button1_TillFloat = New System.Windows.Forms.Button()
+        Me.lblCurrency = New System.Windows.Forms.Label()
         Me.customer_Button1_TillFloat = New System.Windows.Forms.Button()
         Me.customer_Button31_TillFloat = New System.Windows.Forms.Button()
         Me.customer_Button32_TillFloat = New System.Windows.Forms.Button()
@@ -1051,6 +1098,7 @@ Partial Class frmMain
         Me.customer_Button38_TillFloat = New System.Windows.Forms.Button()
         Me.customer_Button39_TillFloat = New System.Windows.Forms.Button()
         Me.t_float_TillFloat = New System.Windows.Forms.TextBox()
+        Me.btnOkTillFloat = New System.Windows.Forms.Button()
         Me.xPanel_Error = New System.Windows.Forms.Panel()
         Me.inner_Error = New System.Windows.Forms.Panel()
         Me.btnCancel_Error = New System.Windows.Forms.Button()
@@ -1102,6 +1150,7 @@ Partial Class frmMain
         Me.btnJCB_2 = New System.Windows.Forms.Button()
         Me.btnDiners_2 = New System.Windows.Forms.Button()
         Me.btnMulitpay_2 = New System.Windows.Forms.Button()
+        Me.btnEftpos_2_2 = New System.Windows.Forms.Button()
         Me.btnLoyalty_2 = New System.Windows.Forms.Button()
         Me.lblTotal_2_2 = New System.Windows.Forms.Label()
         Me.lblAlreadyPaid_2 = New System.Windows.Forms.TextBox()
@@ -1115,7 +1164,6 @@ Partial Class frmMain
         Me.btn10Dollars_2 = New System.Windows.Forms.Button()
         Me.btn20Dollars_2 = New System.Windows.Forms.Button()
         Me.btn50Dollars_2 = New System.Windows.Forms.Button()
-        Me.btnPayTableOrder = New System.Windows.Forms.Button()
         Me.xPanel_TableOptions = New System.Windows.Forms.Panel()
         Me.btnDisplayOrderItems = New System.Windows.Forms.Button()
         Me.btnAddToTable = New System.Windows.Forms.Button()
@@ -1127,7 +1175,9 @@ Partial Class frmMain
         Me.lblTips = New System.Windows.Forms.Label()
         Me.btnCovers = New System.Windows.Forms.Button()
         Me.lblTapNumber = New System.Windows.Forms.Label()
+        Me.btnPayTableOrder = New System.Windows.Forms.Button()
         Me.Panel1_Login_New = New System.Windows.Forms.Panel()
+        Me.lblLogin_Login_New = New System.Windows.Forms.Label()
         Me.btnClear_Login_New = New System.Windows.Forms.Button()
         Me.btn_7_Login_New = New System.Windows.Forms.Button()
         Me.btn_8_Login_New = New System.Windows.Forms.Button()
@@ -1348,6 +1398,26 @@ Partial Class frmMain
         Me.tbl48 = New System.Windows.Forms.Button()
         Me.tbl49 = New System.Windows.Forms.Button()
         Me.tbl50 = New System.Windows.Forms.Button()
+        Me.tbl101 = New System.Windows.Forms.Button()
+        Me.tbl102 = New System.Windows.Forms.Button()
+        Me.tbl103 = New System.Windows.Forms.Button()
+        Me.tbl104 = New System.Windows.Forms.Button()
+        Me.tbl112 = New System.Windows.Forms.Button()
+        Me.tbl113 = New System.Windows.Forms.Button()
+        Me.tbl114 = New System.Windows.Forms.Button()
+        Me.tbl115 = New System.Windows.Forms.Button()
+        Me.tbl124 = New System.Windows.Forms.Button()
+        Me.tbl125 = New System.Windows.Forms.Button()
+        Me.tbl126 = New System.Windows.Forms.Button()
+        Me.tbl127 = New System.Windows.Forms.Button()
+        Me.tbl128 = New System.Windows.Forms.Button()
+        Me.tbl129 = New System.Windows.Forms.Button()
+        Me.tbl130 = New System.Windows.Forms.Button()
+        Me.tbl138 = New System.Windows.Forms.Button()
+        Me.tbl139 = New System.Windows.Forms.Button()
+        Me.tbl140 = New System.Windows.Forms.Button()
+        Me.tbl141 = New System.Windows.Forms.Button()
+        Me.tbl150 = New System.Windows.Forms.Button()
         Me.xPanel_Main = New System.Windows.Forms.Panel()
         Me.panelToHideMainForm = New System.Windows.Forms.Panel()
         Me.btnPreview = New System.Windows.Forms.Button()
@@ -1408,7 +1478,6 @@ Partial Class frmMain
         Me.btn_left_cat_3 = New System.Windows.Forms.Button()
         Me.btn_left_cat_2 = New System.Windows.Forms.Button()
         Me.btnRefresh = New System.Windows.Forms.Button()
-        Me.btnEftpos_2_2 = New System.Windows.Forms.Button()
         Me.btn_cat_1 = New System.Windows.Forms.Button()
         Me.btnSelectTable = New System.Windows.Forms.Button()
         Me.lblProduct = New System.Windows.Forms.Label()
@@ -1462,7 +1531,6 @@ Partial Class frmMain
         Me.Label64 = New System.Windows.Forms.Label()
         Me.lblCost = New System.Windows.Forms.Label()
         Me.Panel2_Login_New = New System.Windows.Forms.Panel()
-        Me.lblLogin_Login_New = New System.Windows.Forms.Label()
         Me.Label68 = New System.Windows.Forms.Label()
         Me.lbl1 = New System.Windows.Forms.Label()
         Me.Panel9 = New System.Windows.Forms.Panel()
@@ -1520,7 +1588,6 @@ Partial Class frmMain
         Me.Label105 = New System.Windows.Forms.Label()
         Me.Label106 = New System.Windows.Forms.Label()
         Me.TextBox7 = New System.Windows.Forms.TextBox()
-        Me.btnCancelPayTakeaway = New System.Windows.Forms.Button()
         Me.TextBox8 = New System.Windows.Forms.TextBox()
         Me.TextBox9 = New System.Windows.Forms.TextBox()
         Me.TextBox10 = New System.Windows.Forms.TextBox()
@@ -1547,11 +1614,9 @@ Partial Class frmMain
         Me.Panel17 = New System.Windows.Forms.Panel()
         Me.Label121 = New System.Windows.Forms.Label()
         Me.TextBox15 = New System.Windows.Forms.TextBox()
-        Me.btnCloseTillExpenses = New System.Windows.Forms.Button()
         Me.TextBox16 = New System.Windows.Forms.TextBox()
         Me.Label122 = New System.Windows.Forms.Label()
         Me.Label123 = New System.Windows.Forms.Label()
-        Me.btnCloseTillReport = New System.Windows.Forms.Button()
         Me.TextBox17 = New System.Windows.Forms.TextBox()
         Me.Label124 = New System.Windows.Forms.Label()
         Me.Label125 = New System.Windows.Forms.Label()
@@ -1561,21 +1626,14 @@ Partial Class frmMain
         Me.Label128 = New System.Windows.Forms.Label()
         Me.Label129 = New System.Windows.Forms.Label()
         Me.Label130 = New System.Windows.Forms.Label()
-        Me.btnCloseTillFloat = New System.Windows.Forms.Button()
         Me.TextBox18 = New System.Windows.Forms.TextBox()
-        Me.lblCurrency = New System.Windows.Forms.Label()
         Me.Label131 = New System.Windows.Forms.Label()
-        Me.btnOkTillFloat = New System.Windows.Forms.Button()
         Me.PictureBox2 = New System.Windows.Forms.PictureBox()
         Me.TextBox19 = New System.Windows.Forms.TextBox()
         Me.Panel19 = New System.Windows.Forms.Panel()
         Me.Panel20 = New System.Windows.Forms.Panel()
-        Me.lnkBuyNow = New System.Windows.Forms.LinkLabel()
-        Me.lblQuestion = New System.Windows.Forms.Label()
         Me.pnlTop = New System.Windows.Forms.Panel()
         Me.pnlBottom = New System.Windows.Forms.Panel()
-        Me.btnOkayGotIt = New System.Windows.Forms.Button()
-        Me.lblHeader = New System.Windows.Forms.Label()
         Me.btnBackoffice = New System.Windows.Forms.Button()
         Me.btnInformation = New System.Windows.Forms.Button()
         Me.Label132 = New System.Windows.Forms.Label()
@@ -1601,13 +1659,8 @@ Partial Class frmMain
         Me.Label154 = New System.Windows.Forms.Label()
         Me.Label153 = New System.Windows.Forms.Label()
         Me.PictureBox3 = New System.Windows.Forms.PictureBox()
-        Me.btnSendInviteSMS = New System.Windows.Forms.Button()
-        Me.btnCancelInviteSMS = New System.Windows.Forms.Button()
         Me.TextBox22 = New System.Windows.Forms.TextBox()
-        Me.btn_Invite_Clear = New System.Windows.Forms.Button()
-        Me.lblInviteError = New System.Windows.Forms.Label()
         Me.Panel21 = New System.Windows.Forms.Panel()
-        Me.btnCancelSMSPro = New System.Windows.Forms.Button()
         Me.TextBox23 = New System.Windows.Forms.TextBox()
         Me.btnSeparators = New System.Windows.Forms.Button()
         Me.Label156 = New System.Windows.Forms.Label()
@@ -1658,13 +1711,11 @@ Partial Class frmMain
         Me.Label76 = New System.Windows.Forms.Label()
         Me.PictureBox4 = New System.Windows.Forms.PictureBox()
         Me.Label56 = New System.Windows.Forms.Label()
-        Me.btnCancel = New System.Windows.Forms.Button()
         Me.Label57 = New System.Windows.Forms.Label()
         Me.Label58 = New System.Windows.Forms.Label()
         Me.Label61 = New System.Windows.Forms.Label()
         Me.Label59 = New System.Windows.Forms.Label()
         Me.Label60 = New System.Windows.Forms.Label()
-        Me.btnTimes_Exit = New System.Windows.Forms.Button()
         Me.Panel13 = New System.Windows.Forms.Panel()
         Me.Panel27 = New System.Windows.Forms.Panel()
         Me.PictureBox5 = New System.Windows.Forms.PictureBox()
@@ -1698,18 +1749,7 @@ Partial Class frmMain
         Me.Label172 = New System.Windows.Forms.Label()
         Me.Label173 = New System.Windows.Forms.Label()
         Me.Label174 = New System.Windows.Forms.Label()
-        Me.lblInviteNumber = New System.Windows.Forms.Label()
         Me.Label139 = New System.Windows.Forms.Label()
-        Me.btn_Invite_7 = New System.Windows.Forms.Button()
-        Me.btn_Invite_8 = New System.Windows.Forms.Button()
-        Me.btn_Invite_9 = New System.Windows.Forms.Button()
-        Me.btn_Invite_4 = New System.Windows.Forms.Button()
-        Me.btn_Invite_5 = New System.Windows.Forms.Button()
-        Me.btn_Invite_6 = New System.Windows.Forms.Button()
-        Me.btn_Invite_1 = New System.Windows.Forms.Button()
-        Me.btn_Invite_2 = New System.Windows.Forms.Button()
-        Me.btn_Invite_3 = New System.Windows.Forms.Button()
-        Me.btn_Invite_0 = New System.Windows.Forms.Button()
         Me.chkMaximise = New System.Windows.Forms.CheckBox()
         Me.TextBox28 = New System.Windows.Forms.TextBox()
         Me.Label197 = New System.Windows.Forms.Label()
@@ -1758,6 +1798,7 @@ Partial Class frmMain
         Me.xPanel_OnlineLogs.SuspendLayout()
         Me.inner_OnlineLogs.SuspendLayout()
         Me.xPanel_SMSPro.SuspendLayout()
+        Me.inner_SMSPro.SuspendLayout()
         Me.xPanel_Separators.SuspendLayout()
         Me.inner_Separators.SuspendLayout()
         Me.xPanel_PayiTakeOut.SuspendLayout()
@@ -1765,6 +1806,7 @@ Partial Class frmMain
         Me.xPanel_AddCustomer.SuspendLayout()
         Me.inner_AddCustomer.SuspendLayout()
         Me.xPanel_InviteSMS.SuspendLayout()
+        Me.inner_InviteSMS.SuspendLayout()
         Me.xPanel_Change.SuspendLayout()
         Me.xPanel_popup.SuspendLayout()
         Me.inner_Popup.SuspendLayout()
@@ -1772,6 +1814,7 @@ Partial Class frmMain
         Me.inner_Customize.SuspendLayout()
         Me.xPanel_Tap.SuspendLayout()
         Me.xPanel_Trial.SuspendLayout()
+        Me.xPanel_Times.SuspendLayout()
         Me.xPanel_extendTrial.SuspendLayout()
         Me.xPanel_Split.SuspendLayout()
         Me.xPanel_Login.SuspendLayout()
@@ -3683,301 +3726,301 @@ Partial Class frmMain
         Me.inner_Discount.Size = New System.Drawing.Size(830, 660)
         Me.inner_Discount.TabIndex = 0
         'btnPlus_Discount
-        Me.btnPlus_Discount.Location = New System.Drawing.Point(136, 8)
+        Me.btnPlus_Discount.Location = New System.Drawing.Point(8, 304)
         Me.btnPlus_Discount.Name = "btnPlus_Discount"
-        Me.btnPlus_Discount.Size = New System.Drawing.Size(100, 54)
+        Me.btnPlus_Discount.Size = New System.Drawing.Size(122, 50)
         Me.btnPlus_Discount.TabIndex = 0
         Me.btnPlus_Discount.Text = "Plus"
         Me.btnPlus_Discount.UseVisualStyleBackColor = True
         'btnMinus_Discount
-        Me.btnMinus_Discount.Location = New System.Drawing.Point(244, 8)
+        Me.btnMinus_Discount.Location = New System.Drawing.Point(134, 304)
         Me.btnMinus_Discount.Name = "btnMinus_Discount"
-        Me.btnMinus_Discount.Size = New System.Drawing.Size(100, 54)
+        Me.btnMinus_Discount.Size = New System.Drawing.Size(122, 50)
         Me.btnMinus_Discount.TabIndex = 1
         Me.btnMinus_Discount.Text = "Minus"
         Me.btnMinus_Discount.UseVisualStyleBackColor = True
         'btn50_Discount
-        Me.btn50_Discount.Location = New System.Drawing.Point(580, 136)
+        Me.btn50_Discount.Location = New System.Drawing.Point(478, 172)
         Me.btn50_Discount.Name = "btn50_Discount"
-        Me.btn50_Discount.Size = New System.Drawing.Size(110, 60)
+        Me.btn50_Discount.Size = New System.Drawing.Size(100, 60)
         Me.btn50_Discount.TabIndex = 2
         Me.btn50_Discount.Text = "50%"
         Me.btn50_Discount.UseVisualStyleBackColor = True
         'lblAmount_Discount
         Me.lblAmount_Discount.Location = New System.Drawing.Point(8, 8)
         Me.lblAmount_Discount.Name = "lblAmount_Discount"
-        Me.lblAmount_Discount.Size = New System.Drawing.Size(120, 24)
+        Me.lblAmount_Discount.Size = New System.Drawing.Size(300, 30)
         Me.lblAmount_Discount.TabIndex = 3
         'btn_7_Discount
-        Me.btn_7_Discount.Location = New System.Drawing.Point(8, 204)
+        Me.btn_7_Discount.Location = New System.Drawing.Point(8, 44)
         Me.btn_7_Discount.Name = "btn_7_Discount"
-        Me.btn_7_Discount.Size = New System.Drawing.Size(90, 70)
+        Me.btn_7_Discount.Size = New System.Drawing.Size(80, 60)
         Me.btn_7_Discount.TabIndex = 4
         Me.btn_7_Discount.Text = "7"
         Me.btn_7_Discount.UseVisualStyleBackColor = True
         'btn35_Discount
-        Me.btn35_Discount.Location = New System.Drawing.Point(352, 136)
+        Me.btn35_Discount.Location = New System.Drawing.Point(270, 172)
         Me.btn35_Discount.Name = "btn35_Discount"
-        Me.btn35_Discount.Size = New System.Drawing.Size(110, 60)
+        Me.btn35_Discount.Size = New System.Drawing.Size(100, 60)
         Me.btn35_Discount.TabIndex = 5
         Me.btn35_Discount.Text = "35%"
         Me.btn35_Discount.UseVisualStyleBackColor = True
         'btn_8_Discount
-        Me.btn_8_Discount.Location = New System.Drawing.Point(102, 204)
+        Me.btn_8_Discount.Location = New System.Drawing.Point(92, 44)
         Me.btn_8_Discount.Name = "btn_8_Discount"
-        Me.btn_8_Discount.Size = New System.Drawing.Size(90, 70)
+        Me.btn_8_Discount.Size = New System.Drawing.Size(80, 60)
         Me.btn_8_Discount.TabIndex = 6
         Me.btn_8_Discount.Text = "8"
         Me.btn_8_Discount.UseVisualStyleBackColor = True
         'btn40_Discount
-        Me.btn40_Discount.Location = New System.Drawing.Point(466, 136)
+        Me.btn40_Discount.Location = New System.Drawing.Point(374, 172)
         Me.btn40_Discount.Name = "btn40_Discount"
-        Me.btn40_Discount.Size = New System.Drawing.Size(110, 60)
+        Me.btn40_Discount.Size = New System.Drawing.Size(100, 60)
         Me.btn40_Discount.TabIndex = 7
         Me.btn40_Discount.Text = "40%"
         Me.btn40_Discount.UseVisualStyleBackColor = True
         'btn_9_Discount
-        Me.btn_9_Discount.Location = New System.Drawing.Point(196, 204)
+        Me.btn_9_Discount.Location = New System.Drawing.Point(176, 44)
         Me.btn_9_Discount.Name = "btn_9_Discount"
-        Me.btn_9_Discount.Size = New System.Drawing.Size(90, 70)
+        Me.btn_9_Discount.Size = New System.Drawing.Size(80, 60)
         Me.btn_9_Discount.TabIndex = 8
         Me.btn_9_Discount.Text = "9"
         Me.btn_9_Discount.UseVisualStyleBackColor = True
         'btn30_Discount
-        Me.btn30_Discount.Location = New System.Drawing.Point(694, 72)
+        Me.btn30_Discount.Location = New System.Drawing.Point(582, 108)
         Me.btn30_Discount.Name = "btn30_Discount"
-        Me.btn30_Discount.Size = New System.Drawing.Size(110, 60)
+        Me.btn30_Discount.Size = New System.Drawing.Size(100, 60)
         Me.btn30_Discount.TabIndex = 9
         Me.btn30_Discount.Text = "30%"
         Me.btn30_Discount.UseVisualStyleBackColor = True
         'btn_4_Discount
-        Me.btn_4_Discount.Location = New System.Drawing.Point(8, 278)
+        Me.btn_4_Discount.Location = New System.Drawing.Point(8, 108)
         Me.btn_4_Discount.Name = "btn_4_Discount"
-        Me.btn_4_Discount.Size = New System.Drawing.Size(90, 70)
+        Me.btn_4_Discount.Size = New System.Drawing.Size(80, 60)
         Me.btn_4_Discount.TabIndex = 10
         Me.btn_4_Discount.Text = "4"
         Me.btn_4_Discount.UseVisualStyleBackColor = True
         'btn25_Discount
-        Me.btn25_Discount.Location = New System.Drawing.Point(580, 72)
+        Me.btn25_Discount.Location = New System.Drawing.Point(478, 108)
         Me.btn25_Discount.Name = "btn25_Discount"
-        Me.btn25_Discount.Size = New System.Drawing.Size(110, 60)
+        Me.btn25_Discount.Size = New System.Drawing.Size(100, 60)
         Me.btn25_Discount.TabIndex = 11
         Me.btn25_Discount.Text = "25%"
         Me.btn25_Discount.UseVisualStyleBackColor = True
         'btn_5_Discount
-        Me.btn_5_Discount.Location = New System.Drawing.Point(102, 278)
+        Me.btn_5_Discount.Location = New System.Drawing.Point(92, 108)
         Me.btn_5_Discount.Name = "btn_5_Discount"
-        Me.btn_5_Discount.Size = New System.Drawing.Size(90, 70)
+        Me.btn_5_Discount.Size = New System.Drawing.Size(80, 60)
         Me.btn_5_Discount.TabIndex = 12
         Me.btn_5_Discount.Text = "5"
         Me.btn_5_Discount.UseVisualStyleBackColor = True
         'btn20_Discount
-        Me.btn20_Discount.Location = New System.Drawing.Point(466, 72)
+        Me.btn20_Discount.Location = New System.Drawing.Point(374, 108)
         Me.btn20_Discount.Name = "btn20_Discount"
-        Me.btn20_Discount.Size = New System.Drawing.Size(110, 60)
+        Me.btn20_Discount.Size = New System.Drawing.Size(100, 60)
         Me.btn20_Discount.TabIndex = 13
         Me.btn20_Discount.Text = "20%"
         Me.btn20_Discount.UseVisualStyleBackColor = True
         'btn_6_Discount
-        Me.btn_6_Discount.Location = New System.Drawing.Point(196, 278)
+        Me.btn_6_Discount.Location = New System.Drawing.Point(176, 108)
         Me.btn_6_Discount.Name = "btn_6_Discount"
-        Me.btn_6_Discount.Size = New System.Drawing.Size(90, 70)
+        Me.btn_6_Discount.Size = New System.Drawing.Size(80, 60)
         Me.btn_6_Discount.TabIndex = 14
         Me.btn_6_Discount.Text = "6"
         Me.btn_6_Discount.UseVisualStyleBackColor = True
         'btn15_Discount
-        Me.btn15_Discount.Location = New System.Drawing.Point(352, 72)
+        Me.btn15_Discount.Location = New System.Drawing.Point(270, 108)
         Me.btn15_Discount.Name = "btn15_Discount"
-        Me.btn15_Discount.Size = New System.Drawing.Size(110, 60)
+        Me.btn15_Discount.Size = New System.Drawing.Size(100, 60)
         Me.btn15_Discount.TabIndex = 15
         Me.btn15_Discount.Text = "15%"
         Me.btn15_Discount.UseVisualStyleBackColor = True
         'btn_1_Discount
-        Me.btn_1_Discount.Location = New System.Drawing.Point(8, 352)
+        Me.btn_1_Discount.Location = New System.Drawing.Point(8, 172)
         Me.btn_1_Discount.Name = "btn_1_Discount"
-        Me.btn_1_Discount.Size = New System.Drawing.Size(90, 70)
+        Me.btn_1_Discount.Size = New System.Drawing.Size(80, 60)
         Me.btn_1_Discount.TabIndex = 16
         Me.btn_1_Discount.Text = "1"
         Me.btn_1_Discount.UseVisualStyleBackColor = True
         'btn10_Discount
-        Me.btn10_Discount.Location = New System.Drawing.Point(694, 8)
+        Me.btn10_Discount.Location = New System.Drawing.Point(582, 44)
         Me.btn10_Discount.Name = "btn10_Discount"
-        Me.btn10_Discount.Size = New System.Drawing.Size(110, 60)
+        Me.btn10_Discount.Size = New System.Drawing.Size(100, 60)
         Me.btn10_Discount.TabIndex = 17
         Me.btn10_Discount.Text = "10%"
         Me.btn10_Discount.UseVisualStyleBackColor = True
         'btn_2_Discount
-        Me.btn_2_Discount.Location = New System.Drawing.Point(102, 352)
+        Me.btn_2_Discount.Location = New System.Drawing.Point(92, 172)
         Me.btn_2_Discount.Name = "btn_2_Discount"
-        Me.btn_2_Discount.Size = New System.Drawing.Size(90, 70)
+        Me.btn_2_Discount.Size = New System.Drawing.Size(80, 60)
         Me.btn_2_Discount.TabIndex = 18
         Me.btn_2_Discount.Text = "2"
         Me.btn_2_Discount.UseVisualStyleBackColor = True
         'btn5_Discount
-        Me.btn5_Discount.Location = New System.Drawing.Point(580, 8)
+        Me.btn5_Discount.Location = New System.Drawing.Point(478, 44)
         Me.btn5_Discount.Name = "btn5_Discount"
-        Me.btn5_Discount.Size = New System.Drawing.Size(110, 60)
+        Me.btn5_Discount.Size = New System.Drawing.Size(100, 60)
         Me.btn5_Discount.TabIndex = 19
         Me.btn5_Discount.Text = "5%"
         Me.btn5_Discount.UseVisualStyleBackColor = True
         'btn_3_Discount
-        Me.btn_3_Discount.Location = New System.Drawing.Point(196, 352)
+        Me.btn_3_Discount.Location = New System.Drawing.Point(176, 172)
         Me.btn_3_Discount.Name = "btn_3_Discount"
-        Me.btn_3_Discount.Size = New System.Drawing.Size(90, 70)
+        Me.btn_3_Discount.Size = New System.Drawing.Size(80, 60)
         Me.btn_3_Discount.TabIndex = 20
         Me.btn_3_Discount.Text = "3"
         Me.btn_3_Discount.UseVisualStyleBackColor = True
         'btn1_Discount
-        Me.btn1_Discount.Location = New System.Drawing.Point(352, 8)
+        Me.btn1_Discount.Location = New System.Drawing.Point(270, 44)
         Me.btn1_Discount.Name = "btn1_Discount"
-        Me.btn1_Discount.Size = New System.Drawing.Size(110, 60)
+        Me.btn1_Discount.Size = New System.Drawing.Size(100, 60)
         Me.btn1_Discount.TabIndex = 21
         Me.btn1_Discount.Text = "1%"
         Me.btn1_Discount.UseVisualStyleBackColor = True
         'btn_0_Discount
-        Me.btn_0_Discount.Location = New System.Drawing.Point(102, 426)
+        Me.btn_0_Discount.Location = New System.Drawing.Point(92, 236)
         Me.btn_0_Discount.Name = "btn_0_Discount"
-        Me.btn_0_Discount.Size = New System.Drawing.Size(90, 70)
+        Me.btn_0_Discount.Size = New System.Drawing.Size(80, 60)
         Me.btn_0_Discount.TabIndex = 22
         Me.btn_0_Discount.Text = "0"
         Me.btn_0_Discount.UseVisualStyleBackColor = True
         'btn_Dot_Discount
-        Me.btn_Dot_Discount.Location = New System.Drawing.Point(8, 426)
+        Me.btn_Dot_Discount.Location = New System.Drawing.Point(8, 236)
         Me.btn_Dot_Discount.Name = "btn_Dot_Discount"
-        Me.btn_Dot_Discount.Size = New System.Drawing.Size(90, 70)
+        Me.btn_Dot_Discount.Size = New System.Drawing.Size(80, 60)
         Me.btn_Dot_Discount.TabIndex = 23
         Me.btn_Dot_Discount.Text = "."
         Me.btn_Dot_Discount.UseVisualStyleBackColor = True
         'btnOK_Discount
-        Me.btnOK_Discount.Location = New System.Drawing.Point(8, 500)
+        Me.btnOK_Discount.Location = New System.Drawing.Point(8, 580)
         Me.btnOK_Discount.Name = "btnOK_Discount"
-        Me.btnOK_Discount.Size = New System.Drawing.Size(90, 70)
+        Me.btnOK_Discount.Size = New System.Drawing.Size(200, 60)
         Me.btnOK_Discount.TabIndex = 24
         Me.btnOK_Discount.Text = "OK"
         Me.btnOK_Discount.UseVisualStyleBackColor = True
         'btnCancel_Discount
-        Me.btnCancel_Discount.Location = New System.Drawing.Point(294, 204)
+        Me.btnCancel_Discount.Location = New System.Drawing.Point(212, 580)
         Me.btnCancel_Discount.Name = "btnCancel_Discount"
-        Me.btnCancel_Discount.Size = New System.Drawing.Size(100, 54)
+        Me.btnCancel_Discount.Size = New System.Drawing.Size(200, 60)
         Me.btnCancel_Discount.TabIndex = 25
         Me.btnCancel_Discount.Text = "Cancel"
         Me.btnCancel_Discount.UseVisualStyleBackColor = True
         'presetDiscount2
-        Me.presetDiscount2.Location = New System.Drawing.Point(122, 578)
+        Me.presetDiscount2.Location = New System.Drawing.Point(380, 240)
         Me.presetDiscount2.Name = "presetDiscount2"
-        Me.presetDiscount2.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount2.Size = New System.Drawing.Size(106, 50)
         Me.presetDiscount2.TabIndex = 26
         Me.presetDiscount2.Text = "Preset Discount 2"
         Me.presetDiscount2.UseVisualStyleBackColor = True
         'presetDiscount8
-        Me.presetDiscount8.Location = New System.Drawing.Point(350, 642)
+        Me.presetDiscount8.Location = New System.Drawing.Point(490, 294)
         Me.presetDiscount8.Name = "presetDiscount8"
-        Me.presetDiscount8.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount8.Size = New System.Drawing.Size(106, 50)
         Me.presetDiscount8.TabIndex = 27
         Me.presetDiscount8.Text = "Preset Discount 8"
         Me.presetDiscount8.UseVisualStyleBackColor = True
         'presetDiscount7
-        Me.presetDiscount7.Location = New System.Drawing.Point(236, 642)
+        Me.presetDiscount7.Location = New System.Drawing.Point(380, 294)
         Me.presetDiscount7.Name = "presetDiscount7"
-        Me.presetDiscount7.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount7.Size = New System.Drawing.Size(106, 50)
         Me.presetDiscount7.TabIndex = 28
         Me.presetDiscount7.Text = "Preset Discount 7"
         Me.presetDiscount7.UseVisualStyleBackColor = True
         'presetDiscount6
-        Me.presetDiscount6.Location = New System.Drawing.Point(122, 642)
+        Me.presetDiscount6.Location = New System.Drawing.Point(270, 294)
         Me.presetDiscount6.Name = "presetDiscount6"
-        Me.presetDiscount6.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount6.Size = New System.Drawing.Size(106, 50)
         Me.presetDiscount6.TabIndex = 29
         Me.presetDiscount6.Text = "Preset Discount 6"
         Me.presetDiscount6.UseVisualStyleBackColor = True
         'presetDiscount12
-        Me.presetDiscount12.Location = New System.Drawing.Point(350, 706)
+        Me.presetDiscount12.Location = New System.Drawing.Point(380, 348)
         Me.presetDiscount12.Name = "presetDiscount12"
-        Me.presetDiscount12.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount12.Size = New System.Drawing.Size(106, 50)
         Me.presetDiscount12.TabIndex = 30
         Me.presetDiscount12.Text = "Preset Discount 12"
         Me.presetDiscount12.UseVisualStyleBackColor = True
         'presetDiscount4
-        Me.presetDiscount4.Location = New System.Drawing.Point(350, 578)
+        Me.presetDiscount4.Location = New System.Drawing.Point(600, 240)
         Me.presetDiscount4.Name = "presetDiscount4"
-        Me.presetDiscount4.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount4.Size = New System.Drawing.Size(106, 50)
         Me.presetDiscount4.TabIndex = 31
         Me.presetDiscount4.Text = "Preset Discount 4"
         Me.presetDiscount4.UseVisualStyleBackColor = True
         'presetDiscount1
-        Me.presetDiscount1.Location = New System.Drawing.Point(8, 578)
+        Me.presetDiscount1.Location = New System.Drawing.Point(270, 240)
         Me.presetDiscount1.Name = "presetDiscount1"
-        Me.presetDiscount1.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount1.Size = New System.Drawing.Size(106, 50)
         Me.presetDiscount1.TabIndex = 32
         Me.presetDiscount1.Text = "Preset Discount 1"
         Me.presetDiscount1.UseVisualStyleBackColor = True
         'presetDiscount10
-        Me.presetDiscount10.Location = New System.Drawing.Point(122, 706)
+        Me.presetDiscount10.Location = New System.Drawing.Point(710, 294)
         Me.presetDiscount10.Name = "presetDiscount10"
-        Me.presetDiscount10.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount10.Size = New System.Drawing.Size(106, 50)
         Me.presetDiscount10.TabIndex = 33
         Me.presetDiscount10.Text = "Preset Discount 10"
         Me.presetDiscount10.UseVisualStyleBackColor = True
         'presetDiscount9
-        Me.presetDiscount9.Location = New System.Drawing.Point(8, 706)
+        Me.presetDiscount9.Location = New System.Drawing.Point(600, 294)
         Me.presetDiscount9.Name = "presetDiscount9"
-        Me.presetDiscount9.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount9.Size = New System.Drawing.Size(106, 50)
         Me.presetDiscount9.TabIndex = 34
         Me.presetDiscount9.Text = "Preset Discount 9"
         Me.presetDiscount9.UseVisualStyleBackColor = True
         'presetDiscount5
-        Me.presetDiscount5.Location = New System.Drawing.Point(8, 642)
+        Me.presetDiscount5.Location = New System.Drawing.Point(710, 240)
         Me.presetDiscount5.Name = "presetDiscount5"
-        Me.presetDiscount5.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount5.Size = New System.Drawing.Size(106, 50)
         Me.presetDiscount5.TabIndex = 35
         Me.presetDiscount5.Text = "Preset Discount 5"
         Me.presetDiscount5.UseVisualStyleBackColor = True
         'presetDiscount11
-        Me.presetDiscount11.Location = New System.Drawing.Point(236, 706)
+        Me.presetDiscount11.Location = New System.Drawing.Point(270, 348)
         Me.presetDiscount11.Name = "presetDiscount11"
-        Me.presetDiscount11.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount11.Size = New System.Drawing.Size(106, 50)
         Me.presetDiscount11.TabIndex = 36
         Me.presetDiscount11.Text = "Preset Discount 11"
         Me.presetDiscount11.UseVisualStyleBackColor = True
         'presetDiscount3
-        Me.presetDiscount3.Location = New System.Drawing.Point(236, 578)
+        Me.presetDiscount3.Location = New System.Drawing.Point(490, 240)
         Me.presetDiscount3.Name = "presetDiscount3"
-        Me.presetDiscount3.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount3.Size = New System.Drawing.Size(106, 50)
         Me.presetDiscount3.TabIndex = 37
         Me.presetDiscount3.Text = "Preset Discount 3"
         Me.presetDiscount3.UseVisualStyleBackColor = True
         'btnCancelDiscountForTA
-        Me.btnCancelDiscountForTA.Location = New System.Drawing.Point(468, 578)
+        Me.btnCancelDiscountForTA.Location = New System.Drawing.Point(416, 580)
         Me.btnCancelDiscountForTA.Name = "btnCancelDiscountForTA"
-        Me.btnCancelDiscountForTA.Size = New System.Drawing.Size(222, 54)
+        Me.btnCancelDiscountForTA.Size = New System.Drawing.Size(200, 60)
         Me.btnCancelDiscountForTA.TabIndex = 38
         Me.btnCancelDiscountForTA.Text = "Cancel Discount For TA"
         Me.btnCancelDiscountForTA.UseVisualStyleBackColor = True
         'btn3_Discount
-        Me.btn3_Discount.Location = New System.Drawing.Point(466, 8)
+        Me.btn3_Discount.Location = New System.Drawing.Point(374, 44)
         Me.btn3_Discount.Name = "btn3_Discount"
-        Me.btn3_Discount.Size = New System.Drawing.Size(110, 60)
+        Me.btn3_Discount.Size = New System.Drawing.Size(100, 60)
         Me.btn3_Discount.TabIndex = 39
         Me.btn3_Discount.Text = "3%"
         Me.btn3_Discount.UseVisualStyleBackColor = True
         'presetDiscount21
-        Me.presetDiscount21.Location = New System.Drawing.Point(122, 770)
+        Me.presetDiscount21.Location = New System.Drawing.Point(600, 348)
         Me.presetDiscount21.Name = "presetDiscount21"
-        Me.presetDiscount21.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount21.Size = New System.Drawing.Size(106, 50)
         Me.presetDiscount21.TabIndex = 40
         Me.presetDiscount21.Text = "Preset Discount 21"
         Me.presetDiscount21.UseVisualStyleBackColor = True
         'presetDiscount20
-        Me.presetDiscount20.Location = New System.Drawing.Point(8, 770)
+        Me.presetDiscount20.Location = New System.Drawing.Point(490, 348)
         Me.presetDiscount20.Name = "presetDiscount20"
-        Me.presetDiscount20.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount20.Size = New System.Drawing.Size(106, 50)
         Me.presetDiscount20.TabIndex = 41
         Me.presetDiscount20.Text = "Preset Discount 20"
         Me.presetDiscount20.UseVisualStyleBackColor = True
         'btn115_Discount
-        Me.btn115_Discount.Location = New System.Drawing.Point(694, 136)
+        Me.btn115_Discount.Location = New System.Drawing.Point(582, 172)
         Me.btn115_Discount.Name = "btn115_Discount"
-        Me.btn115_Discount.Size = New System.Drawing.Size(110, 60)
+        Me.btn115_Discount.Size = New System.Drawing.Size(100, 60)
         Me.btn115_Discount.TabIndex = 42
         Me.btn115_Discount.Text = "1.5%"
         Me.btn115_Discount.UseVisualStyleBackColor = True
@@ -3989,6 +4032,7 @@ Partial Class frmMain
         Me.xPanel_PayTakeaway.Size = New System.Drawing.Size(830, 660)
         Me.xPanel_PayTakeaway.TabIndex = 11
         'inner_PayTakeaway
+        Me.inner_PayTakeaway.Controls.Add(Me.btnCancelPayTakeaway)
         Me.inner_PayTakeaway.Controls.Add(Me.btn5Cents)
         Me.inner_PayTakeaway.Controls.Add(Me.btn10Cents)
         Me.inner_PayTakeaway.Controls.Add(Me.btn20Cents)
@@ -4017,157 +4061,165 @@ Partial Class frmMain
         Me.inner_PayTakeaway.Name = "inner_PayTakeaway"
         Me.inner_PayTakeaway.Size = New System.Drawing.Size(830, 660)
         Me.inner_PayTakeaway.TabIndex = 0
+        'btnCancelPayTakeaway
+        Me.btnCancelPayTakeaway.Location = New System.Drawing.Point(256, 42)
+        Me.btnCancelPayTakeaway.Name = "btnCancelPayTakeaway"
+        Me.btnCancelPayTakeaway.Size = New System.Drawing.Size(195, 54)
+        Me.btnCancelPayTakeaway.TabIndex = 0
+        Me.btnCancelPayTakeaway.Text = "Cancel Pay Takeaway"
+        Me.btnCancelPayTakeaway.UseVisualStyleBackColor = True
         'btn5Cents
-        Me.btn5Cents.Location = New System.Drawing.Point(256, 42)
+        Me.btn5Cents.Location = New System.Drawing.Point(8, 104)
         Me.btn5Cents.Name = "btn5Cents"
         Me.btn5Cents.Size = New System.Drawing.Size(90, 54)
-        Me.btn5Cents.TabIndex = 0
+        Me.btn5Cents.TabIndex = 1
         Me.btn5Cents.Text = "5c"
         'btn10Cents
-        Me.btn10Cents.Location = New System.Drawing.Point(350, 42)
+        Me.btn10Cents.Location = New System.Drawing.Point(102, 104)
         Me.btn10Cents.Name = "btn10Cents"
         Me.btn10Cents.Size = New System.Drawing.Size(90, 54)
-        Me.btn10Cents.TabIndex = 1
+        Me.btn10Cents.TabIndex = 2
         Me.btn10Cents.Text = "10c"
         'btn20Cents
-        Me.btn20Cents.Location = New System.Drawing.Point(444, 42)
+        Me.btn20Cents.Location = New System.Drawing.Point(196, 104)
         Me.btn20Cents.Name = "btn20Cents"
         Me.btn20Cents.Size = New System.Drawing.Size(90, 54)
-        Me.btn20Cents.TabIndex = 2
+        Me.btn20Cents.TabIndex = 3
         Me.btn20Cents.Text = "20c"
         'btn50Cents
-        Me.btn50Cents.Location = New System.Drawing.Point(538, 42)
+        Me.btn50Cents.Location = New System.Drawing.Point(290, 104)
         Me.btn50Cents.Name = "btn50Cents"
         Me.btn50Cents.Size = New System.Drawing.Size(90, 54)
-        Me.btn50Cents.TabIndex = 3
+        Me.btn50Cents.TabIndex = 4
         Me.btn50Cents.Text = "50c"
         'btn1Dollar
-        Me.btn1Dollar.Location = New System.Drawing.Point(636, 42)
+        Me.btn1Dollar.Location = New System.Drawing.Point(388, 104)
         Me.btn1Dollar.Name = "btn1Dollar"
         Me.btn1Dollar.Size = New System.Drawing.Size(90, 54)
-        Me.btn1Dollar.TabIndex = 4
+        Me.btn1Dollar.TabIndex = 5
         Me.btn1Dollar.Text = "$1"
         'btn2Dollars
-        Me.btn2Dollars.Location = New System.Drawing.Point(8, 104)
+        Me.btn2Dollars.Location = New System.Drawing.Point(8, 166)
         Me.btn2Dollars.Name = "btn2Dollars"
         Me.btn2Dollars.Size = New System.Drawing.Size(90, 54)
-        Me.btn2Dollars.TabIndex = 5
+        Me.btn2Dollars.TabIndex = 6
         Me.btn2Dollars.Text = "$2"
         'btn100Dollars
-        Me.btn100Dollars.Location = New System.Drawing.Point(478, 104)
+        Me.btn100Dollars.Location = New System.Drawing.Point(478, 166)
         Me.btn100Dollars.Name = "btn100Dollars"
         Me.btn100Dollars.Size = New System.Drawing.Size(90, 54)
-        Me.btn100Dollars.TabIndex = 6
+        Me.btn100Dollars.TabIndex = 7
         Me.btn100Dollars.Text = "$100"
         Me.btn100Dollars.UseVisualStyleBackColor = True
         'btnWastage
-        Me.btnWastage.Location = New System.Drawing.Point(576, 104)
+        Me.btnWastage.Location = New System.Drawing.Point(576, 166)
         Me.btnWastage.Name = "btnWastage"
         Me.btnWastage.Size = New System.Drawing.Size(100, 54)
-        Me.btnWastage.TabIndex = 7
+        Me.btnWastage.TabIndex = 8
         Me.btnWastage.Text = "Wastage"
         Me.btnWastage.UseVisualStyleBackColor = True
         'btnOnlinePayment
-        Me.btnOnlinePayment.Location = New System.Drawing.Point(8, 166)
+        Me.btnOnlinePayment.Location = New System.Drawing.Point(8, 228)
         Me.btnOnlinePayment.Name = "btnOnlinePayment"
         Me.btnOnlinePayment.Size = New System.Drawing.Size(150, 54)
-        Me.btnOnlinePayment.TabIndex = 8
+        Me.btnOnlinePayment.TabIndex = 9
         Me.btnOnlinePayment.Text = "Online Payment"
         Me.btnOnlinePayment.UseVisualStyleBackColor = True
         'btnEftpos
-        Me.btnEftpos.Location = New System.Drawing.Point(166, 166)
+        Me.btnEftpos.Location = New System.Drawing.Point(166, 228)
         Me.btnEftpos.Name = "btnEftpos"
         Me.btnEftpos.Size = New System.Drawing.Size(100, 54)
-        Me.btnEftpos.TabIndex = 9
+        Me.btnEftpos.TabIndex = 10
         Me.btnEftpos.Text = "EFTPOS"
         Me.btnEftpos.UseVisualStyleBackColor = True
         'txtTotal
         Me.txtTotal.Location = New System.Drawing.Point(136, 8)
         Me.txtTotal.Name = "txtTotal"
         Me.txtTotal.Size = New System.Drawing.Size(240, 26)
-        Me.txtTotal.TabIndex = 10
+        Me.txtTotal.TabIndex = 11
         'lblAlreadyPaid
         Me.lblAlreadyPaid.Location = New System.Drawing.Point(384, 8)
         Me.lblAlreadyPaid.Name = "lblAlreadyPaid"
         Me.lblAlreadyPaid.Size = New System.Drawing.Size(240, 26)
-        Me.lblAlreadyPaid.TabIndex = 11
+        Me.lblAlreadyPaid.TabIndex = 12
         'lblTotal_2
         Me.lblTotal_2.Location = New System.Drawing.Point(8, 8)
         Me.lblTotal_2.Name = "lblTotal_2"
         Me.lblTotal_2.Size = New System.Drawing.Size(120, 24)
-        Me.lblTotal_2.TabIndex = 12
+        Me.lblTotal_2.TabIndex = 13
         'txtChange
         Me.txtChange.Location = New System.Drawing.Point(8, 42)
         Me.txtChange.Name = "txtChange"
         Me.txtChange.Size = New System.Drawing.Size(240, 26)
-        Me.txtChange.TabIndex = 13
+        Me.txtChange.TabIndex = 14
         'btnLoyalty
-        Me.btnLoyalty.Location = New System.Drawing.Point(274, 166)
+        Me.btnLoyalty.Location = New System.Drawing.Point(274, 228)
         Me.btnLoyalty.Name = "btnLoyalty"
         Me.btnLoyalty.Size = New System.Drawing.Size(100, 54)
-        Me.btnLoyalty.TabIndex = 14
+        Me.btnLoyalty.TabIndex = 15
+        Me.btnLoyalty.Text = "Loyalty"
         Me.btnLoyalty.UseVisualStyleBackColor = True
         'btn5Dollars
-        Me.btn5Dollars.Location = New System.Drawing.Point(102, 104)
+        Me.btn5Dollars.Location = New System.Drawing.Point(102, 166)
         Me.btn5Dollars.Name = "btn5Dollars"
         Me.btn5Dollars.Size = New System.Drawing.Size(90, 54)
-        Me.btn5Dollars.TabIndex = 15
+        Me.btn5Dollars.TabIndex = 16
         Me.btn5Dollars.Text = "$5"
         Me.btn5Dollars.UseVisualStyleBackColor = True
         'btn10Dollars
-        Me.btn10Dollars.Location = New System.Drawing.Point(196, 104)
+        Me.btn10Dollars.Location = New System.Drawing.Point(196, 166)
         Me.btn10Dollars.Name = "btn10Dollars"
         Me.btn10Dollars.Size = New System.Drawing.Size(90, 54)
-        Me.btn10Dollars.TabIndex = 16
+        Me.btn10Dollars.TabIndex = 17
         Me.btn10Dollars.Text = "$10"
         Me.btn10Dollars.UseVisualStyleBackColor = True
         'btn20Dollars
-        Me.btn20Dollars.Location = New System.Drawing.Point(290, 104)
+        Me.btn20Dollars.Location = New System.Drawing.Point(290, 166)
         Me.btn20Dollars.Name = "btn20Dollars"
         Me.btn20Dollars.Size = New System.Drawing.Size(90, 54)
-        Me.btn20Dollars.TabIndex = 17
+        Me.btn20Dollars.TabIndex = 18
         Me.btn20Dollars.Text = "$20"
         Me.btn20Dollars.UseVisualStyleBackColor = True
         'btn50Dollars
-        Me.btn50Dollars.Location = New System.Drawing.Point(384, 104)
+        Me.btn50Dollars.Location = New System.Drawing.Point(384, 166)
         Me.btn50Dollars.Name = "btn50Dollars"
         Me.btn50Dollars.Size = New System.Drawing.Size(90, 54)
-        Me.btn50Dollars.TabIndex = 18
+        Me.btn50Dollars.TabIndex = 19
         Me.btn50Dollars.Text = "$50"
         Me.btn50Dollars.UseVisualStyleBackColor = True
         'btnVisa
-        Me.btnVisa.Location = New System.Drawing.Point(382, 166)
+        Me.btnVisa.Location = New System.Drawing.Point(382, 228)
         Me.btnVisa.Name = "btnVisa"
         Me.btnVisa.Size = New System.Drawing.Size(100, 54)
-        Me.btnVisa.TabIndex = 19
+        Me.btnVisa.TabIndex = 20
         Me.btnVisa.Text = "Visa"
         Me.btnVisa.UseVisualStyleBackColor = True
         'btnMastercard
-        Me.btnMastercard.Location = New System.Drawing.Point(490, 166)
+        Me.btnMastercard.Location = New System.Drawing.Point(490, 228)
         Me.btnMastercard.Name = "btnMastercard"
         Me.btnMastercard.Size = New System.Drawing.Size(114, 54)
-        Me.btnMastercard.TabIndex = 20
+        Me.btnMastercard.TabIndex = 21
         Me.btnMastercard.Text = "Mastercard"
         Me.btnMastercard.UseVisualStyleBackColor = True
         'btnAmex
-        Me.btnAmex.Location = New System.Drawing.Point(612, 166)
+        Me.btnAmex.Location = New System.Drawing.Point(612, 228)
         Me.btnAmex.Name = "btnAmex"
         Me.btnAmex.Size = New System.Drawing.Size(100, 54)
-        Me.btnAmex.TabIndex = 21
+        Me.btnAmex.TabIndex = 22
         Me.btnAmex.Text = "Amex"
         Me.btnAmex.UseVisualStyleBackColor = True
         'btnCash
-        Me.btnCash.Location = New System.Drawing.Point(720, 166)
+        Me.btnCash.Location = New System.Drawing.Point(720, 228)
         Me.btnCash.Name = "btnCash"
         Me.btnCash.Size = New System.Drawing.Size(100, 54)
-        Me.btnCash.TabIndex = 22
+        Me.btnCash.TabIndex = 23
         Me.btnCash.Text = "Cash"
         Me.btnCash.UseVisualStyleBackColor = True
         'btnAccount
-        Me.btnAccount.Location = New System.Drawing.Point(8, 228)
+        Me.btnAccount.Location = New System.Drawing.Point(8, 290)
         Me.btnAccount.Name = "btnAccount"
         Me.btnAccount.Size = New System.Drawing.Size(100, 54)
-        Me.btnAccount.TabIndex = 23
+        Me.btnAccount.TabIndex = 24
         Me.btnAccount.Text = "Account"
         Me.btnAccount.UseVisualStyleBackColor = True
         'xPanel_Information
@@ -5430,10 +5482,18 @@ Partial Class frmMain
         Me.xPanel_SMSPro.Size = New System.Drawing.Size(830, 660)
         Me.xPanel_SMSPro.TabIndex = 18
         'inner_SMSPro
+        Me.inner_SMSPro.Controls.Add(Me.btnCancelSMSPro)
         Me.inner_SMSPro.Location = New System.Drawing.Point(0, 0)
         Me.inner_SMSPro.Name = "inner_SMSPro"
         Me.inner_SMSPro.Size = New System.Drawing.Size(830, 660)
         Me.inner_SMSPro.TabIndex = 0
+        'btnCancelSMSPro
+        Me.btnCancelSMSPro.Location = New System.Drawing.Point(8, 8)
+        Me.btnCancelSMSPro.Name = "btnCancelSMSPro"
+        Me.btnCancelSMSPro.Size = New System.Drawing.Size(141, 54)
+        Me.btnCancelSMSPro.TabIndex = 0
+        Me.btnCancelSMSPro.Text = "Cancel SMSPro"
+        Me.btnCancelSMSPro.UseVisualStyleBackColor = True
         'xPanel_Separators
         Me.xPanel_Separators.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.xPanel_Separators.Controls.Add(Me.inner_Separators)
@@ -5500,7 +5560,7 @@ Partial Class frmMain
         Me.btn_Sep_2.Name = "btn_Sep_2"
         Me.btn_Sep_2.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_2.TabIndex = 6
-        Me.btn_Sep_2.Text = "Sep"
+        Me.btn_Sep_2.Text = "Sep 2"
         Me.btn_Sep_2.UseVisualStyleBackColor = True
         'xPanel_PayiTakeOut
         Me.xPanel_PayiTakeOut.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
@@ -6206,10 +6266,128 @@ Partial Class frmMain
         Me.xPanel_InviteSMS.Size = New System.Drawing.Size(830, 660)
         Me.xPanel_InviteSMS.TabIndex = 22
         'inner_InviteSMS
+        Me.inner_InviteSMS.Controls.Add(Me.btnSendInviteSMS)
+        Me.inner_InviteSMS.Controls.Add(Me.btnCancelInviteSMS)
+        Me.inner_InviteSMS.Controls.Add(Me.btn_Invite_Clear)
+        Me.inner_InviteSMS.Controls.Add(Me.lblInviteError)
+        Me.inner_InviteSMS.Controls.Add(Me.lblInviteNumber)
+        Me.inner_InviteSMS.Controls.Add(Me.btn_Invite_7)
+        Me.inner_InviteSMS.Controls.Add(Me.btn_Invite_8)
+        Me.inner_InviteSMS.Controls.Add(Me.btn_Invite_9)
+        Me.inner_InviteSMS.Controls.Add(Me.btn_Invite_4)
+        Me.inner_InviteSMS.Controls.Add(Me.btn_Invite_5)
+        Me.inner_InviteSMS.Controls.Add(Me.btn_Invite_6)
+        Me.inner_InviteSMS.Controls.Add(Me.btn_Invite_1)
+        Me.inner_InviteSMS.Controls.Add(Me.btn_Invite_2)
+        Me.inner_InviteSMS.Controls.Add(Me.btn_Invite_3)
+        Me.inner_InviteSMS.Controls.Add(Me.btn_Invite_0)
         Me.inner_InviteSMS.Location = New System.Drawing.Point(0, 0)
         Me.inner_InviteSMS.Name = "inner_InviteSMS"
         Me.inner_InviteSMS.Size = New System.Drawing.Size(830, 660)
         Me.inner_InviteSMS.TabIndex = 0
+        'btnSendInviteSMS
+        Me.btnSendInviteSMS.Location = New System.Drawing.Point(264, 8)
+        Me.btnSendInviteSMS.Name = "btnSendInviteSMS"
+        Me.btnSendInviteSMS.Size = New System.Drawing.Size(159, 54)
+        Me.btnSendInviteSMS.TabIndex = 0
+        Me.btnSendInviteSMS.Text = "Send Invite SMS"
+        Me.btnSendInviteSMS.UseVisualStyleBackColor = True
+        'btnCancelInviteSMS
+        Me.btnCancelInviteSMS.Location = New System.Drawing.Point(431, 8)
+        Me.btnCancelInviteSMS.Name = "btnCancelInviteSMS"
+        Me.btnCancelInviteSMS.Size = New System.Drawing.Size(177, 54)
+        Me.btnCancelInviteSMS.TabIndex = 1
+        Me.btnCancelInviteSMS.Text = "Cancel Invite SMS"
+        Me.btnCancelInviteSMS.UseVisualStyleBackColor = True
+        'btn_Invite_Clear
+        Me.btn_Invite_Clear.Location = New System.Drawing.Point(616, 8)
+        Me.btn_Invite_Clear.Name = "btn_Invite_Clear"
+        Me.btn_Invite_Clear.Size = New System.Drawing.Size(132, 54)
+        Me.btn_Invite_Clear.TabIndex = 2
+        Me.btn_Invite_Clear.Text = "Invite Clear"
+        Me.btn_Invite_Clear.UseVisualStyleBackColor = True
+        'lblInviteError
+        Me.lblInviteError.Location = New System.Drawing.Point(8, 8)
+        Me.lblInviteError.Name = "lblInviteError"
+        Me.lblInviteError.Size = New System.Drawing.Size(120, 24)
+        Me.lblInviteError.TabIndex = 3
+        Me.lblInviteError.Text = "Invite Error"
+        'lblInviteNumber
+        Me.lblInviteNumber.Location = New System.Drawing.Point(136, 8)
+        Me.lblInviteNumber.Name = "lblInviteNumber"
+        Me.lblInviteNumber.Size = New System.Drawing.Size(120, 24)
+        Me.lblInviteNumber.TabIndex = 4
+        Me.lblInviteNumber.Text = "Invite Number"
+        'btn_Invite_7
+        Me.btn_Invite_7.Location = New System.Drawing.Point(350, 134)
+        Me.btn_Invite_7.Name = "btn_Invite_7"
+        Me.btn_Invite_7.Size = New System.Drawing.Size(110, 60)
+        Me.btn_Invite_7.TabIndex = 5
+        Me.btn_Invite_7.Text = "Invite 7"
+        Me.btn_Invite_7.UseVisualStyleBackColor = True
+        'btn_Invite_8
+        Me.btn_Invite_8.Location = New System.Drawing.Point(8, 198)
+        Me.btn_Invite_8.Name = "btn_Invite_8"
+        Me.btn_Invite_8.Size = New System.Drawing.Size(110, 60)
+        Me.btn_Invite_8.TabIndex = 6
+        Me.btn_Invite_8.Text = "Invite 8"
+        Me.btn_Invite_8.UseVisualStyleBackColor = True
+        'btn_Invite_9
+        Me.btn_Invite_9.Location = New System.Drawing.Point(122, 198)
+        Me.btn_Invite_9.Name = "btn_Invite_9"
+        Me.btn_Invite_9.Size = New System.Drawing.Size(110, 60)
+        Me.btn_Invite_9.TabIndex = 7
+        Me.btn_Invite_9.Text = "Invite 9"
+        Me.btn_Invite_9.UseVisualStyleBackColor = True
+        'btn_Invite_4
+        Me.btn_Invite_4.Location = New System.Drawing.Point(8, 134)
+        Me.btn_Invite_4.Name = "btn_Invite_4"
+        Me.btn_Invite_4.Size = New System.Drawing.Size(110, 60)
+        Me.btn_Invite_4.TabIndex = 8
+        Me.btn_Invite_4.Text = "Invite 4"
+        Me.btn_Invite_4.UseVisualStyleBackColor = True
+        'btn_Invite_5
+        Me.btn_Invite_5.Location = New System.Drawing.Point(122, 134)
+        Me.btn_Invite_5.Name = "btn_Invite_5"
+        Me.btn_Invite_5.Size = New System.Drawing.Size(110, 60)
+        Me.btn_Invite_5.TabIndex = 9
+        Me.btn_Invite_5.Text = "Invite 5"
+        Me.btn_Invite_5.UseVisualStyleBackColor = True
+        'btn_Invite_6
+        Me.btn_Invite_6.Location = New System.Drawing.Point(236, 134)
+        Me.btn_Invite_6.Name = "btn_Invite_6"
+        Me.btn_Invite_6.Size = New System.Drawing.Size(110, 60)
+        Me.btn_Invite_6.TabIndex = 10
+        Me.btn_Invite_6.Text = "Invite 6"
+        Me.btn_Invite_6.UseVisualStyleBackColor = True
+        'btn_Invite_1
+        Me.btn_Invite_1.Location = New System.Drawing.Point(122, 70)
+        Me.btn_Invite_1.Name = "btn_Invite_1"
+        Me.btn_Invite_1.Size = New System.Drawing.Size(110, 60)
+        Me.btn_Invite_1.TabIndex = 11
+        Me.btn_Invite_1.Text = "Invite 1"
+        Me.btn_Invite_1.UseVisualStyleBackColor = True
+        'btn_Invite_2
+        Me.btn_Invite_2.Location = New System.Drawing.Point(236, 70)
+        Me.btn_Invite_2.Name = "btn_Invite_2"
+        Me.btn_Invite_2.Size = New System.Drawing.Size(110, 60)
+        Me.btn_Invite_2.TabIndex = 12
+        Me.btn_Invite_2.Text = "Invite 2"
+        Me.btn_Invite_2.UseVisualStyleBackColor = True
+        'btn_Invite_3
+        Me.btn_Invite_3.Location = New System.Drawing.Point(350, 70)
+        Me.btn_Invite_3.Name = "btn_Invite_3"
+        Me.btn_Invite_3.Size = New System.Drawing.Size(110, 60)
+        Me.btn_Invite_3.TabIndex = 13
+        Me.btn_Invite_3.Text = "Invite 3"
+        Me.btn_Invite_3.UseVisualStyleBackColor = True
+        'btn_Invite_0
+        Me.btn_Invite_0.Location = New System.Drawing.Point(8, 70)
+        Me.btn_Invite_0.Name = "btn_Invite_0"
+        Me.btn_Invite_0.Size = New System.Drawing.Size(110, 60)
+        Me.btn_Invite_0.TabIndex = 14
+        Me.btn_Invite_0.Text = "Invite 0"
+        Me.btn_Invite_0.UseVisualStyleBackColor = True
         'xPanel_Change
         Me.xPanel_Change.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.xPanel_Change.Controls.Add(Me.lblChange)
@@ -7248,28 +7426,73 @@ Partial Class frmMain
         Me.btnGo.UseVisualStyleBackColor = True
         'xPanel_Trial
         Me.xPanel_Trial.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.xPanel_Trial.Controls.Add(Me.lnkBuyNow)
         Me.xPanel_Trial.Controls.Add(Me.panel_trial_2)
         Me.xPanel_Trial.Controls.Add(Me.panel_trial_1)
+        Me.xPanel_Trial.Controls.Add(Me.lblQuestion)
+        Me.xPanel_Trial.Controls.Add(Me.btnOkayGotIt)
+        Me.xPanel_Trial.Controls.Add(Me.lblHeader)
         Me.xPanel_Trial.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_Trial.Name = "xPanel_Trial"
         Me.xPanel_Trial.Size = New System.Drawing.Size(816, 640)
         Me.xPanel_Trial.TabIndex = 27
+        'lnkBuyNow
+        Me.lnkBuyNow.Location = New System.Drawing.Point(264, 8)
+        Me.lnkBuyNow.Name = "lnkBuyNow"
+        Me.lnkBuyNow.Size = New System.Drawing.Size(100, 20)
+        Me.lnkBuyNow.TabIndex = 0
+        Me.lnkBuyNow.Text = "Buy Now"
         'panel_trial_2
-        Me.panel_trial_2.Location = New System.Drawing.Point(8, 8)
+        Me.panel_trial_2.Location = New System.Drawing.Point(372, 8)
         Me.panel_trial_2.Name = "panel_trial_2"
         Me.panel_trial_2.Size = New System.Drawing.Size(240, 26)
-        Me.panel_trial_2.TabIndex = 0
+        Me.panel_trial_2.TabIndex = 1
         'panel_trial_1
-        Me.panel_trial_1.Location = New System.Drawing.Point(256, 8)
+        Me.panel_trial_1.Location = New System.Drawing.Point(8, 42)
         Me.panel_trial_1.Name = "panel_trial_1"
         Me.panel_trial_1.Size = New System.Drawing.Size(240, 26)
-        Me.panel_trial_1.TabIndex = 1
+        Me.panel_trial_1.TabIndex = 2
+        'lblQuestion
+        Me.lblQuestion.Location = New System.Drawing.Point(8, 8)
+        Me.lblQuestion.Name = "lblQuestion"
+        Me.lblQuestion.Size = New System.Drawing.Size(120, 24)
+        Me.lblQuestion.TabIndex = 3
+        Me.lblQuestion.Text = "Question"
+        'btnOkayGotIt
+        Me.btnOkayGotIt.Location = New System.Drawing.Point(256, 42)
+        Me.btnOkayGotIt.Name = "btnOkayGotIt"
+        Me.btnOkayGotIt.Size = New System.Drawing.Size(123, 54)
+        Me.btnOkayGotIt.TabIndex = 4
+        Me.btnOkayGotIt.Text = "Okay Got It"
+        Me.btnOkayGotIt.UseVisualStyleBackColor = True
+        'lblHeader
+        Me.lblHeader.Location = New System.Drawing.Point(136, 8)
+        Me.lblHeader.Name = "lblHeader"
+        Me.lblHeader.Size = New System.Drawing.Size(120, 24)
+        Me.lblHeader.TabIndex = 5
+        Me.lblHeader.Text = "Header"
         'xPanel_Times
         Me.xPanel_Times.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.xPanel_Times.Controls.Add(Me.btnCancel)
+        Me.xPanel_Times.Controls.Add(Me.btnTimes_Exit)
         Me.xPanel_Times.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_Times.Name = "xPanel_Times"
         Me.xPanel_Times.Size = New System.Drawing.Size(816, 640)
         Me.xPanel_Times.TabIndex = 28
+        'btnCancel
+        Me.btnCancel.Location = New System.Drawing.Point(8, 8)
+        Me.btnCancel.Name = "btnCancel"
+        Me.btnCancel.Size = New System.Drawing.Size(100, 54)
+        Me.btnCancel.TabIndex = 0
+        Me.btnCancel.Text = "Cancel"
+        Me.btnCancel.UseVisualStyleBackColor = True
+        'btnTimes_Exit
+        Me.btnTimes_Exit.Location = New System.Drawing.Point(116, 8)
+        Me.btnTimes_Exit.Name = "btnTimes_Exit"
+        Me.btnTimes_Exit.Size = New System.Drawing.Size(114, 54)
+        Me.btnTimes_Exit.TabIndex = 1
+        Me.btnTimes_Exit.Text = "Times Exit"
+        Me.btnTimes_Exit.UseVisualStyleBackColor = True
         'xPanel_extendTrial
         Me.xPanel_extendTrial.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.xPanel_extendTrial.Controls.Add(Me.lnkPayExtendTrial)
@@ -7332,75 +7555,75 @@ Partial Class frmMain
         Me.pnlHideSplit.Size = New System.Drawing.Size(0, 0)
         Me.pnlHideSplit.TabIndex = 0
         'btnBill_4
-        Me.btnBill_4.Location = New System.Drawing.Point(350, 40)
+        Me.btnBill_4.Location = New System.Drawing.Point(608, 450)
         Me.btnBill_4.Name = "btnBill_4"
-        Me.btnBill_4.Size = New System.Drawing.Size(110, 60)
+        Me.btnBill_4.Size = New System.Drawing.Size(196, 56)
         Me.btnBill_4.TabIndex = 1
         Me.btnBill_4.Text = "Bill 4"
         Me.btnBill_4.UseVisualStyleBackColor = True
         'btnBill_3
-        Me.btnBill_3.Location = New System.Drawing.Point(236, 40)
+        Me.btnBill_3.Location = New System.Drawing.Point(408, 450)
         Me.btnBill_3.Name = "btnBill_3"
-        Me.btnBill_3.Size = New System.Drawing.Size(110, 60)
+        Me.btnBill_3.Size = New System.Drawing.Size(196, 56)
         Me.btnBill_3.TabIndex = 2
         Me.btnBill_3.Text = "Bill 3"
         Me.btnBill_3.UseVisualStyleBackColor = True
         'btnBill_2
-        Me.btnBill_2.Location = New System.Drawing.Point(122, 40)
+        Me.btnBill_2.Location = New System.Drawing.Point(208, 450)
         Me.btnBill_2.Name = "btnBill_2"
-        Me.btnBill_2.Size = New System.Drawing.Size(110, 60)
+        Me.btnBill_2.Size = New System.Drawing.Size(196, 56)
         Me.btnBill_2.TabIndex = 3
         Me.btnBill_2.Text = "Bill 2"
         Me.btnBill_2.UseVisualStyleBackColor = True
         'btnBill_1
-        Me.btnBill_1.Location = New System.Drawing.Point(8, 40)
+        Me.btnBill_1.Location = New System.Drawing.Point(8, 450)
         Me.btnBill_1.Name = "btnBill_1"
-        Me.btnBill_1.Size = New System.Drawing.Size(110, 60)
+        Me.btnBill_1.Size = New System.Drawing.Size(196, 56)
         Me.btnBill_1.TabIndex = 4
         Me.btnBill_1.Text = "Bill 1"
         Me.btnBill_1.UseVisualStyleBackColor = True
         'lblSplitSelectedBill
-        Me.lblSplitSelectedBill.Location = New System.Drawing.Point(8, 8)
+        Me.lblSplitSelectedBill.Location = New System.Drawing.Point(564, 8)
         Me.lblSplitSelectedBill.Name = "lblSplitSelectedBill"
-        Me.lblSplitSelectedBill.Size = New System.Drawing.Size(120, 24)
+        Me.lblSplitSelectedBill.Size = New System.Drawing.Size(240, 24)
         Me.lblSplitSelectedBill.TabIndex = 5
         'lblSplitOrderTotal
-        Me.lblSplitOrderTotal.Location = New System.Drawing.Point(136, 8)
+        Me.lblSplitOrderTotal.Location = New System.Drawing.Point(316, 8)
         Me.lblSplitOrderTotal.Name = "lblSplitOrderTotal"
-        Me.lblSplitOrderTotal.Size = New System.Drawing.Size(120, 24)
+        Me.lblSplitOrderTotal.Size = New System.Drawing.Size(240, 24)
         Me.lblSplitOrderTotal.TabIndex = 6
         'btnVisa_Split
-        Me.btnVisa_Split.Location = New System.Drawing.Point(468, 40)
+        Me.btnVisa_Split.Location = New System.Drawing.Point(328, 516)
         Me.btnVisa_Split.Name = "btnVisa_Split"
-        Me.btnVisa_Split.Size = New System.Drawing.Size(100, 54)
+        Me.btnVisa_Split.Size = New System.Drawing.Size(156, 56)
         Me.btnVisa_Split.TabIndex = 7
         Me.btnVisa_Split.Text = "Visa"
         Me.btnVisa_Split.UseVisualStyleBackColor = True
         'btnMasterCard_Split
-        Me.btnMasterCard_Split.Location = New System.Drawing.Point(576, 40)
+        Me.btnMasterCard_Split.Location = New System.Drawing.Point(488, 516)
         Me.btnMasterCard_Split.Name = "btnMasterCard_Split"
-        Me.btnMasterCard_Split.Size = New System.Drawing.Size(114, 54)
+        Me.btnMasterCard_Split.Size = New System.Drawing.Size(156, 56)
         Me.btnMasterCard_Split.TabIndex = 8
         Me.btnMasterCard_Split.Text = "MasterCard"
         Me.btnMasterCard_Split.UseVisualStyleBackColor = True
         'btnAMEX_Split
-        Me.btnAMEX_Split.Location = New System.Drawing.Point(698, 40)
+        Me.btnAMEX_Split.Location = New System.Drawing.Point(648, 516)
         Me.btnAMEX_Split.Name = "btnAMEX_Split"
-        Me.btnAMEX_Split.Size = New System.Drawing.Size(100, 54)
+        Me.btnAMEX_Split.Size = New System.Drawing.Size(156, 56)
         Me.btnAMEX_Split.TabIndex = 9
         Me.btnAMEX_Split.Text = "AMEX"
         Me.btnAMEX_Split.UseVisualStyleBackColor = True
         'btnEFTPOS_Split
-        Me.btnEFTPOS_Split.Location = New System.Drawing.Point(8, 108)
+        Me.btnEFTPOS_Split.Location = New System.Drawing.Point(168, 516)
         Me.btnEFTPOS_Split.Name = "btnEFTPOS_Split"
-        Me.btnEFTPOS_Split.Size = New System.Drawing.Size(100, 54)
+        Me.btnEFTPOS_Split.Size = New System.Drawing.Size(156, 56)
         Me.btnEFTPOS_Split.TabIndex = 10
         Me.btnEFTPOS_Split.Text = "EFTPOS"
         Me.btnEFTPOS_Split.UseVisualStyleBackColor = True
         'btnCASH_Split
-        Me.btnCASH_Split.Location = New System.Drawing.Point(116, 108)
+        Me.btnCASH_Split.Location = New System.Drawing.Point(8, 516)
         Me.btnCASH_Split.Name = "btnCASH_Split"
-        Me.btnCASH_Split.Size = New System.Drawing.Size(100, 54)
+        Me.btnCASH_Split.Size = New System.Drawing.Size(156, 56)
         Me.btnCASH_Split.TabIndex = 11
         Me.btnCASH_Split.Text = "Cash"
         Me.btnCASH_Split.UseVisualStyleBackColor = True
@@ -7409,23 +7632,23 @@ Partial Class frmMain
         Me.dgSplitMain.ReadOnly = True
         Me.dgSplitMain.RowHeadersVisible = False
         Me.dgSplitMain.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.dgSplitMain.Location = New System.Drawing.Point(224, 108)
+        Me.dgSplitMain.Location = New System.Drawing.Point(8, 40)
         Me.dgSplitMain.Name = "dgSplitMain"
-        Me.dgSplitMain.Size = New System.Drawing.Size(560, 300)
+        Me.dgSplitMain.Size = New System.Drawing.Size(396, 400)
         Me.dgSplitMain.TabIndex = 12
         'dgSplitSmall
         Me.dgSplitSmall.AllowUserToAddRows = False
         Me.dgSplitSmall.ReadOnly = True
         Me.dgSplitSmall.RowHeadersVisible = False
         Me.dgSplitSmall.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.dgSplitSmall.Location = New System.Drawing.Point(8, 416)
+        Me.dgSplitSmall.Location = New System.Drawing.Point(412, 40)
         Me.dgSplitSmall.Name = "dgSplitSmall"
-        Me.dgSplitSmall.Size = New System.Drawing.Size(560, 300)
+        Me.dgSplitSmall.Size = New System.Drawing.Size(396, 400)
         Me.dgSplitSmall.TabIndex = 13
         'lblLocked
-        Me.lblLocked.Location = New System.Drawing.Point(264, 8)
+        Me.lblLocked.Location = New System.Drawing.Point(8, 8)
         Me.lblLocked.Name = "lblLocked"
-        Me.lblLocked.Size = New System.Drawing.Size(120, 24)
+        Me.lblLocked.Size = New System.Drawing.Size(300, 24)
         Me.lblLocked.TabIndex = 14
         Me.lblLocked.Text = "Locked"
         'xPanel_Login
@@ -7822,7 +8045,7 @@ Partial Class frmMain
         Me.btnReasonTill_2.Name = "btnReasonTill_2"
         Me.btnReasonTill_2.Size = New System.Drawing.Size(110, 60)
         Me.btnReasonTill_2.TabIndex = 8
-        Me.btnReasonTill_2.Text = "Reason Till"
+        Me.btnReasonTill_2.Text = "Reason Till 2"
         Me.btnReasonTill_2.UseVisualStyleBackColor = True
         'btnReasonTill_8
         Me.btnReasonTill_8.Location = New System.Drawing.Point(902, 72)
@@ -8214,6 +8437,7 @@ Partial Class frmMain
         Me.xPanel_TillExpenses.Size = New System.Drawing.Size(1342, 740)
         Me.xPanel_TillExpenses.TabIndex = 36
         'inner_TillExpenses
+        Me.inner_TillExpenses.Controls.Add(Me.btnCloseTillExpenses)
         Me.inner_TillExpenses.Controls.Add(Me.chkWages_TillExpenses)
         Me.inner_TillExpenses.Controls.Add(Me.btn_7_TillExpenses)
         Me.inner_TillExpenses.Controls.Add(Me.btn_8_TillExpenses)
@@ -8272,379 +8496,386 @@ Partial Class frmMain
         Me.inner_TillExpenses.Name = "inner_TillExpenses"
         Me.inner_TillExpenses.Size = New System.Drawing.Size(1342, 740)
         Me.inner_TillExpenses.TabIndex = 0
+        'btnCloseTillExpenses
+        Me.btnCloseTillExpenses.Location = New System.Drawing.Point(512, 8)
+        Me.btnCloseTillExpenses.Name = "btnCloseTillExpenses"
+        Me.btnCloseTillExpenses.Size = New System.Drawing.Size(195, 54)
+        Me.btnCloseTillExpenses.TabIndex = 0
+        Me.btnCloseTillExpenses.Text = "Close Till Expenses"
+        Me.btnCloseTillExpenses.UseVisualStyleBackColor = True
         'chkWages_TillExpenses
         Me.chkWages_TillExpenses.Location = New System.Drawing.Point(384, 8)
         Me.chkWages_TillExpenses.Name = "chkWages_TillExpenses"
         Me.chkWages_TillExpenses.Size = New System.Drawing.Size(120, 26)
-        Me.chkWages_TillExpenses.TabIndex = 0
+        Me.chkWages_TillExpenses.TabIndex = 1
         Me.chkWages_TillExpenses.Text = "Wages"
         Me.chkWages_TillExpenses.UseVisualStyleBackColor = True
         'btn_7_TillExpenses
-        Me.btn_7_TillExpenses.Location = New System.Drawing.Point(512, 8)
+        Me.btn_7_TillExpenses.Location = New System.Drawing.Point(715, 8)
         Me.btn_7_TillExpenses.Name = "btn_7_TillExpenses"
         Me.btn_7_TillExpenses.Size = New System.Drawing.Size(90, 70)
-        Me.btn_7_TillExpenses.TabIndex = 1
+        Me.btn_7_TillExpenses.TabIndex = 2
         Me.btn_7_TillExpenses.Text = "7"
         Me.btn_7_TillExpenses.UseVisualStyleBackColor = True
         'btn_8_TillExpenses
-        Me.btn_8_TillExpenses.Location = New System.Drawing.Point(606, 8)
+        Me.btn_8_TillExpenses.Location = New System.Drawing.Point(809, 8)
         Me.btn_8_TillExpenses.Name = "btn_8_TillExpenses"
         Me.btn_8_TillExpenses.Size = New System.Drawing.Size(90, 70)
-        Me.btn_8_TillExpenses.TabIndex = 2
+        Me.btn_8_TillExpenses.TabIndex = 3
         Me.btn_8_TillExpenses.Text = "8"
         Me.btn_8_TillExpenses.UseVisualStyleBackColor = True
         't_notes_TillExpenses
         Me.t_notes_TillExpenses.Location = New System.Drawing.Point(136, 8)
         Me.t_notes_TillExpenses.Name = "t_notes_TillExpenses"
         Me.t_notes_TillExpenses.Size = New System.Drawing.Size(240, 26)
-        Me.t_notes_TillExpenses.TabIndex = 3
+        Me.t_notes_TillExpenses.TabIndex = 4
         'btn_9_TillExpenses
-        Me.btn_9_TillExpenses.Location = New System.Drawing.Point(700, 8)
+        Me.btn_9_TillExpenses.Location = New System.Drawing.Point(903, 8)
         Me.btn_9_TillExpenses.Name = "btn_9_TillExpenses"
         Me.btn_9_TillExpenses.Size = New System.Drawing.Size(90, 70)
-        Me.btn_9_TillExpenses.TabIndex = 4
+        Me.btn_9_TillExpenses.TabIndex = 5
         Me.btn_9_TillExpenses.Text = "9"
         Me.btn_9_TillExpenses.UseVisualStyleBackColor = True
         'lblAmount_TillExpenses
         Me.lblAmount_TillExpenses.Location = New System.Drawing.Point(8, 8)
         Me.lblAmount_TillExpenses.Name = "lblAmount_TillExpenses"
         Me.lblAmount_TillExpenses.Size = New System.Drawing.Size(120, 24)
-        Me.lblAmount_TillExpenses.TabIndex = 5
+        Me.lblAmount_TillExpenses.TabIndex = 6
         Me.lblAmount_TillExpenses.Text = "Amount"
         'btn_4_TillExpenses
-        Me.btn_4_TillExpenses.Location = New System.Drawing.Point(512, 82)
+        Me.btn_4_TillExpenses.Location = New System.Drawing.Point(715, 82)
         Me.btn_4_TillExpenses.Name = "btn_4_TillExpenses"
         Me.btn_4_TillExpenses.Size = New System.Drawing.Size(90, 70)
-        Me.btn_4_TillExpenses.TabIndex = 6
+        Me.btn_4_TillExpenses.TabIndex = 7
         Me.btn_4_TillExpenses.Text = "4"
         Me.btn_4_TillExpenses.UseVisualStyleBackColor = True
         'btn_5_TillExpenses
-        Me.btn_5_TillExpenses.Location = New System.Drawing.Point(606, 82)
+        Me.btn_5_TillExpenses.Location = New System.Drawing.Point(809, 82)
         Me.btn_5_TillExpenses.Name = "btn_5_TillExpenses"
         Me.btn_5_TillExpenses.Size = New System.Drawing.Size(90, 70)
-        Me.btn_5_TillExpenses.TabIndex = 7
+        Me.btn_5_TillExpenses.TabIndex = 8
         Me.btn_5_TillExpenses.Text = "5"
         Me.btn_5_TillExpenses.UseVisualStyleBackColor = True
         'btnOK_TillExpenses
-        Me.btnOK_TillExpenses.Location = New System.Drawing.Point(512, 304)
+        Me.btnOK_TillExpenses.Location = New System.Drawing.Point(715, 304)
         Me.btnOK_TillExpenses.Name = "btnOK_TillExpenses"
         Me.btnOK_TillExpenses.Size = New System.Drawing.Size(90, 70)
-        Me.btnOK_TillExpenses.TabIndex = 8
+        Me.btnOK_TillExpenses.TabIndex = 9
         Me.btnOK_TillExpenses.Text = "OK"
         Me.btnOK_TillExpenses.UseVisualStyleBackColor = True
         'btn_6_TillExpenses
-        Me.btn_6_TillExpenses.Location = New System.Drawing.Point(700, 82)
+        Me.btn_6_TillExpenses.Location = New System.Drawing.Point(903, 82)
         Me.btn_6_TillExpenses.Name = "btn_6_TillExpenses"
         Me.btn_6_TillExpenses.Size = New System.Drawing.Size(90, 70)
-        Me.btn_6_TillExpenses.TabIndex = 9
+        Me.btn_6_TillExpenses.TabIndex = 10
         Me.btn_6_TillExpenses.Text = "6"
         Me.btn_6_TillExpenses.UseVisualStyleBackColor = True
         'btn_Dot_TillExpenses
-        Me.btn_Dot_TillExpenses.Location = New System.Drawing.Point(512, 230)
+        Me.btn_Dot_TillExpenses.Location = New System.Drawing.Point(715, 230)
         Me.btn_Dot_TillExpenses.Name = "btn_Dot_TillExpenses"
         Me.btn_Dot_TillExpenses.Size = New System.Drawing.Size(90, 70)
-        Me.btn_Dot_TillExpenses.TabIndex = 10
+        Me.btn_Dot_TillExpenses.TabIndex = 11
         Me.btn_Dot_TillExpenses.Text = "."
         Me.btn_Dot_TillExpenses.UseVisualStyleBackColor = True
         'btn_1_TillExpenses
-        Me.btn_1_TillExpenses.Location = New System.Drawing.Point(512, 156)
+        Me.btn_1_TillExpenses.Location = New System.Drawing.Point(715, 156)
         Me.btn_1_TillExpenses.Name = "btn_1_TillExpenses"
         Me.btn_1_TillExpenses.Size = New System.Drawing.Size(90, 70)
-        Me.btn_1_TillExpenses.TabIndex = 11
+        Me.btn_1_TillExpenses.TabIndex = 12
         Me.btn_1_TillExpenses.Text = "1"
         Me.btn_1_TillExpenses.UseVisualStyleBackColor = True
         'btn_0_TillExpenses
-        Me.btn_0_TillExpenses.Location = New System.Drawing.Point(606, 230)
+        Me.btn_0_TillExpenses.Location = New System.Drawing.Point(809, 230)
         Me.btn_0_TillExpenses.Name = "btn_0_TillExpenses"
         Me.btn_0_TillExpenses.Size = New System.Drawing.Size(90, 70)
-        Me.btn_0_TillExpenses.TabIndex = 12
+        Me.btn_0_TillExpenses.TabIndex = 13
         Me.btn_0_TillExpenses.Text = "0"
         Me.btn_0_TillExpenses.UseVisualStyleBackColor = True
         'btn_2_TillExpenses
-        Me.btn_2_TillExpenses.Location = New System.Drawing.Point(606, 156)
+        Me.btn_2_TillExpenses.Location = New System.Drawing.Point(809, 156)
         Me.btn_2_TillExpenses.Name = "btn_2_TillExpenses"
         Me.btn_2_TillExpenses.Size = New System.Drawing.Size(90, 70)
-        Me.btn_2_TillExpenses.TabIndex = 13
+        Me.btn_2_TillExpenses.TabIndex = 14
         Me.btn_2_TillExpenses.Text = "2"
         Me.btn_2_TillExpenses.UseVisualStyleBackColor = True
         'btn_3_TillExpenses
-        Me.btn_3_TillExpenses.Location = New System.Drawing.Point(700, 156)
+        Me.btn_3_TillExpenses.Location = New System.Drawing.Point(903, 156)
         Me.btn_3_TillExpenses.Name = "btn_3_TillExpenses"
         Me.btn_3_TillExpenses.Size = New System.Drawing.Size(90, 70)
-        Me.btn_3_TillExpenses.TabIndex = 14
+        Me.btn_3_TillExpenses.TabIndex = 15
         Me.btn_3_TillExpenses.Text = "3"
         Me.btn_3_TillExpenses.UseVisualStyleBackColor = True
         'tillExpenseNote_Button43
         Me.tillExpenseNote_Button43.Location = New System.Drawing.Point(616, 550)
         Me.tillExpenseNote_Button43.Name = "tillExpenseNote_Button43"
         Me.tillExpenseNote_Button43.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button43.TabIndex = 15
+        Me.tillExpenseNote_Button43.TabIndex = 16
         Me.tillExpenseNote_Button43.Text = "-"
         Me.tillExpenseNote_Button43.UseVisualStyleBackColor = True
         'tillExpenseNote_Button41
         Me.tillExpenseNote_Button41.Location = New System.Drawing.Point(540, 550)
         Me.tillExpenseNote_Button41.Name = "tillExpenseNote_Button41"
         Me.tillExpenseNote_Button41.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button41.TabIndex = 16
+        Me.tillExpenseNote_Button41.TabIndex = 17
         Me.tillExpenseNote_Button41.Text = "&Backspace"
         Me.tillExpenseNote_Button41.UseVisualStyleBackColor = True
         'tillExpenseNote_Button40
         Me.tillExpenseNote_Button40.Location = New System.Drawing.Point(464, 550)
         Me.tillExpenseNote_Button40.Name = "tillExpenseNote_Button40"
         Me.tillExpenseNote_Button40.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button40.TabIndex = 17
+        Me.tillExpenseNote_Button40.TabIndex = 18
         Me.tillExpenseNote_Button40.Text = "SPACE"
         Me.tillExpenseNote_Button40.UseVisualStyleBackColor = True
         'tillExpenseNote_Button22
         Me.tillExpenseNote_Button22.Location = New System.Drawing.Point(8, 494)
         Me.tillExpenseNote_Button22.Name = "tillExpenseNote_Button22"
         Me.tillExpenseNote_Button22.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button22.TabIndex = 18
+        Me.tillExpenseNote_Button22.TabIndex = 19
         Me.tillExpenseNote_Button22.Text = "A"
         Me.tillExpenseNote_Button22.UseVisualStyleBackColor = True
         'tillExpenseNote_Button21
         Me.tillExpenseNote_Button21.Location = New System.Drawing.Point(692, 438)
         Me.tillExpenseNote_Button21.Name = "tillExpenseNote_Button21"
         Me.tillExpenseNote_Button21.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button21.TabIndex = 19
+        Me.tillExpenseNote_Button21.TabIndex = 20
         Me.tillExpenseNote_Button21.Text = "P"
         Me.tillExpenseNote_Button21.UseVisualStyleBackColor = True
         'tillExpenseNote_Button23
         Me.tillExpenseNote_Button23.Location = New System.Drawing.Point(84, 494)
         Me.tillExpenseNote_Button23.Name = "tillExpenseNote_Button23"
         Me.tillExpenseNote_Button23.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button23.TabIndex = 20
+        Me.tillExpenseNote_Button23.TabIndex = 21
         Me.tillExpenseNote_Button23.Text = "S"
         Me.tillExpenseNote_Button23.UseVisualStyleBackColor = True
         'tillExpenseNote_Button7
         Me.tillExpenseNote_Button7.Location = New System.Drawing.Point(388, 382)
         Me.tillExpenseNote_Button7.Name = "tillExpenseNote_Button7"
         Me.tillExpenseNote_Button7.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button7.TabIndex = 21
+        Me.tillExpenseNote_Button7.TabIndex = 22
         Me.tillExpenseNote_Button7.Text = "6"
         Me.tillExpenseNote_Button7.UseVisualStyleBackColor = True
         'tillExpenseNote_Button8
         Me.tillExpenseNote_Button8.Location = New System.Drawing.Point(464, 382)
         Me.tillExpenseNote_Button8.Name = "tillExpenseNote_Button8"
         Me.tillExpenseNote_Button8.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button8.TabIndex = 22
+        Me.tillExpenseNote_Button8.TabIndex = 23
         Me.tillExpenseNote_Button8.Text = "7"
         Me.tillExpenseNote_Button8.UseVisualStyleBackColor = True
         'tillExpenseNote_Button20
         Me.tillExpenseNote_Button20.Location = New System.Drawing.Point(616, 438)
         Me.tillExpenseNote_Button20.Name = "tillExpenseNote_Button20"
         Me.tillExpenseNote_Button20.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button20.TabIndex = 23
+        Me.tillExpenseNote_Button20.TabIndex = 24
         Me.tillExpenseNote_Button20.Text = "O"
         Me.tillExpenseNote_Button20.UseVisualStyleBackColor = True
         'tillExpenseNote_Button24
         Me.tillExpenseNote_Button24.Location = New System.Drawing.Point(160, 494)
         Me.tillExpenseNote_Button24.Name = "tillExpenseNote_Button24"
         Me.tillExpenseNote_Button24.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button24.TabIndex = 24
+        Me.tillExpenseNote_Button24.TabIndex = 25
         Me.tillExpenseNote_Button24.Text = "D"
         Me.tillExpenseNote_Button24.UseVisualStyleBackColor = True
         'tillExpenseNote_Button6
         Me.tillExpenseNote_Button6.Location = New System.Drawing.Point(312, 382)
         Me.tillExpenseNote_Button6.Name = "tillExpenseNote_Button6"
         Me.tillExpenseNote_Button6.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button6.TabIndex = 25
+        Me.tillExpenseNote_Button6.TabIndex = 26
         Me.tillExpenseNote_Button6.Text = "5"
         Me.tillExpenseNote_Button6.UseVisualStyleBackColor = True
         'tillExpenseNote_Button9
         Me.tillExpenseNote_Button9.Location = New System.Drawing.Point(540, 382)
         Me.tillExpenseNote_Button9.Name = "tillExpenseNote_Button9"
         Me.tillExpenseNote_Button9.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button9.TabIndex = 26
+        Me.tillExpenseNote_Button9.TabIndex = 27
         Me.tillExpenseNote_Button9.Text = "8"
         Me.tillExpenseNote_Button9.UseVisualStyleBackColor = True
         'tillExpenseNote_Button19
         Me.tillExpenseNote_Button19.Location = New System.Drawing.Point(540, 438)
         Me.tillExpenseNote_Button19.Name = "tillExpenseNote_Button19"
         Me.tillExpenseNote_Button19.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button19.TabIndex = 27
+        Me.tillExpenseNote_Button19.TabIndex = 28
         Me.tillExpenseNote_Button19.Text = "I"
         Me.tillExpenseNote_Button19.UseVisualStyleBackColor = True
         'tillExpenseNote_Button1
         Me.tillExpenseNote_Button1.Location = New System.Drawing.Point(8, 382)
         Me.tillExpenseNote_Button1.Name = "tillExpenseNote_Button1"
         Me.tillExpenseNote_Button1.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button1.TabIndex = 28
+        Me.tillExpenseNote_Button1.TabIndex = 29
         Me.tillExpenseNote_Button1.Text = "1"
         Me.tillExpenseNote_Button1.UseVisualStyleBackColor = True
         'tillExpenseNote_Button16
         Me.tillExpenseNote_Button16.Location = New System.Drawing.Point(312, 438)
         Me.tillExpenseNote_Button16.Name = "tillExpenseNote_Button16"
         Me.tillExpenseNote_Button16.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button16.TabIndex = 29
+        Me.tillExpenseNote_Button16.TabIndex = 30
         Me.tillExpenseNote_Button16.Text = "T"
         Me.tillExpenseNote_Button16.UseVisualStyleBackColor = True
         'tillExpenseNote_Button31
         Me.tillExpenseNote_Button31.Location = New System.Drawing.Point(540, 494)
         Me.tillExpenseNote_Button31.Name = "tillExpenseNote_Button31"
         Me.tillExpenseNote_Button31.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button31.TabIndex = 30
+        Me.tillExpenseNote_Button31.TabIndex = 31
         Me.tillExpenseNote_Button31.Text = "K"
         Me.tillExpenseNote_Button31.UseVisualStyleBackColor = True
         'tillExpenseNote_Button5
         Me.tillExpenseNote_Button5.Location = New System.Drawing.Point(236, 382)
         Me.tillExpenseNote_Button5.Name = "tillExpenseNote_Button5"
         Me.tillExpenseNote_Button5.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button5.TabIndex = 31
+        Me.tillExpenseNote_Button5.TabIndex = 32
         Me.tillExpenseNote_Button5.Text = "4"
         Me.tillExpenseNote_Button5.UseVisualStyleBackColor = True
         'tillExpenseNote_Button32
         Me.tillExpenseNote_Button32.Location = New System.Drawing.Point(616, 494)
         Me.tillExpenseNote_Button32.Name = "tillExpenseNote_Button32"
         Me.tillExpenseNote_Button32.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button32.TabIndex = 32
+        Me.tillExpenseNote_Button32.TabIndex = 33
         Me.tillExpenseNote_Button32.Text = "L"
         Me.tillExpenseNote_Button32.UseVisualStyleBackColor = True
         'tillExpenseNote_Button10
         Me.tillExpenseNote_Button10.Location = New System.Drawing.Point(616, 382)
         Me.tillExpenseNote_Button10.Name = "tillExpenseNote_Button10"
         Me.tillExpenseNote_Button10.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button10.TabIndex = 33
+        Me.tillExpenseNote_Button10.TabIndex = 34
         Me.tillExpenseNote_Button10.Text = "9"
         Me.tillExpenseNote_Button10.UseVisualStyleBackColor = True
         'tillExpenseNote_Button33
         Me.tillExpenseNote_Button33.Location = New System.Drawing.Point(692, 494)
         Me.tillExpenseNote_Button33.Name = "tillExpenseNote_Button33"
         Me.tillExpenseNote_Button33.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button33.TabIndex = 34
+        Me.tillExpenseNote_Button33.TabIndex = 35
         Me.tillExpenseNote_Button33.Text = "Z"
         Me.tillExpenseNote_Button33.UseVisualStyleBackColor = True
         'tillExpenseNote_Button18
         Me.tillExpenseNote_Button18.Location = New System.Drawing.Point(464, 438)
         Me.tillExpenseNote_Button18.Name = "tillExpenseNote_Button18"
         Me.tillExpenseNote_Button18.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button18.TabIndex = 35
+        Me.tillExpenseNote_Button18.TabIndex = 36
         Me.tillExpenseNote_Button18.Text = "U"
         Me.tillExpenseNote_Button18.UseVisualStyleBackColor = True
         'tillExpenseNote_Button34
         Me.tillExpenseNote_Button34.Location = New System.Drawing.Point(8, 550)
         Me.tillExpenseNote_Button34.Name = "tillExpenseNote_Button34"
         Me.tillExpenseNote_Button34.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button34.TabIndex = 36
+        Me.tillExpenseNote_Button34.TabIndex = 37
         Me.tillExpenseNote_Button34.Text = "X"
         Me.tillExpenseNote_Button34.UseVisualStyleBackColor = True
         'tillExpenseNote_Button15
         Me.tillExpenseNote_Button15.Location = New System.Drawing.Point(236, 438)
         Me.tillExpenseNote_Button15.Name = "tillExpenseNote_Button15"
         Me.tillExpenseNote_Button15.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button15.TabIndex = 37
+        Me.tillExpenseNote_Button15.TabIndex = 38
         Me.tillExpenseNote_Button15.Text = "R"
         Me.tillExpenseNote_Button15.UseVisualStyleBackColor = True
         'tillExpenseNote_Button35
         Me.tillExpenseNote_Button35.Location = New System.Drawing.Point(84, 550)
         Me.tillExpenseNote_Button35.Name = "tillExpenseNote_Button35"
         Me.tillExpenseNote_Button35.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button35.TabIndex = 38
+        Me.tillExpenseNote_Button35.TabIndex = 39
         Me.tillExpenseNote_Button35.Text = "C"
         Me.tillExpenseNote_Button35.UseVisualStyleBackColor = True
         'tillExpenseNote_Button4
         Me.tillExpenseNote_Button4.Location = New System.Drawing.Point(160, 382)
         Me.tillExpenseNote_Button4.Name = "tillExpenseNote_Button4"
         Me.tillExpenseNote_Button4.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button4.TabIndex = 39
+        Me.tillExpenseNote_Button4.TabIndex = 40
         Me.tillExpenseNote_Button4.Text = "3"
         Me.tillExpenseNote_Button4.UseVisualStyleBackColor = True
         'tillExpenseNote_Button36
         Me.tillExpenseNote_Button36.Location = New System.Drawing.Point(160, 550)
         Me.tillExpenseNote_Button36.Name = "tillExpenseNote_Button36"
         Me.tillExpenseNote_Button36.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button36.TabIndex = 40
+        Me.tillExpenseNote_Button36.TabIndex = 41
         Me.tillExpenseNote_Button36.Text = "V"
         Me.tillExpenseNote_Button36.UseVisualStyleBackColor = True
         'tillExpenseNote_Button11
         Me.tillExpenseNote_Button11.Location = New System.Drawing.Point(692, 382)
         Me.tillExpenseNote_Button11.Name = "tillExpenseNote_Button11"
         Me.tillExpenseNote_Button11.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button11.TabIndex = 41
+        Me.tillExpenseNote_Button11.TabIndex = 42
         Me.tillExpenseNote_Button11.Text = "0"
         Me.tillExpenseNote_Button11.UseVisualStyleBackColor = True
         'tillExpenseNote_Button37
         Me.tillExpenseNote_Button37.Location = New System.Drawing.Point(236, 550)
         Me.tillExpenseNote_Button37.Name = "tillExpenseNote_Button37"
         Me.tillExpenseNote_Button37.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button37.TabIndex = 42
+        Me.tillExpenseNote_Button37.TabIndex = 43
         Me.tillExpenseNote_Button37.Text = "B"
         Me.tillExpenseNote_Button37.UseVisualStyleBackColor = True
         'tillExpenseNote_Button17
         Me.tillExpenseNote_Button17.Location = New System.Drawing.Point(388, 438)
         Me.tillExpenseNote_Button17.Name = "tillExpenseNote_Button17"
         Me.tillExpenseNote_Button17.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button17.TabIndex = 43
+        Me.tillExpenseNote_Button17.TabIndex = 44
         Me.tillExpenseNote_Button17.Text = "Y"
         Me.tillExpenseNote_Button17.UseVisualStyleBackColor = True
         'tillExpenseNote_Button38
         Me.tillExpenseNote_Button38.Location = New System.Drawing.Point(312, 550)
         Me.tillExpenseNote_Button38.Name = "tillExpenseNote_Button38"
         Me.tillExpenseNote_Button38.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button38.TabIndex = 44
+        Me.tillExpenseNote_Button38.TabIndex = 45
         Me.tillExpenseNote_Button38.Text = "N"
         Me.tillExpenseNote_Button38.UseVisualStyleBackColor = True
         'tillExpenseNote_Button14
         Me.tillExpenseNote_Button14.Location = New System.Drawing.Point(160, 438)
         Me.tillExpenseNote_Button14.Name = "tillExpenseNote_Button14"
         Me.tillExpenseNote_Button14.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button14.TabIndex = 45
+        Me.tillExpenseNote_Button14.TabIndex = 46
         Me.tillExpenseNote_Button14.Text = "E"
         Me.tillExpenseNote_Button14.UseVisualStyleBackColor = True
         'tillExpenseNote_Button39
         Me.tillExpenseNote_Button39.Location = New System.Drawing.Point(388, 550)
         Me.tillExpenseNote_Button39.Name = "tillExpenseNote_Button39"
         Me.tillExpenseNote_Button39.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button39.TabIndex = 46
+        Me.tillExpenseNote_Button39.TabIndex = 47
         Me.tillExpenseNote_Button39.Text = "M"
         Me.tillExpenseNote_Button39.UseVisualStyleBackColor = True
         'tillExpenseNote_Button3
         Me.tillExpenseNote_Button3.Location = New System.Drawing.Point(84, 382)
         Me.tillExpenseNote_Button3.Name = "tillExpenseNote_Button3"
         Me.tillExpenseNote_Button3.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button3.TabIndex = 47
+        Me.tillExpenseNote_Button3.TabIndex = 48
         Me.tillExpenseNote_Button3.Text = "2"
         Me.tillExpenseNote_Button3.UseVisualStyleBackColor = True
         'tillExpenseNote_Button28
         Me.tillExpenseNote_Button28.Location = New System.Drawing.Point(464, 494)
         Me.tillExpenseNote_Button28.Name = "tillExpenseNote_Button28"
         Me.tillExpenseNote_Button28.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button28.TabIndex = 48
+        Me.tillExpenseNote_Button28.TabIndex = 49
         Me.tillExpenseNote_Button28.Text = "J"
         Me.tillExpenseNote_Button28.UseVisualStyleBackColor = True
         'tillExpenseNote_Button12
         Me.tillExpenseNote_Button12.Location = New System.Drawing.Point(8, 438)
         Me.tillExpenseNote_Button12.Name = "tillExpenseNote_Button12"
         Me.tillExpenseNote_Button12.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button12.TabIndex = 49
+        Me.tillExpenseNote_Button12.TabIndex = 50
         Me.tillExpenseNote_Button12.Text = "Q"
         Me.tillExpenseNote_Button12.UseVisualStyleBackColor = True
         'tillExpenseNote_Button27
         Me.tillExpenseNote_Button27.Location = New System.Drawing.Point(388, 494)
         Me.tillExpenseNote_Button27.Name = "tillExpenseNote_Button27"
         Me.tillExpenseNote_Button27.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button27.TabIndex = 50
+        Me.tillExpenseNote_Button27.TabIndex = 51
         Me.tillExpenseNote_Button27.Text = "H"
         Me.tillExpenseNote_Button27.UseVisualStyleBackColor = True
         'tillExpenseNote_Button26
         Me.tillExpenseNote_Button26.Location = New System.Drawing.Point(312, 494)
         Me.tillExpenseNote_Button26.Name = "tillExpenseNote_Button26"
         Me.tillExpenseNote_Button26.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button26.TabIndex = 51
+        Me.tillExpenseNote_Button26.TabIndex = 52
         Me.tillExpenseNote_Button26.Text = "G"
         Me.tillExpenseNote_Button26.UseVisualStyleBackColor = True
         'tillExpenseNote_Button25
         Me.tillExpenseNote_Button25.Location = New System.Drawing.Point(236, 494)
         Me.tillExpenseNote_Button25.Name = "tillExpenseNote_Button25"
         Me.tillExpenseNote_Button25.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button25.TabIndex = 52
+        Me.tillExpenseNote_Button25.TabIndex = 53
         Me.tillExpenseNote_Button25.Text = "F"
         Me.tillExpenseNote_Button25.UseVisualStyleBackColor = True
         'tillExpenseNote_Button13
         Me.tillExpenseNote_Button13.Location = New System.Drawing.Point(84, 438)
         Me.tillExpenseNote_Button13.Name = "tillExpenseNote_Button13"
         Me.tillExpenseNote_Button13.Size = New System.Drawing.Size(72, 52)
-        Me.tillExpenseNote_Button13.TabIndex = 53
+        Me.tillExpenseNote_Button13.TabIndex = 54
         Me.tillExpenseNote_Button13.Text = "W"
         Me.tillExpenseNote_Button13.UseVisualStyleBackColor = True
         'xPanel_TillReport
@@ -8655,6 +8886,7 @@ Partial Class frmMain
         Me.xPanel_TillReport.Size = New System.Drawing.Size(1342, 740)
         Me.xPanel_TillReport.TabIndex = 37
         'inner_TillReport
+        Me.inner_TillReport.Controls.Add(Me.btnCloseTillReport)
         Me.inner_TillReport.Controls.Add(Me.btnDetailed_TillReport)
         Me.inner_TillReport.Controls.Add(Me.btnHelpCount_TillReport)
         Me.inner_TillReport.Controls.Add(Me.lnkOpenTables_TillReport)
@@ -8668,51 +8900,58 @@ Partial Class frmMain
         Me.inner_TillReport.Name = "inner_TillReport"
         Me.inner_TillReport.Size = New System.Drawing.Size(1342, 740)
         Me.inner_TillReport.TabIndex = 0
+        'btnCloseTillReport
+        Me.btnCloseTillReport.Location = New System.Drawing.Point(500, 8)
+        Me.btnCloseTillReport.Name = "btnCloseTillReport"
+        Me.btnCloseTillReport.Size = New System.Drawing.Size(177, 54)
+        Me.btnCloseTillReport.TabIndex = 0
+        Me.btnCloseTillReport.Text = "Close Till Report"
+        Me.btnCloseTillReport.UseVisualStyleBackColor = True
         'btnDetailed_TillReport
-        Me.btnDetailed_TillReport.Location = New System.Drawing.Point(500, 8)
+        Me.btnDetailed_TillReport.Location = New System.Drawing.Point(685, 8)
         Me.btnDetailed_TillReport.Name = "btnDetailed_TillReport"
         Me.btnDetailed_TillReport.Size = New System.Drawing.Size(100, 54)
-        Me.btnDetailed_TillReport.TabIndex = 0
+        Me.btnDetailed_TillReport.TabIndex = 1
         Me.btnDetailed_TillReport.Text = "Detailed"
         Me.btnDetailed_TillReport.UseVisualStyleBackColor = True
         'btnHelpCount_TillReport
-        Me.btnHelpCount_TillReport.Location = New System.Drawing.Point(608, 8)
+        Me.btnHelpCount_TillReport.Location = New System.Drawing.Point(793, 8)
         Me.btnHelpCount_TillReport.Name = "btnHelpCount_TillReport"
         Me.btnHelpCount_TillReport.Size = New System.Drawing.Size(114, 54)
-        Me.btnHelpCount_TillReport.TabIndex = 1
+        Me.btnHelpCount_TillReport.TabIndex = 2
         Me.btnHelpCount_TillReport.Text = "Help Count"
         Me.btnHelpCount_TillReport.UseVisualStyleBackColor = True
         'lnkOpenTables_TillReport
         Me.lnkOpenTables_TillReport.Location = New System.Drawing.Point(136, 8)
         Me.lnkOpenTables_TillReport.Name = "lnkOpenTables_TillReport"
         Me.lnkOpenTables_TillReport.Size = New System.Drawing.Size(100, 20)
-        Me.lnkOpenTables_TillReport.TabIndex = 2
+        Me.lnkOpenTables_TillReport.TabIndex = 3
         Me.lnkOpenTables_TillReport.Text = "Open Tables"
         'lblFloat_TillReport
         Me.lblFloat_TillReport.Location = New System.Drawing.Point(8, 8)
         Me.lblFloat_TillReport.Name = "lblFloat_TillReport"
         Me.lblFloat_TillReport.Size = New System.Drawing.Size(120, 24)
-        Me.lblFloat_TillReport.TabIndex = 3
+        Me.lblFloat_TillReport.TabIndex = 4
         Me.lblFloat_TillReport.Text = "Float"
         'btnCloseSession_TillReport
-        Me.btnCloseSession_TillReport.Location = New System.Drawing.Point(730, 8)
+        Me.btnCloseSession_TillReport.Location = New System.Drawing.Point(915, 8)
         Me.btnCloseSession_TillReport.Name = "btnCloseSession_TillReport"
         Me.btnCloseSession_TillReport.Size = New System.Drawing.Size(141, 54)
-        Me.btnCloseSession_TillReport.TabIndex = 4
+        Me.btnCloseSession_TillReport.TabIndex = 5
         Me.btnCloseSession_TillReport.Text = "Close Session"
         Me.btnCloseSession_TillReport.UseVisualStyleBackColor = True
         'chkAdvanced_TillReport
         Me.chkAdvanced_TillReport.Location = New System.Drawing.Point(244, 8)
         Me.chkAdvanced_TillReport.Name = "chkAdvanced_TillReport"
         Me.chkAdvanced_TillReport.Size = New System.Drawing.Size(120, 26)
-        Me.chkAdvanced_TillReport.TabIndex = 5
+        Me.chkAdvanced_TillReport.TabIndex = 6
         Me.chkAdvanced_TillReport.Text = "Advanced"
         Me.chkAdvanced_TillReport.UseVisualStyleBackColor = True
         'btnPrintReport_TillReport
-        Me.btnPrintReport_TillReport.Location = New System.Drawing.Point(879, 8)
+        Me.btnPrintReport_TillReport.Location = New System.Drawing.Point(1064, 8)
         Me.btnPrintReport_TillReport.Name = "btnPrintReport_TillReport"
         Me.btnPrintReport_TillReport.Size = New System.Drawing.Size(132, 54)
-        Me.btnPrintReport_TillReport.TabIndex = 6
+        Me.btnPrintReport_TillReport.TabIndex = 7
         Me.btnPrintReport_TillReport.Text = "Print Report"
         Me.btnPrintReport_TillReport.UseVisualStyleBackColor = True
         'dgSales_TillReport
@@ -8723,12 +8962,12 @@ Partial Class frmMain
         Me.dgSales_TillReport.Location = New System.Drawing.Point(8, 70)
         Me.dgSales_TillReport.Name = "dgSales_TillReport"
         Me.dgSales_TillReport.Size = New System.Drawing.Size(560, 300)
-        Me.dgSales_TillReport.TabIndex = 7
+        Me.dgSales_TillReport.TabIndex = 8
         'chkAllReport_TillReport
         Me.chkAllReport_TillReport.Location = New System.Drawing.Point(372, 8)
         Me.chkAllReport_TillReport.Name = "chkAllReport_TillReport"
         Me.chkAllReport_TillReport.Size = New System.Drawing.Size(120, 26)
-        Me.chkAllReport_TillReport.TabIndex = 8
+        Me.chkAllReport_TillReport.TabIndex = 9
         Me.chkAllReport_TillReport.Text = "All Report"
         Me.chkAllReport_TillReport.UseVisualStyleBackColor = True
         'xPanel_TillFloat
@@ -8739,7 +8978,9 @@ Partial Class frmMain
         Me.xPanel_TillFloat.Size = New System.Drawing.Size(1342, 740)
         Me.xPanel_TillFloat.TabIndex = 38
         'inner_TillFloat
+        Me.inner_TillFloat.Controls.Add(Me.btnCloseTillFloat)
         Me.inner_TillFloat.Controls.Add(Me.Button1_TillFloat)
+        Me.inner_TillFloat.Controls.Add(Me.lblCurrency)
         Me.inner_TillFloat.Controls.Add(Me.customer_Button1_TillFloat)
         Me.inner_TillFloat.Controls.Add(Me.customer_Button31_TillFloat)
         Me.inner_TillFloat.Controls.Add(Me.customer_Button32_TillFloat)
@@ -8751,92 +8992,113 @@ Partial Class frmMain
         Me.inner_TillFloat.Controls.Add(Me.customer_Button38_TillFloat)
         Me.inner_TillFloat.Controls.Add(Me.customer_Button39_TillFloat)
         Me.inner_TillFloat.Controls.Add(Me.t_float_TillFloat)
+        Me.inner_TillFloat.Controls.Add(Me.btnOkTillFloat)
         Me.inner_TillFloat.Location = New System.Drawing.Point(0, 0)
         Me.inner_TillFloat.Name = "inner_TillFloat"
         Me.inner_TillFloat.Size = New System.Drawing.Size(1342, 740)
         Me.inner_TillFloat.TabIndex = 0
+        'btnCloseTillFloat
+        Me.btnCloseTillFloat.Location = New System.Drawing.Point(384, 8)
+        Me.btnCloseTillFloat.Name = "btnCloseTillFloat"
+        Me.btnCloseTillFloat.Size = New System.Drawing.Size(168, 54)
+        Me.btnCloseTillFloat.TabIndex = 0
+        Me.btnCloseTillFloat.Text = "Close Till Float"
+        Me.btnCloseTillFloat.UseVisualStyleBackColor = True
         'Button1_TillFloat
-        Me.Button1_TillFloat.Location = New System.Drawing.Point(256, 8)
+        Me.Button1_TillFloat.Location = New System.Drawing.Point(560, 8)
         Me.Button1_TillFloat.Name = "Button1_TillFloat"
         Me.Button1_TillFloat.Size = New System.Drawing.Size(100, 54)
-        Me.Button1_TillFloat.TabIndex = 0
+        Me.Button1_TillFloat.TabIndex = 1
         Me.Button1_TillFloat.Text = "Button 1"
         Me.Button1_TillFloat.UseVisualStyleBackColor = True
+        'lblCurrency
+        Me.lblCurrency.Location = New System.Drawing.Point(8, 8)
+        Me.lblCurrency.Name = "lblCurrency"
+        Me.lblCurrency.Size = New System.Drawing.Size(120, 24)
+        Me.lblCurrency.TabIndex = 2
+        Me.lblCurrency.Text = "Currency"
         'customer_Button1_TillFloat
-        Me.customer_Button1_TillFloat.Location = New System.Drawing.Point(364, 156)
+        Me.customer_Button1_TillFloat.Location = New System.Drawing.Point(668, 156)
         Me.customer_Button1_TillFloat.Name = "customer_Button1_TillFloat"
         Me.customer_Button1_TillFloat.Size = New System.Drawing.Size(90, 70)
-        Me.customer_Button1_TillFloat.TabIndex = 1
+        Me.customer_Button1_TillFloat.TabIndex = 3
         Me.customer_Button1_TillFloat.Text = "1"
         Me.customer_Button1_TillFloat.UseVisualStyleBackColor = True
         'customer_Button31_TillFloat
-        Me.customer_Button31_TillFloat.Location = New System.Drawing.Point(458, 156)
+        Me.customer_Button31_TillFloat.Location = New System.Drawing.Point(762, 156)
         Me.customer_Button31_TillFloat.Name = "customer_Button31_TillFloat"
         Me.customer_Button31_TillFloat.Size = New System.Drawing.Size(90, 70)
-        Me.customer_Button31_TillFloat.TabIndex = 2
+        Me.customer_Button31_TillFloat.TabIndex = 4
         Me.customer_Button31_TillFloat.Text = "2"
         Me.customer_Button31_TillFloat.UseVisualStyleBackColor = True
         'customer_Button32_TillFloat
-        Me.customer_Button32_TillFloat.Location = New System.Drawing.Point(552, 156)
+        Me.customer_Button32_TillFloat.Location = New System.Drawing.Point(856, 156)
         Me.customer_Button32_TillFloat.Name = "customer_Button32_TillFloat"
         Me.customer_Button32_TillFloat.Size = New System.Drawing.Size(90, 70)
-        Me.customer_Button32_TillFloat.TabIndex = 3
+        Me.customer_Button32_TillFloat.TabIndex = 5
         Me.customer_Button32_TillFloat.Text = "3"
         Me.customer_Button32_TillFloat.UseVisualStyleBackColor = True
         'customer_Button33_TillFloat
-        Me.customer_Button33_TillFloat.Location = New System.Drawing.Point(364, 82)
+        Me.customer_Button33_TillFloat.Location = New System.Drawing.Point(668, 82)
         Me.customer_Button33_TillFloat.Name = "customer_Button33_TillFloat"
         Me.customer_Button33_TillFloat.Size = New System.Drawing.Size(90, 70)
-        Me.customer_Button33_TillFloat.TabIndex = 4
+        Me.customer_Button33_TillFloat.TabIndex = 6
         Me.customer_Button33_TillFloat.Text = "4"
         Me.customer_Button33_TillFloat.UseVisualStyleBackColor = True
         'customer_Button34_TillFloat
-        Me.customer_Button34_TillFloat.Location = New System.Drawing.Point(458, 82)
+        Me.customer_Button34_TillFloat.Location = New System.Drawing.Point(762, 82)
         Me.customer_Button34_TillFloat.Name = "customer_Button34_TillFloat"
         Me.customer_Button34_TillFloat.Size = New System.Drawing.Size(90, 70)
-        Me.customer_Button34_TillFloat.TabIndex = 5
+        Me.customer_Button34_TillFloat.TabIndex = 7
         Me.customer_Button34_TillFloat.Text = "5"
         Me.customer_Button34_TillFloat.UseVisualStyleBackColor = True
         'customer_Button35_TillFloat
-        Me.customer_Button35_TillFloat.Location = New System.Drawing.Point(552, 82)
+        Me.customer_Button35_TillFloat.Location = New System.Drawing.Point(856, 82)
         Me.customer_Button35_TillFloat.Name = "customer_Button35_TillFloat"
         Me.customer_Button35_TillFloat.Size = New System.Drawing.Size(90, 70)
-        Me.customer_Button35_TillFloat.TabIndex = 6
+        Me.customer_Button35_TillFloat.TabIndex = 8
         Me.customer_Button35_TillFloat.Text = "6"
         Me.customer_Button35_TillFloat.UseVisualStyleBackColor = True
         'customer_Button36_TillFloat
-        Me.customer_Button36_TillFloat.Location = New System.Drawing.Point(364, 8)
+        Me.customer_Button36_TillFloat.Location = New System.Drawing.Point(668, 8)
         Me.customer_Button36_TillFloat.Name = "customer_Button36_TillFloat"
         Me.customer_Button36_TillFloat.Size = New System.Drawing.Size(90, 70)
-        Me.customer_Button36_TillFloat.TabIndex = 7
+        Me.customer_Button36_TillFloat.TabIndex = 9
         Me.customer_Button36_TillFloat.Text = "7"
         Me.customer_Button36_TillFloat.UseVisualStyleBackColor = True
         'customer_Button37_TillFloat
-        Me.customer_Button37_TillFloat.Location = New System.Drawing.Point(458, 8)
+        Me.customer_Button37_TillFloat.Location = New System.Drawing.Point(762, 8)
         Me.customer_Button37_TillFloat.Name = "customer_Button37_TillFloat"
         Me.customer_Button37_TillFloat.Size = New System.Drawing.Size(90, 70)
-        Me.customer_Button37_TillFloat.TabIndex = 8
+        Me.customer_Button37_TillFloat.TabIndex = 10
         Me.customer_Button37_TillFloat.Text = "8"
         Me.customer_Button37_TillFloat.UseVisualStyleBackColor = True
         'customer_Button38_TillFloat
-        Me.customer_Button38_TillFloat.Location = New System.Drawing.Point(552, 8)
+        Me.customer_Button38_TillFloat.Location = New System.Drawing.Point(856, 8)
         Me.customer_Button38_TillFloat.Name = "customer_Button38_TillFloat"
         Me.customer_Button38_TillFloat.Size = New System.Drawing.Size(90, 70)
-        Me.customer_Button38_TillFloat.TabIndex = 9
+        Me.customer_Button38_TillFloat.TabIndex = 11
         Me.customer_Button38_TillFloat.Text = "9"
         Me.customer_Button38_TillFloat.UseVisualStyleBackColor = True
         'customer_Button39_TillFloat
-        Me.customer_Button39_TillFloat.Location = New System.Drawing.Point(364, 230)
+        Me.customer_Button39_TillFloat.Location = New System.Drawing.Point(668, 230)
         Me.customer_Button39_TillFloat.Name = "customer_Button39_TillFloat"
         Me.customer_Button39_TillFloat.Size = New System.Drawing.Size(90, 70)
-        Me.customer_Button39_TillFloat.TabIndex = 10
+        Me.customer_Button39_TillFloat.TabIndex = 12
         Me.customer_Button39_TillFloat.Text = "0"
         Me.customer_Button39_TillFloat.UseVisualStyleBackColor = True
         't_float_TillFloat
-        Me.t_float_TillFloat.Location = New System.Drawing.Point(8, 8)
+        Me.t_float_TillFloat.Location = New System.Drawing.Point(136, 8)
         Me.t_float_TillFloat.Name = "t_float_TillFloat"
         Me.t_float_TillFloat.Size = New System.Drawing.Size(240, 26)
-        Me.t_float_TillFloat.TabIndex = 11
+        Me.t_float_TillFloat.TabIndex = 13
+        'btnOkTillFloat
+        Me.btnOkTillFloat.Location = New System.Drawing.Point(668, 304)
+        Me.btnOkTillFloat.Name = "btnOkTillFloat"
+        Me.btnOkTillFloat.Size = New System.Drawing.Size(90, 70)
+        Me.btnOkTillFloat.TabIndex = 14
+        Me.btnOkTillFloat.Text = "Ok Till Float"
+        Me.btnOkTillFloat.UseVisualStyleBackColor = True
         'xPanel_Error
         Me.xPanel_Error.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.xPanel_Error.Controls.Add(Me.inner_Error)
@@ -9078,6 +9340,7 @@ Partial Class frmMain
         Me.xPanel_PayTable.Controls.Add(Me.btnJCB_2)
         Me.xPanel_PayTable.Controls.Add(Me.btnDiners_2)
         Me.xPanel_PayTable.Controls.Add(Me.btnMulitpay_2)
+        Me.xPanel_PayTable.Controls.Add(Me.btnEftpos_2_2)
         Me.xPanel_PayTable.Controls.Add(Me.btnLoyalty_2)
         Me.xPanel_PayTable.Controls.Add(Me.lblTotal_2_2)
         Me.xPanel_PayTable.Controls.Add(Me.lblAlreadyPaid_2)
@@ -9091,7 +9354,6 @@ Partial Class frmMain
         Me.xPanel_PayTable.Controls.Add(Me.btn10Dollars_2)
         Me.xPanel_PayTable.Controls.Add(Me.btn20Dollars_2)
         Me.xPanel_PayTable.Controls.Add(Me.btn50Dollars_2)
-        Me.xPanel_PayTable.Controls.Add(Me.btnPayTableOrder)
         Me.xPanel_PayTable.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_PayTable.Name = "xPanel_PayTable"
         Me.xPanel_PayTable.Size = New System.Drawing.Size(1342, 740)
@@ -9102,217 +9364,217 @@ Partial Class frmMain
         Me.panelToHidePayTable.Size = New System.Drawing.Size(0, 0)
         Me.panelToHidePayTable.TabIndex = 0
         'btnPartialPay
-        Me.btnPartialPay.Location = New System.Drawing.Point(256, 42)
+        Me.btnPartialPay.Location = New System.Drawing.Point(340, 220)
         Me.btnPartialPay.Name = "btnPartialPay"
-        Me.btnPartialPay.Size = New System.Drawing.Size(123, 54)
+        Me.btnPartialPay.Size = New System.Drawing.Size(150, 60)
         Me.btnPartialPay.TabIndex = 1
         Me.btnPartialPay.Text = "Partial Pay"
         Me.btnPartialPay.UseVisualStyleBackColor = True
         'btnPartialPayVisa
-        Me.btnPartialPayVisa.Location = New System.Drawing.Point(387, 42)
+        Me.btnPartialPayVisa.Location = New System.Drawing.Point(494, 220)
         Me.btnPartialPayVisa.Name = "btnPartialPayVisa"
-        Me.btnPartialPayVisa.Size = New System.Drawing.Size(168, 54)
+        Me.btnPartialPayVisa.Size = New System.Drawing.Size(150, 60)
         Me.btnPartialPayVisa.TabIndex = 2
         Me.btnPartialPayVisa.Text = "Partial Pay Visa"
         Me.btnPartialPayVisa.UseVisualStyleBackColor = True
         'btnPartialPayEftpos
-        Me.btnPartialPayEftpos.Location = New System.Drawing.Point(563, 42)
+        Me.btnPartialPayEftpos.Location = New System.Drawing.Point(648, 220)
         Me.btnPartialPayEftpos.Name = "btnPartialPayEftpos"
-        Me.btnPartialPayEftpos.Size = New System.Drawing.Size(186, 54)
+        Me.btnPartialPayEftpos.Size = New System.Drawing.Size(150, 60)
         Me.btnPartialPayEftpos.TabIndex = 3
         Me.btnPartialPayEftpos.Text = "Partial Pay Eftpos"
         Me.btnPartialPayEftpos.UseVisualStyleBackColor = True
         'btnPartialPayAmex
-        Me.btnPartialPayAmex.Location = New System.Drawing.Point(757, 42)
+        Me.btnPartialPayAmex.Location = New System.Drawing.Point(802, 220)
         Me.btnPartialPayAmex.Name = "btnPartialPayAmex"
-        Me.btnPartialPayAmex.Size = New System.Drawing.Size(168, 54)
+        Me.btnPartialPayAmex.Size = New System.Drawing.Size(150, 60)
         Me.btnPartialPayAmex.TabIndex = 4
         Me.btnPartialPayAmex.Text = "Partial Pay Amex"
         Me.btnPartialPayAmex.UseVisualStyleBackColor = True
         'btnPartialPayMastercard
-        Me.btnPartialPayMastercard.Location = New System.Drawing.Point(933, 42)
+        Me.btnPartialPayMastercard.Location = New System.Drawing.Point(956, 220)
         Me.btnPartialPayMastercard.Name = "btnPartialPayMastercard"
-        Me.btnPartialPayMastercard.Size = New System.Drawing.Size(222, 54)
+        Me.btnPartialPayMastercard.Size = New System.Drawing.Size(150, 60)
         Me.btnPartialPayMastercard.TabIndex = 5
         Me.btnPartialPayMastercard.Text = "Partial Pay Mastercard"
         Me.btnPartialPayMastercard.UseVisualStyleBackColor = True
         'Label71
         Me.Label71.Location = New System.Drawing.Point(8, 8)
         Me.Label71.Name = "Label71"
-        Me.Label71.Size = New System.Drawing.Size(120, 24)
+        Me.Label71.Size = New System.Drawing.Size(320, 30)
         Me.Label71.TabIndex = 6
         Me.Label71.Text = "Label 71"
         'btn2Dollars_2
-        Me.btn2Dollars_2.Location = New System.Drawing.Point(102, 104)
+        Me.btn2Dollars_2.Location = New System.Drawing.Point(454, 76)
         Me.btn2Dollars_2.Name = "btn2Dollars_2"
-        Me.btn2Dollars_2.Size = New System.Drawing.Size(90, 54)
+        Me.btn2Dollars_2.Size = New System.Drawing.Size(110, 64)
         Me.btn2Dollars_2.TabIndex = 7
         Me.btn2Dollars_2.Text = "$2"
         'btn1Dollars_2
-        Me.btn1Dollars_2.Location = New System.Drawing.Point(8, 104)
+        Me.btn1Dollars_2.Location = New System.Drawing.Point(340, 76)
         Me.btn1Dollars_2.Name = "btn1Dollars_2"
-        Me.btn1Dollars_2.Size = New System.Drawing.Size(90, 54)
+        Me.btn1Dollars_2.Size = New System.Drawing.Size(110, 64)
         Me.btn1Dollars_2.TabIndex = 8
         Me.btn1Dollars_2.Text = "$1"
         'btn50Cents_2
-        Me.btn50Cents_2.Location = New System.Drawing.Point(670, 104)
+        Me.btn50Cents_2.Location = New System.Drawing.Point(682, 8)
         Me.btn50Cents_2.Name = "btn50Cents_2"
-        Me.btn50Cents_2.Size = New System.Drawing.Size(90, 54)
+        Me.btn50Cents_2.Size = New System.Drawing.Size(110, 64)
         Me.btn50Cents_2.TabIndex = 9
         Me.btn50Cents_2.Text = "50c"
         'btn20Cents_2
-        Me.btn20Cents_2.Location = New System.Drawing.Point(576, 104)
+        Me.btn20Cents_2.Location = New System.Drawing.Point(568, 8)
         Me.btn20Cents_2.Name = "btn20Cents_2"
-        Me.btn20Cents_2.Size = New System.Drawing.Size(90, 54)
+        Me.btn20Cents_2.Size = New System.Drawing.Size(110, 64)
         Me.btn20Cents_2.TabIndex = 10
         Me.btn20Cents_2.Text = "20c"
         'btn10Cents_2
-        Me.btn10Cents_2.Location = New System.Drawing.Point(482, 104)
+        Me.btn10Cents_2.Location = New System.Drawing.Point(454, 8)
         Me.btn10Cents_2.Name = "btn10Cents_2"
-        Me.btn10Cents_2.Size = New System.Drawing.Size(90, 54)
+        Me.btn10Cents_2.Size = New System.Drawing.Size(110, 64)
         Me.btn10Cents_2.TabIndex = 11
         Me.btn10Cents_2.Text = "10c"
         'btn5Cents_2
-        Me.btn5Cents_2.Location = New System.Drawing.Point(388, 104)
+        Me.btn5Cents_2.Location = New System.Drawing.Point(340, 8)
         Me.btn5Cents_2.Name = "btn5Cents_2"
-        Me.btn5Cents_2.Size = New System.Drawing.Size(90, 54)
+        Me.btn5Cents_2.Size = New System.Drawing.Size(110, 64)
         Me.btn5Cents_2.TabIndex = 12
         Me.btn5Cents_2.Text = "5c"
         'lblPrinterLogsRightByTablePay
-        Me.lblPrinterLogsRightByTablePay.Location = New System.Drawing.Point(136, 8)
+        Me.lblPrinterLogsRightByTablePay.Location = New System.Drawing.Point(8, 240)
         Me.lblPrinterLogsRightByTablePay.Name = "lblPrinterLogsRightByTablePay"
-        Me.lblPrinterLogsRightByTablePay.Size = New System.Drawing.Size(120, 24)
+        Me.lblPrinterLogsRightByTablePay.Size = New System.Drawing.Size(320, 490)
         Me.lblPrinterLogsRightByTablePay.TabIndex = 13
         'btn100Dollars_2
-        Me.btn100Dollars_2.Location = New System.Drawing.Point(196, 162)
+        Me.btn100Dollars_2.Location = New System.Drawing.Point(568, 144)
         Me.btn100Dollars_2.Name = "btn100Dollars_2"
-        Me.btn100Dollars_2.Size = New System.Drawing.Size(90, 54)
+        Me.btn100Dollars_2.Size = New System.Drawing.Size(110, 64)
         Me.btn100Dollars_2.TabIndex = 14
         Me.btn100Dollars_2.Text = "$100"
         Me.btn100Dollars_2.UseVisualStyleBackColor = True
         'btnGroupee_2
-        Me.btnGroupee_2.Location = New System.Drawing.Point(768, 104)
+        Me.btnGroupee_2.Location = New System.Drawing.Point(1068, 8)
         Me.btnGroupee_2.Name = "btnGroupee_2"
-        Me.btnGroupee_2.Size = New System.Drawing.Size(100, 54)
+        Me.btnGroupee_2.Size = New System.Drawing.Size(120, 64)
         Me.btnGroupee_2.TabIndex = 15
         Me.btnGroupee_2.Text = "Groupee"
         Me.btnGroupee_2.UseVisualStyleBackColor = True
         'btnUnion_2
-        Me.btnUnion_2.Location = New System.Drawing.Point(876, 104)
+        Me.btnUnion_2.Location = New System.Drawing.Point(1192, 8)
         Me.btnUnion_2.Name = "btnUnion_2"
-        Me.btnUnion_2.Size = New System.Drawing.Size(100, 54)
+        Me.btnUnion_2.Size = New System.Drawing.Size(120, 64)
         Me.btnUnion_2.TabIndex = 16
         Me.btnUnion_2.Text = "UnionPay"
         Me.btnUnion_2.UseVisualStyleBackColor = True
         'btnJCB_2
-        Me.btnJCB_2.Location = New System.Drawing.Point(984, 104)
+        Me.btnJCB_2.Location = New System.Drawing.Point(820, 76)
         Me.btnJCB_2.Name = "btnJCB_2"
-        Me.btnJCB_2.Size = New System.Drawing.Size(100, 54)
+        Me.btnJCB_2.Size = New System.Drawing.Size(120, 64)
         Me.btnJCB_2.TabIndex = 17
         Me.btnJCB_2.Text = "JCB"
         Me.btnJCB_2.UseVisualStyleBackColor = True
         'btnDiners_2
-        Me.btnDiners_2.Location = New System.Drawing.Point(1092, 104)
+        Me.btnDiners_2.Location = New System.Drawing.Point(944, 76)
         Me.btnDiners_2.Name = "btnDiners_2"
-        Me.btnDiners_2.Size = New System.Drawing.Size(100, 54)
+        Me.btnDiners_2.Size = New System.Drawing.Size(120, 64)
         Me.btnDiners_2.TabIndex = 18
         Me.btnDiners_2.Text = "Diners"
         Me.btnDiners_2.UseVisualStyleBackColor = True
         'btnMulitpay_2
-        Me.btnMulitpay_2.Location = New System.Drawing.Point(1200, 104)
+        Me.btnMulitpay_2.Location = New System.Drawing.Point(1068, 76)
         Me.btnMulitpay_2.Name = "btnMulitpay_2"
-        Me.btnMulitpay_2.Size = New System.Drawing.Size(100, 54)
+        Me.btnMulitpay_2.Size = New System.Drawing.Size(120, 64)
         Me.btnMulitpay_2.TabIndex = 19
         Me.btnMulitpay_2.Text = "Multipay"
         Me.btnMulitpay_2.UseVisualStyleBackColor = True
+        'btnEftpos_2_2
+        Me.btnEftpos_2_2.Location = New System.Drawing.Point(820, 8)
+        Me.btnEftpos_2_2.Name = "btnEftpos_2_2"
+        Me.btnEftpos_2_2.Size = New System.Drawing.Size(120, 64)
+        Me.btnEftpos_2_2.TabIndex = 20
+        Me.btnEftpos_2_2.Text = "EFTPOS"
+        Me.btnEftpos_2_2.UseVisualStyleBackColor = True
         'btnLoyalty_2
-        Me.btnLoyalty_2.Location = New System.Drawing.Point(8, 224)
+        Me.btnLoyalty_2.Location = New System.Drawing.Point(944, 8)
         Me.btnLoyalty_2.Name = "btnLoyalty_2"
-        Me.btnLoyalty_2.Size = New System.Drawing.Size(100, 54)
-        Me.btnLoyalty_2.TabIndex = 20
+        Me.btnLoyalty_2.Size = New System.Drawing.Size(120, 64)
+        Me.btnLoyalty_2.TabIndex = 21
         Me.btnLoyalty_2.Text = "Loyalty"
         Me.btnLoyalty_2.UseVisualStyleBackColor = True
         'lblTotal_2_2
-        Me.lblTotal_2_2.Location = New System.Drawing.Point(264, 8)
+        Me.lblTotal_2_2.Location = New System.Drawing.Point(8, 46)
         Me.lblTotal_2_2.Name = "lblTotal_2_2"
-        Me.lblTotal_2_2.Size = New System.Drawing.Size(120, 24)
-        Me.lblTotal_2_2.TabIndex = 21
+        Me.lblTotal_2_2.Size = New System.Drawing.Size(320, 30)
+        Me.lblTotal_2_2.TabIndex = 22
         'lblAlreadyPaid_2
-        Me.lblAlreadyPaid_2.Location = New System.Drawing.Point(392, 8)
+        Me.lblAlreadyPaid_2.Location = New System.Drawing.Point(8, 84)
         Me.lblAlreadyPaid_2.Name = "lblAlreadyPaid_2"
-        Me.lblAlreadyPaid_2.Size = New System.Drawing.Size(240, 26)
-        Me.lblAlreadyPaid_2.TabIndex = 22
+        Me.lblAlreadyPaid_2.Size = New System.Drawing.Size(320, 30)
+        Me.lblAlreadyPaid_2.TabIndex = 23
         'txtTotal_2
-        Me.txtTotal_2.Location = New System.Drawing.Point(640, 8)
+        Me.txtTotal_2.Location = New System.Drawing.Point(8, 122)
         Me.txtTotal_2.Name = "txtTotal_2"
-        Me.txtTotal_2.Size = New System.Drawing.Size(240, 26)
-        Me.txtTotal_2.TabIndex = 23
+        Me.txtTotal_2.Size = New System.Drawing.Size(320, 30)
+        Me.txtTotal_2.TabIndex = 24
         'txtChange_2
-        Me.txtChange_2.Location = New System.Drawing.Point(888, 8)
+        Me.txtChange_2.Location = New System.Drawing.Point(8, 198)
         Me.txtChange_2.Name = "txtChange_2"
-        Me.txtChange_2.Size = New System.Drawing.Size(240, 26)
-        Me.txtChange_2.TabIndex = 24
+        Me.txtChange_2.Size = New System.Drawing.Size(320, 30)
+        Me.txtChange_2.TabIndex = 25
         'txtAmountEntered_2
-        Me.txtAmountEntered_2.Location = New System.Drawing.Point(8, 42)
+        Me.txtAmountEntered_2.Location = New System.Drawing.Point(8, 160)
         Me.txtAmountEntered_2.Name = "txtAmountEntered_2"
-        Me.txtAmountEntered_2.Size = New System.Drawing.Size(240, 26)
-        Me.txtAmountEntered_2.TabIndex = 25
+        Me.txtAmountEntered_2.Size = New System.Drawing.Size(320, 30)
+        Me.txtAmountEntered_2.TabIndex = 26
         'btnVoucher
-        Me.btnVoucher.Location = New System.Drawing.Point(116, 224)
+        Me.btnVoucher.Location = New System.Drawing.Point(1192, 76)
         Me.btnVoucher.Name = "btnVoucher"
-        Me.btnVoucher.Size = New System.Drawing.Size(132, 54)
-        Me.btnVoucher.TabIndex = 26
+        Me.btnVoucher.Size = New System.Drawing.Size(120, 64)
+        Me.btnVoucher.TabIndex = 27
         Me.btnVoucher.Text = "Gift Voucher"
         Me.btnVoucher.UseVisualStyleBackColor = True
         'btnSplit
-        Me.btnSplit.Location = New System.Drawing.Point(256, 224)
+        Me.btnSplit.Location = New System.Drawing.Point(340, 290)
         Me.btnSplit.Name = "btnSplit"
-        Me.btnSplit.Size = New System.Drawing.Size(100, 54)
-        Me.btnSplit.TabIndex = 27
+        Me.btnSplit.Size = New System.Drawing.Size(200, 60)
+        Me.btnSplit.TabIndex = 28
         Me.btnSplit.Text = "Split"
         Me.btnSplit.UseVisualStyleBackColor = True
         'btnSearchCustomersTable
-        Me.btnSearchCustomersTable.Location = New System.Drawing.Point(364, 224)
+        Me.btnSearchCustomersTable.Location = New System.Drawing.Point(544, 290)
         Me.btnSearchCustomersTable.Name = "btnSearchCustomersTable"
-        Me.btnSearchCustomersTable.Size = New System.Drawing.Size(168, 54)
-        Me.btnSearchCustomersTable.TabIndex = 28
+        Me.btnSearchCustomersTable.Size = New System.Drawing.Size(200, 60)
+        Me.btnSearchCustomersTable.TabIndex = 29
         Me.btnSearchCustomersTable.Text = "Search Customers"
         Me.btnSearchCustomersTable.UseVisualStyleBackColor = True
         'btn5Dollars_2
-        Me.btn5Dollars_2.Location = New System.Drawing.Point(196, 104)
+        Me.btn5Dollars_2.Location = New System.Drawing.Point(568, 76)
         Me.btn5Dollars_2.Name = "btn5Dollars_2"
-        Me.btn5Dollars_2.Size = New System.Drawing.Size(90, 54)
-        Me.btn5Dollars_2.TabIndex = 29
+        Me.btn5Dollars_2.Size = New System.Drawing.Size(110, 64)
+        Me.btn5Dollars_2.TabIndex = 30
         Me.btn5Dollars_2.Text = "$5"
         Me.btn5Dollars_2.UseVisualStyleBackColor = True
         'btn10Dollars_2
-        Me.btn10Dollars_2.Location = New System.Drawing.Point(290, 104)
+        Me.btn10Dollars_2.Location = New System.Drawing.Point(682, 76)
         Me.btn10Dollars_2.Name = "btn10Dollars_2"
-        Me.btn10Dollars_2.Size = New System.Drawing.Size(90, 54)
-        Me.btn10Dollars_2.TabIndex = 30
+        Me.btn10Dollars_2.Size = New System.Drawing.Size(110, 64)
+        Me.btn10Dollars_2.TabIndex = 31
         Me.btn10Dollars_2.Text = "$10"
         Me.btn10Dollars_2.UseVisualStyleBackColor = True
         'btn20Dollars_2
-        Me.btn20Dollars_2.Location = New System.Drawing.Point(8, 162)
+        Me.btn20Dollars_2.Location = New System.Drawing.Point(340, 144)
         Me.btn20Dollars_2.Name = "btn20Dollars_2"
-        Me.btn20Dollars_2.Size = New System.Drawing.Size(90, 54)
-        Me.btn20Dollars_2.TabIndex = 31
+        Me.btn20Dollars_2.Size = New System.Drawing.Size(110, 64)
+        Me.btn20Dollars_2.TabIndex = 32
         Me.btn20Dollars_2.Text = "$20"
         Me.btn20Dollars_2.UseVisualStyleBackColor = True
         'btn50Dollars_2
-        Me.btn50Dollars_2.Location = New System.Drawing.Point(102, 162)
+        Me.btn50Dollars_2.Location = New System.Drawing.Point(454, 144)
         Me.btn50Dollars_2.Name = "btn50Dollars_2"
-        Me.btn50Dollars_2.Size = New System.Drawing.Size(90, 54)
-        Me.btn50Dollars_2.TabIndex = 32
+        Me.btn50Dollars_2.Size = New System.Drawing.Size(110, 64)
+        Me.btn50Dollars_2.TabIndex = 33
         Me.btn50Dollars_2.Text = "$50"
         Me.btn50Dollars_2.UseVisualStyleBackColor = True
-        'btnPayTableOrder
-        Me.btnPayTableOrder.Location = New System.Drawing.Point(540, 224)
-        Me.btnPayTableOrder.Name = "btnPayTableOrder"
-        Me.btnPayTableOrder.Size = New System.Drawing.Size(159, 54)
-        Me.btnPayTableOrder.TabIndex = 33
-        Me.btnPayTableOrder.Text = "Pay Table Order"
-        Me.btnPayTableOrder.UseVisualStyleBackColor = True
         'xPanel_TableOptions
         Me.xPanel_TableOptions.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.xPanel_TableOptions.Controls.Add(Me.btnDisplayOrderItems)
@@ -9325,72 +9587,82 @@ Partial Class frmMain
         Me.xPanel_TableOptions.Controls.Add(Me.lblTips)
         Me.xPanel_TableOptions.Controls.Add(Me.btnCovers)
         Me.xPanel_TableOptions.Controls.Add(Me.lblTapNumber)
+        Me.xPanel_TableOptions.Controls.Add(Me.btnPayTableOrder)
         Me.xPanel_TableOptions.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_TableOptions.Name = "xPanel_TableOptions"
         Me.xPanel_TableOptions.Size = New System.Drawing.Size(1342, 740)
         Me.xPanel_TableOptions.TabIndex = 42
         'btnDisplayOrderItems
-        Me.btnDisplayOrderItems.Location = New System.Drawing.Point(776, 8)
+        Me.btnDisplayOrderItems.Location = New System.Drawing.Point(530, 616)
         Me.btnDisplayOrderItems.Name = "btnDisplayOrderItems"
-        Me.btnDisplayOrderItems.Size = New System.Drawing.Size(195, 54)
+        Me.btnDisplayOrderItems.Size = New System.Drawing.Size(170, 70)
         Me.btnDisplayOrderItems.TabIndex = 0
         Me.btnDisplayOrderItems.Text = "Display Order Items"
         Me.btnDisplayOrderItems.UseVisualStyleBackColor = True
         'btnAddToTable
-        Me.btnAddToTable.Location = New System.Drawing.Point(979, 8)
+        Me.btnAddToTable.Location = New System.Drawing.Point(356, 616)
         Me.btnAddToTable.Name = "btnAddToTable"
-        Me.btnAddToTable.Size = New System.Drawing.Size(132, 54)
+        Me.btnAddToTable.Size = New System.Drawing.Size(170, 70)
         Me.btnAddToTable.TabIndex = 1
         Me.btnAddToTable.Text = "Add To Table"
         Me.btnAddToTable.UseVisualStyleBackColor = True
         'lblPrinterLogsRightByTable
-        Me.lblPrinterLogsRightByTable.Location = New System.Drawing.Point(8, 8)
+        Me.lblPrinterLogsRightByTable.Location = New System.Drawing.Point(720, 44)
         Me.lblPrinterLogsRightByTable.Name = "lblPrinterLogsRightByTable"
-        Me.lblPrinterLogsRightByTable.Size = New System.Drawing.Size(120, 24)
+        Me.lblPrinterLogsRightByTable.Size = New System.Drawing.Size(614, 440)
         Me.lblPrinterLogsRightByTable.TabIndex = 2
         'dgTableCart
         Me.dgTableCart.AllowUserToAddRows = False
         Me.dgTableCart.ReadOnly = True
         Me.dgTableCart.RowHeadersVisible = False
         Me.dgTableCart.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.dgTableCart.Location = New System.Drawing.Point(8, 70)
+        Me.dgTableCart.Location = New System.Drawing.Point(8, 44)
         Me.dgTableCart.Name = "dgTableCart"
-        Me.dgTableCart.Size = New System.Drawing.Size(560, 300)
+        Me.dgTableCart.Size = New System.Drawing.Size(700, 560)
         Me.dgTableCart.TabIndex = 3
         'lblTableTotal
-        Me.lblTableTotal.Location = New System.Drawing.Point(136, 8)
+        Me.lblTableTotal.Location = New System.Drawing.Point(416, 8)
         Me.lblTableTotal.Name = "lblTableTotal"
-        Me.lblTableTotal.Size = New System.Drawing.Size(120, 24)
+        Me.lblTableTotal.Size = New System.Drawing.Size(200, 28)
         Me.lblTableTotal.TabIndex = 4
         'lblTableNumber
-        Me.lblTableNumber.Location = New System.Drawing.Point(264, 8)
+        Me.lblTableNumber.Location = New System.Drawing.Point(8, 8)
         Me.lblTableNumber.Name = "lblTableNumber"
-        Me.lblTableNumber.Size = New System.Drawing.Size(120, 24)
+        Me.lblTableNumber.Size = New System.Drawing.Size(200, 28)
         Me.lblTableNumber.TabIndex = 5
         'lblTipsTotal
-        Me.lblTipsTotal.Location = New System.Drawing.Point(392, 8)
+        Me.lblTipsTotal.Location = New System.Drawing.Point(824, 8)
         Me.lblTipsTotal.Name = "lblTipsTotal"
-        Me.lblTipsTotal.Size = New System.Drawing.Size(120, 24)
+        Me.lblTipsTotal.Size = New System.Drawing.Size(200, 28)
         Me.lblTipsTotal.TabIndex = 6
         'lblTips
-        Me.lblTips.Location = New System.Drawing.Point(520, 8)
+        Me.lblTips.Location = New System.Drawing.Point(620, 8)
         Me.lblTips.Name = "lblTips"
-        Me.lblTips.Size = New System.Drawing.Size(120, 24)
+        Me.lblTips.Size = New System.Drawing.Size(200, 28)
         Me.lblTips.TabIndex = 7
         Me.lblTips.Text = "Tips"
         'btnCovers
-        Me.btnCovers.Location = New System.Drawing.Point(1119, 8)
+        Me.btnCovers.Location = New System.Drawing.Point(182, 616)
         Me.btnCovers.Name = "btnCovers"
-        Me.btnCovers.Size = New System.Drawing.Size(100, 54)
+        Me.btnCovers.Size = New System.Drawing.Size(170, 70)
         Me.btnCovers.TabIndex = 8
+        Me.btnCovers.Text = "Covers"
         Me.btnCovers.UseVisualStyleBackColor = True
         'lblTapNumber
-        Me.lblTapNumber.Location = New System.Drawing.Point(648, 8)
+        Me.lblTapNumber.Location = New System.Drawing.Point(212, 8)
         Me.lblTapNumber.Name = "lblTapNumber"
-        Me.lblTapNumber.Size = New System.Drawing.Size(120, 24)
+        Me.lblTapNumber.Size = New System.Drawing.Size(200, 28)
         Me.lblTapNumber.TabIndex = 9
+        'btnPayTableOrder
+        Me.btnPayTableOrder.Location = New System.Drawing.Point(8, 616)
+        Me.btnPayTableOrder.Name = "btnPayTableOrder"
+        Me.btnPayTableOrder.Size = New System.Drawing.Size(170, 70)
+        Me.btnPayTableOrder.TabIndex = 10
+        Me.btnPayTableOrder.Text = "Pay Table Order"
+        Me.btnPayTableOrder.UseVisualStyleBackColor = True
         'Panel1_Login_New
         Me.Panel1_Login_New.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Panel1_Login_New.Controls.Add(Me.lblLogin_Login_New)
         Me.Panel1_Login_New.Controls.Add(Me.btnClear_Login_New)
         Me.Panel1_Login_New.Controls.Add(Me.btn_7_Login_New)
         Me.Panel1_Login_New.Controls.Add(Me.btn_8_Login_New)
@@ -9409,100 +9681,106 @@ Partial Class frmMain
         Me.Panel1_Login_New.Name = "Panel1_Login_New"
         Me.Panel1_Login_New.Size = New System.Drawing.Size(500, 560)
         Me.Panel1_Login_New.TabIndex = 43
+        'lblLogin_Login_New
+        Me.lblLogin_Login_New.Location = New System.Drawing.Point(8, 8)
+        Me.lblLogin_Login_New.Name = "lblLogin_Login_New"
+        Me.lblLogin_Login_New.Size = New System.Drawing.Size(120, 24)
+        Me.lblLogin_Login_New.TabIndex = 0
+        Me.lblLogin_Login_New.Text = "Login"
         'btnClear_Login_New
         Me.btnClear_Login_New.Location = New System.Drawing.Point(100, 396)
         Me.btnClear_Login_New.Name = "btnClear_Login_New"
         Me.btnClear_Login_New.Size = New System.Drawing.Size(96, 96)
-        Me.btnClear_Login_New.TabIndex = 0
+        Me.btnClear_Login_New.TabIndex = 1
         Me.btnClear_Login_New.Text = "Clear"
         Me.btnClear_Login_New.UseVisualStyleBackColor = True
         'btn_7_Login_New
         Me.btn_7_Login_New.Location = New System.Drawing.Point(100, 96)
         Me.btn_7_Login_New.Name = "btn_7_Login_New"
         Me.btn_7_Login_New.Size = New System.Drawing.Size(96, 96)
-        Me.btn_7_Login_New.TabIndex = 1
+        Me.btn_7_Login_New.TabIndex = 2
         Me.btn_7_Login_New.Text = "7"
         Me.btn_7_Login_New.UseVisualStyleBackColor = True
         'btn_8_Login_New
         Me.btn_8_Login_New.Location = New System.Drawing.Point(200, 96)
         Me.btn_8_Login_New.Name = "btn_8_Login_New"
         Me.btn_8_Login_New.Size = New System.Drawing.Size(96, 96)
-        Me.btn_8_Login_New.TabIndex = 2
+        Me.btn_8_Login_New.TabIndex = 3
         Me.btn_8_Login_New.Text = "8"
         Me.btn_8_Login_New.UseVisualStyleBackColor = True
         'btn_9_Login_New
         Me.btn_9_Login_New.Location = New System.Drawing.Point(300, 96)
         Me.btn_9_Login_New.Name = "btn_9_Login_New"
         Me.btn_9_Login_New.Size = New System.Drawing.Size(96, 96)
-        Me.btn_9_Login_New.TabIndex = 3
+        Me.btn_9_Login_New.TabIndex = 4
         Me.btn_9_Login_New.Text = "9"
         Me.btn_9_Login_New.UseVisualStyleBackColor = True
         'btn_0_Login_New
         Me.btn_0_Login_New.Location = New System.Drawing.Point(200, 396)
         Me.btn_0_Login_New.Name = "btn_0_Login_New"
         Me.btn_0_Login_New.Size = New System.Drawing.Size(96, 96)
-        Me.btn_0_Login_New.TabIndex = 4
+        Me.btn_0_Login_New.TabIndex = 5
         Me.btn_0_Login_New.Text = "0"
         Me.btn_0_Login_New.UseVisualStyleBackColor = True
         'btn_4_Login_New
         Me.btn_4_Login_New.Location = New System.Drawing.Point(100, 196)
         Me.btn_4_Login_New.Name = "btn_4_Login_New"
         Me.btn_4_Login_New.Size = New System.Drawing.Size(96, 96)
-        Me.btn_4_Login_New.TabIndex = 5
+        Me.btn_4_Login_New.TabIndex = 6
         Me.btn_4_Login_New.Text = "4"
         Me.btn_4_Login_New.UseVisualStyleBackColor = True
         'btn_3_Login_New
         Me.btn_3_Login_New.Location = New System.Drawing.Point(300, 296)
         Me.btn_3_Login_New.Name = "btn_3_Login_New"
         Me.btn_3_Login_New.Size = New System.Drawing.Size(96, 96)
-        Me.btn_3_Login_New.TabIndex = 6
+        Me.btn_3_Login_New.TabIndex = 7
         Me.btn_3_Login_New.Text = "3"
         Me.btn_3_Login_New.UseVisualStyleBackColor = True
         'btn_5_Login_New
         Me.btn_5_Login_New.Location = New System.Drawing.Point(200, 196)
         Me.btn_5_Login_New.Name = "btn_5_Login_New"
         Me.btn_5_Login_New.Size = New System.Drawing.Size(96, 96)
-        Me.btn_5_Login_New.TabIndex = 7
+        Me.btn_5_Login_New.TabIndex = 8
         Me.btn_5_Login_New.Text = "5"
         Me.btn_5_Login_New.UseVisualStyleBackColor = True
         'btn_2_Login_New
         Me.btn_2_Login_New.Location = New System.Drawing.Point(200, 296)
         Me.btn_2_Login_New.Name = "btn_2_Login_New"
         Me.btn_2_Login_New.Size = New System.Drawing.Size(96, 96)
-        Me.btn_2_Login_New.TabIndex = 8
+        Me.btn_2_Login_New.TabIndex = 9
         Me.btn_2_Login_New.Text = "2"
         Me.btn_2_Login_New.UseVisualStyleBackColor = True
         'btn_6_Login_New
         Me.btn_6_Login_New.Location = New System.Drawing.Point(300, 196)
         Me.btn_6_Login_New.Name = "btn_6_Login_New"
         Me.btn_6_Login_New.Size = New System.Drawing.Size(96, 96)
-        Me.btn_6_Login_New.TabIndex = 9
+        Me.btn_6_Login_New.TabIndex = 10
         Me.btn_6_Login_New.Text = "6"
         Me.btn_6_Login_New.UseVisualStyleBackColor = True
         'btn_1_Login_New
         Me.btn_1_Login_New.Location = New System.Drawing.Point(100, 296)
         Me.btn_1_Login_New.Name = "btn_1_Login_New"
         Me.btn_1_Login_New.Size = New System.Drawing.Size(96, 96)
-        Me.btn_1_Login_New.TabIndex = 10
+        Me.btn_1_Login_New.TabIndex = 11
         Me.btn_1_Login_New.Text = "1"
         Me.btn_1_Login_New.UseVisualStyleBackColor = True
         'lblNumberEntered_Login_New
         Me.lblNumberEntered_Login_New.Location = New System.Drawing.Point(100, 20)
         Me.lblNumberEntered_Login_New.Name = "lblNumberEntered_Login_New"
         Me.lblNumberEntered_Login_New.Size = New System.Drawing.Size(290, 40)
-        Me.lblNumberEntered_Login_New.TabIndex = 11
+        Me.lblNumberEntered_Login_New.TabIndex = 12
         'lblWrongPass_Login_New
         Me.lblWrongPass_Login_New.Location = New System.Drawing.Point(100, 64)
         Me.lblWrongPass_Login_New.Name = "lblWrongPass_Login_New"
         Me.lblWrongPass_Login_New.Size = New System.Drawing.Size(290, 24)
-        Me.lblWrongPass_Login_New.TabIndex = 12
+        Me.lblWrongPass_Login_New.TabIndex = 13
         Me.lblWrongPass_Login_New.Text = "Wrong Pass"
         Me.lblWrongPass_Login_New.Visible = False
         'btnLogin_Login_New
         Me.btnLogin_Login_New.Location = New System.Drawing.Point(300, 396)
         Me.btnLogin_Login_New.Name = "btnLogin_Login_New"
         Me.btnLogin_Login_New.Size = New System.Drawing.Size(96, 96)
-        Me.btnLogin_Login_New.TabIndex = 13
+        Me.btnLogin_Login_New.TabIndex = 14
         Me.btnLogin_Login_New.Text = "Login"
         Me.btnLogin_Login_New.UseVisualStyleBackColor = True
         'xPanel_LoginFirst
@@ -9710,6 +9988,26 @@ Partial Class frmMain
         Me.xPanel_Floor.Controls.Add(Me.tbl48)
         Me.xPanel_Floor.Controls.Add(Me.tbl49)
         Me.xPanel_Floor.Controls.Add(Me.tbl50)
+        Me.xPanel_Floor.Controls.Add(Me.tbl101)
+        Me.xPanel_Floor.Controls.Add(Me.tbl102)
+        Me.xPanel_Floor.Controls.Add(Me.tbl103)
+        Me.xPanel_Floor.Controls.Add(Me.tbl104)
+        Me.xPanel_Floor.Controls.Add(Me.tbl112)
+        Me.xPanel_Floor.Controls.Add(Me.tbl113)
+        Me.xPanel_Floor.Controls.Add(Me.tbl114)
+        Me.xPanel_Floor.Controls.Add(Me.tbl115)
+        Me.xPanel_Floor.Controls.Add(Me.tbl124)
+        Me.xPanel_Floor.Controls.Add(Me.tbl125)
+        Me.xPanel_Floor.Controls.Add(Me.tbl126)
+        Me.xPanel_Floor.Controls.Add(Me.tbl127)
+        Me.xPanel_Floor.Controls.Add(Me.tbl128)
+        Me.xPanel_Floor.Controls.Add(Me.tbl129)
+        Me.xPanel_Floor.Controls.Add(Me.tbl130)
+        Me.xPanel_Floor.Controls.Add(Me.tbl138)
+        Me.xPanel_Floor.Controls.Add(Me.tbl139)
+        Me.xPanel_Floor.Controls.Add(Me.tbl140)
+        Me.xPanel_Floor.Controls.Add(Me.tbl141)
+        Me.xPanel_Floor.Controls.Add(Me.tbl150)
         Me.xPanel_Floor.Location = New System.Drawing.Point(15, 20)
         Me.xPanel_Floor.Name = "xPanel_Floor"
         Me.xPanel_Floor.Size = New System.Drawing.Size(1342, 740)
@@ -9893,210 +10191,210 @@ Partial Class frmMain
         Me.panelToHideFloor.Size = New System.Drawing.Size(0, 0)
         Me.panelToHideFloor.TabIndex = 1
         'tbl116
-        Me.tbl116.Location = New System.Drawing.Point(730, 452)
+        Me.tbl116.Location = New System.Drawing.Point(202, 507)
         Me.tbl116.Name = "tbl116"
         Me.tbl116.Size = New System.Drawing.Size(60, 49)
         Me.tbl116.TabIndex = 2
         Me.tbl116.Text = "116"
         Me.tbl116.UseVisualStyleBackColor = True
         'tbl149
-        Me.tbl149.Location = New System.Drawing.Point(70, 562)
+        Me.tbl149.Location = New System.Drawing.Point(268, 617)
         Me.tbl149.Name = "tbl149"
         Me.tbl149.Size = New System.Drawing.Size(60, 49)
         Me.tbl149.TabIndex = 3
         Me.tbl149.Text = "149"
         Me.tbl149.UseVisualStyleBackColor = True
         'tbl142
-        Me.tbl142.Location = New System.Drawing.Point(664, 507)
+        Me.tbl142.Location = New System.Drawing.Point(862, 562)
         Me.tbl142.Name = "tbl142"
         Me.tbl142.Size = New System.Drawing.Size(60, 49)
         Me.tbl142.TabIndex = 4
         Me.tbl142.Text = "142"
         Me.tbl142.UseVisualStyleBackColor = True
         'tbl123
-        Me.tbl123.Location = New System.Drawing.Point(136, 507)
+        Me.tbl123.Location = New System.Drawing.Point(664, 507)
         Me.tbl123.Name = "tbl123"
         Me.tbl123.Size = New System.Drawing.Size(60, 49)
         Me.tbl123.TabIndex = 5
         Me.tbl123.Text = "123"
         Me.tbl123.UseVisualStyleBackColor = True
         'tbl137
-        Me.tbl137.Location = New System.Drawing.Point(598, 507)
+        Me.tbl137.Location = New System.Drawing.Point(532, 562)
         Me.tbl137.Name = "tbl137"
         Me.tbl137.Size = New System.Drawing.Size(60, 49)
         Me.tbl137.TabIndex = 6
         Me.tbl137.Text = "137"
         Me.tbl137.UseVisualStyleBackColor = True
         'tbl105
-        Me.tbl105.Location = New System.Drawing.Point(268, 452)
+        Me.tbl105.Location = New System.Drawing.Point(532, 452)
         Me.tbl105.Name = "tbl105"
         Me.tbl105.Size = New System.Drawing.Size(60, 49)
         Me.tbl105.TabIndex = 7
         Me.tbl105.Text = "105"
         Me.tbl105.UseVisualStyleBackColor = True
         'tbl111
-        Me.tbl111.Location = New System.Drawing.Point(664, 452)
+        Me.tbl111.Location = New System.Drawing.Point(928, 452)
         Me.tbl111.Name = "tbl111"
         Me.tbl111.Size = New System.Drawing.Size(60, 49)
         Me.tbl111.TabIndex = 8
         Me.tbl111.Text = "111"
         Me.tbl111.UseVisualStyleBackColor = True
         'tbl131
-        Me.tbl131.Location = New System.Drawing.Point(202, 507)
+        Me.tbl131.Location = New System.Drawing.Point(136, 562)
         Me.tbl131.Name = "tbl131"
         Me.tbl131.Size = New System.Drawing.Size(60, 49)
         Me.tbl131.TabIndex = 9
         Me.tbl131.Text = "131"
         Me.tbl131.UseVisualStyleBackColor = True
         'tbl117
-        Me.tbl117.Location = New System.Drawing.Point(796, 452)
+        Me.tbl117.Location = New System.Drawing.Point(268, 507)
         Me.tbl117.Name = "tbl117"
         Me.tbl117.Size = New System.Drawing.Size(60, 49)
         Me.tbl117.TabIndex = 10
         Me.tbl117.Text = "117"
         Me.tbl117.UseVisualStyleBackColor = True
         'tbl148
-        Me.tbl148.Location = New System.Drawing.Point(4, 562)
+        Me.tbl148.Location = New System.Drawing.Point(202, 617)
         Me.tbl148.Name = "tbl148"
         Me.tbl148.Size = New System.Drawing.Size(60, 49)
         Me.tbl148.TabIndex = 11
         Me.tbl148.Text = "148"
         Me.tbl148.UseVisualStyleBackColor = True
         'tbl143
-        Me.tbl143.Location = New System.Drawing.Point(730, 507)
+        Me.tbl143.Location = New System.Drawing.Point(928, 562)
         Me.tbl143.Name = "tbl143"
         Me.tbl143.Size = New System.Drawing.Size(60, 49)
         Me.tbl143.TabIndex = 12
         Me.tbl143.Text = "143"
         Me.tbl143.UseVisualStyleBackColor = True
         'tbl122
-        Me.tbl122.Location = New System.Drawing.Point(70, 507)
+        Me.tbl122.Location = New System.Drawing.Point(598, 507)
         Me.tbl122.Name = "tbl122"
         Me.tbl122.Size = New System.Drawing.Size(60, 49)
         Me.tbl122.TabIndex = 13
         Me.tbl122.Text = "122"
         Me.tbl122.UseVisualStyleBackColor = True
         'tbl136
-        Me.tbl136.Location = New System.Drawing.Point(532, 507)
+        Me.tbl136.Location = New System.Drawing.Point(466, 562)
         Me.tbl136.Name = "tbl136"
         Me.tbl136.Size = New System.Drawing.Size(60, 49)
         Me.tbl136.TabIndex = 14
         Me.tbl136.Text = "136"
         Me.tbl136.UseVisualStyleBackColor = True
         'tbl106
-        Me.tbl106.Location = New System.Drawing.Point(334, 452)
+        Me.tbl106.Location = New System.Drawing.Point(598, 452)
         Me.tbl106.Name = "tbl106"
         Me.tbl106.Size = New System.Drawing.Size(60, 49)
         Me.tbl106.TabIndex = 15
         Me.tbl106.Text = "106"
         Me.tbl106.UseVisualStyleBackColor = True
         'tbl110
-        Me.tbl110.Location = New System.Drawing.Point(598, 452)
+        Me.tbl110.Location = New System.Drawing.Point(862, 452)
         Me.tbl110.Name = "tbl110"
         Me.tbl110.Size = New System.Drawing.Size(60, 49)
         Me.tbl110.TabIndex = 16
         Me.tbl110.Text = "110"
         Me.tbl110.UseVisualStyleBackColor = True
         'tbl132
-        Me.tbl132.Location = New System.Drawing.Point(268, 507)
+        Me.tbl132.Location = New System.Drawing.Point(202, 562)
         Me.tbl132.Name = "tbl132"
         Me.tbl132.Size = New System.Drawing.Size(60, 49)
         Me.tbl132.TabIndex = 17
         Me.tbl132.Text = "132"
         Me.tbl132.UseVisualStyleBackColor = True
         'tbl118
-        Me.tbl118.Location = New System.Drawing.Point(862, 452)
+        Me.tbl118.Location = New System.Drawing.Point(334, 507)
         Me.tbl118.Name = "tbl118"
         Me.tbl118.Size = New System.Drawing.Size(60, 49)
         Me.tbl118.TabIndex = 18
         Me.tbl118.Text = "118"
         Me.tbl118.UseVisualStyleBackColor = True
         'tbl147
-        Me.tbl147.Location = New System.Drawing.Point(994, 507)
+        Me.tbl147.Location = New System.Drawing.Point(136, 617)
         Me.tbl147.Name = "tbl147"
         Me.tbl147.Size = New System.Drawing.Size(60, 49)
         Me.tbl147.TabIndex = 19
         Me.tbl147.Text = "147"
         Me.tbl147.UseVisualStyleBackColor = True
         'tbl144
-        Me.tbl144.Location = New System.Drawing.Point(796, 507)
+        Me.tbl144.Location = New System.Drawing.Point(994, 562)
         Me.tbl144.Name = "tbl144"
         Me.tbl144.Size = New System.Drawing.Size(60, 49)
         Me.tbl144.TabIndex = 20
         Me.tbl144.Text = "144"
         Me.tbl144.UseVisualStyleBackColor = True
         'tbl121
-        Me.tbl121.Location = New System.Drawing.Point(4, 507)
+        Me.tbl121.Location = New System.Drawing.Point(532, 507)
         Me.tbl121.Name = "tbl121"
         Me.tbl121.Size = New System.Drawing.Size(60, 49)
         Me.tbl121.TabIndex = 21
         Me.tbl121.Text = "121"
         Me.tbl121.UseVisualStyleBackColor = True
         'tbl135
-        Me.tbl135.Location = New System.Drawing.Point(466, 507)
+        Me.tbl135.Location = New System.Drawing.Point(400, 562)
         Me.tbl135.Name = "tbl135"
         Me.tbl135.Size = New System.Drawing.Size(60, 49)
         Me.tbl135.TabIndex = 22
         Me.tbl135.Text = "135"
         Me.tbl135.UseVisualStyleBackColor = True
         'tbl107
-        Me.tbl107.Location = New System.Drawing.Point(400, 452)
+        Me.tbl107.Location = New System.Drawing.Point(664, 452)
         Me.tbl107.Name = "tbl107"
         Me.tbl107.Size = New System.Drawing.Size(60, 49)
         Me.tbl107.TabIndex = 23
         Me.tbl107.Text = "107"
         Me.tbl107.UseVisualStyleBackColor = True
         'tbl109
-        Me.tbl109.Location = New System.Drawing.Point(532, 452)
+        Me.tbl109.Location = New System.Drawing.Point(796, 452)
         Me.tbl109.Name = "tbl109"
         Me.tbl109.Size = New System.Drawing.Size(60, 49)
         Me.tbl109.TabIndex = 24
         Me.tbl109.Text = "109"
         Me.tbl109.UseVisualStyleBackColor = True
         'tbl133
-        Me.tbl133.Location = New System.Drawing.Point(334, 507)
+        Me.tbl133.Location = New System.Drawing.Point(268, 562)
         Me.tbl133.Name = "tbl133"
         Me.tbl133.Size = New System.Drawing.Size(60, 49)
         Me.tbl133.TabIndex = 25
         Me.tbl133.Text = "133"
         Me.tbl133.UseVisualStyleBackColor = True
         'tbl119
-        Me.tbl119.Location = New System.Drawing.Point(928, 452)
+        Me.tbl119.Location = New System.Drawing.Point(400, 507)
         Me.tbl119.Name = "tbl119"
         Me.tbl119.Size = New System.Drawing.Size(60, 49)
         Me.tbl119.TabIndex = 26
         Me.tbl119.Text = "119"
         Me.tbl119.UseVisualStyleBackColor = True
         'tbl146
-        Me.tbl146.Location = New System.Drawing.Point(928, 507)
+        Me.tbl146.Location = New System.Drawing.Point(70, 617)
         Me.tbl146.Name = "tbl146"
         Me.tbl146.Size = New System.Drawing.Size(60, 49)
         Me.tbl146.TabIndex = 27
         Me.tbl146.Text = "146"
         Me.tbl146.UseVisualStyleBackColor = True
         'tbl145
-        Me.tbl145.Location = New System.Drawing.Point(862, 507)
+        Me.tbl145.Location = New System.Drawing.Point(4, 617)
         Me.tbl145.Name = "tbl145"
         Me.tbl145.Size = New System.Drawing.Size(60, 49)
         Me.tbl145.TabIndex = 28
         Me.tbl145.Text = "145"
         Me.tbl145.UseVisualStyleBackColor = True
         'tbl120
-        Me.tbl120.Location = New System.Drawing.Point(994, 452)
+        Me.tbl120.Location = New System.Drawing.Point(466, 507)
         Me.tbl120.Name = "tbl120"
         Me.tbl120.Size = New System.Drawing.Size(60, 49)
         Me.tbl120.TabIndex = 29
         Me.tbl120.Text = "120"
         Me.tbl120.UseVisualStyleBackColor = True
         'tbl134
-        Me.tbl134.Location = New System.Drawing.Point(400, 507)
+        Me.tbl134.Location = New System.Drawing.Point(334, 562)
         Me.tbl134.Name = "tbl134"
         Me.tbl134.Size = New System.Drawing.Size(60, 49)
         Me.tbl134.TabIndex = 30
         Me.tbl134.Text = "134"
         Me.tbl134.UseVisualStyleBackColor = True
         'tbl108
-        Me.tbl108.Location = New System.Drawing.Point(466, 452)
+        Me.tbl108.Location = New System.Drawing.Point(730, 452)
         Me.tbl108.Name = "tbl108"
         Me.tbl108.Size = New System.Drawing.Size(60, 49)
         Me.tbl108.TabIndex = 31
@@ -10541,9 +10839,9 @@ Partial Class frmMain
         Me.tbl191.Text = "191"
         Me.tbl191.UseVisualStyleBackColor = True
         'btnGetTakeaway
-        Me.btnGetTakeaway.Location = New System.Drawing.Point(404, 57)
+        Me.btnGetTakeaway.Location = New System.Drawing.Point(506, 57)
         Me.btnGetTakeaway.Name = "btnGetTakeaway"
-        Me.btnGetTakeaway.Size = New System.Drawing.Size(234, 60)
+        Me.btnGetTakeaway.Size = New System.Drawing.Size(132, 60)
         Me.btnGetTakeaway.TabIndex = 96
         Me.btnGetTakeaway.Text = "Get Takeaway"
         Me.btnGetTakeaway.UseVisualStyleBackColor = True
@@ -11095,6 +11393,146 @@ Partial Class frmMain
         Me.tbl50.TabIndex = 152
         Me.tbl50.Text = "50"
         Me.tbl50.UseVisualStyleBackColor = True
+        'tbl101
+        Me.tbl101.Location = New System.Drawing.Point(268, 452)
+        Me.tbl101.Name = "tbl101"
+        Me.tbl101.Size = New System.Drawing.Size(60, 49)
+        Me.tbl101.TabIndex = 153
+        Me.tbl101.Text = "101"
+        Me.tbl101.UseVisualStyleBackColor = True
+        'tbl102
+        Me.tbl102.Location = New System.Drawing.Point(334, 452)
+        Me.tbl102.Name = "tbl102"
+        Me.tbl102.Size = New System.Drawing.Size(60, 49)
+        Me.tbl102.TabIndex = 154
+        Me.tbl102.Text = "102"
+        Me.tbl102.UseVisualStyleBackColor = True
+        'tbl103
+        Me.tbl103.Location = New System.Drawing.Point(400, 452)
+        Me.tbl103.Name = "tbl103"
+        Me.tbl103.Size = New System.Drawing.Size(60, 49)
+        Me.tbl103.TabIndex = 155
+        Me.tbl103.Text = "103"
+        Me.tbl103.UseVisualStyleBackColor = True
+        'tbl104
+        Me.tbl104.Location = New System.Drawing.Point(466, 452)
+        Me.tbl104.Name = "tbl104"
+        Me.tbl104.Size = New System.Drawing.Size(60, 49)
+        Me.tbl104.TabIndex = 156
+        Me.tbl104.Text = "104"
+        Me.tbl104.UseVisualStyleBackColor = True
+        'tbl112
+        Me.tbl112.Location = New System.Drawing.Point(994, 452)
+        Me.tbl112.Name = "tbl112"
+        Me.tbl112.Size = New System.Drawing.Size(60, 49)
+        Me.tbl112.TabIndex = 157
+        Me.tbl112.Text = "112"
+        Me.tbl112.UseVisualStyleBackColor = True
+        'tbl113
+        Me.tbl113.Location = New System.Drawing.Point(4, 507)
+        Me.tbl113.Name = "tbl113"
+        Me.tbl113.Size = New System.Drawing.Size(60, 49)
+        Me.tbl113.TabIndex = 158
+        Me.tbl113.Text = "113"
+        Me.tbl113.UseVisualStyleBackColor = True
+        'tbl114
+        Me.tbl114.Location = New System.Drawing.Point(70, 507)
+        Me.tbl114.Name = "tbl114"
+        Me.tbl114.Size = New System.Drawing.Size(60, 49)
+        Me.tbl114.TabIndex = 159
+        Me.tbl114.Text = "114"
+        Me.tbl114.UseVisualStyleBackColor = True
+        'tbl115
+        Me.tbl115.Location = New System.Drawing.Point(136, 507)
+        Me.tbl115.Name = "tbl115"
+        Me.tbl115.Size = New System.Drawing.Size(60, 49)
+        Me.tbl115.TabIndex = 160
+        Me.tbl115.Text = "115"
+        Me.tbl115.UseVisualStyleBackColor = True
+        'tbl124
+        Me.tbl124.Location = New System.Drawing.Point(730, 507)
+        Me.tbl124.Name = "tbl124"
+        Me.tbl124.Size = New System.Drawing.Size(60, 49)
+        Me.tbl124.TabIndex = 161
+        Me.tbl124.Text = "124"
+        Me.tbl124.UseVisualStyleBackColor = True
+        'tbl125
+        Me.tbl125.Location = New System.Drawing.Point(796, 507)
+        Me.tbl125.Name = "tbl125"
+        Me.tbl125.Size = New System.Drawing.Size(60, 49)
+        Me.tbl125.TabIndex = 162
+        Me.tbl125.Text = "125"
+        Me.tbl125.UseVisualStyleBackColor = True
+        'tbl126
+        Me.tbl126.Location = New System.Drawing.Point(862, 507)
+        Me.tbl126.Name = "tbl126"
+        Me.tbl126.Size = New System.Drawing.Size(60, 49)
+        Me.tbl126.TabIndex = 163
+        Me.tbl126.Text = "126"
+        Me.tbl126.UseVisualStyleBackColor = True
+        'tbl127
+        Me.tbl127.Location = New System.Drawing.Point(928, 507)
+        Me.tbl127.Name = "tbl127"
+        Me.tbl127.Size = New System.Drawing.Size(60, 49)
+        Me.tbl127.TabIndex = 164
+        Me.tbl127.Text = "127"
+        Me.tbl127.UseVisualStyleBackColor = True
+        'tbl128
+        Me.tbl128.Location = New System.Drawing.Point(994, 507)
+        Me.tbl128.Name = "tbl128"
+        Me.tbl128.Size = New System.Drawing.Size(60, 49)
+        Me.tbl128.TabIndex = 165
+        Me.tbl128.Text = "128"
+        Me.tbl128.UseVisualStyleBackColor = True
+        'tbl129
+        Me.tbl129.Location = New System.Drawing.Point(4, 562)
+        Me.tbl129.Name = "tbl129"
+        Me.tbl129.Size = New System.Drawing.Size(60, 49)
+        Me.tbl129.TabIndex = 166
+        Me.tbl129.Text = "129"
+        Me.tbl129.UseVisualStyleBackColor = True
+        'tbl130
+        Me.tbl130.Location = New System.Drawing.Point(70, 562)
+        Me.tbl130.Name = "tbl130"
+        Me.tbl130.Size = New System.Drawing.Size(60, 49)
+        Me.tbl130.TabIndex = 167
+        Me.tbl130.Text = "130"
+        Me.tbl130.UseVisualStyleBackColor = True
+        'tbl138
+        Me.tbl138.Location = New System.Drawing.Point(598, 562)
+        Me.tbl138.Name = "tbl138"
+        Me.tbl138.Size = New System.Drawing.Size(60, 49)
+        Me.tbl138.TabIndex = 168
+        Me.tbl138.Text = "138"
+        Me.tbl138.UseVisualStyleBackColor = True
+        'tbl139
+        Me.tbl139.Location = New System.Drawing.Point(664, 562)
+        Me.tbl139.Name = "tbl139"
+        Me.tbl139.Size = New System.Drawing.Size(60, 49)
+        Me.tbl139.TabIndex = 169
+        Me.tbl139.Text = "139"
+        Me.tbl139.UseVisualStyleBackColor = True
+        'tbl140
+        Me.tbl140.Location = New System.Drawing.Point(730, 562)
+        Me.tbl140.Name = "tbl140"
+        Me.tbl140.Size = New System.Drawing.Size(60, 49)
+        Me.tbl140.TabIndex = 170
+        Me.tbl140.Text = "140"
+        Me.tbl140.UseVisualStyleBackColor = True
+        'tbl141
+        Me.tbl141.Location = New System.Drawing.Point(796, 562)
+        Me.tbl141.Name = "tbl141"
+        Me.tbl141.Size = New System.Drawing.Size(60, 49)
+        Me.tbl141.TabIndex = 171
+        Me.tbl141.Text = "141"
+        Me.tbl141.UseVisualStyleBackColor = True
+        'tbl150
+        Me.tbl150.Location = New System.Drawing.Point(334, 617)
+        Me.tbl150.Name = "tbl150"
+        Me.tbl150.Size = New System.Drawing.Size(60, 49)
+        Me.tbl150.TabIndex = 172
+        Me.tbl150.Text = "150"
+        Me.tbl150.UseVisualStyleBackColor = True
         'xPanel_Main
         Me.xPanel_Main.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.xPanel_Main.Controls.Add(Me.panelToHideMainForm)
@@ -11156,7 +11594,6 @@ Partial Class frmMain
         Me.xPanel_Main.Controls.Add(Me.btn_left_cat_3)
         Me.xPanel_Main.Controls.Add(Me.btn_left_cat_2)
         Me.xPanel_Main.Controls.Add(Me.btnRefresh)
-        Me.xPanel_Main.Controls.Add(Me.btnEftpos_2_2)
         Me.xPanel_Main.Controls.Add(Me.btn_cat_1)
         Me.xPanel_Main.Controls.Add(Me.btnSelectTable)
         Me.xPanel_Main.Controls.Add(Me.lblProduct)
@@ -11210,28 +11647,28 @@ Partial Class frmMain
         Me.panelToHideMainForm.Size = New System.Drawing.Size(0, 0)
         Me.panelToHideMainForm.TabIndex = 0
         'btnPreview
-        Me.btnPreview.Location = New System.Drawing.Point(362, 580)
+        Me.btnPreview.Location = New System.Drawing.Point(4, 606)
         Me.btnPreview.Name = "btnPreview"
-        Me.btnPreview.Size = New System.Drawing.Size(100, 44)
+        Me.btnPreview.Size = New System.Drawing.Size(101, 40)
         Me.btnPreview.TabIndex = 1
         Me.btnPreview.Text = "Preview"
         Me.btnPreview.UseVisualStyleBackColor = True
         'btnCalculator
-        Me.btnCalculator.Location = New System.Drawing.Point(470, 580)
+        Me.btnCalculator.Location = New System.Drawing.Point(109, 606)
         Me.btnCalculator.Name = "btnCalculator"
-        Me.btnCalculator.Size = New System.Drawing.Size(114, 44)
+        Me.btnCalculator.Size = New System.Drawing.Size(101, 40)
         Me.btnCalculator.TabIndex = 2
         Me.btnCalculator.Text = "Calculator"
         Me.btnCalculator.UseVisualStyleBackColor = True
         'btnHelp2
-        Me.btnHelp2.Location = New System.Drawing.Point(592, 580)
+        Me.btnHelp2.Location = New System.Drawing.Point(214, 606)
         Me.btnHelp2.Name = "btnHelp2"
-        Me.btnHelp2.Size = New System.Drawing.Size(100, 44)
+        Me.btnHelp2.Size = New System.Drawing.Size(101, 40)
         Me.btnHelp2.TabIndex = 3
         Me.btnHelp2.Text = "Help 2"
         Me.btnHelp2.UseVisualStyleBackColor = True
         'btnShowFloor
-        Me.btnShowFloor.Location = New System.Drawing.Point(1191, 678)
+        Me.btnShowFloor.Location = New System.Drawing.Point(1042, 678)
         Me.btnShowFloor.Name = "btnShowFloor"
         Me.btnShowFloor.Size = New System.Drawing.Size(145, 60)
         Me.btnShowFloor.TabIndex = 4
@@ -11245,17 +11682,18 @@ Partial Class frmMain
         Me.btnBarcodeSearch.Text = "Barcode Search"
         Me.btnBarcodeSearch.UseVisualStyleBackColor = True
         'btnPayTake
-        Me.btnPayTake.Location = New System.Drawing.Point(1042, 678)
+        Me.btnPayTake.Location = New System.Drawing.Point(893, 678)
         Me.btnPayTake.Name = "btnPayTake"
         Me.btnPayTake.Size = New System.Drawing.Size(145, 60)
         Me.btnPayTake.TabIndex = 6
         Me.btnPayTake.Text = "Pay Take"
         Me.btnPayTake.UseVisualStyleBackColor = True
         'btnGiftVoucher2
-        Me.btnGiftVoucher2.Location = New System.Drawing.Point(893, 678)
+        Me.btnGiftVoucher2.Location = New System.Drawing.Point(744, 678)
         Me.btnGiftVoucher2.Name = "btnGiftVoucher2"
         Me.btnGiftVoucher2.Size = New System.Drawing.Size(145, 60)
         Me.btnGiftVoucher2.TabIndex = 7
+        Me.btnGiftVoucher2.Text = "Gift Voucher 2"
         Me.btnGiftVoucher2.UseVisualStyleBackColor = True
         'btnSendThenPay
         Me.btnSendThenPay.Location = New System.Drawing.Point(744, 550)
@@ -11265,122 +11703,122 @@ Partial Class frmMain
         Me.btnSendThenPay.Text = "Send Then Pay"
         Me.btnSendThenPay.UseVisualStyleBackColor = True
         'btn_entree
-        Me.btn_entree.Location = New System.Drawing.Point(4, 632)
+        Me.btn_entree.Location = New System.Drawing.Point(319, 606)
         Me.btn_entree.Name = "btn_entree"
-        Me.btn_entree.Size = New System.Drawing.Size(100, 44)
+        Me.btn_entree.Size = New System.Drawing.Size(101, 40)
         Me.btn_entree.TabIndex = 9
         Me.btn_entree.Text = "Entree"
         Me.btn_entree.UseVisualStyleBackColor = True
         'btn_main
-        Me.btn_main.Location = New System.Drawing.Point(112, 632)
+        Me.btn_main.Location = New System.Drawing.Point(424, 606)
         Me.btn_main.Name = "btn_main"
-        Me.btn_main.Size = New System.Drawing.Size(100, 44)
+        Me.btn_main.Size = New System.Drawing.Size(101, 40)
         Me.btn_main.TabIndex = 10
         Me.btn_main.UseVisualStyleBackColor = True
         'printerLink_Main
-        Me.printerLink_Main.Location = New System.Drawing.Point(132, 580)
+        Me.printerLink_Main.Location = New System.Drawing.Point(252, 582)
         Me.printerLink_Main.Name = "printerLink_Main"
-        Me.printerLink_Main.Size = New System.Drawing.Size(100, 20)
+        Me.printerLink_Main.Size = New System.Drawing.Size(80, 20)
         Me.printerLink_Main.TabIndex = 11
         Me.printerLink_Main.Text = "1+"
         'printerName_Main
-        Me.printerName_Main.Location = New System.Drawing.Point(4, 580)
+        Me.printerName_Main.Location = New System.Drawing.Point(28, 582)
         Me.printerName_Main.Name = "printerName_Main"
-        Me.printerName_Main.Size = New System.Drawing.Size(120, 24)
+        Me.printerName_Main.Size = New System.Drawing.Size(220, 20)
         Me.printerName_Main.TabIndex = 12
         'printerStatus_Main
-        Me.printerStatus_Main.Location = New System.Drawing.Point(220, 632)
+        Me.printerStatus_Main.Location = New System.Drawing.Point(4, 582)
         Me.printerStatus_Main.Name = "printerStatus_Main"
-        Me.printerStatus_Main.Size = New System.Drawing.Size(90, 54)
+        Me.printerStatus_Main.Size = New System.Drawing.Size(20, 20)
         Me.printerStatus_Main.TabIndex = 13
         'btn_desssert
-        Me.btn_desssert.Location = New System.Drawing.Point(318, 632)
+        Me.btn_desssert.Location = New System.Drawing.Point(529, 606)
         Me.btn_desssert.Name = "btn_desssert"
-        Me.btn_desssert.Size = New System.Drawing.Size(100, 44)
+        Me.btn_desssert.Size = New System.Drawing.Size(101, 40)
         Me.btn_desssert.TabIndex = 14
         Me.btn_desssert.Text = "Desssert"
         Me.btn_desssert.UseVisualStyleBackColor = True
         'btn_sides
-        Me.btn_sides.Location = New System.Drawing.Point(426, 632)
+        Me.btn_sides.Location = New System.Drawing.Point(634, 606)
         Me.btn_sides.Name = "btn_sides"
-        Me.btn_sides.Size = New System.Drawing.Size(100, 44)
+        Me.btn_sides.Size = New System.Drawing.Size(101, 40)
         Me.btn_sides.TabIndex = 15
         Me.btn_sides.Text = "Sides"
         Me.btn_sides.UseVisualStyleBackColor = True
         'btnReprintTable_Main
-        Me.btnReprintTable_Main.Location = New System.Drawing.Point(534, 632)
+        Me.btnReprintTable_Main.Location = New System.Drawing.Point(4, 650)
         Me.btnReprintTable_Main.Name = "btnReprintTable_Main"
-        Me.btnReprintTable_Main.Size = New System.Drawing.Size(141, 44)
+        Me.btnReprintTable_Main.Size = New System.Drawing.Size(101, 40)
         Me.btnReprintTable_Main.TabIndex = 16
         Me.btnReprintTable_Main.Text = "Reprint Table"
         Me.btnReprintTable_Main.UseVisualStyleBackColor = True
         'btnMergeOrder_Main
-        Me.btnMergeOrder_Main.Location = New System.Drawing.Point(4, 694)
+        Me.btnMergeOrder_Main.Location = New System.Drawing.Point(109, 650)
         Me.btnMergeOrder_Main.Name = "btnMergeOrder_Main"
-        Me.btnMergeOrder_Main.Size = New System.Drawing.Size(123, 44)
+        Me.btnMergeOrder_Main.Size = New System.Drawing.Size(101, 40)
         Me.btnMergeOrder_Main.TabIndex = 17
         Me.btnMergeOrder_Main.Text = "Merge Order"
         Me.btnMergeOrder_Main.UseVisualStyleBackColor = True
         'btnDeleteOrder_Main
-        Me.btnDeleteOrder_Main.Location = New System.Drawing.Point(135, 694)
+        Me.btnDeleteOrder_Main.Location = New System.Drawing.Point(214, 650)
         Me.btnDeleteOrder_Main.Name = "btnDeleteOrder_Main"
-        Me.btnDeleteOrder_Main.Size = New System.Drawing.Size(132, 44)
+        Me.btnDeleteOrder_Main.Size = New System.Drawing.Size(101, 40)
         Me.btnDeleteOrder_Main.TabIndex = 18
         Me.btnDeleteOrder_Main.Text = "Delete Order"
         Me.btnDeleteOrder_Main.UseVisualStyleBackColor = True
         'btnViewOrder_Main
-        Me.btnViewOrder_Main.Location = New System.Drawing.Point(275, 694)
+        Me.btnViewOrder_Main.Location = New System.Drawing.Point(319, 650)
         Me.btnViewOrder_Main.Name = "btnViewOrder_Main"
-        Me.btnViewOrder_Main.Size = New System.Drawing.Size(114, 44)
+        Me.btnViewOrder_Main.Size = New System.Drawing.Size(101, 40)
         Me.btnViewOrder_Main.TabIndex = 19
         Me.btnViewOrder_Main.Text = "View Order"
         Me.btnViewOrder_Main.UseVisualStyleBackColor = True
         'btnReCallOrder_Main
-        Me.btnReCallOrder_Main.Location = New System.Drawing.Point(397, 694)
+        Me.btnReCallOrder_Main.Location = New System.Drawing.Point(424, 650)
         Me.btnReCallOrder_Main.Name = "btnReCallOrder_Main"
-        Me.btnReCallOrder_Main.Size = New System.Drawing.Size(141, 44)
+        Me.btnReCallOrder_Main.Size = New System.Drawing.Size(101, 40)
         Me.btnReCallOrder_Main.TabIndex = 20
         Me.btnReCallOrder_Main.Text = "Re Call Order"
         Me.btnReCallOrder_Main.UseVisualStyleBackColor = True
         'btnTillExpenses_Main
-        Me.btnTillExpenses_Main.Location = New System.Drawing.Point(546, 694)
+        Me.btnTillExpenses_Main.Location = New System.Drawing.Point(529, 650)
         Me.btnTillExpenses_Main.Name = "btnTillExpenses_Main"
-        Me.btnTillExpenses_Main.Size = New System.Drawing.Size(141, 44)
+        Me.btnTillExpenses_Main.Size = New System.Drawing.Size(101, 40)
         Me.btnTillExpenses_Main.TabIndex = 21
         Me.btnTillExpenses_Main.Text = "Till Expenses"
         Me.btnTillExpenses_Main.UseVisualStyleBackColor = True
         'btnTillReport_Main
-        Me.btnTillReport_Main.Location = New System.Drawing.Point(4, 746)
+        Me.btnTillReport_Main.Location = New System.Drawing.Point(634, 650)
         Me.btnTillReport_Main.Name = "btnTillReport_Main"
-        Me.btnTillReport_Main.Size = New System.Drawing.Size(123, 44)
+        Me.btnTillReport_Main.Size = New System.Drawing.Size(101, 40)
         Me.btnTillReport_Main.TabIndex = 22
         Me.btnTillReport_Main.Text = "Till Report"
         Me.btnTillReport_Main.UseVisualStyleBackColor = True
         'btnEnablePositionPanel
-        Me.btnEnablePositionPanel.Location = New System.Drawing.Point(135, 746)
+        Me.btnEnablePositionPanel.Location = New System.Drawing.Point(4, 694)
         Me.btnEnablePositionPanel.Name = "btnEnablePositionPanel"
-        Me.btnEnablePositionPanel.Size = New System.Drawing.Size(213, 44)
+        Me.btnEnablePositionPanel.Size = New System.Drawing.Size(101, 40)
         Me.btnEnablePositionPanel.TabIndex = 23
         Me.btnEnablePositionPanel.Text = "Enable Position Panel"
         Me.btnEnablePositionPanel.UseVisualStyleBackColor = True
         'btnPOSSettings
-        Me.btnPOSSettings.Location = New System.Drawing.Point(356, 746)
+        Me.btnPOSSettings.Location = New System.Drawing.Point(109, 694)
         Me.btnPOSSettings.Name = "btnPOSSettings"
-        Me.btnPOSSettings.Size = New System.Drawing.Size(123, 44)
+        Me.btnPOSSettings.Size = New System.Drawing.Size(101, 40)
         Me.btnPOSSettings.TabIndex = 24
         Me.btnPOSSettings.Text = "POSSettings"
         Me.btnPOSSettings.UseVisualStyleBackColor = True
         'btnCalculatorEqual
-        Me.btnCalculatorEqual.Location = New System.Drawing.Point(487, 746)
+        Me.btnCalculatorEqual.Location = New System.Drawing.Point(214, 694)
         Me.btnCalculatorEqual.Name = "btnCalculatorEqual"
-        Me.btnCalculatorEqual.Size = New System.Drawing.Size(168, 44)
+        Me.btnCalculatorEqual.Size = New System.Drawing.Size(101, 40)
         Me.btnCalculatorEqual.TabIndex = 25
         Me.btnCalculatorEqual.Text = "Calculator Equal"
         Me.btnCalculatorEqual.UseVisualStyleBackColor = True
         'lnkSupportReply
-        Me.lnkSupportReply.Location = New System.Drawing.Point(240, 580)
+        Me.lnkSupportReply.Location = New System.Drawing.Point(340, 582)
         Me.lnkSupportReply.Name = "lnkSupportReply"
-        Me.lnkSupportReply.Size = New System.Drawing.Size(114, 20)
+        Me.lnkSupportReply.Size = New System.Drawing.Size(390, 20)
         Me.lnkSupportReply.TabIndex = 26
         Me.lnkSupportReply.Text = "Support Reply"
         Me.lnkSupportReply.Visible = False
@@ -11398,9 +11836,9 @@ Partial Class frmMain
         Me.lnkCustomerStatement.TabIndex = 28
         Me.lnkCustomerStatement.Text = "Customer Statement"
         'btnInviteSMS
-        Me.btnInviteSMS.Location = New System.Drawing.Point(4, 798)
+        Me.btnInviteSMS.Location = New System.Drawing.Point(319, 694)
         Me.btnInviteSMS.Name = "btnInviteSMS"
-        Me.btnInviteSMS.Size = New System.Drawing.Size(114, 44)
+        Me.btnInviteSMS.Size = New System.Drawing.Size(101, 40)
         Me.btnInviteSMS.TabIndex = 29
         Me.btnInviteSMS.Text = "Invite SMS"
         Me.btnInviteSMS.UseVisualStyleBackColor = True
@@ -11588,275 +12026,268 @@ Partial Class frmMain
         Me.btn_left_cat_2.Text = "Page 2"
         Me.btn_left_cat_2.UseVisualStyleBackColor = True
         'btnRefresh
-        Me.btnRefresh.Location = New System.Drawing.Point(126, 798)
+        Me.btnRefresh.Location = New System.Drawing.Point(424, 694)
         Me.btnRefresh.Name = "btnRefresh"
-        Me.btnRefresh.Size = New System.Drawing.Size(100, 44)
+        Me.btnRefresh.Size = New System.Drawing.Size(101, 40)
         Me.btnRefresh.TabIndex = 58
         Me.btnRefresh.Text = "Refresh"
         Me.btnRefresh.UseVisualStyleBackColor = True
-        'btnEftpos_2_2
-        Me.btnEftpos_2_2.Location = New System.Drawing.Point(1042, 614)
-        Me.btnEftpos_2_2.Name = "btnEftpos_2_2"
-        Me.btnEftpos_2_2.Size = New System.Drawing.Size(145, 60)
-        Me.btnEftpos_2_2.TabIndex = 59
-        Me.btnEftpos_2_2.Text = "EFTPOS"
-        Me.btnEftpos_2_2.UseVisualStyleBackColor = True
         'btn_cat_1
         Me.btn_cat_1.Location = New System.Drawing.Point(4, 100)
         Me.btn_cat_1.Name = "btn_cat_1"
         Me.btn_cat_1.Size = New System.Drawing.Size(128, 64)
-        Me.btn_cat_1.TabIndex = 60
+        Me.btn_cat_1.TabIndex = 59
         Me.btn_cat_1.UseVisualStyleBackColor = True
         'btnSelectTable
         Me.btnSelectTable.Location = New System.Drawing.Point(744, 4)
         Me.btnSelectTable.Name = "btnSelectTable"
         Me.btnSelectTable.Size = New System.Drawing.Size(145, 44)
-        Me.btnSelectTable.TabIndex = 61
+        Me.btnSelectTable.TabIndex = 60
         Me.btnSelectTable.Text = "Select Table"
         Me.btnSelectTable.UseVisualStyleBackColor = True
         'lblProduct
         Me.lblProduct.Location = New System.Drawing.Point(744, 52)
         Me.lblProduct.Name = "lblProduct"
         Me.lblProduct.Size = New System.Drawing.Size(592, 22)
-        Me.lblProduct.TabIndex = 62
+        Me.lblProduct.TabIndex = 61
         Me.lblProduct.Text = "Product"
         'btnFirstPage
         Me.btnFirstPage.Location = New System.Drawing.Point(4, 512)
         Me.btnFirstPage.Name = "btnFirstPage"
         Me.btnFirstPage.Size = New System.Drawing.Size(62, 62)
-        Me.btnFirstPage.TabIndex = 63
+        Me.btnFirstPage.TabIndex = 62
         Me.btnFirstPage.Text = "First Page"
         Me.btnFirstPage.UseVisualStyleBackColor = True
         'btnNextPage
         Me.btnNextPage.Location = New System.Drawing.Point(70, 512)
         Me.btnNextPage.Name = "btnNextPage"
         Me.btnNextPage.Size = New System.Drawing.Size(62, 62)
-        Me.btnNextPage.TabIndex = 64
+        Me.btnNextPage.TabIndex = 63
         Me.btnNextPage.Text = "Next Page"
         Me.btnNextPage.UseVisualStyleBackColor = True
         'btn_pro_34
         Me.btn_pro_34.Location = New System.Drawing.Point(498, 496)
         Me.btn_pro_34.Name = "btn_pro_34"
         Me.btn_pro_34.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_34.TabIndex = 65
+        Me.btn_pro_34.TabIndex = 64
         Me.btn_pro_34.UseVisualStyleBackColor = True
         'btn_pro_33
         Me.btn_pro_33.Location = New System.Drawing.Point(378, 496)
         Me.btn_pro_33.Name = "btn_pro_33"
         Me.btn_pro_33.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_33.TabIndex = 66
+        Me.btn_pro_33.TabIndex = 65
         Me.btn_pro_33.UseVisualStyleBackColor = True
         'btn_pro_32
         Me.btn_pro_32.Location = New System.Drawing.Point(258, 496)
         Me.btn_pro_32.Name = "btn_pro_32"
         Me.btn_pro_32.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_32.TabIndex = 67
+        Me.btn_pro_32.TabIndex = 66
         Me.btn_pro_32.UseVisualStyleBackColor = True
         'btn_pro_31
         Me.btn_pro_31.Location = New System.Drawing.Point(138, 496)
         Me.btn_pro_31.Name = "btn_pro_31"
         Me.btn_pro_31.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_31.TabIndex = 68
+        Me.btn_pro_31.TabIndex = 67
         Me.btn_pro_31.UseVisualStyleBackColor = True
         'btn_pro_29
         Me.btn_pro_29.Location = New System.Drawing.Point(498, 414)
         Me.btn_pro_29.Name = "btn_pro_29"
         Me.btn_pro_29.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_29.TabIndex = 69
+        Me.btn_pro_29.TabIndex = 68
         Me.btn_pro_29.UseVisualStyleBackColor = True
         'btn_pro_28
         Me.btn_pro_28.Location = New System.Drawing.Point(378, 414)
         Me.btn_pro_28.Name = "btn_pro_28"
         Me.btn_pro_28.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_28.TabIndex = 70
+        Me.btn_pro_28.TabIndex = 69
         Me.btn_pro_28.UseVisualStyleBackColor = True
         'btn_pro_27
         Me.btn_pro_27.Location = New System.Drawing.Point(258, 414)
         Me.btn_pro_27.Name = "btn_pro_27"
         Me.btn_pro_27.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_27.TabIndex = 71
+        Me.btn_pro_27.TabIndex = 70
         Me.btn_pro_27.UseVisualStyleBackColor = True
         'btn_pro_26
         Me.btn_pro_26.Location = New System.Drawing.Point(138, 414)
         Me.btn_pro_26.Name = "btn_pro_26"
         Me.btn_pro_26.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_26.TabIndex = 72
+        Me.btn_pro_26.TabIndex = 71
         Me.btn_pro_26.UseVisualStyleBackColor = True
         'btn_pro_24
         Me.btn_pro_24.Location = New System.Drawing.Point(498, 332)
         Me.btn_pro_24.Name = "btn_pro_24"
         Me.btn_pro_24.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_24.TabIndex = 73
+        Me.btn_pro_24.TabIndex = 72
         Me.btn_pro_24.UseVisualStyleBackColor = True
         'btn_pro_23
         Me.btn_pro_23.Location = New System.Drawing.Point(378, 332)
         Me.btn_pro_23.Name = "btn_pro_23"
         Me.btn_pro_23.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_23.TabIndex = 74
+        Me.btn_pro_23.TabIndex = 73
         Me.btn_pro_23.UseVisualStyleBackColor = True
         'btn_pro_22
         Me.btn_pro_22.Location = New System.Drawing.Point(258, 332)
         Me.btn_pro_22.Name = "btn_pro_22"
         Me.btn_pro_22.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_22.TabIndex = 75
+        Me.btn_pro_22.TabIndex = 74
         Me.btn_pro_22.UseVisualStyleBackColor = True
         'btn_pro_21
         Me.btn_pro_21.Location = New System.Drawing.Point(138, 332)
         Me.btn_pro_21.Name = "btn_pro_21"
         Me.btn_pro_21.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_21.TabIndex = 76
+        Me.btn_pro_21.TabIndex = 75
         Me.btn_pro_21.UseVisualStyleBackColor = True
         'btn_pro_19
         Me.btn_pro_19.Location = New System.Drawing.Point(498, 250)
         Me.btn_pro_19.Name = "btn_pro_19"
         Me.btn_pro_19.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_19.TabIndex = 77
+        Me.btn_pro_19.TabIndex = 76
         Me.btn_pro_19.UseVisualStyleBackColor = True
         'btn_pro_18
         Me.btn_pro_18.Location = New System.Drawing.Point(378, 250)
         Me.btn_pro_18.Name = "btn_pro_18"
         Me.btn_pro_18.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_18.TabIndex = 78
+        Me.btn_pro_18.TabIndex = 77
         Me.btn_pro_18.UseVisualStyleBackColor = True
         'btn_pro_17
         Me.btn_pro_17.Location = New System.Drawing.Point(258, 250)
         Me.btn_pro_17.Name = "btn_pro_17"
         Me.btn_pro_17.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_17.TabIndex = 79
+        Me.btn_pro_17.TabIndex = 78
         Me.btn_pro_17.UseVisualStyleBackColor = True
         'btn_pro_16
         Me.btn_pro_16.Location = New System.Drawing.Point(138, 250)
         Me.btn_pro_16.Name = "btn_pro_16"
         Me.btn_pro_16.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_16.TabIndex = 80
+        Me.btn_pro_16.TabIndex = 79
         Me.btn_pro_16.UseVisualStyleBackColor = True
         'btn_pro_14
         Me.btn_pro_14.Location = New System.Drawing.Point(498, 168)
         Me.btn_pro_14.Name = "btn_pro_14"
         Me.btn_pro_14.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_14.TabIndex = 81
+        Me.btn_pro_14.TabIndex = 80
         Me.btn_pro_14.UseVisualStyleBackColor = True
         'btn_pro_13
         Me.btn_pro_13.Location = New System.Drawing.Point(378, 168)
         Me.btn_pro_13.Name = "btn_pro_13"
         Me.btn_pro_13.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_13.TabIndex = 82
+        Me.btn_pro_13.TabIndex = 81
         Me.btn_pro_13.UseVisualStyleBackColor = True
         'btn_pro_12
         Me.btn_pro_12.Location = New System.Drawing.Point(258, 168)
         Me.btn_pro_12.Name = "btn_pro_12"
         Me.btn_pro_12.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_12.TabIndex = 83
+        Me.btn_pro_12.TabIndex = 82
         Me.btn_pro_12.UseVisualStyleBackColor = True
         'btn_pro_11
         Me.btn_pro_11.Location = New System.Drawing.Point(138, 168)
         Me.btn_pro_11.Name = "btn_pro_11"
         Me.btn_pro_11.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_11.TabIndex = 84
+        Me.btn_pro_11.TabIndex = 83
         Me.btn_pro_11.UseVisualStyleBackColor = True
         'btn_pro_9
         Me.btn_pro_9.Location = New System.Drawing.Point(498, 86)
         Me.btn_pro_9.Name = "btn_pro_9"
         Me.btn_pro_9.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_9.TabIndex = 85
+        Me.btn_pro_9.TabIndex = 84
         Me.btn_pro_9.UseVisualStyleBackColor = True
         'btn_pro_8
         Me.btn_pro_8.Location = New System.Drawing.Point(378, 86)
         Me.btn_pro_8.Name = "btn_pro_8"
         Me.btn_pro_8.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_8.TabIndex = 86
+        Me.btn_pro_8.TabIndex = 85
         Me.btn_pro_8.UseVisualStyleBackColor = True
         'btn_pro_7
         Me.btn_pro_7.Location = New System.Drawing.Point(258, 86)
         Me.btn_pro_7.Name = "btn_pro_7"
         Me.btn_pro_7.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_7.TabIndex = 87
+        Me.btn_pro_7.TabIndex = 86
         Me.btn_pro_7.UseVisualStyleBackColor = True
         'btn_pro_6
         Me.btn_pro_6.Location = New System.Drawing.Point(138, 86)
         Me.btn_pro_6.Name = "btn_pro_6"
         Me.btn_pro_6.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_6.TabIndex = 88
+        Me.btn_pro_6.TabIndex = 87
         Me.btn_pro_6.UseVisualStyleBackColor = True
         'btn_pro_3
         Me.btn_pro_3.Location = New System.Drawing.Point(378, 4)
         Me.btn_pro_3.Name = "btn_pro_3"
         Me.btn_pro_3.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_3.TabIndex = 89
+        Me.btn_pro_3.TabIndex = 88
         Me.btn_pro_3.UseVisualStyleBackColor = True
         'btn_pro_2
         Me.btn_pro_2.Location = New System.Drawing.Point(258, 4)
         Me.btn_pro_2.Name = "btn_pro_2"
         Me.btn_pro_2.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_2.TabIndex = 90
+        Me.btn_pro_2.TabIndex = 89
         Me.btn_pro_2.UseVisualStyleBackColor = True
         'btn_pro_1
         Me.btn_pro_1.Location = New System.Drawing.Point(138, 4)
         Me.btn_pro_1.Name = "btn_pro_1"
         Me.btn_pro_1.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_1.TabIndex = 91
+        Me.btn_pro_1.TabIndex = 90
         Me.btn_pro_1.UseVisualStyleBackColor = True
         'btn_cat_2
         Me.btn_cat_2.Location = New System.Drawing.Point(4, 168)
         Me.btn_cat_2.Name = "btn_cat_2"
         Me.btn_cat_2.Size = New System.Drawing.Size(128, 64)
-        Me.btn_cat_2.TabIndex = 92
+        Me.btn_cat_2.TabIndex = 91
         Me.btn_cat_2.UseVisualStyleBackColor = True
         'btn_cat_6
         Me.btn_cat_6.Location = New System.Drawing.Point(4, 440)
         Me.btn_cat_6.Name = "btn_cat_6"
         Me.btn_cat_6.Size = New System.Drawing.Size(128, 64)
-        Me.btn_cat_6.TabIndex = 93
+        Me.btn_cat_6.TabIndex = 92
         Me.btn_cat_6.UseVisualStyleBackColor = True
         'btn_cat_4
         Me.btn_cat_4.Location = New System.Drawing.Point(4, 304)
         Me.btn_cat_4.Name = "btn_cat_4"
         Me.btn_cat_4.Size = New System.Drawing.Size(128, 64)
-        Me.btn_cat_4.TabIndex = 94
+        Me.btn_cat_4.TabIndex = 93
         Me.btn_cat_4.UseVisualStyleBackColor = True
         'btn_cat_5
         Me.btn_cat_5.Location = New System.Drawing.Point(4, 372)
         Me.btn_cat_5.Name = "btn_cat_5"
         Me.btn_cat_5.Size = New System.Drawing.Size(128, 64)
-        Me.btn_cat_5.TabIndex = 95
+        Me.btn_cat_5.TabIndex = 94
         Me.btn_cat_5.UseVisualStyleBackColor = True
         'btn_cat_3
         Me.btn_cat_3.Location = New System.Drawing.Point(4, 236)
         Me.btn_cat_3.Name = "btn_cat_3"
         Me.btn_cat_3.Size = New System.Drawing.Size(128, 64)
-        Me.btn_cat_3.TabIndex = 96
+        Me.btn_cat_3.TabIndex = 95
         Me.btn_cat_3.UseVisualStyleBackColor = True
         'btn_pro_4
         Me.btn_pro_4.Location = New System.Drawing.Point(498, 4)
         Me.btn_pro_4.Name = "btn_pro_4"
         Me.btn_pro_4.Size = New System.Drawing.Size(116, 78)
-        Me.btn_pro_4.TabIndex = 97
+        Me.btn_pro_4.TabIndex = 96
         Me.btn_pro_4.UseVisualStyleBackColor = True
         'lblDesc
         Me.lblDesc.Location = New System.Drawing.Point(744, 462)
         Me.lblDesc.Name = "lblDesc"
         Me.lblDesc.Size = New System.Drawing.Size(592, 20)
-        Me.lblDesc.TabIndex = 98
+        Me.lblDesc.TabIndex = 97
         Me.lblDesc.Text = "Description"
         'btnNoSale
-        Me.btnNoSale.Location = New System.Drawing.Point(1191, 614)
+        Me.btnNoSale.Location = New System.Drawing.Point(1042, 614)
         Me.btnNoSale.Name = "btnNoSale"
         Me.btnNoSale.Size = New System.Drawing.Size(145, 60)
-        Me.btnNoSale.TabIndex = 99
+        Me.btnNoSale.TabIndex = 98
         Me.btnNoSale.Text = "No Sale"
         Me.btnNoSale.UseVisualStyleBackColor = True
         'btn_show_options
-        Me.btn_show_options.Location = New System.Drawing.Point(744, 678)
+        Me.btn_show_options.Location = New System.Drawing.Point(1191, 614)
         Me.btn_show_options.Name = "btn_show_options"
         Me.btn_show_options.Size = New System.Drawing.Size(145, 60)
-        Me.btn_show_options.TabIndex = 100
+        Me.btn_show_options.TabIndex = 99
         Me.btn_show_options.Text = "Options"
         Me.btn_show_options.UseVisualStyleBackColor = True
         'lblCustomersTable
         Me.lblCustomersTable.Location = New System.Drawing.Point(744, 76)
         Me.lblCustomersTable.Name = "lblCustomersTable"
         Me.lblCustomersTable.Size = New System.Drawing.Size(400, 20)
-        Me.lblCustomersTable.TabIndex = 101
+        Me.lblCustomersTable.TabIndex = 100
         '
         'Timer2
         '
@@ -11869,7 +12300,6 @@ Partial Class frmMain
         Me.Label64.Name = "Label64"
         Me.lblCost.Name = "lblCost"
         Me.Panel2_Login_New.Name = "Panel2_Login_New"
-        Me.lblLogin_Login_New.Name = "lblLogin_Login_New"
         Me.Label68.Name = "Label68"
         Me.lbl1.Name = "lbl1"
         Me.Panel9.Name = "Panel9"
@@ -11927,7 +12357,6 @@ Partial Class frmMain
         Me.Label105.Name = "Label105"
         Me.Label106.Name = "Label106"
         Me.TextBox7.Name = "TextBox7"
-        Me.btnCancelPayTakeaway.Name = "btnCancelPayTakeaway"
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox9.Name = "TextBox9"
         Me.TextBox10.Name = "TextBox10"
@@ -11954,11 +12383,9 @@ Partial Class frmMain
         Me.Panel17.Name = "Panel17"
         Me.Label121.Name = "Label121"
         Me.TextBox15.Name = "TextBox15"
-        Me.btnCloseTillExpenses.Name = "btnCloseTillExpenses"
         Me.TextBox16.Name = "TextBox16"
         Me.Label122.Name = "Label122"
         Me.Label123.Name = "Label123"
-        Me.btnCloseTillReport.Name = "btnCloseTillReport"
         Me.TextBox17.Name = "TextBox17"
         Me.Label124.Name = "Label124"
         Me.Label125.Name = "Label125"
@@ -11968,21 +12395,14 @@ Partial Class frmMain
         Me.Label128.Name = "Label128"
         Me.Label129.Name = "Label129"
         Me.Label130.Name = "Label130"
-        Me.btnCloseTillFloat.Name = "btnCloseTillFloat"
         Me.TextBox18.Name = "TextBox18"
-        Me.lblCurrency.Name = "lblCurrency"
         Me.Label131.Name = "Label131"
-        Me.btnOkTillFloat.Name = "btnOkTillFloat"
         Me.PictureBox2.Name = "PictureBox2"
         Me.TextBox19.Name = "TextBox19"
         Me.Panel19.Name = "Panel19"
         Me.Panel20.Name = "Panel20"
-        Me.lnkBuyNow.Name = "lnkBuyNow"
-        Me.lblQuestion.Name = "lblQuestion"
         Me.pnlTop.Name = "pnlTop"
         Me.pnlBottom.Name = "pnlBottom"
-        Me.btnOkayGotIt.Name = "btnOkayGotIt"
-        Me.lblHeader.Name = "lblHeader"
         Me.btnBackoffice.Name = "btnBackoffice"
         Me.btnInformation.Name = "btnInformation"
         Me.Label132.Name = "Label132"
@@ -12008,13 +12428,8 @@ Partial Class frmMain
         Me.Label154.Name = "Label154"
         Me.Label153.Name = "Label153"
         Me.PictureBox3.Name = "PictureBox3"
-        Me.btnSendInviteSMS.Name = "btnSendInviteSMS"
-        Me.btnCancelInviteSMS.Name = "btnCancelInviteSMS"
         Me.TextBox22.Name = "TextBox22"
-        Me.btn_Invite_Clear.Name = "btn_Invite_Clear"
-        Me.lblInviteError.Name = "lblInviteError"
         Me.Panel21.Name = "Panel21"
-        Me.btnCancelSMSPro.Name = "btnCancelSMSPro"
         Me.TextBox23.Name = "TextBox23"
         Me.btnSeparators.Name = "btnSeparators"
         Me.Label156.Name = "Label156"
@@ -12065,13 +12480,11 @@ Partial Class frmMain
         Me.Label76.Name = "Label76"
         Me.PictureBox4.Name = "PictureBox4"
         Me.Label56.Name = "Label56"
-        Me.btnCancel.Name = "btnCancel"
         Me.Label57.Name = "Label57"
         Me.Label58.Name = "Label58"
         Me.Label61.Name = "Label61"
         Me.Label59.Name = "Label59"
         Me.Label60.Name = "Label60"
-        Me.btnTimes_Exit.Name = "btnTimes_Exit"
         Me.Panel13.Name = "Panel13"
         Me.Panel27.Name = "Panel27"
         Me.PictureBox5.Name = "PictureBox5"
@@ -12105,18 +12518,7 @@ Partial Class frmMain
         Me.Label172.Name = "Label172"
         Me.Label173.Name = "Label173"
         Me.Label174.Name = "Label174"
-        Me.lblInviteNumber.Name = "lblInviteNumber"
         Me.Label139.Name = "Label139"
-        Me.btn_Invite_7.Name = "btn_Invite_7"
-        Me.btn_Invite_8.Name = "btn_Invite_8"
-        Me.btn_Invite_9.Name = "btn_Invite_9"
-        Me.btn_Invite_4.Name = "btn_Invite_4"
-        Me.btn_Invite_5.Name = "btn_Invite_5"
-        Me.btn_Invite_6.Name = "btn_Invite_6"
-        Me.btn_Invite_1.Name = "btn_Invite_1"
-        Me.btn_Invite_2.Name = "btn_Invite_2"
-        Me.btn_Invite_3.Name = "btn_Invite_3"
-        Me.btn_Invite_0.Name = "btn_Invite_0"
         Me.chkMaximise.Name = "chkMaximise"
         Me.TextBox28.Name = "TextBox28"
         Me.Label197.Name = "Label197"
@@ -12218,6 +12620,7 @@ Partial Class frmMain
         Me.xPanel_Login.ResumeLayout(False)
         Me.xPanel_Split.ResumeLayout(False)
         Me.xPanel_extendTrial.ResumeLayout(False)
+        Me.xPanel_Times.ResumeLayout(False)
         Me.xPanel_Trial.ResumeLayout(False)
         Me.xPanel_Tap.ResumeLayout(False)
         Me.inner_Customize.ResumeLayout(False)
@@ -12225,6 +12628,7 @@ Partial Class frmMain
         Me.inner_Popup.ResumeLayout(False)
         Me.xPanel_popup.ResumeLayout(False)
         Me.xPanel_Change.ResumeLayout(False)
+        Me.inner_InviteSMS.ResumeLayout(False)
         Me.xPanel_InviteSMS.ResumeLayout(False)
         Me.inner_AddCustomer.ResumeLayout(False)
         Me.xPanel_AddCustomer.ResumeLayout(False)
@@ -12232,6 +12636,7 @@ Partial Class frmMain
         Me.xPanel_PayiTakeOut.ResumeLayout(False)
         Me.inner_Separators.ResumeLayout(False)
         Me.xPanel_Separators.ResumeLayout(False)
+        Me.inner_SMSPro.ResumeLayout(False)
         Me.xPanel_SMSPro.ResumeLayout(False)
         Me.inner_OnlineLogs.ResumeLayout(False)
         Me.xPanel_OnlineLogs.ResumeLayout(False)
