@@ -42,4 +42,15 @@ Public Class PrintingTests
         Dim lines As String() = jobLines("Bar Printer")
         Assert.Equal({"BAR", "TABLE: 7", "2 x Pale Ale", "1 x Lemonade"}, lines.Where(Function(l) l <> ""))
     End Sub
+
+    <Fact>
+    Public Sub TillSlipPrintsTheLinesOfTheLoadedReport()
+        printController.receiptToPrintTill = New List(Of String) From {"TEST CAFE", "Till 1", "Cash: $10.00", "Card: $5.00", "Total: $15.00", "Session 1", "Expenses\r\nWages: $0.00", "Thank you"}
+        printController.formNumber = 8
+        Using slip As New printController
+            slip.Show()
+        End Using
+
+        Assert.Equal({"TEST CAFE", "Till 1", "Cash: $10.00", "Card: $5.00", "Total: $15.00", "Session 1", "Expenses", "Wages: $0.00", "Thank you"}, jobLines("Default"))
+    End Sub
 End Class
