@@ -130,9 +130,6 @@ Namespace CrystalDecisions.CrystalReports.Engine
     Public Class ReportClass
         Inherits ReportDocument
 
-        Public Sub New()
-        End Sub
-
         Protected Sub New(ByVal layout As String)
             Define(layout)
         End Sub
