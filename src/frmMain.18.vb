@@ -28,7 +28,7 @@ Partial Public Class frmMain
                 item.T_businessNameProperty = cartDTO(i).t_qtyProperty & "* " & cartDTO(i).t_productProperty.Replace(vbCrLf, vbLf)
                 printList.Add(item)
                 ' Every label is sent as its own single-item print job.
-                doPrint.printToZebraPrinter(printList, printerID)
+                Common.doPrint.printToZebraPrinter(printList, printerID)
             End If
         Next
     End Sub

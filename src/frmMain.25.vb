@@ -166,7 +166,7 @@ Partial Public Class frmMain
 				paymentMethodString = paymentMethodString + "** Change due: " + String.Format("{0:C}", XXchangeFromSplit)
 			End If
 			multiPrintDTO_out = printSmallReceipt(XXorderID, paymentMethodString, "", 0, 0)
-			doPrint.printReceipt_DTO = multiPrintDTO_out
+			Common.doPrint.printReceipt_DTO = multiPrintDTO_out
 			' A failure to log reprints or open the drawer is ignored, so the payment still
 			' completes.
 			Try
@@ -249,7 +249,7 @@ Partial Public Class frmMain
 				hideThenShow(0)
 			End Try
 
-			doPrint.printReceipt_DTO = multiPrintDTO_out
+			Common.doPrint.printReceipt_DTO = multiPrintDTO_out
 			Dim tillOpen As Integer = 0
 			If XXchangeFromSplit <> 0 Then
 				Try

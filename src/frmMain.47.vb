@@ -46,8 +46,8 @@ Partial Public Class frmMain
         theList.Add(orderTmp)
         ' The list goes to doPrint through a property rather than an argument, so it is assigned
         ' before printReceipt_Kitchen is called.
-        doPrint.printReceipt_DTO = theList
-        doPrint.printReceipt_Kitchen(printerID)
+        Common.doPrint.printReceipt_DTO = theList
+        Common.doPrint.printReceipt_Kitchen(printerID)
 
     End Sub
 

@@ -20,7 +20,6 @@ Partial Public Class frmMain
 
     Public Delegate Sub delOpenMeLogin()
 
-    Public Delegate Sub delOpenMeLogin_Printing()
 
     Public Delegate Sub delkeepLooping()
 
