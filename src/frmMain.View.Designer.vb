@@ -4069,36 +4069,42 @@ Partial Class frmMain
         Me.btnCancelPayTakeaway.Text = "Cancel Pay Takeaway"
         Me.btnCancelPayTakeaway.UseVisualStyleBackColor = True
         'btn5Cents
+        Me.btn5Cents.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.btn5Cents.Location = New System.Drawing.Point(8, 104)
         Me.btn5Cents.Name = "btn5Cents"
         Me.btn5Cents.Size = New System.Drawing.Size(90, 54)
         Me.btn5Cents.TabIndex = 1
         Me.btn5Cents.Text = "5c"
         'btn10Cents
+        Me.btn10Cents.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.btn10Cents.Location = New System.Drawing.Point(102, 104)
         Me.btn10Cents.Name = "btn10Cents"
         Me.btn10Cents.Size = New System.Drawing.Size(90, 54)
         Me.btn10Cents.TabIndex = 2
         Me.btn10Cents.Text = "10c"
         'btn20Cents
+        Me.btn20Cents.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.btn20Cents.Location = New System.Drawing.Point(196, 104)
         Me.btn20Cents.Name = "btn20Cents"
         Me.btn20Cents.Size = New System.Drawing.Size(90, 54)
         Me.btn20Cents.TabIndex = 3
         Me.btn20Cents.Text = "20c"
         'btn50Cents
+        Me.btn50Cents.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.btn50Cents.Location = New System.Drawing.Point(290, 104)
         Me.btn50Cents.Name = "btn50Cents"
         Me.btn50Cents.Size = New System.Drawing.Size(90, 54)
         Me.btn50Cents.TabIndex = 4
         Me.btn50Cents.Text = "50c"
         'btn1Dollar
+        Me.btn1Dollar.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.btn1Dollar.Location = New System.Drawing.Point(388, 104)
         Me.btn1Dollar.Name = "btn1Dollar"
         Me.btn1Dollar.Size = New System.Drawing.Size(90, 54)
         Me.btn1Dollar.TabIndex = 5
         Me.btn1Dollar.Text = "$1"
         'btn2Dollars
+        Me.btn2Dollars.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.btn2Dollars.Location = New System.Drawing.Point(8, 166)
         Me.btn2Dollars.Name = "btn2Dollars"
         Me.btn2Dollars.Size = New System.Drawing.Size(90, 54)
@@ -4325,6 +4331,7 @@ Partial Class frmMain
         Me.lblOriginal_CustomPizza.TabIndex = 4
         Me.lblOriginal_CustomPizza.Text = "0"
         't_picture_CustomPizza
+        Me.t_picture_CustomPizza.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.t_picture_CustomPizza.Location = New System.Drawing.Point(612, 42)
         Me.t_picture_CustomPizza.Name = "t_picture_CustomPizza"
         Me.t_picture_CustomPizza.Size = New System.Drawing.Size(90, 54)
@@ -5603,36 +5610,42 @@ Partial Class frmMain
         Me.inner_PayiTakeOut.Size = New System.Drawing.Size(830, 660)
         Me.inner_PayiTakeOut.TabIndex = 0
         'btn5Cents_i
+        Me.btn5Cents_i.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.btn5Cents_i.Location = New System.Drawing.Point(256, 42)
         Me.btn5Cents_i.Name = "btn5Cents_i"
         Me.btn5Cents_i.Size = New System.Drawing.Size(90, 54)
         Me.btn5Cents_i.TabIndex = 0
         Me.btn5Cents_i.Text = "5c"
         'btn10Cents_i
+        Me.btn10Cents_i.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.btn10Cents_i.Location = New System.Drawing.Point(350, 42)
         Me.btn10Cents_i.Name = "btn10Cents_i"
         Me.btn10Cents_i.Size = New System.Drawing.Size(90, 54)
         Me.btn10Cents_i.TabIndex = 1
         Me.btn10Cents_i.Text = "10c"
         'btn20Cents_i
+        Me.btn20Cents_i.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.btn20Cents_i.Location = New System.Drawing.Point(444, 42)
         Me.btn20Cents_i.Name = "btn20Cents_i"
         Me.btn20Cents_i.Size = New System.Drawing.Size(90, 54)
         Me.btn20Cents_i.TabIndex = 2
         Me.btn20Cents_i.Text = "20c"
         'btn50Cents_i
+        Me.btn50Cents_i.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.btn50Cents_i.Location = New System.Drawing.Point(538, 42)
         Me.btn50Cents_i.Name = "btn50Cents_i"
         Me.btn50Cents_i.Size = New System.Drawing.Size(90, 54)
         Me.btn50Cents_i.TabIndex = 3
         Me.btn50Cents_i.Text = "50c"
         'btn1Dollar_i
+        Me.btn1Dollar_i.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.btn1Dollar_i.Location = New System.Drawing.Point(636, 42)
         Me.btn1Dollar_i.Name = "btn1Dollar_i"
         Me.btn1Dollar_i.Size = New System.Drawing.Size(90, 54)
         Me.btn1Dollar_i.TabIndex = 4
         Me.btn1Dollar_i.Text = "$1"
         'btn2Dollars_i
+        Me.btn2Dollars_i.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.btn2Dollars_i.Location = New System.Drawing.Point(8, 104)
         Me.btn2Dollars_i.Name = "btn2Dollars_i"
         Me.btn2Dollars_i.Size = New System.Drawing.Size(90, 54)
@@ -7677,7 +7690,7 @@ Partial Class frmMain
         Me.xPanel_PrinterLogs.Controls.Add(Me.Button30)
         Me.xPanel_PrinterLogs.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_PrinterLogs.Name = "xPanel_PrinterLogs"
-        Me.xPanel_PrinterLogs.Size = New System.Drawing.Size(1342, 740)
+        Me.xPanel_PrinterLogs.Size = New System.Drawing.Size(1342, 712)
         Me.xPanel_PrinterLogs.TabIndex = 32
         'inner_PrinterLogs
         Me.inner_PrinterLogs.Controls.Add(Me.btnRefresh_PrinterLogs)
@@ -7724,7 +7737,7 @@ Partial Class frmMain
         Me.inner_PrinterLogs.Controls.Add(Me.btnPrevious_PrinterLogs)
         Me.inner_PrinterLogs.Location = New System.Drawing.Point(0, 0)
         Me.inner_PrinterLogs.Name = "inner_PrinterLogs"
-        Me.inner_PrinterLogs.Size = New System.Drawing.Size(1342, 740)
+        Me.inner_PrinterLogs.Size = New System.Drawing.Size(1342, 712)
         Me.inner_PrinterLogs.TabIndex = 0
         'btnRefresh_PrinterLogs
         Me.btnRefresh_PrinterLogs.Location = New System.Drawing.Point(1058, 8)
@@ -7966,7 +7979,7 @@ Partial Class frmMain
         Me.xPanel_OpenTill.Controls.Add(Me.inner_OpenTill)
         Me.xPanel_OpenTill.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_OpenTill.Name = "xPanel_OpenTill"
-        Me.xPanel_OpenTill.Size = New System.Drawing.Size(1342, 740)
+        Me.xPanel_OpenTill.Size = New System.Drawing.Size(1342, 712)
         Me.xPanel_OpenTill.TabIndex = 33
         'inner_OpenTill
         Me.inner_OpenTill.Controls.Add(Me.t_till_reason)
@@ -7986,7 +7999,7 @@ Partial Class frmMain
         Me.inner_OpenTill.Controls.Add(Me.btnReasonTill_1)
         Me.inner_OpenTill.Location = New System.Drawing.Point(0, 0)
         Me.inner_OpenTill.Name = "inner_OpenTill"
-        Me.inner_OpenTill.Size = New System.Drawing.Size(1342, 740)
+        Me.inner_OpenTill.Size = New System.Drawing.Size(1342, 712)
         Me.inner_OpenTill.TabIndex = 0
         't_till_reason
         Me.t_till_reason.Location = New System.Drawing.Point(136, 8)
@@ -8104,7 +8117,7 @@ Partial Class frmMain
         Me.xPanel_Search.Controls.Add(Me.btnPrint_Search)
         Me.xPanel_Search.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_Search.Name = "xPanel_Search"
-        Me.xPanel_Search.Size = New System.Drawing.Size(1342, 740)
+        Me.xPanel_Search.Size = New System.Drawing.Size(1342, 712)
         Me.xPanel_Search.TabIndex = 34
         'btnCloseSearch
         Me.btnCloseSearch.Location = New System.Drawing.Point(700, 8)
@@ -8183,7 +8196,7 @@ Partial Class frmMain
         Me.xPanel_Recall.Controls.Add(Me.inner_Recall)
         Me.xPanel_Recall.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_Recall.Name = "xPanel_Recall"
-        Me.xPanel_Recall.Size = New System.Drawing.Size(1342, 740)
+        Me.xPanel_Recall.Size = New System.Drawing.Size(1342, 712)
         Me.xPanel_Recall.TabIndex = 35
         'inner_Recall
         Me.inner_Recall.Controls.Add(Me.btnCancelRecall)
@@ -8222,7 +8235,7 @@ Partial Class frmMain
         Me.inner_Recall.Controls.Add(Me.lblStatic_Recall)
         Me.inner_Recall.Location = New System.Drawing.Point(0, 0)
         Me.inner_Recall.Name = "inner_Recall"
-        Me.inner_Recall.Size = New System.Drawing.Size(1342, 740)
+        Me.inner_Recall.Size = New System.Drawing.Size(1342, 712)
         Me.inner_Recall.TabIndex = 0
         'btnCancelRecall
         Me.btnCancelRecall.Location = New System.Drawing.Point(264, 8)
@@ -8434,7 +8447,7 @@ Partial Class frmMain
         Me.xPanel_TillExpenses.Controls.Add(Me.inner_TillExpenses)
         Me.xPanel_TillExpenses.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_TillExpenses.Name = "xPanel_TillExpenses"
-        Me.xPanel_TillExpenses.Size = New System.Drawing.Size(1342, 740)
+        Me.xPanel_TillExpenses.Size = New System.Drawing.Size(1342, 712)
         Me.xPanel_TillExpenses.TabIndex = 36
         'inner_TillExpenses
         Me.inner_TillExpenses.Controls.Add(Me.btnCloseTillExpenses)
@@ -8494,7 +8507,7 @@ Partial Class frmMain
         Me.inner_TillExpenses.Controls.Add(Me.tillExpenseNote_Button13)
         Me.inner_TillExpenses.Location = New System.Drawing.Point(0, 0)
         Me.inner_TillExpenses.Name = "inner_TillExpenses"
-        Me.inner_TillExpenses.Size = New System.Drawing.Size(1342, 740)
+        Me.inner_TillExpenses.Size = New System.Drawing.Size(1342, 712)
         Me.inner_TillExpenses.TabIndex = 0
         'btnCloseTillExpenses
         Me.btnCloseTillExpenses.Location = New System.Drawing.Point(512, 8)
@@ -8883,7 +8896,7 @@ Partial Class frmMain
         Me.xPanel_TillReport.Controls.Add(Me.inner_TillReport)
         Me.xPanel_TillReport.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_TillReport.Name = "xPanel_TillReport"
-        Me.xPanel_TillReport.Size = New System.Drawing.Size(1342, 740)
+        Me.xPanel_TillReport.Size = New System.Drawing.Size(1342, 712)
         Me.xPanel_TillReport.TabIndex = 37
         'inner_TillReport
         Me.inner_TillReport.Controls.Add(Me.btnCloseTillReport)
@@ -8898,7 +8911,7 @@ Partial Class frmMain
         Me.inner_TillReport.Controls.Add(Me.chkAllReport_TillReport)
         Me.inner_TillReport.Location = New System.Drawing.Point(0, 0)
         Me.inner_TillReport.Name = "inner_TillReport"
-        Me.inner_TillReport.Size = New System.Drawing.Size(1342, 740)
+        Me.inner_TillReport.Size = New System.Drawing.Size(1342, 712)
         Me.inner_TillReport.TabIndex = 0
         'btnCloseTillReport
         Me.btnCloseTillReport.Location = New System.Drawing.Point(500, 8)
@@ -8975,7 +8988,7 @@ Partial Class frmMain
         Me.xPanel_TillFloat.Controls.Add(Me.inner_TillFloat)
         Me.xPanel_TillFloat.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_TillFloat.Name = "xPanel_TillFloat"
-        Me.xPanel_TillFloat.Size = New System.Drawing.Size(1342, 740)
+        Me.xPanel_TillFloat.Size = New System.Drawing.Size(1342, 712)
         Me.xPanel_TillFloat.TabIndex = 38
         'inner_TillFloat
         Me.inner_TillFloat.Controls.Add(Me.btnCloseTillFloat)
@@ -8995,7 +9008,7 @@ Partial Class frmMain
         Me.inner_TillFloat.Controls.Add(Me.btnOkTillFloat)
         Me.inner_TillFloat.Location = New System.Drawing.Point(0, 0)
         Me.inner_TillFloat.Name = "inner_TillFloat"
-        Me.inner_TillFloat.Size = New System.Drawing.Size(1342, 740)
+        Me.inner_TillFloat.Size = New System.Drawing.Size(1342, 712)
         Me.inner_TillFloat.TabIndex = 0
         'btnCloseTillFloat
         Me.btnCloseTillFloat.Location = New System.Drawing.Point(384, 8)
@@ -9104,7 +9117,7 @@ Partial Class frmMain
         Me.xPanel_Error.Controls.Add(Me.inner_Error)
         Me.xPanel_Error.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_Error.Name = "xPanel_Error"
-        Me.xPanel_Error.Size = New System.Drawing.Size(1342, 740)
+        Me.xPanel_Error.Size = New System.Drawing.Size(1342, 712)
         Me.xPanel_Error.TabIndex = 39
         'inner_Error
         Me.inner_Error.Controls.Add(Me.btnCancel_Error)
@@ -9112,7 +9125,7 @@ Partial Class frmMain
         Me.inner_Error.Controls.Add(Me.lblError_Error)
         Me.inner_Error.Location = New System.Drawing.Point(0, 0)
         Me.inner_Error.Name = "inner_Error"
-        Me.inner_Error.Size = New System.Drawing.Size(1342, 740)
+        Me.inner_Error.Size = New System.Drawing.Size(1342, 712)
         Me.inner_Error.TabIndex = 0
         'btnCancel_Error
         Me.btnCancel_Error.Location = New System.Drawing.Point(136, 8)
@@ -9155,7 +9168,7 @@ Partial Class frmMain
         Me.xPanel_ClocksApp.Controls.Add(Me.btnClocks_clear)
         Me.xPanel_ClocksApp.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_ClocksApp.Name = "xPanel_ClocksApp"
-        Me.xPanel_ClocksApp.Size = New System.Drawing.Size(1342, 740)
+        Me.xPanel_ClocksApp.Size = New System.Drawing.Size(1342, 712)
         Me.xPanel_ClocksApp.TabIndex = 40
         'pnlClocksLoggedIn
         Me.pnlClocksLoggedIn.Controls.Add(Me.lblClocksStars)
@@ -9356,7 +9369,7 @@ Partial Class frmMain
         Me.xPanel_PayTable.Controls.Add(Me.btn50Dollars_2)
         Me.xPanel_PayTable.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_PayTable.Name = "xPanel_PayTable"
-        Me.xPanel_PayTable.Size = New System.Drawing.Size(1342, 740)
+        Me.xPanel_PayTable.Size = New System.Drawing.Size(1342, 712)
         Me.xPanel_PayTable.TabIndex = 41
         'panelToHidePayTable
         Me.panelToHidePayTable.Location = New System.Drawing.Point(0, 0)
@@ -9405,36 +9418,42 @@ Partial Class frmMain
         Me.Label71.TabIndex = 6
         Me.Label71.Text = "Label 71"
         'btn2Dollars_2
+        Me.btn2Dollars_2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.btn2Dollars_2.Location = New System.Drawing.Point(454, 76)
         Me.btn2Dollars_2.Name = "btn2Dollars_2"
         Me.btn2Dollars_2.Size = New System.Drawing.Size(110, 64)
         Me.btn2Dollars_2.TabIndex = 7
         Me.btn2Dollars_2.Text = "$2"
         'btn1Dollars_2
+        Me.btn1Dollars_2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.btn1Dollars_2.Location = New System.Drawing.Point(340, 76)
         Me.btn1Dollars_2.Name = "btn1Dollars_2"
         Me.btn1Dollars_2.Size = New System.Drawing.Size(110, 64)
         Me.btn1Dollars_2.TabIndex = 8
         Me.btn1Dollars_2.Text = "$1"
         'btn50Cents_2
+        Me.btn50Cents_2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.btn50Cents_2.Location = New System.Drawing.Point(682, 8)
         Me.btn50Cents_2.Name = "btn50Cents_2"
         Me.btn50Cents_2.Size = New System.Drawing.Size(110, 64)
         Me.btn50Cents_2.TabIndex = 9
         Me.btn50Cents_2.Text = "50c"
         'btn20Cents_2
+        Me.btn20Cents_2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.btn20Cents_2.Location = New System.Drawing.Point(568, 8)
         Me.btn20Cents_2.Name = "btn20Cents_2"
         Me.btn20Cents_2.Size = New System.Drawing.Size(110, 64)
         Me.btn20Cents_2.TabIndex = 10
         Me.btn20Cents_2.Text = "20c"
         'btn10Cents_2
+        Me.btn10Cents_2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.btn10Cents_2.Location = New System.Drawing.Point(454, 8)
         Me.btn10Cents_2.Name = "btn10Cents_2"
         Me.btn10Cents_2.Size = New System.Drawing.Size(110, 64)
         Me.btn10Cents_2.TabIndex = 11
         Me.btn10Cents_2.Text = "10c"
         'btn5Cents_2
+        Me.btn5Cents_2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.btn5Cents_2.Location = New System.Drawing.Point(340, 8)
         Me.btn5Cents_2.Name = "btn5Cents_2"
         Me.btn5Cents_2.Size = New System.Drawing.Size(110, 64)
@@ -9443,7 +9462,7 @@ Partial Class frmMain
         'lblPrinterLogsRightByTablePay
         Me.lblPrinterLogsRightByTablePay.Location = New System.Drawing.Point(8, 240)
         Me.lblPrinterLogsRightByTablePay.Name = "lblPrinterLogsRightByTablePay"
-        Me.lblPrinterLogsRightByTablePay.Size = New System.Drawing.Size(320, 490)
+        Me.lblPrinterLogsRightByTablePay.Size = New System.Drawing.Size(320, 460)
         Me.lblPrinterLogsRightByTablePay.TabIndex = 13
         'btn100Dollars_2
         Me.btn100Dollars_2.Location = New System.Drawing.Point(568, 144)
@@ -9590,17 +9609,17 @@ Partial Class frmMain
         Me.xPanel_TableOptions.Controls.Add(Me.btnPayTableOrder)
         Me.xPanel_TableOptions.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_TableOptions.Name = "xPanel_TableOptions"
-        Me.xPanel_TableOptions.Size = New System.Drawing.Size(1342, 740)
+        Me.xPanel_TableOptions.Size = New System.Drawing.Size(1342, 712)
         Me.xPanel_TableOptions.TabIndex = 42
         'btnDisplayOrderItems
-        Me.btnDisplayOrderItems.Location = New System.Drawing.Point(530, 616)
+        Me.btnDisplayOrderItems.Location = New System.Drawing.Point(530, 614)
         Me.btnDisplayOrderItems.Name = "btnDisplayOrderItems"
         Me.btnDisplayOrderItems.Size = New System.Drawing.Size(170, 70)
         Me.btnDisplayOrderItems.TabIndex = 0
         Me.btnDisplayOrderItems.Text = "Display Order Items"
         Me.btnDisplayOrderItems.UseVisualStyleBackColor = True
         'btnAddToTable
-        Me.btnAddToTable.Location = New System.Drawing.Point(356, 616)
+        Me.btnAddToTable.Location = New System.Drawing.Point(356, 614)
         Me.btnAddToTable.Name = "btnAddToTable"
         Me.btnAddToTable.Size = New System.Drawing.Size(170, 70)
         Me.btnAddToTable.TabIndex = 1
@@ -9609,7 +9628,7 @@ Partial Class frmMain
         'lblPrinterLogsRightByTable
         Me.lblPrinterLogsRightByTable.Location = New System.Drawing.Point(720, 44)
         Me.lblPrinterLogsRightByTable.Name = "lblPrinterLogsRightByTable"
-        Me.lblPrinterLogsRightByTable.Size = New System.Drawing.Size(614, 440)
+        Me.lblPrinterLogsRightByTable.Size = New System.Drawing.Size(614, 560)
         Me.lblPrinterLogsRightByTable.TabIndex = 2
         'dgTableCart
         Me.dgTableCart.AllowUserToAddRows = False
@@ -9642,7 +9661,7 @@ Partial Class frmMain
         Me.lblTips.TabIndex = 7
         Me.lblTips.Text = "Tips"
         'btnCovers
-        Me.btnCovers.Location = New System.Drawing.Point(182, 616)
+        Me.btnCovers.Location = New System.Drawing.Point(182, 614)
         Me.btnCovers.Name = "btnCovers"
         Me.btnCovers.Size = New System.Drawing.Size(170, 70)
         Me.btnCovers.TabIndex = 8
@@ -9654,7 +9673,7 @@ Partial Class frmMain
         Me.lblTapNumber.Size = New System.Drawing.Size(200, 28)
         Me.lblTapNumber.TabIndex = 9
         'btnPayTableOrder
-        Me.btnPayTableOrder.Location = New System.Drawing.Point(8, 616)
+        Me.btnPayTableOrder.Location = New System.Drawing.Point(8, 614)
         Me.btnPayTableOrder.Name = "btnPayTableOrder"
         Me.btnPayTableOrder.Size = New System.Drawing.Size(170, 70)
         Me.btnPayTableOrder.TabIndex = 10
@@ -10010,7 +10029,7 @@ Partial Class frmMain
         Me.xPanel_Floor.Controls.Add(Me.tbl150)
         Me.xPanel_Floor.Location = New System.Drawing.Point(15, 20)
         Me.xPanel_Floor.Name = "xPanel_Floor"
-        Me.xPanel_Floor.Size = New System.Drawing.Size(1342, 740)
+        Me.xPanel_Floor.Size = New System.Drawing.Size(1342, 712)
         Me.xPanel_Floor.TabIndex = 45
         Me.xPanel_Floor.Visible = False
         'xPanel_covers
@@ -10191,212 +10210,212 @@ Partial Class frmMain
         Me.panelToHideFloor.Size = New System.Drawing.Size(0, 0)
         Me.panelToHideFloor.TabIndex = 1
         'tbl116
-        Me.tbl116.Location = New System.Drawing.Point(202, 507)
+        Me.tbl116.Location = New System.Drawing.Point(202, 458)
         Me.tbl116.Name = "tbl116"
-        Me.tbl116.Size = New System.Drawing.Size(60, 49)
+        Me.tbl116.Size = New System.Drawing.Size(60, 42)
         Me.tbl116.TabIndex = 2
         Me.tbl116.Text = "116"
         Me.tbl116.UseVisualStyleBackColor = True
         'tbl149
-        Me.tbl149.Location = New System.Drawing.Point(268, 617)
+        Me.tbl149.Location = New System.Drawing.Point(268, 554)
         Me.tbl149.Name = "tbl149"
-        Me.tbl149.Size = New System.Drawing.Size(60, 49)
+        Me.tbl149.Size = New System.Drawing.Size(60, 42)
         Me.tbl149.TabIndex = 3
         Me.tbl149.Text = "149"
         Me.tbl149.UseVisualStyleBackColor = True
         'tbl142
-        Me.tbl142.Location = New System.Drawing.Point(862, 562)
+        Me.tbl142.Location = New System.Drawing.Point(862, 506)
         Me.tbl142.Name = "tbl142"
-        Me.tbl142.Size = New System.Drawing.Size(60, 49)
+        Me.tbl142.Size = New System.Drawing.Size(60, 42)
         Me.tbl142.TabIndex = 4
         Me.tbl142.Text = "142"
         Me.tbl142.UseVisualStyleBackColor = True
         'tbl123
-        Me.tbl123.Location = New System.Drawing.Point(664, 507)
+        Me.tbl123.Location = New System.Drawing.Point(664, 458)
         Me.tbl123.Name = "tbl123"
-        Me.tbl123.Size = New System.Drawing.Size(60, 49)
+        Me.tbl123.Size = New System.Drawing.Size(60, 42)
         Me.tbl123.TabIndex = 5
         Me.tbl123.Text = "123"
         Me.tbl123.UseVisualStyleBackColor = True
         'tbl137
-        Me.tbl137.Location = New System.Drawing.Point(532, 562)
+        Me.tbl137.Location = New System.Drawing.Point(532, 506)
         Me.tbl137.Name = "tbl137"
-        Me.tbl137.Size = New System.Drawing.Size(60, 49)
+        Me.tbl137.Size = New System.Drawing.Size(60, 42)
         Me.tbl137.TabIndex = 6
         Me.tbl137.Text = "137"
         Me.tbl137.UseVisualStyleBackColor = True
         'tbl105
-        Me.tbl105.Location = New System.Drawing.Point(532, 452)
+        Me.tbl105.Location = New System.Drawing.Point(532, 410)
         Me.tbl105.Name = "tbl105"
-        Me.tbl105.Size = New System.Drawing.Size(60, 49)
+        Me.tbl105.Size = New System.Drawing.Size(60, 42)
         Me.tbl105.TabIndex = 7
         Me.tbl105.Text = "105"
         Me.tbl105.UseVisualStyleBackColor = True
         'tbl111
-        Me.tbl111.Location = New System.Drawing.Point(928, 452)
+        Me.tbl111.Location = New System.Drawing.Point(928, 410)
         Me.tbl111.Name = "tbl111"
-        Me.tbl111.Size = New System.Drawing.Size(60, 49)
+        Me.tbl111.Size = New System.Drawing.Size(60, 42)
         Me.tbl111.TabIndex = 8
         Me.tbl111.Text = "111"
         Me.tbl111.UseVisualStyleBackColor = True
         'tbl131
-        Me.tbl131.Location = New System.Drawing.Point(136, 562)
+        Me.tbl131.Location = New System.Drawing.Point(136, 506)
         Me.tbl131.Name = "tbl131"
-        Me.tbl131.Size = New System.Drawing.Size(60, 49)
+        Me.tbl131.Size = New System.Drawing.Size(60, 42)
         Me.tbl131.TabIndex = 9
         Me.tbl131.Text = "131"
         Me.tbl131.UseVisualStyleBackColor = True
         'tbl117
-        Me.tbl117.Location = New System.Drawing.Point(268, 507)
+        Me.tbl117.Location = New System.Drawing.Point(268, 458)
         Me.tbl117.Name = "tbl117"
-        Me.tbl117.Size = New System.Drawing.Size(60, 49)
+        Me.tbl117.Size = New System.Drawing.Size(60, 42)
         Me.tbl117.TabIndex = 10
         Me.tbl117.Text = "117"
         Me.tbl117.UseVisualStyleBackColor = True
         'tbl148
-        Me.tbl148.Location = New System.Drawing.Point(202, 617)
+        Me.tbl148.Location = New System.Drawing.Point(202, 554)
         Me.tbl148.Name = "tbl148"
-        Me.tbl148.Size = New System.Drawing.Size(60, 49)
+        Me.tbl148.Size = New System.Drawing.Size(60, 42)
         Me.tbl148.TabIndex = 11
         Me.tbl148.Text = "148"
         Me.tbl148.UseVisualStyleBackColor = True
         'tbl143
-        Me.tbl143.Location = New System.Drawing.Point(928, 562)
+        Me.tbl143.Location = New System.Drawing.Point(928, 506)
         Me.tbl143.Name = "tbl143"
-        Me.tbl143.Size = New System.Drawing.Size(60, 49)
+        Me.tbl143.Size = New System.Drawing.Size(60, 42)
         Me.tbl143.TabIndex = 12
         Me.tbl143.Text = "143"
         Me.tbl143.UseVisualStyleBackColor = True
         'tbl122
-        Me.tbl122.Location = New System.Drawing.Point(598, 507)
+        Me.tbl122.Location = New System.Drawing.Point(598, 458)
         Me.tbl122.Name = "tbl122"
-        Me.tbl122.Size = New System.Drawing.Size(60, 49)
+        Me.tbl122.Size = New System.Drawing.Size(60, 42)
         Me.tbl122.TabIndex = 13
         Me.tbl122.Text = "122"
         Me.tbl122.UseVisualStyleBackColor = True
         'tbl136
-        Me.tbl136.Location = New System.Drawing.Point(466, 562)
+        Me.tbl136.Location = New System.Drawing.Point(466, 506)
         Me.tbl136.Name = "tbl136"
-        Me.tbl136.Size = New System.Drawing.Size(60, 49)
+        Me.tbl136.Size = New System.Drawing.Size(60, 42)
         Me.tbl136.TabIndex = 14
         Me.tbl136.Text = "136"
         Me.tbl136.UseVisualStyleBackColor = True
         'tbl106
-        Me.tbl106.Location = New System.Drawing.Point(598, 452)
+        Me.tbl106.Location = New System.Drawing.Point(598, 410)
         Me.tbl106.Name = "tbl106"
-        Me.tbl106.Size = New System.Drawing.Size(60, 49)
+        Me.tbl106.Size = New System.Drawing.Size(60, 42)
         Me.tbl106.TabIndex = 15
         Me.tbl106.Text = "106"
         Me.tbl106.UseVisualStyleBackColor = True
         'tbl110
-        Me.tbl110.Location = New System.Drawing.Point(862, 452)
+        Me.tbl110.Location = New System.Drawing.Point(862, 410)
         Me.tbl110.Name = "tbl110"
-        Me.tbl110.Size = New System.Drawing.Size(60, 49)
+        Me.tbl110.Size = New System.Drawing.Size(60, 42)
         Me.tbl110.TabIndex = 16
         Me.tbl110.Text = "110"
         Me.tbl110.UseVisualStyleBackColor = True
         'tbl132
-        Me.tbl132.Location = New System.Drawing.Point(202, 562)
+        Me.tbl132.Location = New System.Drawing.Point(202, 506)
         Me.tbl132.Name = "tbl132"
-        Me.tbl132.Size = New System.Drawing.Size(60, 49)
+        Me.tbl132.Size = New System.Drawing.Size(60, 42)
         Me.tbl132.TabIndex = 17
         Me.tbl132.Text = "132"
         Me.tbl132.UseVisualStyleBackColor = True
         'tbl118
-        Me.tbl118.Location = New System.Drawing.Point(334, 507)
+        Me.tbl118.Location = New System.Drawing.Point(334, 458)
         Me.tbl118.Name = "tbl118"
-        Me.tbl118.Size = New System.Drawing.Size(60, 49)
+        Me.tbl118.Size = New System.Drawing.Size(60, 42)
         Me.tbl118.TabIndex = 18
         Me.tbl118.Text = "118"
         Me.tbl118.UseVisualStyleBackColor = True
         'tbl147
-        Me.tbl147.Location = New System.Drawing.Point(136, 617)
+        Me.tbl147.Location = New System.Drawing.Point(136, 554)
         Me.tbl147.Name = "tbl147"
-        Me.tbl147.Size = New System.Drawing.Size(60, 49)
+        Me.tbl147.Size = New System.Drawing.Size(60, 42)
         Me.tbl147.TabIndex = 19
         Me.tbl147.Text = "147"
         Me.tbl147.UseVisualStyleBackColor = True
         'tbl144
-        Me.tbl144.Location = New System.Drawing.Point(994, 562)
+        Me.tbl144.Location = New System.Drawing.Point(994, 506)
         Me.tbl144.Name = "tbl144"
-        Me.tbl144.Size = New System.Drawing.Size(60, 49)
+        Me.tbl144.Size = New System.Drawing.Size(60, 42)
         Me.tbl144.TabIndex = 20
         Me.tbl144.Text = "144"
         Me.tbl144.UseVisualStyleBackColor = True
         'tbl121
-        Me.tbl121.Location = New System.Drawing.Point(532, 507)
+        Me.tbl121.Location = New System.Drawing.Point(532, 458)
         Me.tbl121.Name = "tbl121"
-        Me.tbl121.Size = New System.Drawing.Size(60, 49)
+        Me.tbl121.Size = New System.Drawing.Size(60, 42)
         Me.tbl121.TabIndex = 21
         Me.tbl121.Text = "121"
         Me.tbl121.UseVisualStyleBackColor = True
         'tbl135
-        Me.tbl135.Location = New System.Drawing.Point(400, 562)
+        Me.tbl135.Location = New System.Drawing.Point(400, 506)
         Me.tbl135.Name = "tbl135"
-        Me.tbl135.Size = New System.Drawing.Size(60, 49)
+        Me.tbl135.Size = New System.Drawing.Size(60, 42)
         Me.tbl135.TabIndex = 22
         Me.tbl135.Text = "135"
         Me.tbl135.UseVisualStyleBackColor = True
         'tbl107
-        Me.tbl107.Location = New System.Drawing.Point(664, 452)
+        Me.tbl107.Location = New System.Drawing.Point(664, 410)
         Me.tbl107.Name = "tbl107"
-        Me.tbl107.Size = New System.Drawing.Size(60, 49)
+        Me.tbl107.Size = New System.Drawing.Size(60, 42)
         Me.tbl107.TabIndex = 23
         Me.tbl107.Text = "107"
         Me.tbl107.UseVisualStyleBackColor = True
         'tbl109
-        Me.tbl109.Location = New System.Drawing.Point(796, 452)
+        Me.tbl109.Location = New System.Drawing.Point(796, 410)
         Me.tbl109.Name = "tbl109"
-        Me.tbl109.Size = New System.Drawing.Size(60, 49)
+        Me.tbl109.Size = New System.Drawing.Size(60, 42)
         Me.tbl109.TabIndex = 24
         Me.tbl109.Text = "109"
         Me.tbl109.UseVisualStyleBackColor = True
         'tbl133
-        Me.tbl133.Location = New System.Drawing.Point(268, 562)
+        Me.tbl133.Location = New System.Drawing.Point(268, 506)
         Me.tbl133.Name = "tbl133"
-        Me.tbl133.Size = New System.Drawing.Size(60, 49)
+        Me.tbl133.Size = New System.Drawing.Size(60, 42)
         Me.tbl133.TabIndex = 25
         Me.tbl133.Text = "133"
         Me.tbl133.UseVisualStyleBackColor = True
         'tbl119
-        Me.tbl119.Location = New System.Drawing.Point(400, 507)
+        Me.tbl119.Location = New System.Drawing.Point(400, 458)
         Me.tbl119.Name = "tbl119"
-        Me.tbl119.Size = New System.Drawing.Size(60, 49)
+        Me.tbl119.Size = New System.Drawing.Size(60, 42)
         Me.tbl119.TabIndex = 26
         Me.tbl119.Text = "119"
         Me.tbl119.UseVisualStyleBackColor = True
         'tbl146
-        Me.tbl146.Location = New System.Drawing.Point(70, 617)
+        Me.tbl146.Location = New System.Drawing.Point(70, 554)
         Me.tbl146.Name = "tbl146"
-        Me.tbl146.Size = New System.Drawing.Size(60, 49)
+        Me.tbl146.Size = New System.Drawing.Size(60, 42)
         Me.tbl146.TabIndex = 27
         Me.tbl146.Text = "146"
         Me.tbl146.UseVisualStyleBackColor = True
         'tbl145
-        Me.tbl145.Location = New System.Drawing.Point(4, 617)
+        Me.tbl145.Location = New System.Drawing.Point(4, 554)
         Me.tbl145.Name = "tbl145"
-        Me.tbl145.Size = New System.Drawing.Size(60, 49)
+        Me.tbl145.Size = New System.Drawing.Size(60, 42)
         Me.tbl145.TabIndex = 28
         Me.tbl145.Text = "145"
         Me.tbl145.UseVisualStyleBackColor = True
         'tbl120
-        Me.tbl120.Location = New System.Drawing.Point(466, 507)
+        Me.tbl120.Location = New System.Drawing.Point(466, 458)
         Me.tbl120.Name = "tbl120"
-        Me.tbl120.Size = New System.Drawing.Size(60, 49)
+        Me.tbl120.Size = New System.Drawing.Size(60, 42)
         Me.tbl120.TabIndex = 29
         Me.tbl120.Text = "120"
         Me.tbl120.UseVisualStyleBackColor = True
         'tbl134
-        Me.tbl134.Location = New System.Drawing.Point(334, 562)
+        Me.tbl134.Location = New System.Drawing.Point(334, 506)
         Me.tbl134.Name = "tbl134"
-        Me.tbl134.Size = New System.Drawing.Size(60, 49)
+        Me.tbl134.Size = New System.Drawing.Size(60, 42)
         Me.tbl134.TabIndex = 30
         Me.tbl134.Text = "134"
         Me.tbl134.UseVisualStyleBackColor = True
         'tbl108
-        Me.tbl108.Location = New System.Drawing.Point(730, 452)
+        Me.tbl108.Location = New System.Drawing.Point(730, 410)
         Me.tbl108.Name = "tbl108"
-        Me.tbl108.Size = New System.Drawing.Size(60, 49)
+        Me.tbl108.Size = New System.Drawing.Size(60, 42)
         Me.tbl108.TabIndex = 31
         Me.tbl108.Text = "108"
         Me.tbl108.UseVisualStyleBackColor = True
@@ -10482,9 +10501,9 @@ Partial Class frmMain
         Me.btnReservationUp.Text = "Reservation Up"
         Me.btnReservationUp.UseVisualStyleBackColor = True
         'tbl151
-        Me.tbl151.Location = New System.Drawing.Point(136, 287)
+        Me.tbl151.Location = New System.Drawing.Point(136, 266)
         Me.tbl151.Name = "tbl151"
-        Me.tbl151.Size = New System.Drawing.Size(60, 49)
+        Me.tbl151.Size = New System.Drawing.Size(60, 42)
         Me.tbl151.TabIndex = 45
         Me.tbl151.Text = "151"
         Me.tbl151.UseVisualStyleBackColor = True
@@ -10496,345 +10515,345 @@ Partial Class frmMain
         Me.btn6.Text = "6"
         Me.btn6.UseVisualStyleBackColor = True
         'tbl152
-        Me.tbl152.Location = New System.Drawing.Point(202, 287)
+        Me.tbl152.Location = New System.Drawing.Point(202, 266)
         Me.tbl152.Name = "tbl152"
-        Me.tbl152.Size = New System.Drawing.Size(60, 49)
+        Me.tbl152.Size = New System.Drawing.Size(60, 42)
         Me.tbl152.TabIndex = 47
         Me.tbl152.Text = "152"
         Me.tbl152.UseVisualStyleBackColor = True
         'tbl160
-        Me.tbl160.Location = New System.Drawing.Point(730, 287)
+        Me.tbl160.Location = New System.Drawing.Point(730, 266)
         Me.tbl160.Name = "tbl160"
-        Me.tbl160.Size = New System.Drawing.Size(60, 49)
+        Me.tbl160.Size = New System.Drawing.Size(60, 42)
         Me.tbl160.TabIndex = 48
         Me.tbl160.Text = "160"
         Me.tbl160.UseVisualStyleBackColor = True
         'tbl159
-        Me.tbl159.Location = New System.Drawing.Point(664, 287)
+        Me.tbl159.Location = New System.Drawing.Point(664, 266)
         Me.tbl159.Name = "tbl159"
-        Me.tbl159.Size = New System.Drawing.Size(60, 49)
+        Me.tbl159.Size = New System.Drawing.Size(60, 42)
         Me.tbl159.TabIndex = 49
         Me.tbl159.Text = "159"
         Me.tbl159.UseVisualStyleBackColor = True
         'tbl158
-        Me.tbl158.Location = New System.Drawing.Point(598, 287)
+        Me.tbl158.Location = New System.Drawing.Point(598, 266)
         Me.tbl158.Name = "tbl158"
-        Me.tbl158.Size = New System.Drawing.Size(60, 49)
+        Me.tbl158.Size = New System.Drawing.Size(60, 42)
         Me.tbl158.TabIndex = 50
         Me.tbl158.Text = "158"
         Me.tbl158.UseVisualStyleBackColor = True
         'tbl157
-        Me.tbl157.Location = New System.Drawing.Point(532, 287)
+        Me.tbl157.Location = New System.Drawing.Point(532, 266)
         Me.tbl157.Name = "tbl157"
-        Me.tbl157.Size = New System.Drawing.Size(60, 49)
+        Me.tbl157.Size = New System.Drawing.Size(60, 42)
         Me.tbl157.TabIndex = 51
         Me.tbl157.Text = "157"
         Me.tbl157.UseVisualStyleBackColor = True
         'tbl156
-        Me.tbl156.Location = New System.Drawing.Point(466, 287)
+        Me.tbl156.Location = New System.Drawing.Point(466, 266)
         Me.tbl156.Name = "tbl156"
-        Me.tbl156.Size = New System.Drawing.Size(60, 49)
+        Me.tbl156.Size = New System.Drawing.Size(60, 42)
         Me.tbl156.TabIndex = 52
         Me.tbl156.Text = "156"
         Me.tbl156.UseVisualStyleBackColor = True
         'tbl155
-        Me.tbl155.Location = New System.Drawing.Point(400, 287)
+        Me.tbl155.Location = New System.Drawing.Point(400, 266)
         Me.tbl155.Name = "tbl155"
-        Me.tbl155.Size = New System.Drawing.Size(60, 49)
+        Me.tbl155.Size = New System.Drawing.Size(60, 42)
         Me.tbl155.TabIndex = 53
         Me.tbl155.Text = "155"
         Me.tbl155.UseVisualStyleBackColor = True
         'tbl154
-        Me.tbl154.Location = New System.Drawing.Point(334, 287)
+        Me.tbl154.Location = New System.Drawing.Point(334, 266)
         Me.tbl154.Name = "tbl154"
-        Me.tbl154.Size = New System.Drawing.Size(60, 49)
+        Me.tbl154.Size = New System.Drawing.Size(60, 42)
         Me.tbl154.TabIndex = 54
         Me.tbl154.Text = "154"
         Me.tbl154.UseVisualStyleBackColor = True
         'tbl153
-        Me.tbl153.Location = New System.Drawing.Point(268, 287)
+        Me.tbl153.Location = New System.Drawing.Point(268, 266)
         Me.tbl153.Name = "tbl153"
-        Me.tbl153.Size = New System.Drawing.Size(60, 49)
+        Me.tbl153.Size = New System.Drawing.Size(60, 42)
         Me.tbl153.TabIndex = 55
         Me.tbl153.Text = "153"
         Me.tbl153.UseVisualStyleBackColor = True
         'tbl170
-        Me.tbl170.Location = New System.Drawing.Point(334, 342)
+        Me.tbl170.Location = New System.Drawing.Point(334, 314)
         Me.tbl170.Name = "tbl170"
-        Me.tbl170.Size = New System.Drawing.Size(60, 49)
+        Me.tbl170.Size = New System.Drawing.Size(60, 42)
         Me.tbl170.TabIndex = 56
         Me.tbl170.Text = "170"
         Me.tbl170.UseVisualStyleBackColor = True
         'tbl169
-        Me.tbl169.Location = New System.Drawing.Point(268, 342)
+        Me.tbl169.Location = New System.Drawing.Point(268, 314)
         Me.tbl169.Name = "tbl169"
-        Me.tbl169.Size = New System.Drawing.Size(60, 49)
+        Me.tbl169.Size = New System.Drawing.Size(60, 42)
         Me.tbl169.TabIndex = 57
         Me.tbl169.Text = "169"
         Me.tbl169.UseVisualStyleBackColor = True
         'tbl168
-        Me.tbl168.Location = New System.Drawing.Point(202, 342)
+        Me.tbl168.Location = New System.Drawing.Point(202, 314)
         Me.tbl168.Name = "tbl168"
-        Me.tbl168.Size = New System.Drawing.Size(60, 49)
+        Me.tbl168.Size = New System.Drawing.Size(60, 42)
         Me.tbl168.TabIndex = 58
         Me.tbl168.Text = "168"
         Me.tbl168.UseVisualStyleBackColor = True
         'tbl167
-        Me.tbl167.Location = New System.Drawing.Point(136, 342)
+        Me.tbl167.Location = New System.Drawing.Point(136, 314)
         Me.tbl167.Name = "tbl167"
-        Me.tbl167.Size = New System.Drawing.Size(60, 49)
+        Me.tbl167.Size = New System.Drawing.Size(60, 42)
         Me.tbl167.TabIndex = 59
         Me.tbl167.Text = "167"
         Me.tbl167.UseVisualStyleBackColor = True
         'tbl166
-        Me.tbl166.Location = New System.Drawing.Point(70, 342)
+        Me.tbl166.Location = New System.Drawing.Point(70, 314)
         Me.tbl166.Name = "tbl166"
-        Me.tbl166.Size = New System.Drawing.Size(60, 49)
+        Me.tbl166.Size = New System.Drawing.Size(60, 42)
         Me.tbl166.TabIndex = 60
         Me.tbl166.Text = "166"
         Me.tbl166.UseVisualStyleBackColor = True
         'tbl165
-        Me.tbl165.Location = New System.Drawing.Point(4, 342)
+        Me.tbl165.Location = New System.Drawing.Point(4, 314)
         Me.tbl165.Name = "tbl165"
-        Me.tbl165.Size = New System.Drawing.Size(60, 49)
+        Me.tbl165.Size = New System.Drawing.Size(60, 42)
         Me.tbl165.TabIndex = 61
         Me.tbl165.Text = "165"
         Me.tbl165.UseVisualStyleBackColor = True
         'tbl164
-        Me.tbl164.Location = New System.Drawing.Point(994, 287)
+        Me.tbl164.Location = New System.Drawing.Point(994, 266)
         Me.tbl164.Name = "tbl164"
-        Me.tbl164.Size = New System.Drawing.Size(60, 49)
+        Me.tbl164.Size = New System.Drawing.Size(60, 42)
         Me.tbl164.TabIndex = 62
         Me.tbl164.Text = "164"
         Me.tbl164.UseVisualStyleBackColor = True
         'tbl163
-        Me.tbl163.Location = New System.Drawing.Point(928, 287)
+        Me.tbl163.Location = New System.Drawing.Point(928, 266)
         Me.tbl163.Name = "tbl163"
-        Me.tbl163.Size = New System.Drawing.Size(60, 49)
+        Me.tbl163.Size = New System.Drawing.Size(60, 42)
         Me.tbl163.TabIndex = 63
         Me.tbl163.Text = "163"
         Me.tbl163.UseVisualStyleBackColor = True
         'tbl162
-        Me.tbl162.Location = New System.Drawing.Point(862, 287)
+        Me.tbl162.Location = New System.Drawing.Point(862, 266)
         Me.tbl162.Name = "tbl162"
-        Me.tbl162.Size = New System.Drawing.Size(60, 49)
+        Me.tbl162.Size = New System.Drawing.Size(60, 42)
         Me.tbl162.TabIndex = 64
         Me.tbl162.Text = "162"
         Me.tbl162.UseVisualStyleBackColor = True
         'tbl161
-        Me.tbl161.Location = New System.Drawing.Point(796, 287)
+        Me.tbl161.Location = New System.Drawing.Point(796, 266)
         Me.tbl161.Name = "tbl161"
-        Me.tbl161.Size = New System.Drawing.Size(60, 49)
+        Me.tbl161.Size = New System.Drawing.Size(60, 42)
         Me.tbl161.TabIndex = 65
         Me.tbl161.Text = "161"
         Me.tbl161.UseVisualStyleBackColor = True
         'tbl180
-        Me.tbl180.Location = New System.Drawing.Point(994, 342)
+        Me.tbl180.Location = New System.Drawing.Point(994, 314)
         Me.tbl180.Name = "tbl180"
-        Me.tbl180.Size = New System.Drawing.Size(60, 49)
+        Me.tbl180.Size = New System.Drawing.Size(60, 42)
         Me.tbl180.TabIndex = 66
         Me.tbl180.Text = "180"
         Me.tbl180.UseVisualStyleBackColor = True
         'tbl179
-        Me.tbl179.Location = New System.Drawing.Point(928, 342)
+        Me.tbl179.Location = New System.Drawing.Point(928, 314)
         Me.tbl179.Name = "tbl179"
-        Me.tbl179.Size = New System.Drawing.Size(60, 49)
+        Me.tbl179.Size = New System.Drawing.Size(60, 42)
         Me.tbl179.TabIndex = 67
         Me.tbl179.Text = "179"
         Me.tbl179.UseVisualStyleBackColor = True
         'tbl178
-        Me.tbl178.Location = New System.Drawing.Point(862, 342)
+        Me.tbl178.Location = New System.Drawing.Point(862, 314)
         Me.tbl178.Name = "tbl178"
-        Me.tbl178.Size = New System.Drawing.Size(60, 49)
+        Me.tbl178.Size = New System.Drawing.Size(60, 42)
         Me.tbl178.TabIndex = 68
         Me.tbl178.Text = "178"
         Me.tbl178.UseVisualStyleBackColor = True
         'tbl177
-        Me.tbl177.Location = New System.Drawing.Point(796, 342)
+        Me.tbl177.Location = New System.Drawing.Point(796, 314)
         Me.tbl177.Name = "tbl177"
-        Me.tbl177.Size = New System.Drawing.Size(60, 49)
+        Me.tbl177.Size = New System.Drawing.Size(60, 42)
         Me.tbl177.TabIndex = 69
         Me.tbl177.Text = "177"
         Me.tbl177.UseVisualStyleBackColor = True
         'tbl176
-        Me.tbl176.Location = New System.Drawing.Point(730, 342)
+        Me.tbl176.Location = New System.Drawing.Point(730, 314)
         Me.tbl176.Name = "tbl176"
-        Me.tbl176.Size = New System.Drawing.Size(60, 49)
+        Me.tbl176.Size = New System.Drawing.Size(60, 42)
         Me.tbl176.TabIndex = 70
         Me.tbl176.Text = "176"
         Me.tbl176.UseVisualStyleBackColor = True
         'tbl175
-        Me.tbl175.Location = New System.Drawing.Point(664, 342)
+        Me.tbl175.Location = New System.Drawing.Point(664, 314)
         Me.tbl175.Name = "tbl175"
-        Me.tbl175.Size = New System.Drawing.Size(60, 49)
+        Me.tbl175.Size = New System.Drawing.Size(60, 42)
         Me.tbl175.TabIndex = 71
         Me.tbl175.Text = "175"
         Me.tbl175.UseVisualStyleBackColor = True
         'tbl174
-        Me.tbl174.Location = New System.Drawing.Point(598, 342)
+        Me.tbl174.Location = New System.Drawing.Point(598, 314)
         Me.tbl174.Name = "tbl174"
-        Me.tbl174.Size = New System.Drawing.Size(60, 49)
+        Me.tbl174.Size = New System.Drawing.Size(60, 42)
         Me.tbl174.TabIndex = 72
         Me.tbl174.Text = "174"
         Me.tbl174.UseVisualStyleBackColor = True
         'tbl173
-        Me.tbl173.Location = New System.Drawing.Point(532, 342)
+        Me.tbl173.Location = New System.Drawing.Point(532, 314)
         Me.tbl173.Name = "tbl173"
-        Me.tbl173.Size = New System.Drawing.Size(60, 49)
+        Me.tbl173.Size = New System.Drawing.Size(60, 42)
         Me.tbl173.TabIndex = 73
         Me.tbl173.Text = "173"
         Me.tbl173.UseVisualStyleBackColor = True
         'tbl172
-        Me.tbl172.Location = New System.Drawing.Point(466, 342)
+        Me.tbl172.Location = New System.Drawing.Point(466, 314)
         Me.tbl172.Name = "tbl172"
-        Me.tbl172.Size = New System.Drawing.Size(60, 49)
+        Me.tbl172.Size = New System.Drawing.Size(60, 42)
         Me.tbl172.TabIndex = 74
         Me.tbl172.Text = "172"
         Me.tbl172.UseVisualStyleBackColor = True
         'tbl171
-        Me.tbl171.Location = New System.Drawing.Point(400, 342)
+        Me.tbl171.Location = New System.Drawing.Point(400, 314)
         Me.tbl171.Name = "tbl171"
-        Me.tbl171.Size = New System.Drawing.Size(60, 49)
+        Me.tbl171.Size = New System.Drawing.Size(60, 42)
         Me.tbl171.TabIndex = 75
         Me.tbl171.Text = "171"
         Me.tbl171.UseVisualStyleBackColor = True
         'tbl190
-        Me.tbl190.Location = New System.Drawing.Point(598, 397)
+        Me.tbl190.Location = New System.Drawing.Point(598, 362)
         Me.tbl190.Name = "tbl190"
-        Me.tbl190.Size = New System.Drawing.Size(60, 49)
+        Me.tbl190.Size = New System.Drawing.Size(60, 42)
         Me.tbl190.TabIndex = 76
         Me.tbl190.Text = "190"
         Me.tbl190.UseVisualStyleBackColor = True
         'tbl189
-        Me.tbl189.Location = New System.Drawing.Point(532, 397)
+        Me.tbl189.Location = New System.Drawing.Point(532, 362)
         Me.tbl189.Name = "tbl189"
-        Me.tbl189.Size = New System.Drawing.Size(60, 49)
+        Me.tbl189.Size = New System.Drawing.Size(60, 42)
         Me.tbl189.TabIndex = 77
         Me.tbl189.Text = "189"
         Me.tbl189.UseVisualStyleBackColor = True
         'tbl188
-        Me.tbl188.Location = New System.Drawing.Point(466, 397)
+        Me.tbl188.Location = New System.Drawing.Point(466, 362)
         Me.tbl188.Name = "tbl188"
-        Me.tbl188.Size = New System.Drawing.Size(60, 49)
+        Me.tbl188.Size = New System.Drawing.Size(60, 42)
         Me.tbl188.TabIndex = 78
         Me.tbl188.Text = "188"
         Me.tbl188.UseVisualStyleBackColor = True
         'tbl187
-        Me.tbl187.Location = New System.Drawing.Point(400, 397)
+        Me.tbl187.Location = New System.Drawing.Point(400, 362)
         Me.tbl187.Name = "tbl187"
-        Me.tbl187.Size = New System.Drawing.Size(60, 49)
+        Me.tbl187.Size = New System.Drawing.Size(60, 42)
         Me.tbl187.TabIndex = 79
         Me.tbl187.Text = "187"
         Me.tbl187.UseVisualStyleBackColor = True
         'tbl186
-        Me.tbl186.Location = New System.Drawing.Point(334, 397)
+        Me.tbl186.Location = New System.Drawing.Point(334, 362)
         Me.tbl186.Name = "tbl186"
-        Me.tbl186.Size = New System.Drawing.Size(60, 49)
+        Me.tbl186.Size = New System.Drawing.Size(60, 42)
         Me.tbl186.TabIndex = 80
         Me.tbl186.Text = "186"
         Me.tbl186.UseVisualStyleBackColor = True
         'tbl185
-        Me.tbl185.Location = New System.Drawing.Point(268, 397)
+        Me.tbl185.Location = New System.Drawing.Point(268, 362)
         Me.tbl185.Name = "tbl185"
-        Me.tbl185.Size = New System.Drawing.Size(60, 49)
+        Me.tbl185.Size = New System.Drawing.Size(60, 42)
         Me.tbl185.TabIndex = 81
         Me.tbl185.Text = "185"
         Me.tbl185.UseVisualStyleBackColor = True
         'tbl184
-        Me.tbl184.Location = New System.Drawing.Point(202, 397)
+        Me.tbl184.Location = New System.Drawing.Point(202, 362)
         Me.tbl184.Name = "tbl184"
-        Me.tbl184.Size = New System.Drawing.Size(60, 49)
+        Me.tbl184.Size = New System.Drawing.Size(60, 42)
         Me.tbl184.TabIndex = 82
         Me.tbl184.Text = "184"
         Me.tbl184.UseVisualStyleBackColor = True
         'tbl183
-        Me.tbl183.Location = New System.Drawing.Point(136, 397)
+        Me.tbl183.Location = New System.Drawing.Point(136, 362)
         Me.tbl183.Name = "tbl183"
-        Me.tbl183.Size = New System.Drawing.Size(60, 49)
+        Me.tbl183.Size = New System.Drawing.Size(60, 42)
         Me.tbl183.TabIndex = 83
         Me.tbl183.Text = "183"
         Me.tbl183.UseVisualStyleBackColor = True
         'tbl182
-        Me.tbl182.Location = New System.Drawing.Point(70, 397)
+        Me.tbl182.Location = New System.Drawing.Point(70, 362)
         Me.tbl182.Name = "tbl182"
-        Me.tbl182.Size = New System.Drawing.Size(60, 49)
+        Me.tbl182.Size = New System.Drawing.Size(60, 42)
         Me.tbl182.TabIndex = 84
         Me.tbl182.Text = "182"
         Me.tbl182.UseVisualStyleBackColor = True
         'tbl181
-        Me.tbl181.Location = New System.Drawing.Point(4, 397)
+        Me.tbl181.Location = New System.Drawing.Point(4, 362)
         Me.tbl181.Name = "tbl181"
-        Me.tbl181.Size = New System.Drawing.Size(60, 49)
+        Me.tbl181.Size = New System.Drawing.Size(60, 42)
         Me.tbl181.TabIndex = 85
         Me.tbl181.Text = "181"
         Me.tbl181.UseVisualStyleBackColor = True
         'tbl200
-        Me.tbl200.Location = New System.Drawing.Point(202, 452)
+        Me.tbl200.Location = New System.Drawing.Point(202, 410)
         Me.tbl200.Name = "tbl200"
-        Me.tbl200.Size = New System.Drawing.Size(60, 49)
+        Me.tbl200.Size = New System.Drawing.Size(60, 42)
         Me.tbl200.TabIndex = 86
         Me.tbl200.Text = "200"
         Me.tbl200.UseVisualStyleBackColor = True
         'tbl199
-        Me.tbl199.Location = New System.Drawing.Point(136, 452)
+        Me.tbl199.Location = New System.Drawing.Point(136, 410)
         Me.tbl199.Name = "tbl199"
-        Me.tbl199.Size = New System.Drawing.Size(60, 49)
+        Me.tbl199.Size = New System.Drawing.Size(60, 42)
         Me.tbl199.TabIndex = 87
         Me.tbl199.Text = "199"
         Me.tbl199.UseVisualStyleBackColor = True
         'tbl198
-        Me.tbl198.Location = New System.Drawing.Point(70, 452)
+        Me.tbl198.Location = New System.Drawing.Point(70, 410)
         Me.tbl198.Name = "tbl198"
-        Me.tbl198.Size = New System.Drawing.Size(60, 49)
+        Me.tbl198.Size = New System.Drawing.Size(60, 42)
         Me.tbl198.TabIndex = 88
         Me.tbl198.Text = "198"
         Me.tbl198.UseVisualStyleBackColor = True
         'tbl197
-        Me.tbl197.Location = New System.Drawing.Point(4, 452)
+        Me.tbl197.Location = New System.Drawing.Point(4, 410)
         Me.tbl197.Name = "tbl197"
-        Me.tbl197.Size = New System.Drawing.Size(60, 49)
+        Me.tbl197.Size = New System.Drawing.Size(60, 42)
         Me.tbl197.TabIndex = 89
         Me.tbl197.Text = "197"
         Me.tbl197.UseVisualStyleBackColor = True
         'tbl196
-        Me.tbl196.Location = New System.Drawing.Point(994, 397)
+        Me.tbl196.Location = New System.Drawing.Point(994, 362)
         Me.tbl196.Name = "tbl196"
-        Me.tbl196.Size = New System.Drawing.Size(60, 49)
+        Me.tbl196.Size = New System.Drawing.Size(60, 42)
         Me.tbl196.TabIndex = 90
         Me.tbl196.Text = "196"
         Me.tbl196.UseVisualStyleBackColor = True
         'tbl195
-        Me.tbl195.Location = New System.Drawing.Point(928, 397)
+        Me.tbl195.Location = New System.Drawing.Point(928, 362)
         Me.tbl195.Name = "tbl195"
-        Me.tbl195.Size = New System.Drawing.Size(60, 49)
+        Me.tbl195.Size = New System.Drawing.Size(60, 42)
         Me.tbl195.TabIndex = 91
         Me.tbl195.Text = "195"
         Me.tbl195.UseVisualStyleBackColor = True
         'tbl194
-        Me.tbl194.Location = New System.Drawing.Point(862, 397)
+        Me.tbl194.Location = New System.Drawing.Point(862, 362)
         Me.tbl194.Name = "tbl194"
-        Me.tbl194.Size = New System.Drawing.Size(60, 49)
+        Me.tbl194.Size = New System.Drawing.Size(60, 42)
         Me.tbl194.TabIndex = 92
         Me.tbl194.Text = "194"
         Me.tbl194.UseVisualStyleBackColor = True
         'tbl193
-        Me.tbl193.Location = New System.Drawing.Point(796, 397)
+        Me.tbl193.Location = New System.Drawing.Point(796, 362)
         Me.tbl193.Name = "tbl193"
-        Me.tbl193.Size = New System.Drawing.Size(60, 49)
+        Me.tbl193.Size = New System.Drawing.Size(60, 42)
         Me.tbl193.TabIndex = 93
         Me.tbl193.Text = "193"
         Me.tbl193.UseVisualStyleBackColor = True
         'tbl192
-        Me.tbl192.Location = New System.Drawing.Point(730, 397)
+        Me.tbl192.Location = New System.Drawing.Point(730, 362)
         Me.tbl192.Name = "tbl192"
-        Me.tbl192.Size = New System.Drawing.Size(60, 49)
+        Me.tbl192.Size = New System.Drawing.Size(60, 42)
         Me.tbl192.TabIndex = 94
         Me.tbl192.Text = "192"
         Me.tbl192.UseVisualStyleBackColor = True
         'tbl191
-        Me.tbl191.Location = New System.Drawing.Point(664, 397)
+        Me.tbl191.Location = New System.Drawing.Point(664, 362)
         Me.tbl191.Name = "tbl191"
-        Me.tbl191.Size = New System.Drawing.Size(60, 49)
+        Me.tbl191.Size = New System.Drawing.Size(60, 42)
         Me.tbl191.TabIndex = 95
         Me.tbl191.Text = "191"
         Me.tbl191.UseVisualStyleBackColor = True
@@ -10870,46 +10889,54 @@ Partial Class frmMain
         Me.xPanel_PrinterStatus.Controls.Add(Me.printerStatusLink4)
         Me.xPanel_PrinterStatus.Controls.Add(Me.printerStatusLink3)
         Me.xPanel_PrinterStatus.Controls.Add(Me.printerStatusLink2)
-        Me.xPanel_PrinterStatus.Location = New System.Drawing.Point(8, 650)
+        Me.xPanel_PrinterStatus.Location = New System.Drawing.Point(8, 640)
         Me.xPanel_PrinterStatus.Name = "xPanel_PrinterStatus"
-        Me.xPanel_PrinterStatus.Size = New System.Drawing.Size(1060, 86)
+        Me.xPanel_PrinterStatus.Size = New System.Drawing.Size(1060, 66)
         Me.xPanel_PrinterStatus.TabIndex = 97
         'printerStatus1
+        Me.printerStatus1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.printerStatus1.Location = New System.Drawing.Point(4, 4)
         Me.printerStatus1.Name = "printerStatus1"
         Me.printerStatus1.Size = New System.Drawing.Size(32, 32)
         Me.printerStatus1.TabIndex = 0
         'printerStatus2
+        Me.printerStatus2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.printerStatus2.Location = New System.Drawing.Point(136, 4)
         Me.printerStatus2.Name = "printerStatus2"
         Me.printerStatus2.Size = New System.Drawing.Size(32, 32)
         Me.printerStatus2.TabIndex = 1
         'printerStatus5
+        Me.printerStatus5.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.printerStatus5.Location = New System.Drawing.Point(532, 4)
         Me.printerStatus5.Name = "printerStatus5"
         Me.printerStatus5.Size = New System.Drawing.Size(32, 32)
         Me.printerStatus5.TabIndex = 2
         'printerStatus4
+        Me.printerStatus4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.printerStatus4.Location = New System.Drawing.Point(400, 4)
         Me.printerStatus4.Name = "printerStatus4"
         Me.printerStatus4.Size = New System.Drawing.Size(32, 32)
         Me.printerStatus4.TabIndex = 3
         'printerStatus3
+        Me.printerStatus3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.printerStatus3.Location = New System.Drawing.Point(268, 4)
         Me.printerStatus3.Name = "printerStatus3"
         Me.printerStatus3.Size = New System.Drawing.Size(32, 32)
         Me.printerStatus3.TabIndex = 4
         'printerStatus8
+        Me.printerStatus8.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.printerStatus8.Location = New System.Drawing.Point(928, 4)
         Me.printerStatus8.Name = "printerStatus8"
         Me.printerStatus8.Size = New System.Drawing.Size(32, 32)
         Me.printerStatus8.TabIndex = 5
         'printerStatus7
+        Me.printerStatus7.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.printerStatus7.Location = New System.Drawing.Point(796, 4)
         Me.printerStatus7.Name = "printerStatus7"
         Me.printerStatus7.Size = New System.Drawing.Size(32, 32)
         Me.printerStatus7.TabIndex = 6
         'printerStatus6
+        Me.printerStatus6.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.printerStatus6.Location = New System.Drawing.Point(664, 4)
         Me.printerStatus6.Name = "printerStatus6"
         Me.printerStatus6.Size = New System.Drawing.Size(32, 32)
@@ -11046,490 +11073,490 @@ Partial Class frmMain
         'tbl1
         Me.tbl1.Location = New System.Drawing.Point(4, 122)
         Me.tbl1.Name = "tbl1"
-        Me.tbl1.Size = New System.Drawing.Size(60, 49)
+        Me.tbl1.Size = New System.Drawing.Size(60, 42)
         Me.tbl1.TabIndex = 103
         Me.tbl1.Text = "1"
         Me.tbl1.UseVisualStyleBackColor = True
         'tbl2
         Me.tbl2.Location = New System.Drawing.Point(70, 122)
         Me.tbl2.Name = "tbl2"
-        Me.tbl2.Size = New System.Drawing.Size(60, 49)
+        Me.tbl2.Size = New System.Drawing.Size(60, 42)
         Me.tbl2.TabIndex = 104
         Me.tbl2.Text = "2"
         Me.tbl2.UseVisualStyleBackColor = True
         'tbl3
         Me.tbl3.Location = New System.Drawing.Point(136, 122)
         Me.tbl3.Name = "tbl3"
-        Me.tbl3.Size = New System.Drawing.Size(60, 49)
+        Me.tbl3.Size = New System.Drawing.Size(60, 42)
         Me.tbl3.TabIndex = 105
         Me.tbl3.Text = "3"
         Me.tbl3.UseVisualStyleBackColor = True
         'tbl4
         Me.tbl4.Location = New System.Drawing.Point(202, 122)
         Me.tbl4.Name = "tbl4"
-        Me.tbl4.Size = New System.Drawing.Size(60, 49)
+        Me.tbl4.Size = New System.Drawing.Size(60, 42)
         Me.tbl4.TabIndex = 106
         Me.tbl4.Text = "4"
         Me.tbl4.UseVisualStyleBackColor = True
         'tbl5
         Me.tbl5.Location = New System.Drawing.Point(268, 122)
         Me.tbl5.Name = "tbl5"
-        Me.tbl5.Size = New System.Drawing.Size(60, 49)
+        Me.tbl5.Size = New System.Drawing.Size(60, 42)
         Me.tbl5.TabIndex = 107
         Me.tbl5.Text = "5"
         Me.tbl5.UseVisualStyleBackColor = True
         'tbl6
         Me.tbl6.Location = New System.Drawing.Point(334, 122)
         Me.tbl6.Name = "tbl6"
-        Me.tbl6.Size = New System.Drawing.Size(60, 49)
+        Me.tbl6.Size = New System.Drawing.Size(60, 42)
         Me.tbl6.TabIndex = 108
         Me.tbl6.Text = "6"
         Me.tbl6.UseVisualStyleBackColor = True
         'tbl7
         Me.tbl7.Location = New System.Drawing.Point(400, 122)
         Me.tbl7.Name = "tbl7"
-        Me.tbl7.Size = New System.Drawing.Size(60, 49)
+        Me.tbl7.Size = New System.Drawing.Size(60, 42)
         Me.tbl7.TabIndex = 109
         Me.tbl7.Text = "7"
         Me.tbl7.UseVisualStyleBackColor = True
         'tbl8
         Me.tbl8.Location = New System.Drawing.Point(466, 122)
         Me.tbl8.Name = "tbl8"
-        Me.tbl8.Size = New System.Drawing.Size(60, 49)
+        Me.tbl8.Size = New System.Drawing.Size(60, 42)
         Me.tbl8.TabIndex = 110
         Me.tbl8.Text = "8"
         Me.tbl8.UseVisualStyleBackColor = True
         'tbl9
         Me.tbl9.Location = New System.Drawing.Point(532, 122)
         Me.tbl9.Name = "tbl9"
-        Me.tbl9.Size = New System.Drawing.Size(60, 49)
+        Me.tbl9.Size = New System.Drawing.Size(60, 42)
         Me.tbl9.TabIndex = 111
         Me.tbl9.Text = "9"
         Me.tbl9.UseVisualStyleBackColor = True
         'tbl10
         Me.tbl10.Location = New System.Drawing.Point(598, 122)
         Me.tbl10.Name = "tbl10"
-        Me.tbl10.Size = New System.Drawing.Size(60, 49)
+        Me.tbl10.Size = New System.Drawing.Size(60, 42)
         Me.tbl10.TabIndex = 112
         Me.tbl10.Text = "10"
         Me.tbl10.UseVisualStyleBackColor = True
         'tbl11
         Me.tbl11.Location = New System.Drawing.Point(664, 122)
         Me.tbl11.Name = "tbl11"
-        Me.tbl11.Size = New System.Drawing.Size(60, 49)
+        Me.tbl11.Size = New System.Drawing.Size(60, 42)
         Me.tbl11.TabIndex = 113
         Me.tbl11.Text = "11"
         Me.tbl11.UseVisualStyleBackColor = True
         'tbl12
         Me.tbl12.Location = New System.Drawing.Point(730, 122)
         Me.tbl12.Name = "tbl12"
-        Me.tbl12.Size = New System.Drawing.Size(60, 49)
+        Me.tbl12.Size = New System.Drawing.Size(60, 42)
         Me.tbl12.TabIndex = 114
         Me.tbl12.Text = "12"
         Me.tbl12.UseVisualStyleBackColor = True
         'tbl13
         Me.tbl13.Location = New System.Drawing.Point(796, 122)
         Me.tbl13.Name = "tbl13"
-        Me.tbl13.Size = New System.Drawing.Size(60, 49)
+        Me.tbl13.Size = New System.Drawing.Size(60, 42)
         Me.tbl13.TabIndex = 115
         Me.tbl13.Text = "13"
         Me.tbl13.UseVisualStyleBackColor = True
         'tbl14
         Me.tbl14.Location = New System.Drawing.Point(862, 122)
         Me.tbl14.Name = "tbl14"
-        Me.tbl14.Size = New System.Drawing.Size(60, 49)
+        Me.tbl14.Size = New System.Drawing.Size(60, 42)
         Me.tbl14.TabIndex = 116
         Me.tbl14.Text = "14"
         Me.tbl14.UseVisualStyleBackColor = True
         'tbl15
         Me.tbl15.Location = New System.Drawing.Point(928, 122)
         Me.tbl15.Name = "tbl15"
-        Me.tbl15.Size = New System.Drawing.Size(60, 49)
+        Me.tbl15.Size = New System.Drawing.Size(60, 42)
         Me.tbl15.TabIndex = 117
         Me.tbl15.Text = "15"
         Me.tbl15.UseVisualStyleBackColor = True
         'tbl16
         Me.tbl16.Location = New System.Drawing.Point(994, 122)
         Me.tbl16.Name = "tbl16"
-        Me.tbl16.Size = New System.Drawing.Size(60, 49)
+        Me.tbl16.Size = New System.Drawing.Size(60, 42)
         Me.tbl16.TabIndex = 118
         Me.tbl16.Text = "16"
         Me.tbl16.UseVisualStyleBackColor = True
         'tbl17
-        Me.tbl17.Location = New System.Drawing.Point(4, 177)
+        Me.tbl17.Location = New System.Drawing.Point(4, 170)
         Me.tbl17.Name = "tbl17"
-        Me.tbl17.Size = New System.Drawing.Size(60, 49)
+        Me.tbl17.Size = New System.Drawing.Size(60, 42)
         Me.tbl17.TabIndex = 119
         Me.tbl17.Text = "17"
         Me.tbl17.UseVisualStyleBackColor = True
         'tbl18
-        Me.tbl18.Location = New System.Drawing.Point(70, 177)
+        Me.tbl18.Location = New System.Drawing.Point(70, 170)
         Me.tbl18.Name = "tbl18"
-        Me.tbl18.Size = New System.Drawing.Size(60, 49)
+        Me.tbl18.Size = New System.Drawing.Size(60, 42)
         Me.tbl18.TabIndex = 120
         Me.tbl18.Text = "18"
         Me.tbl18.UseVisualStyleBackColor = True
         'tbl19
-        Me.tbl19.Location = New System.Drawing.Point(136, 177)
+        Me.tbl19.Location = New System.Drawing.Point(136, 170)
         Me.tbl19.Name = "tbl19"
-        Me.tbl19.Size = New System.Drawing.Size(60, 49)
+        Me.tbl19.Size = New System.Drawing.Size(60, 42)
         Me.tbl19.TabIndex = 121
         Me.tbl19.Text = "19"
         Me.tbl19.UseVisualStyleBackColor = True
         'tbl20
-        Me.tbl20.Location = New System.Drawing.Point(202, 177)
+        Me.tbl20.Location = New System.Drawing.Point(202, 170)
         Me.tbl20.Name = "tbl20"
-        Me.tbl20.Size = New System.Drawing.Size(60, 49)
+        Me.tbl20.Size = New System.Drawing.Size(60, 42)
         Me.tbl20.TabIndex = 122
         Me.tbl20.Text = "20"
         Me.tbl20.UseVisualStyleBackColor = True
         'tbl21
-        Me.tbl21.Location = New System.Drawing.Point(268, 177)
+        Me.tbl21.Location = New System.Drawing.Point(268, 170)
         Me.tbl21.Name = "tbl21"
-        Me.tbl21.Size = New System.Drawing.Size(60, 49)
+        Me.tbl21.Size = New System.Drawing.Size(60, 42)
         Me.tbl21.TabIndex = 123
         Me.tbl21.Text = "21"
         Me.tbl21.UseVisualStyleBackColor = True
         'tbl22
-        Me.tbl22.Location = New System.Drawing.Point(334, 177)
+        Me.tbl22.Location = New System.Drawing.Point(334, 170)
         Me.tbl22.Name = "tbl22"
-        Me.tbl22.Size = New System.Drawing.Size(60, 49)
+        Me.tbl22.Size = New System.Drawing.Size(60, 42)
         Me.tbl22.TabIndex = 124
         Me.tbl22.Text = "22"
         Me.tbl22.UseVisualStyleBackColor = True
         'tbl23
-        Me.tbl23.Location = New System.Drawing.Point(400, 177)
+        Me.tbl23.Location = New System.Drawing.Point(400, 170)
         Me.tbl23.Name = "tbl23"
-        Me.tbl23.Size = New System.Drawing.Size(60, 49)
+        Me.tbl23.Size = New System.Drawing.Size(60, 42)
         Me.tbl23.TabIndex = 125
         Me.tbl23.Text = "23"
         Me.tbl23.UseVisualStyleBackColor = True
         'tbl24
-        Me.tbl24.Location = New System.Drawing.Point(466, 177)
+        Me.tbl24.Location = New System.Drawing.Point(466, 170)
         Me.tbl24.Name = "tbl24"
-        Me.tbl24.Size = New System.Drawing.Size(60, 49)
+        Me.tbl24.Size = New System.Drawing.Size(60, 42)
         Me.tbl24.TabIndex = 126
         Me.tbl24.Text = "24"
         Me.tbl24.UseVisualStyleBackColor = True
         'tbl25
-        Me.tbl25.Location = New System.Drawing.Point(532, 177)
+        Me.tbl25.Location = New System.Drawing.Point(532, 170)
         Me.tbl25.Name = "tbl25"
-        Me.tbl25.Size = New System.Drawing.Size(60, 49)
+        Me.tbl25.Size = New System.Drawing.Size(60, 42)
         Me.tbl25.TabIndex = 127
         Me.tbl25.Text = "25"
         Me.tbl25.UseVisualStyleBackColor = True
         'tbl26
-        Me.tbl26.Location = New System.Drawing.Point(598, 177)
+        Me.tbl26.Location = New System.Drawing.Point(598, 170)
         Me.tbl26.Name = "tbl26"
-        Me.tbl26.Size = New System.Drawing.Size(60, 49)
+        Me.tbl26.Size = New System.Drawing.Size(60, 42)
         Me.tbl26.TabIndex = 128
         Me.tbl26.Text = "26"
         Me.tbl26.UseVisualStyleBackColor = True
         'tbl27
-        Me.tbl27.Location = New System.Drawing.Point(664, 177)
+        Me.tbl27.Location = New System.Drawing.Point(664, 170)
         Me.tbl27.Name = "tbl27"
-        Me.tbl27.Size = New System.Drawing.Size(60, 49)
+        Me.tbl27.Size = New System.Drawing.Size(60, 42)
         Me.tbl27.TabIndex = 129
         Me.tbl27.Text = "27"
         Me.tbl27.UseVisualStyleBackColor = True
         'tbl28
-        Me.tbl28.Location = New System.Drawing.Point(730, 177)
+        Me.tbl28.Location = New System.Drawing.Point(730, 170)
         Me.tbl28.Name = "tbl28"
-        Me.tbl28.Size = New System.Drawing.Size(60, 49)
+        Me.tbl28.Size = New System.Drawing.Size(60, 42)
         Me.tbl28.TabIndex = 130
         Me.tbl28.Text = "28"
         Me.tbl28.UseVisualStyleBackColor = True
         'tbl29
-        Me.tbl29.Location = New System.Drawing.Point(796, 177)
+        Me.tbl29.Location = New System.Drawing.Point(796, 170)
         Me.tbl29.Name = "tbl29"
-        Me.tbl29.Size = New System.Drawing.Size(60, 49)
+        Me.tbl29.Size = New System.Drawing.Size(60, 42)
         Me.tbl29.TabIndex = 131
         Me.tbl29.Text = "29"
         Me.tbl29.UseVisualStyleBackColor = True
         'tbl30
-        Me.tbl30.Location = New System.Drawing.Point(862, 177)
+        Me.tbl30.Location = New System.Drawing.Point(862, 170)
         Me.tbl30.Name = "tbl30"
-        Me.tbl30.Size = New System.Drawing.Size(60, 49)
+        Me.tbl30.Size = New System.Drawing.Size(60, 42)
         Me.tbl30.TabIndex = 132
         Me.tbl30.Text = "30"
         Me.tbl30.UseVisualStyleBackColor = True
         'tbl31
-        Me.tbl31.Location = New System.Drawing.Point(928, 177)
+        Me.tbl31.Location = New System.Drawing.Point(928, 170)
         Me.tbl31.Name = "tbl31"
-        Me.tbl31.Size = New System.Drawing.Size(60, 49)
+        Me.tbl31.Size = New System.Drawing.Size(60, 42)
         Me.tbl31.TabIndex = 133
         Me.tbl31.Text = "31"
         Me.tbl31.UseVisualStyleBackColor = True
         'tbl32
-        Me.tbl32.Location = New System.Drawing.Point(994, 177)
+        Me.tbl32.Location = New System.Drawing.Point(994, 170)
         Me.tbl32.Name = "tbl32"
-        Me.tbl32.Size = New System.Drawing.Size(60, 49)
+        Me.tbl32.Size = New System.Drawing.Size(60, 42)
         Me.tbl32.TabIndex = 134
         Me.tbl32.Text = "32"
         Me.tbl32.UseVisualStyleBackColor = True
         'tbl33
-        Me.tbl33.Location = New System.Drawing.Point(4, 232)
+        Me.tbl33.Location = New System.Drawing.Point(4, 218)
         Me.tbl33.Name = "tbl33"
-        Me.tbl33.Size = New System.Drawing.Size(60, 49)
+        Me.tbl33.Size = New System.Drawing.Size(60, 42)
         Me.tbl33.TabIndex = 135
         Me.tbl33.Text = "33"
         Me.tbl33.UseVisualStyleBackColor = True
         'tbl34
-        Me.tbl34.Location = New System.Drawing.Point(70, 232)
+        Me.tbl34.Location = New System.Drawing.Point(70, 218)
         Me.tbl34.Name = "tbl34"
-        Me.tbl34.Size = New System.Drawing.Size(60, 49)
+        Me.tbl34.Size = New System.Drawing.Size(60, 42)
         Me.tbl34.TabIndex = 136
         Me.tbl34.Text = "34"
         Me.tbl34.UseVisualStyleBackColor = True
         'tbl35
-        Me.tbl35.Location = New System.Drawing.Point(136, 232)
+        Me.tbl35.Location = New System.Drawing.Point(136, 218)
         Me.tbl35.Name = "tbl35"
-        Me.tbl35.Size = New System.Drawing.Size(60, 49)
+        Me.tbl35.Size = New System.Drawing.Size(60, 42)
         Me.tbl35.TabIndex = 137
         Me.tbl35.Text = "35"
         Me.tbl35.UseVisualStyleBackColor = True
         'tbl36
-        Me.tbl36.Location = New System.Drawing.Point(202, 232)
+        Me.tbl36.Location = New System.Drawing.Point(202, 218)
         Me.tbl36.Name = "tbl36"
-        Me.tbl36.Size = New System.Drawing.Size(60, 49)
+        Me.tbl36.Size = New System.Drawing.Size(60, 42)
         Me.tbl36.TabIndex = 138
         Me.tbl36.Text = "36"
         Me.tbl36.UseVisualStyleBackColor = True
         'tbl37
-        Me.tbl37.Location = New System.Drawing.Point(268, 232)
+        Me.tbl37.Location = New System.Drawing.Point(268, 218)
         Me.tbl37.Name = "tbl37"
-        Me.tbl37.Size = New System.Drawing.Size(60, 49)
+        Me.tbl37.Size = New System.Drawing.Size(60, 42)
         Me.tbl37.TabIndex = 139
         Me.tbl37.Text = "37"
         Me.tbl37.UseVisualStyleBackColor = True
         'tbl38
-        Me.tbl38.Location = New System.Drawing.Point(334, 232)
+        Me.tbl38.Location = New System.Drawing.Point(334, 218)
         Me.tbl38.Name = "tbl38"
-        Me.tbl38.Size = New System.Drawing.Size(60, 49)
+        Me.tbl38.Size = New System.Drawing.Size(60, 42)
         Me.tbl38.TabIndex = 140
         Me.tbl38.Text = "38"
         Me.tbl38.UseVisualStyleBackColor = True
         'tbl39
-        Me.tbl39.Location = New System.Drawing.Point(400, 232)
+        Me.tbl39.Location = New System.Drawing.Point(400, 218)
         Me.tbl39.Name = "tbl39"
-        Me.tbl39.Size = New System.Drawing.Size(60, 49)
+        Me.tbl39.Size = New System.Drawing.Size(60, 42)
         Me.tbl39.TabIndex = 141
         Me.tbl39.Text = "39"
         Me.tbl39.UseVisualStyleBackColor = True
         'tbl40
-        Me.tbl40.Location = New System.Drawing.Point(466, 232)
+        Me.tbl40.Location = New System.Drawing.Point(466, 218)
         Me.tbl40.Name = "tbl40"
-        Me.tbl40.Size = New System.Drawing.Size(60, 49)
+        Me.tbl40.Size = New System.Drawing.Size(60, 42)
         Me.tbl40.TabIndex = 142
         Me.tbl40.Text = "40"
         Me.tbl40.UseVisualStyleBackColor = True
         'tbl41
-        Me.tbl41.Location = New System.Drawing.Point(532, 232)
+        Me.tbl41.Location = New System.Drawing.Point(532, 218)
         Me.tbl41.Name = "tbl41"
-        Me.tbl41.Size = New System.Drawing.Size(60, 49)
+        Me.tbl41.Size = New System.Drawing.Size(60, 42)
         Me.tbl41.TabIndex = 143
         Me.tbl41.Text = "41"
         Me.tbl41.UseVisualStyleBackColor = True
         'tbl42
-        Me.tbl42.Location = New System.Drawing.Point(598, 232)
+        Me.tbl42.Location = New System.Drawing.Point(598, 218)
         Me.tbl42.Name = "tbl42"
-        Me.tbl42.Size = New System.Drawing.Size(60, 49)
+        Me.tbl42.Size = New System.Drawing.Size(60, 42)
         Me.tbl42.TabIndex = 144
         Me.tbl42.Text = "42"
         Me.tbl42.UseVisualStyleBackColor = True
         'tbl43
-        Me.tbl43.Location = New System.Drawing.Point(664, 232)
+        Me.tbl43.Location = New System.Drawing.Point(664, 218)
         Me.tbl43.Name = "tbl43"
-        Me.tbl43.Size = New System.Drawing.Size(60, 49)
+        Me.tbl43.Size = New System.Drawing.Size(60, 42)
         Me.tbl43.TabIndex = 145
         Me.tbl43.Text = "43"
         Me.tbl43.UseVisualStyleBackColor = True
         'tbl44
-        Me.tbl44.Location = New System.Drawing.Point(730, 232)
+        Me.tbl44.Location = New System.Drawing.Point(730, 218)
         Me.tbl44.Name = "tbl44"
-        Me.tbl44.Size = New System.Drawing.Size(60, 49)
+        Me.tbl44.Size = New System.Drawing.Size(60, 42)
         Me.tbl44.TabIndex = 146
         Me.tbl44.Text = "44"
         Me.tbl44.UseVisualStyleBackColor = True
         'tbl45
-        Me.tbl45.Location = New System.Drawing.Point(796, 232)
+        Me.tbl45.Location = New System.Drawing.Point(796, 218)
         Me.tbl45.Name = "tbl45"
-        Me.tbl45.Size = New System.Drawing.Size(60, 49)
+        Me.tbl45.Size = New System.Drawing.Size(60, 42)
         Me.tbl45.TabIndex = 147
         Me.tbl45.Text = "45"
         Me.tbl45.UseVisualStyleBackColor = True
         'tbl46
-        Me.tbl46.Location = New System.Drawing.Point(862, 232)
+        Me.tbl46.Location = New System.Drawing.Point(862, 218)
         Me.tbl46.Name = "tbl46"
-        Me.tbl46.Size = New System.Drawing.Size(60, 49)
+        Me.tbl46.Size = New System.Drawing.Size(60, 42)
         Me.tbl46.TabIndex = 148
         Me.tbl46.Text = "46"
         Me.tbl46.UseVisualStyleBackColor = True
         'tbl47
-        Me.tbl47.Location = New System.Drawing.Point(928, 232)
+        Me.tbl47.Location = New System.Drawing.Point(928, 218)
         Me.tbl47.Name = "tbl47"
-        Me.tbl47.Size = New System.Drawing.Size(60, 49)
+        Me.tbl47.Size = New System.Drawing.Size(60, 42)
         Me.tbl47.TabIndex = 149
         Me.tbl47.Text = "47"
         Me.tbl47.UseVisualStyleBackColor = True
         'tbl48
-        Me.tbl48.Location = New System.Drawing.Point(994, 232)
+        Me.tbl48.Location = New System.Drawing.Point(994, 218)
         Me.tbl48.Name = "tbl48"
-        Me.tbl48.Size = New System.Drawing.Size(60, 49)
+        Me.tbl48.Size = New System.Drawing.Size(60, 42)
         Me.tbl48.TabIndex = 150
         Me.tbl48.Text = "48"
         Me.tbl48.UseVisualStyleBackColor = True
         'tbl49
-        Me.tbl49.Location = New System.Drawing.Point(4, 287)
+        Me.tbl49.Location = New System.Drawing.Point(4, 266)
         Me.tbl49.Name = "tbl49"
-        Me.tbl49.Size = New System.Drawing.Size(60, 49)
+        Me.tbl49.Size = New System.Drawing.Size(60, 42)
         Me.tbl49.TabIndex = 151
         Me.tbl49.Text = "49"
         Me.tbl49.UseVisualStyleBackColor = True
         'tbl50
-        Me.tbl50.Location = New System.Drawing.Point(70, 287)
+        Me.tbl50.Location = New System.Drawing.Point(70, 266)
         Me.tbl50.Name = "tbl50"
-        Me.tbl50.Size = New System.Drawing.Size(60, 49)
+        Me.tbl50.Size = New System.Drawing.Size(60, 42)
         Me.tbl50.TabIndex = 152
         Me.tbl50.Text = "50"
         Me.tbl50.UseVisualStyleBackColor = True
         'tbl101
-        Me.tbl101.Location = New System.Drawing.Point(268, 452)
+        Me.tbl101.Location = New System.Drawing.Point(268, 410)
         Me.tbl101.Name = "tbl101"
-        Me.tbl101.Size = New System.Drawing.Size(60, 49)
+        Me.tbl101.Size = New System.Drawing.Size(60, 42)
         Me.tbl101.TabIndex = 153
         Me.tbl101.Text = "101"
         Me.tbl101.UseVisualStyleBackColor = True
         'tbl102
-        Me.tbl102.Location = New System.Drawing.Point(334, 452)
+        Me.tbl102.Location = New System.Drawing.Point(334, 410)
         Me.tbl102.Name = "tbl102"
-        Me.tbl102.Size = New System.Drawing.Size(60, 49)
+        Me.tbl102.Size = New System.Drawing.Size(60, 42)
         Me.tbl102.TabIndex = 154
         Me.tbl102.Text = "102"
         Me.tbl102.UseVisualStyleBackColor = True
         'tbl103
-        Me.tbl103.Location = New System.Drawing.Point(400, 452)
+        Me.tbl103.Location = New System.Drawing.Point(400, 410)
         Me.tbl103.Name = "tbl103"
-        Me.tbl103.Size = New System.Drawing.Size(60, 49)
+        Me.tbl103.Size = New System.Drawing.Size(60, 42)
         Me.tbl103.TabIndex = 155
         Me.tbl103.Text = "103"
         Me.tbl103.UseVisualStyleBackColor = True
         'tbl104
-        Me.tbl104.Location = New System.Drawing.Point(466, 452)
+        Me.tbl104.Location = New System.Drawing.Point(466, 410)
         Me.tbl104.Name = "tbl104"
-        Me.tbl104.Size = New System.Drawing.Size(60, 49)
+        Me.tbl104.Size = New System.Drawing.Size(60, 42)
         Me.tbl104.TabIndex = 156
         Me.tbl104.Text = "104"
         Me.tbl104.UseVisualStyleBackColor = True
         'tbl112
-        Me.tbl112.Location = New System.Drawing.Point(994, 452)
+        Me.tbl112.Location = New System.Drawing.Point(994, 410)
         Me.tbl112.Name = "tbl112"
-        Me.tbl112.Size = New System.Drawing.Size(60, 49)
+        Me.tbl112.Size = New System.Drawing.Size(60, 42)
         Me.tbl112.TabIndex = 157
         Me.tbl112.Text = "112"
         Me.tbl112.UseVisualStyleBackColor = True
         'tbl113
-        Me.tbl113.Location = New System.Drawing.Point(4, 507)
+        Me.tbl113.Location = New System.Drawing.Point(4, 458)
         Me.tbl113.Name = "tbl113"
-        Me.tbl113.Size = New System.Drawing.Size(60, 49)
+        Me.tbl113.Size = New System.Drawing.Size(60, 42)
         Me.tbl113.TabIndex = 158
         Me.tbl113.Text = "113"
         Me.tbl113.UseVisualStyleBackColor = True
         'tbl114
-        Me.tbl114.Location = New System.Drawing.Point(70, 507)
+        Me.tbl114.Location = New System.Drawing.Point(70, 458)
         Me.tbl114.Name = "tbl114"
-        Me.tbl114.Size = New System.Drawing.Size(60, 49)
+        Me.tbl114.Size = New System.Drawing.Size(60, 42)
         Me.tbl114.TabIndex = 159
         Me.tbl114.Text = "114"
         Me.tbl114.UseVisualStyleBackColor = True
         'tbl115
-        Me.tbl115.Location = New System.Drawing.Point(136, 507)
+        Me.tbl115.Location = New System.Drawing.Point(136, 458)
         Me.tbl115.Name = "tbl115"
-        Me.tbl115.Size = New System.Drawing.Size(60, 49)
+        Me.tbl115.Size = New System.Drawing.Size(60, 42)
         Me.tbl115.TabIndex = 160
         Me.tbl115.Text = "115"
         Me.tbl115.UseVisualStyleBackColor = True
         'tbl124
-        Me.tbl124.Location = New System.Drawing.Point(730, 507)
+        Me.tbl124.Location = New System.Drawing.Point(730, 458)
         Me.tbl124.Name = "tbl124"
-        Me.tbl124.Size = New System.Drawing.Size(60, 49)
+        Me.tbl124.Size = New System.Drawing.Size(60, 42)
         Me.tbl124.TabIndex = 161
         Me.tbl124.Text = "124"
         Me.tbl124.UseVisualStyleBackColor = True
         'tbl125
-        Me.tbl125.Location = New System.Drawing.Point(796, 507)
+        Me.tbl125.Location = New System.Drawing.Point(796, 458)
         Me.tbl125.Name = "tbl125"
-        Me.tbl125.Size = New System.Drawing.Size(60, 49)
+        Me.tbl125.Size = New System.Drawing.Size(60, 42)
         Me.tbl125.TabIndex = 162
         Me.tbl125.Text = "125"
         Me.tbl125.UseVisualStyleBackColor = True
         'tbl126
-        Me.tbl126.Location = New System.Drawing.Point(862, 507)
+        Me.tbl126.Location = New System.Drawing.Point(862, 458)
         Me.tbl126.Name = "tbl126"
-        Me.tbl126.Size = New System.Drawing.Size(60, 49)
+        Me.tbl126.Size = New System.Drawing.Size(60, 42)
         Me.tbl126.TabIndex = 163
         Me.tbl126.Text = "126"
         Me.tbl126.UseVisualStyleBackColor = True
         'tbl127
-        Me.tbl127.Location = New System.Drawing.Point(928, 507)
+        Me.tbl127.Location = New System.Drawing.Point(928, 458)
         Me.tbl127.Name = "tbl127"
-        Me.tbl127.Size = New System.Drawing.Size(60, 49)
+        Me.tbl127.Size = New System.Drawing.Size(60, 42)
         Me.tbl127.TabIndex = 164
         Me.tbl127.Text = "127"
         Me.tbl127.UseVisualStyleBackColor = True
         'tbl128
-        Me.tbl128.Location = New System.Drawing.Point(994, 507)
+        Me.tbl128.Location = New System.Drawing.Point(994, 458)
         Me.tbl128.Name = "tbl128"
-        Me.tbl128.Size = New System.Drawing.Size(60, 49)
+        Me.tbl128.Size = New System.Drawing.Size(60, 42)
         Me.tbl128.TabIndex = 165
         Me.tbl128.Text = "128"
         Me.tbl128.UseVisualStyleBackColor = True
         'tbl129
-        Me.tbl129.Location = New System.Drawing.Point(4, 562)
+        Me.tbl129.Location = New System.Drawing.Point(4, 506)
         Me.tbl129.Name = "tbl129"
-        Me.tbl129.Size = New System.Drawing.Size(60, 49)
+        Me.tbl129.Size = New System.Drawing.Size(60, 42)
         Me.tbl129.TabIndex = 166
         Me.tbl129.Text = "129"
         Me.tbl129.UseVisualStyleBackColor = True
         'tbl130
-        Me.tbl130.Location = New System.Drawing.Point(70, 562)
+        Me.tbl130.Location = New System.Drawing.Point(70, 506)
         Me.tbl130.Name = "tbl130"
-        Me.tbl130.Size = New System.Drawing.Size(60, 49)
+        Me.tbl130.Size = New System.Drawing.Size(60, 42)
         Me.tbl130.TabIndex = 167
         Me.tbl130.Text = "130"
         Me.tbl130.UseVisualStyleBackColor = True
         'tbl138
-        Me.tbl138.Location = New System.Drawing.Point(598, 562)
+        Me.tbl138.Location = New System.Drawing.Point(598, 506)
         Me.tbl138.Name = "tbl138"
-        Me.tbl138.Size = New System.Drawing.Size(60, 49)
+        Me.tbl138.Size = New System.Drawing.Size(60, 42)
         Me.tbl138.TabIndex = 168
         Me.tbl138.Text = "138"
         Me.tbl138.UseVisualStyleBackColor = True
         'tbl139
-        Me.tbl139.Location = New System.Drawing.Point(664, 562)
+        Me.tbl139.Location = New System.Drawing.Point(664, 506)
         Me.tbl139.Name = "tbl139"
-        Me.tbl139.Size = New System.Drawing.Size(60, 49)
+        Me.tbl139.Size = New System.Drawing.Size(60, 42)
         Me.tbl139.TabIndex = 169
         Me.tbl139.Text = "139"
         Me.tbl139.UseVisualStyleBackColor = True
         'tbl140
-        Me.tbl140.Location = New System.Drawing.Point(730, 562)
+        Me.tbl140.Location = New System.Drawing.Point(730, 506)
         Me.tbl140.Name = "tbl140"
-        Me.tbl140.Size = New System.Drawing.Size(60, 49)
+        Me.tbl140.Size = New System.Drawing.Size(60, 42)
         Me.tbl140.TabIndex = 170
         Me.tbl140.Text = "140"
         Me.tbl140.UseVisualStyleBackColor = True
         'tbl141
-        Me.tbl141.Location = New System.Drawing.Point(796, 562)
+        Me.tbl141.Location = New System.Drawing.Point(796, 506)
         Me.tbl141.Name = "tbl141"
-        Me.tbl141.Size = New System.Drawing.Size(60, 49)
+        Me.tbl141.Size = New System.Drawing.Size(60, 42)
         Me.tbl141.TabIndex = 171
         Me.tbl141.Text = "141"
         Me.tbl141.UseVisualStyleBackColor = True
         'tbl150
-        Me.tbl150.Location = New System.Drawing.Point(334, 617)
+        Me.tbl150.Location = New System.Drawing.Point(334, 554)
         Me.tbl150.Name = "tbl150"
-        Me.tbl150.Size = New System.Drawing.Size(60, 49)
+        Me.tbl150.Size = New System.Drawing.Size(60, 42)
         Me.tbl150.TabIndex = 172
         Me.tbl150.Text = "150"
         Me.tbl150.UseVisualStyleBackColor = True
@@ -11638,7 +11665,7 @@ Partial Class frmMain
         Me.xPanel_Main.Controls.Add(Me.lblCustomersTable)
         Me.xPanel_Main.Location = New System.Drawing.Point(15, 20)
         Me.xPanel_Main.Name = "xPanel_Main"
-        Me.xPanel_Main.Size = New System.Drawing.Size(1342, 740)
+        Me.xPanel_Main.Size = New System.Drawing.Size(1342, 712)
         Me.xPanel_Main.TabIndex = 46
         Me.xPanel_Main.Visible = False
         'panelToHideMainForm
@@ -11647,176 +11674,177 @@ Partial Class frmMain
         Me.panelToHideMainForm.Size = New System.Drawing.Size(0, 0)
         Me.panelToHideMainForm.TabIndex = 0
         'btnPreview
-        Me.btnPreview.Location = New System.Drawing.Point(4, 606)
+        Me.btnPreview.Location = New System.Drawing.Point(4, 574)
         Me.btnPreview.Name = "btnPreview"
         Me.btnPreview.Size = New System.Drawing.Size(101, 40)
         Me.btnPreview.TabIndex = 1
         Me.btnPreview.Text = "Preview"
         Me.btnPreview.UseVisualStyleBackColor = True
         'btnCalculator
-        Me.btnCalculator.Location = New System.Drawing.Point(109, 606)
+        Me.btnCalculator.Location = New System.Drawing.Point(109, 574)
         Me.btnCalculator.Name = "btnCalculator"
         Me.btnCalculator.Size = New System.Drawing.Size(101, 40)
         Me.btnCalculator.TabIndex = 2
         Me.btnCalculator.Text = "Calculator"
         Me.btnCalculator.UseVisualStyleBackColor = True
         'btnHelp2
-        Me.btnHelp2.Location = New System.Drawing.Point(214, 606)
+        Me.btnHelp2.Location = New System.Drawing.Point(214, 574)
         Me.btnHelp2.Name = "btnHelp2"
         Me.btnHelp2.Size = New System.Drawing.Size(101, 40)
         Me.btnHelp2.TabIndex = 3
         Me.btnHelp2.Text = "Help 2"
         Me.btnHelp2.UseVisualStyleBackColor = True
         'btnShowFloor
-        Me.btnShowFloor.Location = New System.Drawing.Point(1042, 678)
+        Me.btnShowFloor.Location = New System.Drawing.Point(1042, 642)
         Me.btnShowFloor.Name = "btnShowFloor"
-        Me.btnShowFloor.Size = New System.Drawing.Size(145, 60)
+        Me.btnShowFloor.Size = New System.Drawing.Size(145, 58)
         Me.btnShowFloor.TabIndex = 4
         Me.btnShowFloor.Text = "Show Floor"
         Me.btnShowFloor.UseVisualStyleBackColor = True
         'btnBarcodeSearch
-        Me.btnBarcodeSearch.Location = New System.Drawing.Point(893, 614)
+        Me.btnBarcodeSearch.Location = New System.Drawing.Point(893, 580)
         Me.btnBarcodeSearch.Name = "btnBarcodeSearch"
-        Me.btnBarcodeSearch.Size = New System.Drawing.Size(145, 60)
+        Me.btnBarcodeSearch.Size = New System.Drawing.Size(145, 58)
         Me.btnBarcodeSearch.TabIndex = 5
         Me.btnBarcodeSearch.Text = "Barcode Search"
         Me.btnBarcodeSearch.UseVisualStyleBackColor = True
         'btnPayTake
-        Me.btnPayTake.Location = New System.Drawing.Point(893, 678)
+        Me.btnPayTake.Location = New System.Drawing.Point(893, 642)
         Me.btnPayTake.Name = "btnPayTake"
-        Me.btnPayTake.Size = New System.Drawing.Size(145, 60)
+        Me.btnPayTake.Size = New System.Drawing.Size(145, 58)
         Me.btnPayTake.TabIndex = 6
         Me.btnPayTake.Text = "Pay Take"
         Me.btnPayTake.UseVisualStyleBackColor = True
         'btnGiftVoucher2
-        Me.btnGiftVoucher2.Location = New System.Drawing.Point(744, 678)
+        Me.btnGiftVoucher2.Location = New System.Drawing.Point(744, 642)
         Me.btnGiftVoucher2.Name = "btnGiftVoucher2"
-        Me.btnGiftVoucher2.Size = New System.Drawing.Size(145, 60)
+        Me.btnGiftVoucher2.Size = New System.Drawing.Size(145, 58)
         Me.btnGiftVoucher2.TabIndex = 7
         Me.btnGiftVoucher2.Text = "Gift Voucher 2"
         Me.btnGiftVoucher2.UseVisualStyleBackColor = True
         'btnSendThenPay
-        Me.btnSendThenPay.Location = New System.Drawing.Point(744, 550)
+        Me.btnSendThenPay.Location = New System.Drawing.Point(744, 518)
         Me.btnSendThenPay.Name = "btnSendThenPay"
-        Me.btnSendThenPay.Size = New System.Drawing.Size(145, 60)
+        Me.btnSendThenPay.Size = New System.Drawing.Size(145, 58)
         Me.btnSendThenPay.TabIndex = 8
         Me.btnSendThenPay.Text = "Send Then Pay"
         Me.btnSendThenPay.UseVisualStyleBackColor = True
         'btn_entree
-        Me.btn_entree.Location = New System.Drawing.Point(319, 606)
+        Me.btn_entree.Location = New System.Drawing.Point(319, 574)
         Me.btn_entree.Name = "btn_entree"
         Me.btn_entree.Size = New System.Drawing.Size(101, 40)
         Me.btn_entree.TabIndex = 9
         Me.btn_entree.Text = "Entree"
         Me.btn_entree.UseVisualStyleBackColor = True
         'btn_main
-        Me.btn_main.Location = New System.Drawing.Point(424, 606)
+        Me.btn_main.Location = New System.Drawing.Point(424, 574)
         Me.btn_main.Name = "btn_main"
         Me.btn_main.Size = New System.Drawing.Size(101, 40)
         Me.btn_main.TabIndex = 10
         Me.btn_main.UseVisualStyleBackColor = True
         'printerLink_Main
-        Me.printerLink_Main.Location = New System.Drawing.Point(252, 582)
+        Me.printerLink_Main.Location = New System.Drawing.Point(252, 552)
         Me.printerLink_Main.Name = "printerLink_Main"
         Me.printerLink_Main.Size = New System.Drawing.Size(80, 20)
         Me.printerLink_Main.TabIndex = 11
         Me.printerLink_Main.Text = "1+"
         'printerName_Main
-        Me.printerName_Main.Location = New System.Drawing.Point(28, 582)
+        Me.printerName_Main.Location = New System.Drawing.Point(28, 552)
         Me.printerName_Main.Name = "printerName_Main"
         Me.printerName_Main.Size = New System.Drawing.Size(220, 20)
         Me.printerName_Main.TabIndex = 12
         'printerStatus_Main
-        Me.printerStatus_Main.Location = New System.Drawing.Point(4, 582)
+        Me.printerStatus_Main.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.printerStatus_Main.Location = New System.Drawing.Point(4, 552)
         Me.printerStatus_Main.Name = "printerStatus_Main"
         Me.printerStatus_Main.Size = New System.Drawing.Size(20, 20)
         Me.printerStatus_Main.TabIndex = 13
         'btn_desssert
-        Me.btn_desssert.Location = New System.Drawing.Point(529, 606)
+        Me.btn_desssert.Location = New System.Drawing.Point(529, 574)
         Me.btn_desssert.Name = "btn_desssert"
         Me.btn_desssert.Size = New System.Drawing.Size(101, 40)
         Me.btn_desssert.TabIndex = 14
         Me.btn_desssert.Text = "Desssert"
         Me.btn_desssert.UseVisualStyleBackColor = True
         'btn_sides
-        Me.btn_sides.Location = New System.Drawing.Point(634, 606)
+        Me.btn_sides.Location = New System.Drawing.Point(634, 574)
         Me.btn_sides.Name = "btn_sides"
         Me.btn_sides.Size = New System.Drawing.Size(101, 40)
         Me.btn_sides.TabIndex = 15
         Me.btn_sides.Text = "Sides"
         Me.btn_sides.UseVisualStyleBackColor = True
         'btnReprintTable_Main
-        Me.btnReprintTable_Main.Location = New System.Drawing.Point(4, 650)
+        Me.btnReprintTable_Main.Location = New System.Drawing.Point(4, 618)
         Me.btnReprintTable_Main.Name = "btnReprintTable_Main"
         Me.btnReprintTable_Main.Size = New System.Drawing.Size(101, 40)
         Me.btnReprintTable_Main.TabIndex = 16
         Me.btnReprintTable_Main.Text = "Reprint Table"
         Me.btnReprintTable_Main.UseVisualStyleBackColor = True
         'btnMergeOrder_Main
-        Me.btnMergeOrder_Main.Location = New System.Drawing.Point(109, 650)
+        Me.btnMergeOrder_Main.Location = New System.Drawing.Point(109, 618)
         Me.btnMergeOrder_Main.Name = "btnMergeOrder_Main"
         Me.btnMergeOrder_Main.Size = New System.Drawing.Size(101, 40)
         Me.btnMergeOrder_Main.TabIndex = 17
         Me.btnMergeOrder_Main.Text = "Merge Order"
         Me.btnMergeOrder_Main.UseVisualStyleBackColor = True
         'btnDeleteOrder_Main
-        Me.btnDeleteOrder_Main.Location = New System.Drawing.Point(214, 650)
+        Me.btnDeleteOrder_Main.Location = New System.Drawing.Point(214, 618)
         Me.btnDeleteOrder_Main.Name = "btnDeleteOrder_Main"
         Me.btnDeleteOrder_Main.Size = New System.Drawing.Size(101, 40)
         Me.btnDeleteOrder_Main.TabIndex = 18
         Me.btnDeleteOrder_Main.Text = "Delete Order"
         Me.btnDeleteOrder_Main.UseVisualStyleBackColor = True
         'btnViewOrder_Main
-        Me.btnViewOrder_Main.Location = New System.Drawing.Point(319, 650)
+        Me.btnViewOrder_Main.Location = New System.Drawing.Point(319, 618)
         Me.btnViewOrder_Main.Name = "btnViewOrder_Main"
         Me.btnViewOrder_Main.Size = New System.Drawing.Size(101, 40)
         Me.btnViewOrder_Main.TabIndex = 19
         Me.btnViewOrder_Main.Text = "View Order"
         Me.btnViewOrder_Main.UseVisualStyleBackColor = True
         'btnReCallOrder_Main
-        Me.btnReCallOrder_Main.Location = New System.Drawing.Point(424, 650)
+        Me.btnReCallOrder_Main.Location = New System.Drawing.Point(424, 618)
         Me.btnReCallOrder_Main.Name = "btnReCallOrder_Main"
         Me.btnReCallOrder_Main.Size = New System.Drawing.Size(101, 40)
         Me.btnReCallOrder_Main.TabIndex = 20
         Me.btnReCallOrder_Main.Text = "Re Call Order"
         Me.btnReCallOrder_Main.UseVisualStyleBackColor = True
         'btnTillExpenses_Main
-        Me.btnTillExpenses_Main.Location = New System.Drawing.Point(529, 650)
+        Me.btnTillExpenses_Main.Location = New System.Drawing.Point(529, 618)
         Me.btnTillExpenses_Main.Name = "btnTillExpenses_Main"
         Me.btnTillExpenses_Main.Size = New System.Drawing.Size(101, 40)
         Me.btnTillExpenses_Main.TabIndex = 21
         Me.btnTillExpenses_Main.Text = "Till Expenses"
         Me.btnTillExpenses_Main.UseVisualStyleBackColor = True
         'btnTillReport_Main
-        Me.btnTillReport_Main.Location = New System.Drawing.Point(634, 650)
+        Me.btnTillReport_Main.Location = New System.Drawing.Point(634, 618)
         Me.btnTillReport_Main.Name = "btnTillReport_Main"
         Me.btnTillReport_Main.Size = New System.Drawing.Size(101, 40)
         Me.btnTillReport_Main.TabIndex = 22
         Me.btnTillReport_Main.Text = "Till Report"
         Me.btnTillReport_Main.UseVisualStyleBackColor = True
         'btnEnablePositionPanel
-        Me.btnEnablePositionPanel.Location = New System.Drawing.Point(4, 694)
+        Me.btnEnablePositionPanel.Location = New System.Drawing.Point(4, 662)
         Me.btnEnablePositionPanel.Name = "btnEnablePositionPanel"
         Me.btnEnablePositionPanel.Size = New System.Drawing.Size(101, 40)
         Me.btnEnablePositionPanel.TabIndex = 23
         Me.btnEnablePositionPanel.Text = "Enable Position Panel"
         Me.btnEnablePositionPanel.UseVisualStyleBackColor = True
         'btnPOSSettings
-        Me.btnPOSSettings.Location = New System.Drawing.Point(109, 694)
+        Me.btnPOSSettings.Location = New System.Drawing.Point(109, 662)
         Me.btnPOSSettings.Name = "btnPOSSettings"
         Me.btnPOSSettings.Size = New System.Drawing.Size(101, 40)
         Me.btnPOSSettings.TabIndex = 24
         Me.btnPOSSettings.Text = "POSSettings"
         Me.btnPOSSettings.UseVisualStyleBackColor = True
         'btnCalculatorEqual
-        Me.btnCalculatorEqual.Location = New System.Drawing.Point(214, 694)
+        Me.btnCalculatorEqual.Location = New System.Drawing.Point(214, 662)
         Me.btnCalculatorEqual.Name = "btnCalculatorEqual"
         Me.btnCalculatorEqual.Size = New System.Drawing.Size(101, 40)
         Me.btnCalculatorEqual.TabIndex = 25
         Me.btnCalculatorEqual.Text = "Calculator Equal"
         Me.btnCalculatorEqual.UseVisualStyleBackColor = True
         'lnkSupportReply
-        Me.lnkSupportReply.Location = New System.Drawing.Point(340, 582)
+        Me.lnkSupportReply.Location = New System.Drawing.Point(340, 552)
         Me.lnkSupportReply.Name = "lnkSupportReply"
         Me.lnkSupportReply.Size = New System.Drawing.Size(390, 20)
         Me.lnkSupportReply.TabIndex = 26
@@ -11836,7 +11864,7 @@ Partial Class frmMain
         Me.lnkCustomerStatement.TabIndex = 28
         Me.lnkCustomerStatement.Text = "Customer Statement"
         'btnInviteSMS
-        Me.btnInviteSMS.Location = New System.Drawing.Point(319, 694)
+        Me.btnInviteSMS.Location = New System.Drawing.Point(319, 662)
         Me.btnInviteSMS.Name = "btnInviteSMS"
         Me.btnInviteSMS.Size = New System.Drawing.Size(101, 40)
         Me.btnInviteSMS.TabIndex = 29
@@ -11862,7 +11890,7 @@ Partial Class frmMain
         Me.panelEmailTop.Size = New System.Drawing.Size(592, 0)
         Me.panelEmailTop.TabIndex = 32
         'txtDiscount
-        Me.txtDiscount.Location = New System.Drawing.Point(960, 434)
+        Me.txtDiscount.Location = New System.Drawing.Point(960, 404)
         Me.txtDiscount.Name = "txtDiscount"
         Me.txtDiscount.Size = New System.Drawing.Size(110, 26)
         Me.txtDiscount.TabIndex = 33
@@ -11873,127 +11901,127 @@ Partial Class frmMain
         Me.dgCart.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgCart.Location = New System.Drawing.Point(744, 98)
         Me.dgCart.Name = "dgCart"
-        Me.dgCart.Size = New System.Drawing.Size(592, 330)
+        Me.dgCart.Size = New System.Drawing.Size(592, 300)
         Me.dgCart.TabIndex = 34
         'btn_pro_35
-        Me.btn_pro_35.Location = New System.Drawing.Point(618, 496)
+        Me.btn_pro_35.Location = New System.Drawing.Point(618, 472)
         Me.btn_pro_35.Name = "btn_pro_35"
-        Me.btn_pro_35.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_35.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_35.TabIndex = 35
         Me.btn_pro_35.UseVisualStyleBackColor = True
         'btn_pro_30
-        Me.btn_pro_30.Location = New System.Drawing.Point(618, 414)
+        Me.btn_pro_30.Location = New System.Drawing.Point(618, 394)
         Me.btn_pro_30.Name = "btn_pro_30"
-        Me.btn_pro_30.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_30.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_30.TabIndex = 36
         Me.btn_pro_30.UseVisualStyleBackColor = True
         'btn_pro_25
-        Me.btn_pro_25.Location = New System.Drawing.Point(618, 332)
+        Me.btn_pro_25.Location = New System.Drawing.Point(618, 316)
         Me.btn_pro_25.Name = "btn_pro_25"
-        Me.btn_pro_25.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_25.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_25.TabIndex = 37
         Me.btn_pro_25.UseVisualStyleBackColor = True
         'btn_pro_20
-        Me.btn_pro_20.Location = New System.Drawing.Point(618, 250)
+        Me.btn_pro_20.Location = New System.Drawing.Point(618, 238)
         Me.btn_pro_20.Name = "btn_pro_20"
-        Me.btn_pro_20.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_20.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_20.TabIndex = 38
         Me.btn_pro_20.UseVisualStyleBackColor = True
         'btn_pro_15
-        Me.btn_pro_15.Location = New System.Drawing.Point(618, 168)
+        Me.btn_pro_15.Location = New System.Drawing.Point(618, 160)
         Me.btn_pro_15.Name = "btn_pro_15"
-        Me.btn_pro_15.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_15.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_15.TabIndex = 39
         Me.btn_pro_15.UseVisualStyleBackColor = True
         'btn_pro_10
-        Me.btn_pro_10.Location = New System.Drawing.Point(618, 86)
+        Me.btn_pro_10.Location = New System.Drawing.Point(618, 82)
         Me.btn_pro_10.Name = "btn_pro_10"
-        Me.btn_pro_10.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_10.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_10.TabIndex = 40
         Me.btn_pro_10.UseVisualStyleBackColor = True
         'btn_pro_5
         Me.btn_pro_5.Location = New System.Drawing.Point(618, 4)
         Me.btn_pro_5.Name = "btn_pro_5"
-        Me.btn_pro_5.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_5.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_5.TabIndex = 41
         Me.btn_pro_5.UseVisualStyleBackColor = True
         'lblTotal
-        Me.lblTotal.Location = New System.Drawing.Point(804, 434)
+        Me.lblTotal.Location = New System.Drawing.Point(804, 404)
         Me.lblTotal.Name = "lblTotal"
         Me.lblTotal.Size = New System.Drawing.Size(150, 26)
         Me.lblTotal.TabIndex = 42
         Me.lblTotal.Text = "$0.00"
         'btn_print_half_way
-        Me.btn_print_half_way.Location = New System.Drawing.Point(744, 614)
+        Me.btn_print_half_way.Location = New System.Drawing.Point(744, 580)
         Me.btn_print_half_way.Name = "btn_print_half_way"
-        Me.btn_print_half_way.Size = New System.Drawing.Size(145, 60)
+        Me.btn_print_half_way.Size = New System.Drawing.Size(145, 58)
         Me.btn_print_half_way.TabIndex = 43
         Me.btn_print_half_way.Text = "Print half way"
         Me.btn_print_half_way.UseVisualStyleBackColor = True
         'btnAppend
-        Me.btnAppend.Location = New System.Drawing.Point(1042, 550)
+        Me.btnAppend.Location = New System.Drawing.Point(1042, 518)
         Me.btnAppend.Name = "btnAppend"
-        Me.btnAppend.Size = New System.Drawing.Size(145, 60)
+        Me.btnAppend.Size = New System.Drawing.Size(145, 58)
         Me.btnAppend.TabIndex = 44
         Me.btnAppend.Text = "Append"
         Me.btnAppend.UseVisualStyleBackColor = True
         'lblLastOrderTotal
-        Me.lblLastOrderTotal.Location = New System.Drawing.Point(1196, 434)
+        Me.lblLastOrderTotal.Location = New System.Drawing.Point(1196, 404)
         Me.lblLastOrderTotal.Name = "lblLastOrderTotal"
         Me.lblLastOrderTotal.Size = New System.Drawing.Size(140, 24)
         Me.lblLastOrderTotal.TabIndex = 45
         Me.lblLastOrderTotal.Text = "$0.00"
         'lblLastOrder
-        Me.lblLastOrder.Location = New System.Drawing.Point(1076, 434)
+        Me.lblLastOrder.Location = New System.Drawing.Point(1076, 404)
         Me.lblLastOrder.Name = "lblLastOrder"
         Me.lblLastOrder.Size = New System.Drawing.Size(120, 24)
         Me.lblLastOrder.TabIndex = 46
         Me.lblLastOrder.Text = "Last order:"
         'btn_show_pay
-        Me.btn_show_pay.Location = New System.Drawing.Point(1191, 486)
+        Me.btn_show_pay.Location = New System.Drawing.Point(1191, 456)
         Me.btn_show_pay.Name = "btn_show_pay"
-        Me.btn_show_pay.Size = New System.Drawing.Size(145, 60)
+        Me.btn_show_pay.Size = New System.Drawing.Size(145, 58)
         Me.btn_show_pay.TabIndex = 47
         Me.btn_show_pay.Text = "Pay"
         Me.btn_show_pay.UseVisualStyleBackColor = True
         'btnAddDiscount
-        Me.btnAddDiscount.Location = New System.Drawing.Point(1191, 550)
+        Me.btnAddDiscount.Location = New System.Drawing.Point(1191, 518)
         Me.btnAddDiscount.Name = "btnAddDiscount"
-        Me.btnAddDiscount.Size = New System.Drawing.Size(145, 60)
+        Me.btnAddDiscount.Size = New System.Drawing.Size(145, 58)
         Me.btnAddDiscount.TabIndex = 48
         Me.btnAddDiscount.Text = "Add Discount"
         Me.btnAddDiscount.UseVisualStyleBackColor = True
         'btnAccount_2
-        Me.btnAccount_2.Location = New System.Drawing.Point(1042, 486)
+        Me.btnAccount_2.Location = New System.Drawing.Point(1042, 456)
         Me.btnAccount_2.Name = "btnAccount_2"
-        Me.btnAccount_2.Size = New System.Drawing.Size(145, 60)
+        Me.btnAccount_2.Size = New System.Drawing.Size(145, 58)
         Me.btnAccount_2.TabIndex = 49
         Me.btnAccount_2.Text = "Account"
         Me.btnAccount_2.UseVisualStyleBackColor = True
         'lblTot
-        Me.lblTot.Location = New System.Drawing.Point(744, 434)
+        Me.lblTot.Location = New System.Drawing.Point(744, 404)
         Me.lblTot.Name = "lblTot"
         Me.lblTot.Size = New System.Drawing.Size(60, 26)
         Me.lblTot.TabIndex = 50
         Me.lblTot.Text = "Total:"
         'btnEftpos_2
-        Me.btnEftpos_2.Location = New System.Drawing.Point(893, 486)
+        Me.btnEftpos_2.Location = New System.Drawing.Point(893, 456)
         Me.btnEftpos_2.Name = "btnEftpos_2"
-        Me.btnEftpos_2.Size = New System.Drawing.Size(145, 60)
+        Me.btnEftpos_2.Size = New System.Drawing.Size(145, 58)
         Me.btnEftpos_2.TabIndex = 51
         Me.btnEftpos_2.Text = "EFTPOS"
         Me.btnEftpos_2.UseVisualStyleBackColor = True
         'btnCash_2
-        Me.btnCash_2.Location = New System.Drawing.Point(744, 486)
+        Me.btnCash_2.Location = New System.Drawing.Point(744, 456)
         Me.btnCash_2.Name = "btnCash_2"
-        Me.btnCash_2.Size = New System.Drawing.Size(145, 60)
+        Me.btnCash_2.Size = New System.Drawing.Size(145, 58)
         Me.btnCash_2.TabIndex = 52
         Me.btnCash_2.Text = "Cash"
         Me.btnCash_2.UseVisualStyleBackColor = True
         'btnAppendTakeaway
-        Me.btnAppendTakeaway.Location = New System.Drawing.Point(893, 550)
+        Me.btnAppendTakeaway.Location = New System.Drawing.Point(893, 518)
         Me.btnAppendTakeaway.Name = "btnAppendTakeaway"
-        Me.btnAppendTakeaway.Size = New System.Drawing.Size(145, 60)
+        Me.btnAppendTakeaway.Size = New System.Drawing.Size(145, 58)
         Me.btnAppendTakeaway.TabIndex = 53
         Me.btnAppendTakeaway.Text = "Append Takeaway"
         Me.btnAppendTakeaway.UseVisualStyleBackColor = True
@@ -12026,7 +12054,7 @@ Partial Class frmMain
         Me.btn_left_cat_2.Text = "Page 2"
         Me.btn_left_cat_2.UseVisualStyleBackColor = True
         'btnRefresh
-        Me.btnRefresh.Location = New System.Drawing.Point(424, 694)
+        Me.btnRefresh.Location = New System.Drawing.Point(424, 662)
         Me.btnRefresh.Name = "btnRefresh"
         Me.btnRefresh.Size = New System.Drawing.Size(101, 40)
         Me.btnRefresh.TabIndex = 58
@@ -12035,7 +12063,7 @@ Partial Class frmMain
         'btn_cat_1
         Me.btn_cat_1.Location = New System.Drawing.Point(4, 100)
         Me.btn_cat_1.Name = "btn_cat_1"
-        Me.btn_cat_1.Size = New System.Drawing.Size(128, 64)
+        Me.btn_cat_1.Size = New System.Drawing.Size(128, 60)
         Me.btn_cat_1.TabIndex = 59
         Me.btn_cat_1.UseVisualStyleBackColor = True
         'btnSelectTable
@@ -12052,234 +12080,234 @@ Partial Class frmMain
         Me.lblProduct.TabIndex = 61
         Me.lblProduct.Text = "Product"
         'btnFirstPage
-        Me.btnFirstPage.Location = New System.Drawing.Point(4, 512)
+        Me.btnFirstPage.Location = New System.Drawing.Point(4, 488)
         Me.btnFirstPage.Name = "btnFirstPage"
-        Me.btnFirstPage.Size = New System.Drawing.Size(62, 62)
+        Me.btnFirstPage.Size = New System.Drawing.Size(62, 56)
         Me.btnFirstPage.TabIndex = 62
         Me.btnFirstPage.Text = "First Page"
         Me.btnFirstPage.UseVisualStyleBackColor = True
         'btnNextPage
-        Me.btnNextPage.Location = New System.Drawing.Point(70, 512)
+        Me.btnNextPage.Location = New System.Drawing.Point(70, 488)
         Me.btnNextPage.Name = "btnNextPage"
-        Me.btnNextPage.Size = New System.Drawing.Size(62, 62)
+        Me.btnNextPage.Size = New System.Drawing.Size(62, 56)
         Me.btnNextPage.TabIndex = 63
         Me.btnNextPage.Text = "Next Page"
         Me.btnNextPage.UseVisualStyleBackColor = True
         'btn_pro_34
-        Me.btn_pro_34.Location = New System.Drawing.Point(498, 496)
+        Me.btn_pro_34.Location = New System.Drawing.Point(498, 472)
         Me.btn_pro_34.Name = "btn_pro_34"
-        Me.btn_pro_34.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_34.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_34.TabIndex = 64
         Me.btn_pro_34.UseVisualStyleBackColor = True
         'btn_pro_33
-        Me.btn_pro_33.Location = New System.Drawing.Point(378, 496)
+        Me.btn_pro_33.Location = New System.Drawing.Point(378, 472)
         Me.btn_pro_33.Name = "btn_pro_33"
-        Me.btn_pro_33.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_33.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_33.TabIndex = 65
         Me.btn_pro_33.UseVisualStyleBackColor = True
         'btn_pro_32
-        Me.btn_pro_32.Location = New System.Drawing.Point(258, 496)
+        Me.btn_pro_32.Location = New System.Drawing.Point(258, 472)
         Me.btn_pro_32.Name = "btn_pro_32"
-        Me.btn_pro_32.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_32.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_32.TabIndex = 66
         Me.btn_pro_32.UseVisualStyleBackColor = True
         'btn_pro_31
-        Me.btn_pro_31.Location = New System.Drawing.Point(138, 496)
+        Me.btn_pro_31.Location = New System.Drawing.Point(138, 472)
         Me.btn_pro_31.Name = "btn_pro_31"
-        Me.btn_pro_31.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_31.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_31.TabIndex = 67
         Me.btn_pro_31.UseVisualStyleBackColor = True
         'btn_pro_29
-        Me.btn_pro_29.Location = New System.Drawing.Point(498, 414)
+        Me.btn_pro_29.Location = New System.Drawing.Point(498, 394)
         Me.btn_pro_29.Name = "btn_pro_29"
-        Me.btn_pro_29.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_29.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_29.TabIndex = 68
         Me.btn_pro_29.UseVisualStyleBackColor = True
         'btn_pro_28
-        Me.btn_pro_28.Location = New System.Drawing.Point(378, 414)
+        Me.btn_pro_28.Location = New System.Drawing.Point(378, 394)
         Me.btn_pro_28.Name = "btn_pro_28"
-        Me.btn_pro_28.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_28.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_28.TabIndex = 69
         Me.btn_pro_28.UseVisualStyleBackColor = True
         'btn_pro_27
-        Me.btn_pro_27.Location = New System.Drawing.Point(258, 414)
+        Me.btn_pro_27.Location = New System.Drawing.Point(258, 394)
         Me.btn_pro_27.Name = "btn_pro_27"
-        Me.btn_pro_27.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_27.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_27.TabIndex = 70
         Me.btn_pro_27.UseVisualStyleBackColor = True
         'btn_pro_26
-        Me.btn_pro_26.Location = New System.Drawing.Point(138, 414)
+        Me.btn_pro_26.Location = New System.Drawing.Point(138, 394)
         Me.btn_pro_26.Name = "btn_pro_26"
-        Me.btn_pro_26.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_26.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_26.TabIndex = 71
         Me.btn_pro_26.UseVisualStyleBackColor = True
         'btn_pro_24
-        Me.btn_pro_24.Location = New System.Drawing.Point(498, 332)
+        Me.btn_pro_24.Location = New System.Drawing.Point(498, 316)
         Me.btn_pro_24.Name = "btn_pro_24"
-        Me.btn_pro_24.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_24.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_24.TabIndex = 72
         Me.btn_pro_24.UseVisualStyleBackColor = True
         'btn_pro_23
-        Me.btn_pro_23.Location = New System.Drawing.Point(378, 332)
+        Me.btn_pro_23.Location = New System.Drawing.Point(378, 316)
         Me.btn_pro_23.Name = "btn_pro_23"
-        Me.btn_pro_23.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_23.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_23.TabIndex = 73
         Me.btn_pro_23.UseVisualStyleBackColor = True
         'btn_pro_22
-        Me.btn_pro_22.Location = New System.Drawing.Point(258, 332)
+        Me.btn_pro_22.Location = New System.Drawing.Point(258, 316)
         Me.btn_pro_22.Name = "btn_pro_22"
-        Me.btn_pro_22.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_22.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_22.TabIndex = 74
         Me.btn_pro_22.UseVisualStyleBackColor = True
         'btn_pro_21
-        Me.btn_pro_21.Location = New System.Drawing.Point(138, 332)
+        Me.btn_pro_21.Location = New System.Drawing.Point(138, 316)
         Me.btn_pro_21.Name = "btn_pro_21"
-        Me.btn_pro_21.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_21.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_21.TabIndex = 75
         Me.btn_pro_21.UseVisualStyleBackColor = True
         'btn_pro_19
-        Me.btn_pro_19.Location = New System.Drawing.Point(498, 250)
+        Me.btn_pro_19.Location = New System.Drawing.Point(498, 238)
         Me.btn_pro_19.Name = "btn_pro_19"
-        Me.btn_pro_19.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_19.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_19.TabIndex = 76
         Me.btn_pro_19.UseVisualStyleBackColor = True
         'btn_pro_18
-        Me.btn_pro_18.Location = New System.Drawing.Point(378, 250)
+        Me.btn_pro_18.Location = New System.Drawing.Point(378, 238)
         Me.btn_pro_18.Name = "btn_pro_18"
-        Me.btn_pro_18.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_18.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_18.TabIndex = 77
         Me.btn_pro_18.UseVisualStyleBackColor = True
         'btn_pro_17
-        Me.btn_pro_17.Location = New System.Drawing.Point(258, 250)
+        Me.btn_pro_17.Location = New System.Drawing.Point(258, 238)
         Me.btn_pro_17.Name = "btn_pro_17"
-        Me.btn_pro_17.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_17.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_17.TabIndex = 78
         Me.btn_pro_17.UseVisualStyleBackColor = True
         'btn_pro_16
-        Me.btn_pro_16.Location = New System.Drawing.Point(138, 250)
+        Me.btn_pro_16.Location = New System.Drawing.Point(138, 238)
         Me.btn_pro_16.Name = "btn_pro_16"
-        Me.btn_pro_16.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_16.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_16.TabIndex = 79
         Me.btn_pro_16.UseVisualStyleBackColor = True
         'btn_pro_14
-        Me.btn_pro_14.Location = New System.Drawing.Point(498, 168)
+        Me.btn_pro_14.Location = New System.Drawing.Point(498, 160)
         Me.btn_pro_14.Name = "btn_pro_14"
-        Me.btn_pro_14.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_14.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_14.TabIndex = 80
         Me.btn_pro_14.UseVisualStyleBackColor = True
         'btn_pro_13
-        Me.btn_pro_13.Location = New System.Drawing.Point(378, 168)
+        Me.btn_pro_13.Location = New System.Drawing.Point(378, 160)
         Me.btn_pro_13.Name = "btn_pro_13"
-        Me.btn_pro_13.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_13.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_13.TabIndex = 81
         Me.btn_pro_13.UseVisualStyleBackColor = True
         'btn_pro_12
-        Me.btn_pro_12.Location = New System.Drawing.Point(258, 168)
+        Me.btn_pro_12.Location = New System.Drawing.Point(258, 160)
         Me.btn_pro_12.Name = "btn_pro_12"
-        Me.btn_pro_12.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_12.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_12.TabIndex = 82
         Me.btn_pro_12.UseVisualStyleBackColor = True
         'btn_pro_11
-        Me.btn_pro_11.Location = New System.Drawing.Point(138, 168)
+        Me.btn_pro_11.Location = New System.Drawing.Point(138, 160)
         Me.btn_pro_11.Name = "btn_pro_11"
-        Me.btn_pro_11.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_11.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_11.TabIndex = 83
         Me.btn_pro_11.UseVisualStyleBackColor = True
         'btn_pro_9
-        Me.btn_pro_9.Location = New System.Drawing.Point(498, 86)
+        Me.btn_pro_9.Location = New System.Drawing.Point(498, 82)
         Me.btn_pro_9.Name = "btn_pro_9"
-        Me.btn_pro_9.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_9.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_9.TabIndex = 84
         Me.btn_pro_9.UseVisualStyleBackColor = True
         'btn_pro_8
-        Me.btn_pro_8.Location = New System.Drawing.Point(378, 86)
+        Me.btn_pro_8.Location = New System.Drawing.Point(378, 82)
         Me.btn_pro_8.Name = "btn_pro_8"
-        Me.btn_pro_8.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_8.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_8.TabIndex = 85
         Me.btn_pro_8.UseVisualStyleBackColor = True
         'btn_pro_7
-        Me.btn_pro_7.Location = New System.Drawing.Point(258, 86)
+        Me.btn_pro_7.Location = New System.Drawing.Point(258, 82)
         Me.btn_pro_7.Name = "btn_pro_7"
-        Me.btn_pro_7.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_7.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_7.TabIndex = 86
         Me.btn_pro_7.UseVisualStyleBackColor = True
         'btn_pro_6
-        Me.btn_pro_6.Location = New System.Drawing.Point(138, 86)
+        Me.btn_pro_6.Location = New System.Drawing.Point(138, 82)
         Me.btn_pro_6.Name = "btn_pro_6"
-        Me.btn_pro_6.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_6.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_6.TabIndex = 87
         Me.btn_pro_6.UseVisualStyleBackColor = True
         'btn_pro_3
         Me.btn_pro_3.Location = New System.Drawing.Point(378, 4)
         Me.btn_pro_3.Name = "btn_pro_3"
-        Me.btn_pro_3.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_3.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_3.TabIndex = 88
         Me.btn_pro_3.UseVisualStyleBackColor = True
         'btn_pro_2
         Me.btn_pro_2.Location = New System.Drawing.Point(258, 4)
         Me.btn_pro_2.Name = "btn_pro_2"
-        Me.btn_pro_2.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_2.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_2.TabIndex = 89
         Me.btn_pro_2.UseVisualStyleBackColor = True
         'btn_pro_1
         Me.btn_pro_1.Location = New System.Drawing.Point(138, 4)
         Me.btn_pro_1.Name = "btn_pro_1"
-        Me.btn_pro_1.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_1.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_1.TabIndex = 90
         Me.btn_pro_1.UseVisualStyleBackColor = True
         'btn_cat_2
-        Me.btn_cat_2.Location = New System.Drawing.Point(4, 168)
+        Me.btn_cat_2.Location = New System.Drawing.Point(4, 164)
         Me.btn_cat_2.Name = "btn_cat_2"
-        Me.btn_cat_2.Size = New System.Drawing.Size(128, 64)
+        Me.btn_cat_2.Size = New System.Drawing.Size(128, 60)
         Me.btn_cat_2.TabIndex = 91
         Me.btn_cat_2.UseVisualStyleBackColor = True
         'btn_cat_6
-        Me.btn_cat_6.Location = New System.Drawing.Point(4, 440)
+        Me.btn_cat_6.Location = New System.Drawing.Point(4, 420)
         Me.btn_cat_6.Name = "btn_cat_6"
-        Me.btn_cat_6.Size = New System.Drawing.Size(128, 64)
+        Me.btn_cat_6.Size = New System.Drawing.Size(128, 60)
         Me.btn_cat_6.TabIndex = 92
         Me.btn_cat_6.UseVisualStyleBackColor = True
         'btn_cat_4
-        Me.btn_cat_4.Location = New System.Drawing.Point(4, 304)
+        Me.btn_cat_4.Location = New System.Drawing.Point(4, 292)
         Me.btn_cat_4.Name = "btn_cat_4"
-        Me.btn_cat_4.Size = New System.Drawing.Size(128, 64)
+        Me.btn_cat_4.Size = New System.Drawing.Size(128, 60)
         Me.btn_cat_4.TabIndex = 93
         Me.btn_cat_4.UseVisualStyleBackColor = True
         'btn_cat_5
-        Me.btn_cat_5.Location = New System.Drawing.Point(4, 372)
+        Me.btn_cat_5.Location = New System.Drawing.Point(4, 356)
         Me.btn_cat_5.Name = "btn_cat_5"
-        Me.btn_cat_5.Size = New System.Drawing.Size(128, 64)
+        Me.btn_cat_5.Size = New System.Drawing.Size(128, 60)
         Me.btn_cat_5.TabIndex = 94
         Me.btn_cat_5.UseVisualStyleBackColor = True
         'btn_cat_3
-        Me.btn_cat_3.Location = New System.Drawing.Point(4, 236)
+        Me.btn_cat_3.Location = New System.Drawing.Point(4, 228)
         Me.btn_cat_3.Name = "btn_cat_3"
-        Me.btn_cat_3.Size = New System.Drawing.Size(128, 64)
+        Me.btn_cat_3.Size = New System.Drawing.Size(128, 60)
         Me.btn_cat_3.TabIndex = 95
         Me.btn_cat_3.UseVisualStyleBackColor = True
         'btn_pro_4
         Me.btn_pro_4.Location = New System.Drawing.Point(498, 4)
         Me.btn_pro_4.Name = "btn_pro_4"
-        Me.btn_pro_4.Size = New System.Drawing.Size(116, 78)
+        Me.btn_pro_4.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_4.TabIndex = 96
         Me.btn_pro_4.UseVisualStyleBackColor = True
         'lblDesc
-        Me.lblDesc.Location = New System.Drawing.Point(744, 462)
+        Me.lblDesc.Location = New System.Drawing.Point(744, 432)
         Me.lblDesc.Name = "lblDesc"
         Me.lblDesc.Size = New System.Drawing.Size(592, 20)
         Me.lblDesc.TabIndex = 97
         Me.lblDesc.Text = "Description"
         'btnNoSale
-        Me.btnNoSale.Location = New System.Drawing.Point(1042, 614)
+        Me.btnNoSale.Location = New System.Drawing.Point(1042, 580)
         Me.btnNoSale.Name = "btnNoSale"
-        Me.btnNoSale.Size = New System.Drawing.Size(145, 60)
+        Me.btnNoSale.Size = New System.Drawing.Size(145, 58)
         Me.btnNoSale.TabIndex = 98
         Me.btnNoSale.Text = "No Sale"
         Me.btnNoSale.UseVisualStyleBackColor = True
         'btn_show_options
-        Me.btn_show_options.Location = New System.Drawing.Point(1191, 614)
+        Me.btn_show_options.Location = New System.Drawing.Point(1191, 580)
         Me.btn_show_options.Name = "btn_show_options"
-        Me.btn_show_options.Size = New System.Drawing.Size(145, 60)
+        Me.btn_show_options.Size = New System.Drawing.Size(145, 58)
         Me.btn_show_options.TabIndex = 99
         Me.btn_show_options.Text = "Options"
         Me.btn_show_options.UseVisualStyleBackColor = True
