@@ -382,22 +382,7 @@ Partial Class frmMain
         Me.btn_Dot_Discount = New System.Windows.Forms.Button()
         Me.btnOK_Discount = New System.Windows.Forms.Button()
         Me.btnCancel_Discount = New System.Windows.Forms.Button()
-        Me.presetDiscount2 = New System.Windows.Forms.Button()
-        Me.presetDiscount8 = New System.Windows.Forms.Button()
-        Me.presetDiscount7 = New System.Windows.Forms.Button()
-        Me.presetDiscount6 = New System.Windows.Forms.Button()
-        Me.presetDiscount12 = New System.Windows.Forms.Button()
-        Me.presetDiscount4 = New System.Windows.Forms.Button()
-        Me.presetDiscount1 = New System.Windows.Forms.Button()
-        Me.presetDiscount10 = New System.Windows.Forms.Button()
-        Me.presetDiscount9 = New System.Windows.Forms.Button()
-        Me.presetDiscount5 = New System.Windows.Forms.Button()
-        Me.presetDiscount11 = New System.Windows.Forms.Button()
-        Me.presetDiscount3 = New System.Windows.Forms.Button()
-        Me.btnCancelDiscountForTA = New System.Windows.Forms.Button()
         Me.btn3_Discount = New System.Windows.Forms.Button()
-        Me.presetDiscount21 = New System.Windows.Forms.Button()
-        Me.presetDiscount20 = New System.Windows.Forms.Button()
         Me.btn115_Discount = New System.Windows.Forms.Button()
         Me.xPanel_PayTakeaway = New System.Windows.Forms.Panel()
         Me.inner_PayTakeaway = New System.Windows.Forms.Panel()
@@ -547,6 +532,21 @@ Partial Class frmMain
         Me.t_name_DiscountNote = New System.Windows.Forms.TextBox()
         Me.lblInformation_DiscountNote = New System.Windows.Forms.Label()
         Me.btnApply_DiscountNote = New System.Windows.Forms.Button()
+        Me.presetDiscount2 = New System.Windows.Forms.Button()
+        Me.presetDiscount8 = New System.Windows.Forms.Button()
+        Me.presetDiscount7 = New System.Windows.Forms.Button()
+        Me.presetDiscount6 = New System.Windows.Forms.Button()
+        Me.presetDiscount12 = New System.Windows.Forms.Button()
+        Me.presetDiscount4 = New System.Windows.Forms.Button()
+        Me.presetDiscount1 = New System.Windows.Forms.Button()
+        Me.presetDiscount10 = New System.Windows.Forms.Button()
+        Me.presetDiscount9 = New System.Windows.Forms.Button()
+        Me.presetDiscount5 = New System.Windows.Forms.Button()
+        Me.presetDiscount11 = New System.Windows.Forms.Button()
+        Me.presetDiscount3 = New System.Windows.Forms.Button()
+        Me.btnCancelDiscountForTA = New System.Windows.Forms.Button()
+        Me.presetDiscount21 = New System.Windows.Forms.Button()
+        Me.presetDiscount20 = New System.Windows.Forms.Button()
         Me.xPanel_SelectUsual = New System.Windows.Forms.Panel()
         Me.inner_SelectUsual = New System.Windows.Forms.Panel()
         Me.btnCancelSelectUsual = New System.Windows.Forms.Button()
@@ -886,6 +886,12 @@ Partial Class frmMain
         Me.t_trialCode = New System.Windows.Forms.TextBox()
         Me.xPanel_Split = New System.Windows.Forms.Panel()
         Me.pnlHideSplit = New System.Windows.Forms.Panel()
+        Me.btnPartialPay = New System.Windows.Forms.Button()
+        Me.btnPartialPayVisa = New System.Windows.Forms.Button()
+        Me.btnPartialPayEftpos = New System.Windows.Forms.Button()
+        Me.btnPartialPayAmex = New System.Windows.Forms.Button()
+        Me.btnPartialPayMastercard = New System.Windows.Forms.Button()
+        Me.Label71 = New System.Windows.Forms.Label()
         Me.btnBill_4 = New System.Windows.Forms.Button()
         Me.btnBill_3 = New System.Windows.Forms.Button()
         Me.btnBill_2 = New System.Windows.Forms.Button()
@@ -1131,12 +1137,6 @@ Partial Class frmMain
         Me.btnClocks_clear = New System.Windows.Forms.Button()
         Me.xPanel_PayTable = New System.Windows.Forms.Panel()
         Me.panelToHidePayTable = New System.Windows.Forms.Panel()
-        Me.btnPartialPay = New System.Windows.Forms.Button()
-        Me.btnPartialPayVisa = New System.Windows.Forms.Button()
-        Me.btnPartialPayEftpos = New System.Windows.Forms.Button()
-        Me.btnPartialPayAmex = New System.Windows.Forms.Button()
-        Me.btnPartialPayMastercard = New System.Windows.Forms.Button()
-        Me.Label71 = New System.Windows.Forms.Label()
         Me.btn2Dollars_2 = New System.Windows.Forms.PictureBox()
         Me.btn1Dollars_2 = New System.Windows.Forms.PictureBox()
         Me.btn50Cents_2 = New System.Windows.Forms.PictureBox()
@@ -2251,19 +2251,16 @@ Partial Class frmMain
         Me.Label3_delivery.Name = "Label3_delivery"
         Me.Label3_delivery.Size = New System.Drawing.Size(120, 24)
         Me.Label3_delivery.TabIndex = 45
-        Me.Label3_delivery.Text = "Rego:"
         'Label2_delivery
         Me.Label2_delivery.Location = New System.Drawing.Point(392, 8)
         Me.Label2_delivery.Name = "Label2_delivery"
         Me.Label2_delivery.Size = New System.Drawing.Size(120, 24)
         Me.Label2_delivery.TabIndex = 46
-        Me.Label2_delivery.Text = "Make/M:"
         'rd3_delivery
         Me.rd3_delivery.Location = New System.Drawing.Point(256, 364)
         Me.rd3_delivery.Name = "rd3_delivery"
         Me.rd3_delivery.Size = New System.Drawing.Size(120, 26)
         Me.rd3_delivery.TabIndex = 47
-        Me.rd3_delivery.Text = "Car Wash"
         Me.rd3_delivery.UseVisualStyleBackColor = True
         'rd2_delivery
         Me.rd2_delivery.Location = New System.Drawing.Point(132, 364)
@@ -2297,9 +2294,8 @@ Partial Class frmMain
         'lbl1_delivery
         Me.lbl1_delivery.Location = New System.Drawing.Point(520, 8)
         Me.lbl1_delivery.Name = "lbl1_delivery"
-        Me.lbl1_delivery.Size = New System.Drawing.Size(122, 24)
+        Me.lbl1_delivery.Size = New System.Drawing.Size(120, 24)
         Me.lbl1_delivery.TabIndex = 53
-        Me.lbl1_delivery.Text = "Customer Name:"
         'delivery_Button43
         Me.delivery_Button43.Location = New System.Drawing.Point(616, 304)
         Me.delivery_Button43.Name = "delivery_Button43"
@@ -3294,7 +3290,6 @@ Partial Class frmMain
         Me.lblStatic_Misc.Name = "lblStatic_Misc"
         Me.lblStatic_Misc.Size = New System.Drawing.Size(120, 24)
         Me.lblStatic_Misc.TabIndex = 0
-        Me.lblStatic_Misc.Text = "Static"
         'btn_00_Misc
         Me.btn_00_Misc.Location = New System.Drawing.Point(264, 230)
         Me.btn_00_Misc.Name = "btn_00_Misc"
@@ -3453,7 +3448,6 @@ Partial Class frmMain
         Me.lbl_inv_1_PrinterPreview.Name = "lbl_inv_1_PrinterPreview"
         Me.lbl_inv_1_PrinterPreview.Size = New System.Drawing.Size(130, 40)
         Me.lbl_inv_1_PrinterPreview.TabIndex = 1
-        Me.lbl_inv_1_PrinterPreview.Text = "N/A"
         'lbl_1_PrinterPreview
         Me.lbl_1_PrinterPreview.Location = New System.Drawing.Point(8, 8)
         Me.lbl_1_PrinterPreview.Name = "lbl_1_PrinterPreview"
@@ -3502,7 +3496,6 @@ Partial Class frmMain
         Me.lbl_inv_2_PrinterPreview.Name = "lbl_inv_2_PrinterPreview"
         Me.lbl_inv_2_PrinterPreview.Size = New System.Drawing.Size(130, 40)
         Me.lbl_inv_2_PrinterPreview.TabIndex = 10
-        Me.lbl_inv_2_PrinterPreview.Text = "N/A"
         'lbl_2_PrinterPreview
         Me.lbl_2_PrinterPreview.Location = New System.Drawing.Point(8, 60)
         Me.lbl_2_PrinterPreview.Name = "lbl_2_PrinterPreview"
@@ -3544,7 +3537,6 @@ Partial Class frmMain
         Me.lbl_inv_3_PrinterPreview.Name = "lbl_inv_3_PrinterPreview"
         Me.lbl_inv_3_PrinterPreview.Size = New System.Drawing.Size(130, 40)
         Me.lbl_inv_3_PrinterPreview.TabIndex = 18
-        Me.lbl_inv_3_PrinterPreview.Text = "N/A"
         'lbl_3_PrinterPreview
         Me.lbl_3_PrinterPreview.Location = New System.Drawing.Point(8, 112)
         Me.lbl_3_PrinterPreview.Name = "lbl_3_PrinterPreview"
@@ -3586,7 +3578,6 @@ Partial Class frmMain
         Me.lbl_inv_4_PrinterPreview.Name = "lbl_inv_4_PrinterPreview"
         Me.lbl_inv_4_PrinterPreview.Size = New System.Drawing.Size(130, 40)
         Me.lbl_inv_4_PrinterPreview.TabIndex = 26
-        Me.lbl_inv_4_PrinterPreview.Text = "N/A"
         'lbl_4_PrinterPreview
         Me.lbl_4_PrinterPreview.Location = New System.Drawing.Point(8, 164)
         Me.lbl_4_PrinterPreview.Name = "lbl_4_PrinterPreview"
@@ -3704,22 +3695,7 @@ Partial Class frmMain
         Me.inner_Discount.Controls.Add(Me.btn_Dot_Discount)
         Me.inner_Discount.Controls.Add(Me.btnOK_Discount)
         Me.inner_Discount.Controls.Add(Me.btnCancel_Discount)
-        Me.inner_Discount.Controls.Add(Me.presetDiscount2)
-        Me.inner_Discount.Controls.Add(Me.presetDiscount8)
-        Me.inner_Discount.Controls.Add(Me.presetDiscount7)
-        Me.inner_Discount.Controls.Add(Me.presetDiscount6)
-        Me.inner_Discount.Controls.Add(Me.presetDiscount12)
-        Me.inner_Discount.Controls.Add(Me.presetDiscount4)
-        Me.inner_Discount.Controls.Add(Me.presetDiscount1)
-        Me.inner_Discount.Controls.Add(Me.presetDiscount10)
-        Me.inner_Discount.Controls.Add(Me.presetDiscount9)
-        Me.inner_Discount.Controls.Add(Me.presetDiscount5)
-        Me.inner_Discount.Controls.Add(Me.presetDiscount11)
-        Me.inner_Discount.Controls.Add(Me.presetDiscount3)
-        Me.inner_Discount.Controls.Add(Me.btnCancelDiscountForTA)
         Me.inner_Discount.Controls.Add(Me.btn3_Discount)
-        Me.inner_Discount.Controls.Add(Me.presetDiscount21)
-        Me.inner_Discount.Controls.Add(Me.presetDiscount20)
         Me.inner_Discount.Controls.Add(Me.btn115_Discount)
         Me.inner_Discount.Location = New System.Drawing.Point(0, 0)
         Me.inner_Discount.Name = "inner_Discount"
@@ -3905,123 +3881,18 @@ Partial Class frmMain
         Me.btnCancel_Discount.TabIndex = 25
         Me.btnCancel_Discount.Text = "Cancel"
         Me.btnCancel_Discount.UseVisualStyleBackColor = True
-        'presetDiscount2
-        Me.presetDiscount2.Location = New System.Drawing.Point(380, 240)
-        Me.presetDiscount2.Name = "presetDiscount2"
-        Me.presetDiscount2.Size = New System.Drawing.Size(106, 50)
-        Me.presetDiscount2.TabIndex = 26
-        Me.presetDiscount2.Text = "Preset Discount 2"
-        Me.presetDiscount2.UseVisualStyleBackColor = True
-        'presetDiscount8
-        Me.presetDiscount8.Location = New System.Drawing.Point(490, 294)
-        Me.presetDiscount8.Name = "presetDiscount8"
-        Me.presetDiscount8.Size = New System.Drawing.Size(106, 50)
-        Me.presetDiscount8.TabIndex = 27
-        Me.presetDiscount8.Text = "Preset Discount 8"
-        Me.presetDiscount8.UseVisualStyleBackColor = True
-        'presetDiscount7
-        Me.presetDiscount7.Location = New System.Drawing.Point(380, 294)
-        Me.presetDiscount7.Name = "presetDiscount7"
-        Me.presetDiscount7.Size = New System.Drawing.Size(106, 50)
-        Me.presetDiscount7.TabIndex = 28
-        Me.presetDiscount7.Text = "Preset Discount 7"
-        Me.presetDiscount7.UseVisualStyleBackColor = True
-        'presetDiscount6
-        Me.presetDiscount6.Location = New System.Drawing.Point(270, 294)
-        Me.presetDiscount6.Name = "presetDiscount6"
-        Me.presetDiscount6.Size = New System.Drawing.Size(106, 50)
-        Me.presetDiscount6.TabIndex = 29
-        Me.presetDiscount6.Text = "Preset Discount 6"
-        Me.presetDiscount6.UseVisualStyleBackColor = True
-        'presetDiscount12
-        Me.presetDiscount12.Location = New System.Drawing.Point(380, 348)
-        Me.presetDiscount12.Name = "presetDiscount12"
-        Me.presetDiscount12.Size = New System.Drawing.Size(106, 50)
-        Me.presetDiscount12.TabIndex = 30
-        Me.presetDiscount12.Text = "Preset Discount 12"
-        Me.presetDiscount12.UseVisualStyleBackColor = True
-        'presetDiscount4
-        Me.presetDiscount4.Location = New System.Drawing.Point(600, 240)
-        Me.presetDiscount4.Name = "presetDiscount4"
-        Me.presetDiscount4.Size = New System.Drawing.Size(106, 50)
-        Me.presetDiscount4.TabIndex = 31
-        Me.presetDiscount4.Text = "Preset Discount 4"
-        Me.presetDiscount4.UseVisualStyleBackColor = True
-        'presetDiscount1
-        Me.presetDiscount1.Location = New System.Drawing.Point(270, 240)
-        Me.presetDiscount1.Name = "presetDiscount1"
-        Me.presetDiscount1.Size = New System.Drawing.Size(106, 50)
-        Me.presetDiscount1.TabIndex = 32
-        Me.presetDiscount1.Text = "Preset Discount 1"
-        Me.presetDiscount1.UseVisualStyleBackColor = True
-        'presetDiscount10
-        Me.presetDiscount10.Location = New System.Drawing.Point(710, 294)
-        Me.presetDiscount10.Name = "presetDiscount10"
-        Me.presetDiscount10.Size = New System.Drawing.Size(106, 50)
-        Me.presetDiscount10.TabIndex = 33
-        Me.presetDiscount10.Text = "Preset Discount 10"
-        Me.presetDiscount10.UseVisualStyleBackColor = True
-        'presetDiscount9
-        Me.presetDiscount9.Location = New System.Drawing.Point(600, 294)
-        Me.presetDiscount9.Name = "presetDiscount9"
-        Me.presetDiscount9.Size = New System.Drawing.Size(106, 50)
-        Me.presetDiscount9.TabIndex = 34
-        Me.presetDiscount9.Text = "Preset Discount 9"
-        Me.presetDiscount9.UseVisualStyleBackColor = True
-        'presetDiscount5
-        Me.presetDiscount5.Location = New System.Drawing.Point(710, 240)
-        Me.presetDiscount5.Name = "presetDiscount5"
-        Me.presetDiscount5.Size = New System.Drawing.Size(106, 50)
-        Me.presetDiscount5.TabIndex = 35
-        Me.presetDiscount5.Text = "Preset Discount 5"
-        Me.presetDiscount5.UseVisualStyleBackColor = True
-        'presetDiscount11
-        Me.presetDiscount11.Location = New System.Drawing.Point(270, 348)
-        Me.presetDiscount11.Name = "presetDiscount11"
-        Me.presetDiscount11.Size = New System.Drawing.Size(106, 50)
-        Me.presetDiscount11.TabIndex = 36
-        Me.presetDiscount11.Text = "Preset Discount 11"
-        Me.presetDiscount11.UseVisualStyleBackColor = True
-        'presetDiscount3
-        Me.presetDiscount3.Location = New System.Drawing.Point(490, 240)
-        Me.presetDiscount3.Name = "presetDiscount3"
-        Me.presetDiscount3.Size = New System.Drawing.Size(106, 50)
-        Me.presetDiscount3.TabIndex = 37
-        Me.presetDiscount3.Text = "Preset Discount 3"
-        Me.presetDiscount3.UseVisualStyleBackColor = True
-        'btnCancelDiscountForTA
-        Me.btnCancelDiscountForTA.Location = New System.Drawing.Point(416, 580)
-        Me.btnCancelDiscountForTA.Name = "btnCancelDiscountForTA"
-        Me.btnCancelDiscountForTA.Size = New System.Drawing.Size(200, 60)
-        Me.btnCancelDiscountForTA.TabIndex = 38
-        Me.btnCancelDiscountForTA.Text = "Cancel Discount For TA"
-        Me.btnCancelDiscountForTA.UseVisualStyleBackColor = True
         'btn3_Discount
         Me.btn3_Discount.Location = New System.Drawing.Point(374, 44)
         Me.btn3_Discount.Name = "btn3_Discount"
         Me.btn3_Discount.Size = New System.Drawing.Size(100, 60)
-        Me.btn3_Discount.TabIndex = 39
+        Me.btn3_Discount.TabIndex = 26
         Me.btn3_Discount.Text = "3%"
         Me.btn3_Discount.UseVisualStyleBackColor = True
-        'presetDiscount21
-        Me.presetDiscount21.Location = New System.Drawing.Point(600, 348)
-        Me.presetDiscount21.Name = "presetDiscount21"
-        Me.presetDiscount21.Size = New System.Drawing.Size(106, 50)
-        Me.presetDiscount21.TabIndex = 40
-        Me.presetDiscount21.Text = "Preset Discount 21"
-        Me.presetDiscount21.UseVisualStyleBackColor = True
-        'presetDiscount20
-        Me.presetDiscount20.Location = New System.Drawing.Point(490, 348)
-        Me.presetDiscount20.Name = "presetDiscount20"
-        Me.presetDiscount20.Size = New System.Drawing.Size(106, 50)
-        Me.presetDiscount20.TabIndex = 41
-        Me.presetDiscount20.Text = "Preset Discount 20"
-        Me.presetDiscount20.UseVisualStyleBackColor = True
         'btn115_Discount
         Me.btn115_Discount.Location = New System.Drawing.Point(582, 172)
         Me.btn115_Discount.Name = "btn115_Discount"
         Me.btn115_Discount.Size = New System.Drawing.Size(100, 60)
-        Me.btn115_Discount.TabIndex = 42
+        Me.btn115_Discount.TabIndex = 27
         Me.btn115_Discount.Text = "1.5%"
         Me.btn115_Discount.UseVisualStyleBackColor = True
         'xPanel_PayTakeaway
@@ -4244,7 +4115,7 @@ Partial Class frmMain
         Me.inner_Information.Size = New System.Drawing.Size(830, 660)
         Me.inner_Information.TabIndex = 0
         'btnCloseInformation
-        Me.btnCloseInformation.Location = New System.Drawing.Point(410, 8)
+        Me.btnCloseInformation.Location = New System.Drawing.Point(136, 8)
         Me.btnCloseInformation.Name = "btnCloseInformation"
         Me.btnCloseInformation.Size = New System.Drawing.Size(177, 54)
         Me.btnCloseInformation.TabIndex = 0
@@ -4253,11 +4124,10 @@ Partial Class frmMain
         'lblInformation
         Me.lblInformation.Location = New System.Drawing.Point(8, 8)
         Me.lblInformation.Name = "lblInformation"
-        Me.lblInformation.Size = New System.Drawing.Size(394, 24)
+        Me.lblInformation.Size = New System.Drawing.Size(120, 24)
         Me.lblInformation.TabIndex = 1
-        Me.lblInformation.Text = "Minimum order for deliveries at Brivovia is $26!"
         'btnOkInformation
-        Me.btnOkInformation.Location = New System.Drawing.Point(595, 8)
+        Me.btnOkInformation.Location = New System.Drawing.Point(321, 8)
         Me.btnOkInformation.Name = "btnOkInformation"
         Me.btnOkInformation.Size = New System.Drawing.Size(150, 54)
         Me.btnOkInformation.TabIndex = 2
@@ -4311,7 +4181,7 @@ Partial Class frmMain
         Me.btnFree_CustomPizza.Name = "btnFree_CustomPizza"
         Me.btnFree_CustomPizza.Size = New System.Drawing.Size(100, 54)
         Me.btnFree_CustomPizza.TabIndex = 1
-        Me.btnFree_CustomPizza.Text = "Free"
+        Me.btnFree_CustomPizza.Text = "0"
         Me.btnFree_CustomPizza.UseVisualStyleBackColor = True
         'lblTotal_CustomPizza
         Me.lblTotal_CustomPizza.Location = New System.Drawing.Point(520, 8)
@@ -4323,13 +4193,11 @@ Partial Class frmMain
         Me.lblHalf_CustomPizza.Name = "lblHalf_CustomPizza"
         Me.lblHalf_CustomPizza.Size = New System.Drawing.Size(120, 24)
         Me.lblHalf_CustomPizza.TabIndex = 3
-        Me.lblHalf_CustomPizza.Text = "0"
         'lblOriginal_CustomPizza
         Me.lblOriginal_CustomPizza.Location = New System.Drawing.Point(264, 8)
         Me.lblOriginal_CustomPizza.Name = "lblOriginal_CustomPizza"
         Me.lblOriginal_CustomPizza.Size = New System.Drawing.Size(120, 24)
         Me.lblOriginal_CustomPizza.TabIndex = 4
-        Me.lblOriginal_CustomPizza.Text = "0"
         't_picture_CustomPizza
         Me.t_picture_CustomPizza.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.t_picture_CustomPizza.Location = New System.Drawing.Point(612, 42)
@@ -4346,7 +4214,6 @@ Partial Class frmMain
         Me.lblExtraCharges_CustomPizza.Name = "lblExtraCharges_CustomPizza"
         Me.lblExtraCharges_CustomPizza.Size = New System.Drawing.Size(120, 24)
         Me.lblExtraCharges_CustomPizza.TabIndex = 7
-        Me.lblExtraCharges_CustomPizza.Text = "0"
         'Panel1_CustomPizza
         Me.Panel1_CustomPizza.Location = New System.Drawing.Point(116, 198)
         Me.Panel1_CustomPizza.Name = "Panel1_CustomPizza"
@@ -5042,6 +4909,21 @@ Partial Class frmMain
         Me.inner_DiscoutNote.Controls.Add(Me.t_name_DiscountNote)
         Me.inner_DiscoutNote.Controls.Add(Me.lblInformation_DiscountNote)
         Me.inner_DiscoutNote.Controls.Add(Me.btnApply_DiscountNote)
+        Me.inner_DiscoutNote.Controls.Add(Me.presetDiscount2)
+        Me.inner_DiscoutNote.Controls.Add(Me.presetDiscount8)
+        Me.inner_DiscoutNote.Controls.Add(Me.presetDiscount7)
+        Me.inner_DiscoutNote.Controls.Add(Me.presetDiscount6)
+        Me.inner_DiscoutNote.Controls.Add(Me.presetDiscount12)
+        Me.inner_DiscoutNote.Controls.Add(Me.presetDiscount4)
+        Me.inner_DiscoutNote.Controls.Add(Me.presetDiscount1)
+        Me.inner_DiscoutNote.Controls.Add(Me.presetDiscount10)
+        Me.inner_DiscoutNote.Controls.Add(Me.presetDiscount9)
+        Me.inner_DiscoutNote.Controls.Add(Me.presetDiscount5)
+        Me.inner_DiscoutNote.Controls.Add(Me.presetDiscount11)
+        Me.inner_DiscoutNote.Controls.Add(Me.presetDiscount3)
+        Me.inner_DiscoutNote.Controls.Add(Me.btnCancelDiscountForTA)
+        Me.inner_DiscoutNote.Controls.Add(Me.presetDiscount21)
+        Me.inner_DiscoutNote.Controls.Add(Me.presetDiscount20)
         Me.inner_DiscoutNote.Location = New System.Drawing.Point(0, 0)
         Me.inner_DiscoutNote.Name = "inner_DiscoutNote"
         Me.inner_DiscoutNote.Size = New System.Drawing.Size(830, 660)
@@ -5063,6 +4945,111 @@ Partial Class frmMain
         Me.btnApply_DiscountNote.TabIndex = 2
         Me.btnApply_DiscountNote.Text = "Apply"
         Me.btnApply_DiscountNote.UseVisualStyleBackColor = True
+        'presetDiscount2
+        Me.presetDiscount2.Location = New System.Drawing.Point(122, 70)
+        Me.presetDiscount2.Name = "presetDiscount2"
+        Me.presetDiscount2.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount2.TabIndex = 3
+        Me.presetDiscount2.Text = "Weekly Specials"
+        Me.presetDiscount2.UseVisualStyleBackColor = True
+        'presetDiscount8
+        Me.presetDiscount8.Location = New System.Drawing.Point(350, 134)
+        Me.presetDiscount8.Name = "presetDiscount8"
+        Me.presetDiscount8.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount8.TabIndex = 4
+        Me.presetDiscount8.Text = "Loyalty"
+        Me.presetDiscount8.UseVisualStyleBackColor = True
+        'presetDiscount7
+        Me.presetDiscount7.Location = New System.Drawing.Point(236, 134)
+        Me.presetDiscount7.Name = "presetDiscount7"
+        Me.presetDiscount7.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount7.TabIndex = 5
+        Me.presetDiscount7.Text = "Owner Discount"
+        Me.presetDiscount7.UseVisualStyleBackColor = True
+        'presetDiscount6
+        Me.presetDiscount6.Location = New System.Drawing.Point(122, 134)
+        Me.presetDiscount6.Name = "presetDiscount6"
+        Me.presetDiscount6.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount6.TabIndex = 6
+        Me.presetDiscount6.Text = "Business Partner"
+        Me.presetDiscount6.UseVisualStyleBackColor = True
+        'presetDiscount12
+        Me.presetDiscount12.Location = New System.Drawing.Point(350, 198)
+        Me.presetDiscount12.Name = "presetDiscount12"
+        Me.presetDiscount12.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount12.TabIndex = 7
+        Me.presetDiscount12.Text = "Other"
+        Me.presetDiscount12.UseVisualStyleBackColor = True
+        'presetDiscount4
+        Me.presetDiscount4.Location = New System.Drawing.Point(350, 70)
+        Me.presetDiscount4.Name = "presetDiscount4"
+        Me.presetDiscount4.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount4.TabIndex = 8
+        Me.presetDiscount4.Text = "Family Discount"
+        Me.presetDiscount4.UseVisualStyleBackColor = True
+        'presetDiscount1
+        Me.presetDiscount1.Location = New System.Drawing.Point(8, 70)
+        Me.presetDiscount1.Name = "presetDiscount1"
+        Me.presetDiscount1.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount1.TabIndex = 9
+        Me.presetDiscount1.Text = "Staff Discount"
+        Me.presetDiscount1.UseVisualStyleBackColor = True
+        'presetDiscount10
+        Me.presetDiscount10.Location = New System.Drawing.Point(122, 198)
+        Me.presetDiscount10.Name = "presetDiscount10"
+        Me.presetDiscount10.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount10.TabIndex = 10
+        Me.presetDiscount10.Text = "Misc2"
+        Me.presetDiscount10.UseVisualStyleBackColor = True
+        'presetDiscount9
+        Me.presetDiscount9.Location = New System.Drawing.Point(8, 198)
+        Me.presetDiscount9.Name = "presetDiscount9"
+        Me.presetDiscount9.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount9.TabIndex = 11
+        Me.presetDiscount9.Text = "Misc1"
+        Me.presetDiscount9.UseVisualStyleBackColor = True
+        'presetDiscount5
+        Me.presetDiscount5.Location = New System.Drawing.Point(8, 134)
+        Me.presetDiscount5.Name = "presetDiscount5"
+        Me.presetDiscount5.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount5.TabIndex = 12
+        Me.presetDiscount5.Text = "Promotion"
+        Me.presetDiscount5.UseVisualStyleBackColor = True
+        'presetDiscount11
+        Me.presetDiscount11.Location = New System.Drawing.Point(236, 198)
+        Me.presetDiscount11.Name = "presetDiscount11"
+        Me.presetDiscount11.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount11.TabIndex = 13
+        Me.presetDiscount11.Text = "Friends"
+        Me.presetDiscount11.UseVisualStyleBackColor = True
+        'presetDiscount3
+        Me.presetDiscount3.Location = New System.Drawing.Point(236, 70)
+        Me.presetDiscount3.Name = "presetDiscount3"
+        Me.presetDiscount3.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount3.TabIndex = 14
+        Me.presetDiscount3.Text = "Note sure, was accidental"
+        Me.presetDiscount3.UseVisualStyleBackColor = True
+        'btnCancelDiscountForTA
+        Me.btnCancelDiscountForTA.Location = New System.Drawing.Point(468, 70)
+        Me.btnCancelDiscountForTA.Name = "btnCancelDiscountForTA"
+        Me.btnCancelDiscountForTA.Size = New System.Drawing.Size(222, 54)
+        Me.btnCancelDiscountForTA.TabIndex = 15
+        Me.btnCancelDiscountForTA.Text = "Cancel Discount For TA"
+        Me.btnCancelDiscountForTA.UseVisualStyleBackColor = True
+        'presetDiscount21
+        Me.presetDiscount21.Location = New System.Drawing.Point(122, 262)
+        Me.presetDiscount21.Name = "presetDiscount21"
+        Me.presetDiscount21.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount21.TabIndex = 16
+        Me.presetDiscount21.Text = "East Club Discount 35%"
+        Me.presetDiscount21.UseVisualStyleBackColor = True
+        'presetDiscount20
+        Me.presetDiscount20.Location = New System.Drawing.Point(8, 262)
+        Me.presetDiscount20.Name = "presetDiscount20"
+        Me.presetDiscount20.Size = New System.Drawing.Size(110, 60)
+        Me.presetDiscount20.TabIndex = 17
+        Me.presetDiscount20.Text = "East Club Discount 30%"
+        Me.presetDiscount20.UseVisualStyleBackColor = True
         'xPanel_SelectUsual
         Me.xPanel_SelectUsual.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.xPanel_SelectUsual.Controls.Add(Me.inner_SelectUsual)
@@ -5421,9 +5408,9 @@ Partial Class frmMain
         'btnCloseiTakeOut
         Me.btnCloseiTakeOut.Location = New System.Drawing.Point(548, 416)
         Me.btnCloseiTakeOut.Name = "btnCloseiTakeOut"
-        Me.btnCloseiTakeOut.Size = New System.Drawing.Size(159, 54)
+        Me.btnCloseiTakeOut.Size = New System.Drawing.Size(100, 54)
         Me.btnCloseiTakeOut.TabIndex = 43
-        Me.btnCloseiTakeOut.Text = "Closei Take Out"
+        Me.btnCloseiTakeOut.Text = "Close"
         Me.btnCloseiTakeOut.UseVisualStyleBackColor = True
         'btnPrint_4_OnlineLogs
         Me.btnPrint_4_OnlineLogs.Location = New System.Drawing.Point(122, 368)
@@ -5532,42 +5519,42 @@ Partial Class frmMain
         Me.btn_Sep_6.Name = "btn_Sep_6"
         Me.btn_Sep_6.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_6.TabIndex = 1
-        Me.btn_Sep_6.Text = "Sep 6"
+        Me.btn_Sep_6.Text = "6"
         Me.btn_Sep_6.UseVisualStyleBackColor = True
         'btn_Sep_1
         Me.btn_Sep_1.Location = New System.Drawing.Point(116, 8)
         Me.btn_Sep_1.Name = "btn_Sep_1"
         Me.btn_Sep_1.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_1.TabIndex = 2
-        Me.btn_Sep_1.Text = "Sep 1"
+        Me.btn_Sep_1.Text = "1"
         Me.btn_Sep_1.UseVisualStyleBackColor = True
         'btn_Sep_5
         Me.btn_Sep_5.Location = New System.Drawing.Point(572, 8)
         Me.btn_Sep_5.Name = "btn_Sep_5"
         Me.btn_Sep_5.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_5.TabIndex = 3
-        Me.btn_Sep_5.Text = "Sep 5"
+        Me.btn_Sep_5.Text = "5"
         Me.btn_Sep_5.UseVisualStyleBackColor = True
         'btn_Sep_4
         Me.btn_Sep_4.Location = New System.Drawing.Point(458, 8)
         Me.btn_Sep_4.Name = "btn_Sep_4"
         Me.btn_Sep_4.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_4.TabIndex = 4
-        Me.btn_Sep_4.Text = "Sep 4"
+        Me.btn_Sep_4.Text = "4"
         Me.btn_Sep_4.UseVisualStyleBackColor = True
         'btn_Sep_3
         Me.btn_Sep_3.Location = New System.Drawing.Point(344, 8)
         Me.btn_Sep_3.Name = "btn_Sep_3"
         Me.btn_Sep_3.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_3.TabIndex = 5
-        Me.btn_Sep_3.Text = "Sep 3"
+        Me.btn_Sep_3.Text = "3"
         Me.btn_Sep_3.UseVisualStyleBackColor = True
         'btn_Sep_2
         Me.btn_Sep_2.Location = New System.Drawing.Point(230, 8)
         Me.btn_Sep_2.Name = "btn_Sep_2"
         Me.btn_Sep_2.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_2.TabIndex = 6
-        Me.btn_Sep_2.Text = "Sep 2"
+        Me.btn_Sep_2.Text = "2"
         Me.btn_Sep_2.UseVisualStyleBackColor = True
         'xPanel_PayiTakeOut
         Me.xPanel_PayiTakeOut.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
@@ -6313,93 +6300,91 @@ Partial Class frmMain
         Me.btnCancelInviteSMS.Text = "Cancel Invite SMS"
         Me.btnCancelInviteSMS.UseVisualStyleBackColor = True
         'btn_Invite_Clear
-        Me.btn_Invite_Clear.Location = New System.Drawing.Point(616, 8)
+        Me.btn_Invite_Clear.Location = New System.Drawing.Point(102, 292)
         Me.btn_Invite_Clear.Name = "btn_Invite_Clear"
-        Me.btn_Invite_Clear.Size = New System.Drawing.Size(132, 54)
+        Me.btn_Invite_Clear.Size = New System.Drawing.Size(90, 70)
         Me.btn_Invite_Clear.TabIndex = 2
-        Me.btn_Invite_Clear.Text = "Invite Clear"
+        Me.btn_Invite_Clear.Text = "Clear"
         Me.btn_Invite_Clear.UseVisualStyleBackColor = True
         'lblInviteError
         Me.lblInviteError.Location = New System.Drawing.Point(8, 8)
         Me.lblInviteError.Name = "lblInviteError"
         Me.lblInviteError.Size = New System.Drawing.Size(120, 24)
         Me.lblInviteError.TabIndex = 3
-        Me.lblInviteError.Text = "Invite Error"
         'lblInviteNumber
         Me.lblInviteNumber.Location = New System.Drawing.Point(136, 8)
         Me.lblInviteNumber.Name = "lblInviteNumber"
         Me.lblInviteNumber.Size = New System.Drawing.Size(120, 24)
         Me.lblInviteNumber.TabIndex = 4
-        Me.lblInviteNumber.Text = "Invite Number"
         'btn_Invite_7
-        Me.btn_Invite_7.Location = New System.Drawing.Point(350, 134)
+        Me.btn_Invite_7.Location = New System.Drawing.Point(8, 70)
         Me.btn_Invite_7.Name = "btn_Invite_7"
-        Me.btn_Invite_7.Size = New System.Drawing.Size(110, 60)
+        Me.btn_Invite_7.Size = New System.Drawing.Size(90, 70)
         Me.btn_Invite_7.TabIndex = 5
-        Me.btn_Invite_7.Text = "Invite 7"
+        Me.btn_Invite_7.Text = "7"
         Me.btn_Invite_7.UseVisualStyleBackColor = True
         'btn_Invite_8
-        Me.btn_Invite_8.Location = New System.Drawing.Point(8, 198)
+        Me.btn_Invite_8.Location = New System.Drawing.Point(102, 70)
         Me.btn_Invite_8.Name = "btn_Invite_8"
-        Me.btn_Invite_8.Size = New System.Drawing.Size(110, 60)
+        Me.btn_Invite_8.Size = New System.Drawing.Size(90, 70)
         Me.btn_Invite_8.TabIndex = 6
-        Me.btn_Invite_8.Text = "Invite 8"
+        Me.btn_Invite_8.Text = "8"
         Me.btn_Invite_8.UseVisualStyleBackColor = True
         'btn_Invite_9
-        Me.btn_Invite_9.Location = New System.Drawing.Point(122, 198)
+        Me.btn_Invite_9.Location = New System.Drawing.Point(196, 70)
         Me.btn_Invite_9.Name = "btn_Invite_9"
-        Me.btn_Invite_9.Size = New System.Drawing.Size(110, 60)
+        Me.btn_Invite_9.Size = New System.Drawing.Size(90, 70)
         Me.btn_Invite_9.TabIndex = 7
-        Me.btn_Invite_9.Text = "Invite 9"
+        Me.btn_Invite_9.Text = "9"
         Me.btn_Invite_9.UseVisualStyleBackColor = True
         'btn_Invite_4
-        Me.btn_Invite_4.Location = New System.Drawing.Point(8, 134)
+        Me.btn_Invite_4.Location = New System.Drawing.Point(8, 144)
         Me.btn_Invite_4.Name = "btn_Invite_4"
-        Me.btn_Invite_4.Size = New System.Drawing.Size(110, 60)
+        Me.btn_Invite_4.Size = New System.Drawing.Size(90, 70)
         Me.btn_Invite_4.TabIndex = 8
-        Me.btn_Invite_4.Text = "Invite 4"
+        Me.btn_Invite_4.Text = "4"
         Me.btn_Invite_4.UseVisualStyleBackColor = True
         'btn_Invite_5
-        Me.btn_Invite_5.Location = New System.Drawing.Point(122, 134)
+        Me.btn_Invite_5.Location = New System.Drawing.Point(102, 144)
         Me.btn_Invite_5.Name = "btn_Invite_5"
-        Me.btn_Invite_5.Size = New System.Drawing.Size(110, 60)
+        Me.btn_Invite_5.Size = New System.Drawing.Size(90, 70)
         Me.btn_Invite_5.TabIndex = 9
-        Me.btn_Invite_5.Text = "Invite 5"
+        Me.btn_Invite_5.Text = "5"
         Me.btn_Invite_5.UseVisualStyleBackColor = True
         'btn_Invite_6
-        Me.btn_Invite_6.Location = New System.Drawing.Point(236, 134)
+        Me.btn_Invite_6.Location = New System.Drawing.Point(196, 144)
         Me.btn_Invite_6.Name = "btn_Invite_6"
-        Me.btn_Invite_6.Size = New System.Drawing.Size(110, 60)
+        Me.btn_Invite_6.Size = New System.Drawing.Size(90, 70)
         Me.btn_Invite_6.TabIndex = 10
-        Me.btn_Invite_6.Text = "Invite 6"
+        Me.btn_Invite_6.Text = "6"
         Me.btn_Invite_6.UseVisualStyleBackColor = True
         'btn_Invite_1
-        Me.btn_Invite_1.Location = New System.Drawing.Point(122, 70)
+        Me.btn_Invite_1.Location = New System.Drawing.Point(8, 218)
         Me.btn_Invite_1.Name = "btn_Invite_1"
-        Me.btn_Invite_1.Size = New System.Drawing.Size(110, 60)
+        Me.btn_Invite_1.Size = New System.Drawing.Size(90, 70)
         Me.btn_Invite_1.TabIndex = 11
-        Me.btn_Invite_1.Text = "Invite 1"
+        Me.btn_Invite_1.Text = "1"
         Me.btn_Invite_1.UseVisualStyleBackColor = True
         'btn_Invite_2
-        Me.btn_Invite_2.Location = New System.Drawing.Point(236, 70)
+        Me.btn_Invite_2.Location = New System.Drawing.Point(102, 218)
         Me.btn_Invite_2.Name = "btn_Invite_2"
-        Me.btn_Invite_2.Size = New System.Drawing.Size(110, 60)
+        Me.btn_Invite_2.Size = New System.Drawing.Size(90, 70)
         Me.btn_Invite_2.TabIndex = 12
-        Me.btn_Invite_2.Text = "Invite 2"
+        Me.btn_Invite_2.Text = "2"
         Me.btn_Invite_2.UseVisualStyleBackColor = True
         'btn_Invite_3
-        Me.btn_Invite_3.Location = New System.Drawing.Point(350, 70)
+        Me.btn_Invite_3.Location = New System.Drawing.Point(196, 218)
         Me.btn_Invite_3.Name = "btn_Invite_3"
-        Me.btn_Invite_3.Size = New System.Drawing.Size(110, 60)
+        Me.btn_Invite_3.Size = New System.Drawing.Size(90, 70)
         Me.btn_Invite_3.TabIndex = 13
-        Me.btn_Invite_3.Text = "Invite 3"
+        Me.btn_Invite_3.Text = "3"
         Me.btn_Invite_3.UseVisualStyleBackColor = True
         'btn_Invite_0
-        Me.btn_Invite_0.Location = New System.Drawing.Point(8, 70)
+        Me.btn_Invite_0.Location = New System.Drawing.Point(8, 292)
         Me.btn_Invite_0.Name = "btn_Invite_0"
-        Me.btn_Invite_0.Size = New System.Drawing.Size(110, 60)
+        Me.btn_Invite_0.Size = New System.Drawing.Size(90, 70)
         Me.btn_Invite_0.TabIndex = 14
-        Me.btn_Invite_0.Text = "Invite 0"
+        Me.btn_Invite_0.Text = "0"
         Me.btn_Invite_0.UseVisualStyleBackColor = True
         'xPanel_Change
         Me.xPanel_Change.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
@@ -6413,7 +6398,6 @@ Partial Class frmMain
         Me.lblChange.Name = "lblChange"
         Me.lblChange.Size = New System.Drawing.Size(120, 24)
         Me.lblChange.TabIndex = 0
-        Me.lblChange.Text = "$0.00"
         'xPanel_popup
         Me.xPanel_popup.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.xPanel_popup.Controls.Add(Me.inner_Popup)
@@ -7544,6 +7528,12 @@ Partial Class frmMain
         'xPanel_Split
         Me.xPanel_Split.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.xPanel_Split.Controls.Add(Me.pnlHideSplit)
+        Me.xPanel_Split.Controls.Add(Me.btnPartialPay)
+        Me.xPanel_Split.Controls.Add(Me.btnPartialPayVisa)
+        Me.xPanel_Split.Controls.Add(Me.btnPartialPayEftpos)
+        Me.xPanel_Split.Controls.Add(Me.btnPartialPayAmex)
+        Me.xPanel_Split.Controls.Add(Me.btnPartialPayMastercard)
+        Me.xPanel_Split.Controls.Add(Me.Label71)
         Me.xPanel_Split.Controls.Add(Me.btnBill_4)
         Me.xPanel_Split.Controls.Add(Me.btnBill_3)
         Me.xPanel_Split.Controls.Add(Me.btnBill_2)
@@ -7567,77 +7557,118 @@ Partial Class frmMain
         Me.pnlHideSplit.Name = "pnlHideSplit"
         Me.pnlHideSplit.Size = New System.Drawing.Size(0, 0)
         Me.pnlHideSplit.TabIndex = 0
+        'btnPartialPay
+        Me.btnPartialPay.Location = New System.Drawing.Point(172, 572)
+        Me.btnPartialPay.Name = "btnPartialPay"
+        Me.btnPartialPay.Size = New System.Drawing.Size(124, 50)
+        Me.btnPartialPay.TabIndex = 1
+        Me.btnPartialPay.Text = "Partial Pay"
+        Me.btnPartialPay.UseVisualStyleBackColor = True
+        'btnPartialPayVisa
+        Me.btnPartialPayVisa.Location = New System.Drawing.Point(300, 572)
+        Me.btnPartialPayVisa.Name = "btnPartialPayVisa"
+        Me.btnPartialPayVisa.Size = New System.Drawing.Size(124, 50)
+        Me.btnPartialPayVisa.TabIndex = 2
+        Me.btnPartialPayVisa.Text = "Partial Pay Visa"
+        Me.btnPartialPayVisa.UseVisualStyleBackColor = True
+        'btnPartialPayEftpos
+        Me.btnPartialPayEftpos.Location = New System.Drawing.Point(428, 572)
+        Me.btnPartialPayEftpos.Name = "btnPartialPayEftpos"
+        Me.btnPartialPayEftpos.Size = New System.Drawing.Size(124, 50)
+        Me.btnPartialPayEftpos.TabIndex = 3
+        Me.btnPartialPayEftpos.Text = "Partial Pay Eftpos"
+        Me.btnPartialPayEftpos.UseVisualStyleBackColor = True
+        'btnPartialPayAmex
+        Me.btnPartialPayAmex.Location = New System.Drawing.Point(556, 572)
+        Me.btnPartialPayAmex.Name = "btnPartialPayAmex"
+        Me.btnPartialPayAmex.Size = New System.Drawing.Size(124, 50)
+        Me.btnPartialPayAmex.TabIndex = 4
+        Me.btnPartialPayAmex.Text = "Partial Pay Amex"
+        Me.btnPartialPayAmex.UseVisualStyleBackColor = True
+        'btnPartialPayMastercard
+        Me.btnPartialPayMastercard.Location = New System.Drawing.Point(684, 572)
+        Me.btnPartialPayMastercard.Name = "btnPartialPayMastercard"
+        Me.btnPartialPayMastercard.Size = New System.Drawing.Size(124, 50)
+        Me.btnPartialPayMastercard.TabIndex = 5
+        Me.btnPartialPayMastercard.Text = "Partial Pay Mastercard"
+        Me.btnPartialPayMastercard.UseVisualStyleBackColor = True
+        'Label71
+        Me.Label71.Location = New System.Drawing.Point(8, 572)
+        Me.Label71.Name = "Label71"
+        Me.Label71.Size = New System.Drawing.Size(160, 50)
+        Me.Label71.TabIndex = 6
+        Me.Label71.Text = "Partial payment"
         'btnBill_4
         Me.btnBill_4.Location = New System.Drawing.Point(608, 450)
         Me.btnBill_4.Name = "btnBill_4"
         Me.btnBill_4.Size = New System.Drawing.Size(196, 56)
-        Me.btnBill_4.TabIndex = 1
+        Me.btnBill_4.TabIndex = 7
         Me.btnBill_4.Text = "Bill 4"
         Me.btnBill_4.UseVisualStyleBackColor = True
         'btnBill_3
         Me.btnBill_3.Location = New System.Drawing.Point(408, 450)
         Me.btnBill_3.Name = "btnBill_3"
         Me.btnBill_3.Size = New System.Drawing.Size(196, 56)
-        Me.btnBill_3.TabIndex = 2
+        Me.btnBill_3.TabIndex = 8
         Me.btnBill_3.Text = "Bill 3"
         Me.btnBill_3.UseVisualStyleBackColor = True
         'btnBill_2
         Me.btnBill_2.Location = New System.Drawing.Point(208, 450)
         Me.btnBill_2.Name = "btnBill_2"
         Me.btnBill_2.Size = New System.Drawing.Size(196, 56)
-        Me.btnBill_2.TabIndex = 3
+        Me.btnBill_2.TabIndex = 9
         Me.btnBill_2.Text = "Bill 2"
         Me.btnBill_2.UseVisualStyleBackColor = True
         'btnBill_1
         Me.btnBill_1.Location = New System.Drawing.Point(8, 450)
         Me.btnBill_1.Name = "btnBill_1"
         Me.btnBill_1.Size = New System.Drawing.Size(196, 56)
-        Me.btnBill_1.TabIndex = 4
+        Me.btnBill_1.TabIndex = 10
         Me.btnBill_1.Text = "Bill 1"
         Me.btnBill_1.UseVisualStyleBackColor = True
         'lblSplitSelectedBill
         Me.lblSplitSelectedBill.Location = New System.Drawing.Point(564, 8)
         Me.lblSplitSelectedBill.Name = "lblSplitSelectedBill"
         Me.lblSplitSelectedBill.Size = New System.Drawing.Size(240, 24)
-        Me.lblSplitSelectedBill.TabIndex = 5
+        Me.lblSplitSelectedBill.TabIndex = 11
         'lblSplitOrderTotal
         Me.lblSplitOrderTotal.Location = New System.Drawing.Point(316, 8)
         Me.lblSplitOrderTotal.Name = "lblSplitOrderTotal"
         Me.lblSplitOrderTotal.Size = New System.Drawing.Size(240, 24)
-        Me.lblSplitOrderTotal.TabIndex = 6
+        Me.lblSplitOrderTotal.TabIndex = 12
         'btnVisa_Split
         Me.btnVisa_Split.Location = New System.Drawing.Point(328, 516)
         Me.btnVisa_Split.Name = "btnVisa_Split"
-        Me.btnVisa_Split.Size = New System.Drawing.Size(156, 56)
-        Me.btnVisa_Split.TabIndex = 7
+        Me.btnVisa_Split.Size = New System.Drawing.Size(156, 50)
+        Me.btnVisa_Split.TabIndex = 13
         Me.btnVisa_Split.Text = "Visa"
         Me.btnVisa_Split.UseVisualStyleBackColor = True
         'btnMasterCard_Split
         Me.btnMasterCard_Split.Location = New System.Drawing.Point(488, 516)
         Me.btnMasterCard_Split.Name = "btnMasterCard_Split"
-        Me.btnMasterCard_Split.Size = New System.Drawing.Size(156, 56)
-        Me.btnMasterCard_Split.TabIndex = 8
+        Me.btnMasterCard_Split.Size = New System.Drawing.Size(156, 50)
+        Me.btnMasterCard_Split.TabIndex = 14
         Me.btnMasterCard_Split.Text = "MasterCard"
         Me.btnMasterCard_Split.UseVisualStyleBackColor = True
         'btnAMEX_Split
         Me.btnAMEX_Split.Location = New System.Drawing.Point(648, 516)
         Me.btnAMEX_Split.Name = "btnAMEX_Split"
-        Me.btnAMEX_Split.Size = New System.Drawing.Size(156, 56)
-        Me.btnAMEX_Split.TabIndex = 9
+        Me.btnAMEX_Split.Size = New System.Drawing.Size(156, 50)
+        Me.btnAMEX_Split.TabIndex = 15
         Me.btnAMEX_Split.Text = "AMEX"
         Me.btnAMEX_Split.UseVisualStyleBackColor = True
         'btnEFTPOS_Split
         Me.btnEFTPOS_Split.Location = New System.Drawing.Point(168, 516)
         Me.btnEFTPOS_Split.Name = "btnEFTPOS_Split"
-        Me.btnEFTPOS_Split.Size = New System.Drawing.Size(156, 56)
-        Me.btnEFTPOS_Split.TabIndex = 10
+        Me.btnEFTPOS_Split.Size = New System.Drawing.Size(156, 50)
+        Me.btnEFTPOS_Split.TabIndex = 16
         Me.btnEFTPOS_Split.Text = "EFTPOS"
         Me.btnEFTPOS_Split.UseVisualStyleBackColor = True
         'btnCASH_Split
         Me.btnCASH_Split.Location = New System.Drawing.Point(8, 516)
         Me.btnCASH_Split.Name = "btnCASH_Split"
-        Me.btnCASH_Split.Size = New System.Drawing.Size(156, 56)
-        Me.btnCASH_Split.TabIndex = 11
+        Me.btnCASH_Split.Size = New System.Drawing.Size(156, 50)
+        Me.btnCASH_Split.TabIndex = 17
         Me.btnCASH_Split.Text = "Cash"
         Me.btnCASH_Split.UseVisualStyleBackColor = True
         'dgSplitMain
@@ -7648,7 +7679,7 @@ Partial Class frmMain
         Me.dgSplitMain.Location = New System.Drawing.Point(8, 40)
         Me.dgSplitMain.Name = "dgSplitMain"
         Me.dgSplitMain.Size = New System.Drawing.Size(396, 400)
-        Me.dgSplitMain.TabIndex = 12
+        Me.dgSplitMain.TabIndex = 18
         'dgSplitSmall
         Me.dgSplitSmall.AllowUserToAddRows = False
         Me.dgSplitSmall.ReadOnly = True
@@ -7657,12 +7688,12 @@ Partial Class frmMain
         Me.dgSplitSmall.Location = New System.Drawing.Point(412, 40)
         Me.dgSplitSmall.Name = "dgSplitSmall"
         Me.dgSplitSmall.Size = New System.Drawing.Size(396, 400)
-        Me.dgSplitSmall.TabIndex = 13
+        Me.dgSplitSmall.TabIndex = 19
         'lblLocked
         Me.lblLocked.Location = New System.Drawing.Point(8, 8)
         Me.lblLocked.Name = "lblLocked"
         Me.lblLocked.Size = New System.Drawing.Size(300, 24)
-        Me.lblLocked.TabIndex = 14
+        Me.lblLocked.TabIndex = 20
         Me.lblLocked.Text = "Locked"
         'xPanel_Login
         Me.xPanel_Login.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
@@ -7682,7 +7713,7 @@ Partial Class frmMain
         Me.lblWrongPass.Name = "lblWrongPass"
         Me.lblWrongPass.Size = New System.Drawing.Size(216, 24)
         Me.lblWrongPass.TabIndex = 1
-        Me.lblWrongPass.Text = "Wrong Pass"
+        Me.lblWrongPass.Text = "Wrong passcode!"
         Me.lblWrongPass.Visible = False
         'xPanel_PrinterLogs
         Me.xPanel_PrinterLogs.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
@@ -8023,84 +8054,84 @@ Partial Class frmMain
         Me.btnReasonTill_10.Name = "btnReasonTill_10"
         Me.btnReasonTill_10.Size = New System.Drawing.Size(110, 60)
         Me.btnReasonTill_10.TabIndex = 3
-        Me.btnReasonTill_10.Text = "Reason Till 10"
+        Me.btnReasonTill_10.Text = "Tour Guides"
         Me.btnReasonTill_10.UseVisualStyleBackColor = True
         'btnReasonTill_9
         Me.btnReasonTill_9.Location = New System.Drawing.Point(560, 136)
         Me.btnReasonTill_9.Name = "btnReasonTill_9"
         Me.btnReasonTill_9.Size = New System.Drawing.Size(110, 60)
         Me.btnReasonTill_9.TabIndex = 4
-        Me.btnReasonTill_9.Text = "Reason Till 9"
+        Me.btnReasonTill_9.Text = "Misc 1"
         Me.btnReasonTill_9.UseVisualStyleBackColor = True
         'btnReasonTill_5
         Me.btnReasonTill_5.Location = New System.Drawing.Point(560, 72)
         Me.btnReasonTill_5.Name = "btnReasonTill_5"
         Me.btnReasonTill_5.Size = New System.Drawing.Size(110, 60)
         Me.btnReasonTill_5.TabIndex = 5
-        Me.btnReasonTill_5.Text = "Reason Till 5"
+        Me.btnReasonTill_5.Text = "Accidental"
         Me.btnReasonTill_5.UseVisualStyleBackColor = True
         'btnReasonTill_11
         Me.btnReasonTill_11.Location = New System.Drawing.Point(788, 136)
         Me.btnReasonTill_11.Name = "btnReasonTill_11"
         Me.btnReasonTill_11.Size = New System.Drawing.Size(110, 60)
         Me.btnReasonTill_11.TabIndex = 6
-        Me.btnReasonTill_11.Text = "Reason Till 11"
+        Me.btnReasonTill_11.Text = "Not Sure"
         Me.btnReasonTill_11.UseVisualStyleBackColor = True
         'btnReasonTill_3
         Me.btnReasonTill_3.Location = New System.Drawing.Point(788, 8)
         Me.btnReasonTill_3.Name = "btnReasonTill_3"
         Me.btnReasonTill_3.Size = New System.Drawing.Size(110, 60)
         Me.btnReasonTill_3.TabIndex = 7
-        Me.btnReasonTill_3.Text = "Reason Till 3"
+        Me.btnReasonTill_3.Text = "Refunded Order"
         Me.btnReasonTill_3.UseVisualStyleBackColor = True
         'btnReasonTill_2
         Me.btnReasonTill_2.Location = New System.Drawing.Point(674, 8)
         Me.btnReasonTill_2.Name = "btnReasonTill_2"
         Me.btnReasonTill_2.Size = New System.Drawing.Size(110, 60)
         Me.btnReasonTill_2.TabIndex = 8
-        Me.btnReasonTill_2.Text = "Reason Till 2"
+        Me.btnReasonTill_2.Text = "Wrong Total Given"
         Me.btnReasonTill_2.UseVisualStyleBackColor = True
         'btnReasonTill_8
         Me.btnReasonTill_8.Location = New System.Drawing.Point(902, 72)
         Me.btnReasonTill_8.Name = "btnReasonTill_8"
         Me.btnReasonTill_8.Size = New System.Drawing.Size(110, 60)
         Me.btnReasonTill_8.TabIndex = 9
-        Me.btnReasonTill_8.Text = "Reason Till 8"
+        Me.btnReasonTill_8.Text = "Change Exchange"
         Me.btnReasonTill_8.UseVisualStyleBackColor = True
         'btnReasonTill_7
         Me.btnReasonTill_7.Location = New System.Drawing.Point(788, 72)
         Me.btnReasonTill_7.Name = "btnReasonTill_7"
         Me.btnReasonTill_7.Size = New System.Drawing.Size(110, 60)
         Me.btnReasonTill_7.TabIndex = 10
-        Me.btnReasonTill_7.Text = "Reason Till 7"
+        Me.btnReasonTill_7.Text = "Expenses"
         Me.btnReasonTill_7.UseVisualStyleBackColor = True
         'btnReasonTill_6
         Me.btnReasonTill_6.Location = New System.Drawing.Point(674, 72)
         Me.btnReasonTill_6.Name = "btnReasonTill_6"
         Me.btnReasonTill_6.Size = New System.Drawing.Size(110, 60)
         Me.btnReasonTill_6.TabIndex = 11
-        Me.btnReasonTill_6.Text = "Reason Till 6"
+        Me.btnReasonTill_6.Text = "Manager Request"
         Me.btnReasonTill_6.UseVisualStyleBackColor = True
         'btnReasonTill_12
         Me.btnReasonTill_12.Location = New System.Drawing.Point(902, 136)
         Me.btnReasonTill_12.Name = "btnReasonTill_12"
         Me.btnReasonTill_12.Size = New System.Drawing.Size(110, 60)
         Me.btnReasonTill_12.TabIndex = 12
-        Me.btnReasonTill_12.Text = "Reason Till 12"
+        Me.btnReasonTill_12.Text = "Other"
         Me.btnReasonTill_12.UseVisualStyleBackColor = True
         'btnReasonTill_4
         Me.btnReasonTill_4.Location = New System.Drawing.Point(902, 8)
         Me.btnReasonTill_4.Name = "btnReasonTill_4"
         Me.btnReasonTill_4.Size = New System.Drawing.Size(110, 60)
         Me.btnReasonTill_4.TabIndex = 13
-        Me.btnReasonTill_4.Text = "Reason Till 4"
+        Me.btnReasonTill_4.Text = "Till Report"
         Me.btnReasonTill_4.UseVisualStyleBackColor = True
         'btnReasonTill_1
         Me.btnReasonTill_1.Location = New System.Drawing.Point(560, 8)
         Me.btnReasonTill_1.Name = "btnReasonTill_1"
         Me.btnReasonTill_1.Size = New System.Drawing.Size(110, 60)
         Me.btnReasonTill_1.TabIndex = 14
-        Me.btnReasonTill_1.Text = "Reason Till 1"
+        Me.btnReasonTill_1.Text = "Need Change"
         Me.btnReasonTill_1.UseVisualStyleBackColor = True
         'xPanel_Search
         Me.xPanel_Search.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
@@ -8120,7 +8151,7 @@ Partial Class frmMain
         Me.xPanel_Search.Size = New System.Drawing.Size(1342, 712)
         Me.xPanel_Search.TabIndex = 34
         'btnCloseSearch
-        Me.btnCloseSearch.Location = New System.Drawing.Point(700, 8)
+        Me.btnCloseSearch.Location = New System.Drawing.Point(648, 8)
         Me.btnCloseSearch.Name = "btnCloseSearch"
         Me.btnCloseSearch.Size = New System.Drawing.Size(132, 54)
         Me.btnCloseSearch.TabIndex = 0
@@ -8136,31 +8167,26 @@ Partial Class frmMain
         Me.lbl5_customer_Search.Name = "lbl5_customer_Search"
         Me.lbl5_customer_Search.Size = New System.Drawing.Size(120, 24)
         Me.lbl5_customer_Search.TabIndex = 2
-        Me.lbl5_customer_Search.Text = "Order Total"
         'lbl4_customer_Search
         Me.lbl4_customer_Search.Location = New System.Drawing.Point(136, 8)
         Me.lbl4_customer_Search.Name = "lbl4_customer_Search"
-        Me.lbl4_customer_Search.Size = New System.Drawing.Size(122, 24)
+        Me.lbl4_customer_Search.Size = New System.Drawing.Size(120, 24)
         Me.lbl4_customer_Search.TabIndex = 3
-        Me.lbl4_customer_Search.Text = "Date Processed"
         'lbl3_customer_Search
-        Me.lbl3_customer_Search.Location = New System.Drawing.Point(266, 8)
+        Me.lbl3_customer_Search.Location = New System.Drawing.Point(264, 8)
         Me.lbl3_customer_Search.Name = "lbl3_customer_Search"
-        Me.lbl3_customer_Search.Size = New System.Drawing.Size(170, 24)
+        Me.lbl3_customer_Search.Size = New System.Drawing.Size(120, 24)
         Me.lbl3_customer_Search.TabIndex = 4
-        Me.lbl3_customer_Search.Text = "Table # / Takeaway #"
         'lbl2_customer_Search
-        Me.lbl2_customer_Search.Location = New System.Drawing.Point(444, 8)
+        Me.lbl2_customer_Search.Location = New System.Drawing.Point(392, 8)
         Me.lbl2_customer_Search.Name = "lbl2_customer_Search"
         Me.lbl2_customer_Search.Size = New System.Drawing.Size(120, 24)
         Me.lbl2_customer_Search.TabIndex = 5
-        Me.lbl2_customer_Search.Text = "Staff"
         'lbl1_customer_Search
-        Me.lbl1_customer_Search.Location = New System.Drawing.Point(572, 8)
+        Me.lbl1_customer_Search.Location = New System.Drawing.Point(520, 8)
         Me.lbl1_customer_Search.Name = "lbl1_customer_Search"
         Me.lbl1_customer_Search.Size = New System.Drawing.Size(120, 24)
         Me.lbl1_customer_Search.TabIndex = 6
-        Me.lbl1_customer_Search.Text = "Order ID"
         'dg_Search
         Me.dg_Search.AllowUserToAddRows = False
         Me.dg_Search.ReadOnly = True
@@ -8171,21 +8197,21 @@ Partial Class frmMain
         Me.dg_Search.Size = New System.Drawing.Size(560, 300)
         Me.dg_Search.TabIndex = 7
         'btnSelect_Search
-        Me.btnSelect_Search.Location = New System.Drawing.Point(840, 8)
+        Me.btnSelect_Search.Location = New System.Drawing.Point(788, 8)
         Me.btnSelect_Search.Name = "btnSelect_Search"
         Me.btnSelect_Search.Size = New System.Drawing.Size(100, 54)
         Me.btnSelect_Search.TabIndex = 8
         Me.btnSelect_Search.Text = "Select"
         Me.btnSelect_Search.UseVisualStyleBackColor = True
         'btnDeleteOrder_Search
-        Me.btnDeleteOrder_Search.Location = New System.Drawing.Point(948, 8)
+        Me.btnDeleteOrder_Search.Location = New System.Drawing.Point(896, 8)
         Me.btnDeleteOrder_Search.Name = "btnDeleteOrder_Search"
         Me.btnDeleteOrder_Search.Size = New System.Drawing.Size(132, 54)
         Me.btnDeleteOrder_Search.TabIndex = 9
         Me.btnDeleteOrder_Search.Text = "Delete Order"
         Me.btnDeleteOrder_Search.UseVisualStyleBackColor = True
         'btnPrint_Search
-        Me.btnPrint_Search.Location = New System.Drawing.Point(1088, 8)
+        Me.btnPrint_Search.Location = New System.Drawing.Point(1036, 8)
         Me.btnPrint_Search.Name = "btnPrint_Search"
         Me.btnPrint_Search.Size = New System.Drawing.Size(100, 54)
         Me.btnPrint_Search.TabIndex = 10
@@ -8441,7 +8467,6 @@ Partial Class frmMain
         Me.lblStatic_Recall.Name = "lblStatic_Recall"
         Me.lblStatic_Recall.Size = New System.Drawing.Size(120, 24)
         Me.lblStatic_Recall.TabIndex = 33
-        Me.lblStatic_Recall.Text = "Static"
         'xPanel_TillExpenses
         Me.xPanel_TillExpenses.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.xPanel_TillExpenses.Controls.Add(Me.inner_TillExpenses)
@@ -9146,7 +9171,6 @@ Partial Class frmMain
         Me.lblError_Error.Name = "lblError_Error"
         Me.lblError_Error.Size = New System.Drawing.Size(120, 24)
         Me.lblError_Error.TabIndex = 2
-        Me.lblError_Error.Text = "Error"
         'xPanel_ClocksApp
         Me.xPanel_ClocksApp.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.xPanel_ClocksApp.Controls.Add(Me.pnlClocksLoggedIn)
@@ -9183,7 +9207,6 @@ Partial Class frmMain
         Me.lblClocksStars.Name = "lblClocksStars"
         Me.lblClocksStars.Size = New System.Drawing.Size(120, 24)
         Me.lblClocksStars.TabIndex = 0
-        Me.lblClocksStars.Text = "*"
         'btnLogoutClocksApp
         Me.btnLogoutClocksApp.Location = New System.Drawing.Point(264, 8)
         Me.btnLogoutClocksApp.Name = "btnLogoutClocksApp"
@@ -9334,12 +9357,6 @@ Partial Class frmMain
         'xPanel_PayTable
         Me.xPanel_PayTable.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.xPanel_PayTable.Controls.Add(Me.panelToHidePayTable)
-        Me.xPanel_PayTable.Controls.Add(Me.btnPartialPay)
-        Me.xPanel_PayTable.Controls.Add(Me.btnPartialPayVisa)
-        Me.xPanel_PayTable.Controls.Add(Me.btnPartialPayEftpos)
-        Me.xPanel_PayTable.Controls.Add(Me.btnPartialPayAmex)
-        Me.xPanel_PayTable.Controls.Add(Me.btnPartialPayMastercard)
-        Me.xPanel_PayTable.Controls.Add(Me.Label71)
         Me.xPanel_PayTable.Controls.Add(Me.btn2Dollars_2)
         Me.xPanel_PayTable.Controls.Add(Me.btn1Dollars_2)
         Me.xPanel_PayTable.Controls.Add(Me.btn50Cents_2)
@@ -9376,222 +9393,181 @@ Partial Class frmMain
         Me.panelToHidePayTable.Name = "panelToHidePayTable"
         Me.panelToHidePayTable.Size = New System.Drawing.Size(0, 0)
         Me.panelToHidePayTable.TabIndex = 0
-        'btnPartialPay
-        Me.btnPartialPay.Location = New System.Drawing.Point(340, 220)
-        Me.btnPartialPay.Name = "btnPartialPay"
-        Me.btnPartialPay.Size = New System.Drawing.Size(150, 60)
-        Me.btnPartialPay.TabIndex = 1
-        Me.btnPartialPay.Text = "Partial Pay"
-        Me.btnPartialPay.UseVisualStyleBackColor = True
-        'btnPartialPayVisa
-        Me.btnPartialPayVisa.Location = New System.Drawing.Point(494, 220)
-        Me.btnPartialPayVisa.Name = "btnPartialPayVisa"
-        Me.btnPartialPayVisa.Size = New System.Drawing.Size(150, 60)
-        Me.btnPartialPayVisa.TabIndex = 2
-        Me.btnPartialPayVisa.Text = "Partial Pay Visa"
-        Me.btnPartialPayVisa.UseVisualStyleBackColor = True
-        'btnPartialPayEftpos
-        Me.btnPartialPayEftpos.Location = New System.Drawing.Point(648, 220)
-        Me.btnPartialPayEftpos.Name = "btnPartialPayEftpos"
-        Me.btnPartialPayEftpos.Size = New System.Drawing.Size(150, 60)
-        Me.btnPartialPayEftpos.TabIndex = 3
-        Me.btnPartialPayEftpos.Text = "Partial Pay Eftpos"
-        Me.btnPartialPayEftpos.UseVisualStyleBackColor = True
-        'btnPartialPayAmex
-        Me.btnPartialPayAmex.Location = New System.Drawing.Point(802, 220)
-        Me.btnPartialPayAmex.Name = "btnPartialPayAmex"
-        Me.btnPartialPayAmex.Size = New System.Drawing.Size(150, 60)
-        Me.btnPartialPayAmex.TabIndex = 4
-        Me.btnPartialPayAmex.Text = "Partial Pay Amex"
-        Me.btnPartialPayAmex.UseVisualStyleBackColor = True
-        'btnPartialPayMastercard
-        Me.btnPartialPayMastercard.Location = New System.Drawing.Point(956, 220)
-        Me.btnPartialPayMastercard.Name = "btnPartialPayMastercard"
-        Me.btnPartialPayMastercard.Size = New System.Drawing.Size(150, 60)
-        Me.btnPartialPayMastercard.TabIndex = 5
-        Me.btnPartialPayMastercard.Text = "Partial Pay Mastercard"
-        Me.btnPartialPayMastercard.UseVisualStyleBackColor = True
-        'Label71
-        Me.Label71.Location = New System.Drawing.Point(8, 8)
-        Me.Label71.Name = "Label71"
-        Me.Label71.Size = New System.Drawing.Size(320, 30)
-        Me.Label71.TabIndex = 6
-        Me.Label71.Text = "Label 71"
         'btn2Dollars_2
         Me.btn2Dollars_2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.btn2Dollars_2.Location = New System.Drawing.Point(454, 76)
         Me.btn2Dollars_2.Name = "btn2Dollars_2"
         Me.btn2Dollars_2.Size = New System.Drawing.Size(110, 64)
-        Me.btn2Dollars_2.TabIndex = 7
+        Me.btn2Dollars_2.TabIndex = 1
         Me.btn2Dollars_2.Text = "$2"
         'btn1Dollars_2
         Me.btn1Dollars_2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.btn1Dollars_2.Location = New System.Drawing.Point(340, 76)
         Me.btn1Dollars_2.Name = "btn1Dollars_2"
         Me.btn1Dollars_2.Size = New System.Drawing.Size(110, 64)
-        Me.btn1Dollars_2.TabIndex = 8
+        Me.btn1Dollars_2.TabIndex = 2
         Me.btn1Dollars_2.Text = "$1"
         'btn50Cents_2
         Me.btn50Cents_2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.btn50Cents_2.Location = New System.Drawing.Point(682, 8)
         Me.btn50Cents_2.Name = "btn50Cents_2"
         Me.btn50Cents_2.Size = New System.Drawing.Size(110, 64)
-        Me.btn50Cents_2.TabIndex = 9
+        Me.btn50Cents_2.TabIndex = 3
         Me.btn50Cents_2.Text = "50c"
         'btn20Cents_2
         Me.btn20Cents_2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.btn20Cents_2.Location = New System.Drawing.Point(568, 8)
         Me.btn20Cents_2.Name = "btn20Cents_2"
         Me.btn20Cents_2.Size = New System.Drawing.Size(110, 64)
-        Me.btn20Cents_2.TabIndex = 10
+        Me.btn20Cents_2.TabIndex = 4
         Me.btn20Cents_2.Text = "20c"
         'btn10Cents_2
         Me.btn10Cents_2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.btn10Cents_2.Location = New System.Drawing.Point(454, 8)
         Me.btn10Cents_2.Name = "btn10Cents_2"
         Me.btn10Cents_2.Size = New System.Drawing.Size(110, 64)
-        Me.btn10Cents_2.TabIndex = 11
+        Me.btn10Cents_2.TabIndex = 5
         Me.btn10Cents_2.Text = "10c"
         'btn5Cents_2
         Me.btn5Cents_2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.btn5Cents_2.Location = New System.Drawing.Point(340, 8)
         Me.btn5Cents_2.Name = "btn5Cents_2"
         Me.btn5Cents_2.Size = New System.Drawing.Size(110, 64)
-        Me.btn5Cents_2.TabIndex = 12
+        Me.btn5Cents_2.TabIndex = 6
         Me.btn5Cents_2.Text = "5c"
         'lblPrinterLogsRightByTablePay
         Me.lblPrinterLogsRightByTablePay.Location = New System.Drawing.Point(8, 240)
         Me.lblPrinterLogsRightByTablePay.Name = "lblPrinterLogsRightByTablePay"
         Me.lblPrinterLogsRightByTablePay.Size = New System.Drawing.Size(320, 460)
-        Me.lblPrinterLogsRightByTablePay.TabIndex = 13
+        Me.lblPrinterLogsRightByTablePay.TabIndex = 7
         'btn100Dollars_2
         Me.btn100Dollars_2.Location = New System.Drawing.Point(568, 144)
         Me.btn100Dollars_2.Name = "btn100Dollars_2"
         Me.btn100Dollars_2.Size = New System.Drawing.Size(110, 64)
-        Me.btn100Dollars_2.TabIndex = 14
+        Me.btn100Dollars_2.TabIndex = 8
         Me.btn100Dollars_2.Text = "$100"
         Me.btn100Dollars_2.UseVisualStyleBackColor = True
         'btnGroupee_2
         Me.btnGroupee_2.Location = New System.Drawing.Point(1068, 8)
         Me.btnGroupee_2.Name = "btnGroupee_2"
         Me.btnGroupee_2.Size = New System.Drawing.Size(120, 64)
-        Me.btnGroupee_2.TabIndex = 15
+        Me.btnGroupee_2.TabIndex = 9
         Me.btnGroupee_2.Text = "Groupee"
         Me.btnGroupee_2.UseVisualStyleBackColor = True
         'btnUnion_2
         Me.btnUnion_2.Location = New System.Drawing.Point(1192, 8)
         Me.btnUnion_2.Name = "btnUnion_2"
         Me.btnUnion_2.Size = New System.Drawing.Size(120, 64)
-        Me.btnUnion_2.TabIndex = 16
+        Me.btnUnion_2.TabIndex = 10
         Me.btnUnion_2.Text = "UnionPay"
         Me.btnUnion_2.UseVisualStyleBackColor = True
         'btnJCB_2
         Me.btnJCB_2.Location = New System.Drawing.Point(820, 76)
         Me.btnJCB_2.Name = "btnJCB_2"
         Me.btnJCB_2.Size = New System.Drawing.Size(120, 64)
-        Me.btnJCB_2.TabIndex = 17
+        Me.btnJCB_2.TabIndex = 11
         Me.btnJCB_2.Text = "JCB"
         Me.btnJCB_2.UseVisualStyleBackColor = True
         'btnDiners_2
         Me.btnDiners_2.Location = New System.Drawing.Point(944, 76)
         Me.btnDiners_2.Name = "btnDiners_2"
         Me.btnDiners_2.Size = New System.Drawing.Size(120, 64)
-        Me.btnDiners_2.TabIndex = 18
+        Me.btnDiners_2.TabIndex = 12
         Me.btnDiners_2.Text = "Diners"
         Me.btnDiners_2.UseVisualStyleBackColor = True
         'btnMulitpay_2
         Me.btnMulitpay_2.Location = New System.Drawing.Point(1068, 76)
         Me.btnMulitpay_2.Name = "btnMulitpay_2"
         Me.btnMulitpay_2.Size = New System.Drawing.Size(120, 64)
-        Me.btnMulitpay_2.TabIndex = 19
+        Me.btnMulitpay_2.TabIndex = 13
         Me.btnMulitpay_2.Text = "Multipay"
         Me.btnMulitpay_2.UseVisualStyleBackColor = True
         'btnEftpos_2_2
         Me.btnEftpos_2_2.Location = New System.Drawing.Point(820, 8)
         Me.btnEftpos_2_2.Name = "btnEftpos_2_2"
         Me.btnEftpos_2_2.Size = New System.Drawing.Size(120, 64)
-        Me.btnEftpos_2_2.TabIndex = 20
+        Me.btnEftpos_2_2.TabIndex = 14
         Me.btnEftpos_2_2.Text = "EFTPOS"
         Me.btnEftpos_2_2.UseVisualStyleBackColor = True
         'btnLoyalty_2
         Me.btnLoyalty_2.Location = New System.Drawing.Point(944, 8)
         Me.btnLoyalty_2.Name = "btnLoyalty_2"
         Me.btnLoyalty_2.Size = New System.Drawing.Size(120, 64)
-        Me.btnLoyalty_2.TabIndex = 21
+        Me.btnLoyalty_2.TabIndex = 15
         Me.btnLoyalty_2.Text = "Loyalty"
         Me.btnLoyalty_2.UseVisualStyleBackColor = True
         'lblTotal_2_2
         Me.lblTotal_2_2.Location = New System.Drawing.Point(8, 46)
         Me.lblTotal_2_2.Name = "lblTotal_2_2"
         Me.lblTotal_2_2.Size = New System.Drawing.Size(320, 30)
-        Me.lblTotal_2_2.TabIndex = 22
+        Me.lblTotal_2_2.TabIndex = 16
         'lblAlreadyPaid_2
         Me.lblAlreadyPaid_2.Location = New System.Drawing.Point(8, 84)
         Me.lblAlreadyPaid_2.Name = "lblAlreadyPaid_2"
         Me.lblAlreadyPaid_2.Size = New System.Drawing.Size(320, 30)
-        Me.lblAlreadyPaid_2.TabIndex = 23
+        Me.lblAlreadyPaid_2.TabIndex = 17
         'txtTotal_2
         Me.txtTotal_2.Location = New System.Drawing.Point(8, 122)
         Me.txtTotal_2.Name = "txtTotal_2"
         Me.txtTotal_2.Size = New System.Drawing.Size(320, 30)
-        Me.txtTotal_2.TabIndex = 24
+        Me.txtTotal_2.TabIndex = 18
         'txtChange_2
         Me.txtChange_2.Location = New System.Drawing.Point(8, 198)
         Me.txtChange_2.Name = "txtChange_2"
         Me.txtChange_2.Size = New System.Drawing.Size(320, 30)
-        Me.txtChange_2.TabIndex = 25
+        Me.txtChange_2.TabIndex = 19
         'txtAmountEntered_2
         Me.txtAmountEntered_2.Location = New System.Drawing.Point(8, 160)
         Me.txtAmountEntered_2.Name = "txtAmountEntered_2"
         Me.txtAmountEntered_2.Size = New System.Drawing.Size(320, 30)
-        Me.txtAmountEntered_2.TabIndex = 26
+        Me.txtAmountEntered_2.TabIndex = 20
         'btnVoucher
         Me.btnVoucher.Location = New System.Drawing.Point(1192, 76)
         Me.btnVoucher.Name = "btnVoucher"
         Me.btnVoucher.Size = New System.Drawing.Size(120, 64)
-        Me.btnVoucher.TabIndex = 27
+        Me.btnVoucher.TabIndex = 21
         Me.btnVoucher.Text = "Gift Voucher"
         Me.btnVoucher.UseVisualStyleBackColor = True
         'btnSplit
-        Me.btnSplit.Location = New System.Drawing.Point(340, 290)
+        Me.btnSplit.Location = New System.Drawing.Point(340, 220)
         Me.btnSplit.Name = "btnSplit"
         Me.btnSplit.Size = New System.Drawing.Size(200, 60)
-        Me.btnSplit.TabIndex = 28
+        Me.btnSplit.TabIndex = 22
         Me.btnSplit.Text = "Split"
         Me.btnSplit.UseVisualStyleBackColor = True
         'btnSearchCustomersTable
-        Me.btnSearchCustomersTable.Location = New System.Drawing.Point(544, 290)
+        Me.btnSearchCustomersTable.Location = New System.Drawing.Point(544, 220)
         Me.btnSearchCustomersTable.Name = "btnSearchCustomersTable"
         Me.btnSearchCustomersTable.Size = New System.Drawing.Size(200, 60)
-        Me.btnSearchCustomersTable.TabIndex = 29
+        Me.btnSearchCustomersTable.TabIndex = 23
         Me.btnSearchCustomersTable.Text = "Search Customers"
         Me.btnSearchCustomersTable.UseVisualStyleBackColor = True
         'btn5Dollars_2
         Me.btn5Dollars_2.Location = New System.Drawing.Point(568, 76)
         Me.btn5Dollars_2.Name = "btn5Dollars_2"
         Me.btn5Dollars_2.Size = New System.Drawing.Size(110, 64)
-        Me.btn5Dollars_2.TabIndex = 30
+        Me.btn5Dollars_2.TabIndex = 24
         Me.btn5Dollars_2.Text = "$5"
         Me.btn5Dollars_2.UseVisualStyleBackColor = True
         'btn10Dollars_2
         Me.btn10Dollars_2.Location = New System.Drawing.Point(682, 76)
         Me.btn10Dollars_2.Name = "btn10Dollars_2"
         Me.btn10Dollars_2.Size = New System.Drawing.Size(110, 64)
-        Me.btn10Dollars_2.TabIndex = 31
+        Me.btn10Dollars_2.TabIndex = 25
         Me.btn10Dollars_2.Text = "$10"
         Me.btn10Dollars_2.UseVisualStyleBackColor = True
         'btn20Dollars_2
         Me.btn20Dollars_2.Location = New System.Drawing.Point(340, 144)
         Me.btn20Dollars_2.Name = "btn20Dollars_2"
         Me.btn20Dollars_2.Size = New System.Drawing.Size(110, 64)
-        Me.btn20Dollars_2.TabIndex = 32
+        Me.btn20Dollars_2.TabIndex = 26
         Me.btn20Dollars_2.Text = "$20"
         Me.btn20Dollars_2.UseVisualStyleBackColor = True
         'btn50Dollars_2
         Me.btn50Dollars_2.Location = New System.Drawing.Point(454, 144)
         Me.btn50Dollars_2.Name = "btn50Dollars_2"
         Me.btn50Dollars_2.Size = New System.Drawing.Size(110, 64)
-        Me.btn50Dollars_2.TabIndex = 33
+        Me.btn50Dollars_2.TabIndex = 27
         Me.btn50Dollars_2.Text = "$50"
         Me.btn50Dollars_2.UseVisualStyleBackColor = True
         'xPanel_TableOptions
@@ -9793,7 +9769,7 @@ Partial Class frmMain
         Me.lblWrongPass_Login_New.Name = "lblWrongPass_Login_New"
         Me.lblWrongPass_Login_New.Size = New System.Drawing.Size(290, 24)
         Me.lblWrongPass_Login_New.TabIndex = 13
-        Me.lblWrongPass_Login_New.Text = "Wrong Pass"
+        Me.lblWrongPass_Login_New.Text = "Wrong passcode!"
         Me.lblWrongPass_Login_New.Visible = False
         'btnLogin_Login_New
         Me.btnLogin_Login_New.Location = New System.Drawing.Point(300, 396)
@@ -9840,13 +9816,13 @@ Partial Class frmMain
         Me.LinkLabel4.Name = "LinkLabel4"
         Me.LinkLabel4.Size = New System.Drawing.Size(300, 22)
         Me.LinkLabel4.TabIndex = 3
-        Me.LinkLabel4.Text = "Link Label 4"
+        Me.LinkLabel4.Text = "Chat app"
         'LinkLabel2
         Me.LinkLabel2.Location = New System.Drawing.Point(20, 356)
         Me.LinkLabel2.Name = "LinkLabel2"
         Me.LinkLabel2.Size = New System.Drawing.Size(300, 22)
         Me.LinkLabel2.TabIndex = 4
-        Me.LinkLabel2.Text = "Link Label 2"
+        Me.LinkLabel2.Text = "Website"
         'lblClock_Login_New
         Me.lblClock_Login_New.Location = New System.Drawing.Point(20, 270)
         Me.lblClock_Login_New.Name = "lblClock_Login_New"
@@ -11747,7 +11723,6 @@ Partial Class frmMain
         Me.printerLink_Main.Name = "printerLink_Main"
         Me.printerLink_Main.Size = New System.Drawing.Size(80, 20)
         Me.printerLink_Main.TabIndex = 11
-        Me.printerLink_Main.Text = "1+"
         'printerName_Main
         Me.printerName_Main.Location = New System.Drawing.Point(28, 552)
         Me.printerName_Main.Name = "printerName_Main"
@@ -11944,6 +11919,7 @@ Partial Class frmMain
         Me.btn_pro_5.Name = "btn_pro_5"
         Me.btn_pro_5.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_5.TabIndex = 41
+        Me.btn_pro_5.Text = "5"
         Me.btn_pro_5.UseVisualStyleBackColor = True
         'lblTotal
         Me.lblTotal.Location = New System.Drawing.Point(804, 404)
@@ -12065,6 +12041,7 @@ Partial Class frmMain
         Me.btn_cat_1.Name = "btn_cat_1"
         Me.btn_cat_1.Size = New System.Drawing.Size(128, 60)
         Me.btn_cat_1.TabIndex = 59
+        Me.btn_cat_1.Text = "1"
         Me.btn_cat_1.UseVisualStyleBackColor = True
         'btnSelectTable
         Me.btnSelectTable.Location = New System.Drawing.Point(744, 4)
@@ -12218,85 +12195,97 @@ Partial Class frmMain
         Me.btn_pro_9.Name = "btn_pro_9"
         Me.btn_pro_9.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_9.TabIndex = 84
+        Me.btn_pro_9.Text = "9"
         Me.btn_pro_9.UseVisualStyleBackColor = True
         'btn_pro_8
         Me.btn_pro_8.Location = New System.Drawing.Point(378, 82)
         Me.btn_pro_8.Name = "btn_pro_8"
         Me.btn_pro_8.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_8.TabIndex = 85
+        Me.btn_pro_8.Text = "8"
         Me.btn_pro_8.UseVisualStyleBackColor = True
         'btn_pro_7
         Me.btn_pro_7.Location = New System.Drawing.Point(258, 82)
         Me.btn_pro_7.Name = "btn_pro_7"
         Me.btn_pro_7.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_7.TabIndex = 86
+        Me.btn_pro_7.Text = "7"
         Me.btn_pro_7.UseVisualStyleBackColor = True
         'btn_pro_6
         Me.btn_pro_6.Location = New System.Drawing.Point(138, 82)
         Me.btn_pro_6.Name = "btn_pro_6"
         Me.btn_pro_6.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_6.TabIndex = 87
+        Me.btn_pro_6.Text = "6"
         Me.btn_pro_6.UseVisualStyleBackColor = True
         'btn_pro_3
         Me.btn_pro_3.Location = New System.Drawing.Point(378, 4)
         Me.btn_pro_3.Name = "btn_pro_3"
         Me.btn_pro_3.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_3.TabIndex = 88
+        Me.btn_pro_3.Text = "3"
         Me.btn_pro_3.UseVisualStyleBackColor = True
         'btn_pro_2
         Me.btn_pro_2.Location = New System.Drawing.Point(258, 4)
         Me.btn_pro_2.Name = "btn_pro_2"
         Me.btn_pro_2.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_2.TabIndex = 89
+        Me.btn_pro_2.Text = "2"
         Me.btn_pro_2.UseVisualStyleBackColor = True
         'btn_pro_1
         Me.btn_pro_1.Location = New System.Drawing.Point(138, 4)
         Me.btn_pro_1.Name = "btn_pro_1"
         Me.btn_pro_1.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_1.TabIndex = 90
+        Me.btn_pro_1.Text = "1"
         Me.btn_pro_1.UseVisualStyleBackColor = True
         'btn_cat_2
         Me.btn_cat_2.Location = New System.Drawing.Point(4, 164)
         Me.btn_cat_2.Name = "btn_cat_2"
         Me.btn_cat_2.Size = New System.Drawing.Size(128, 60)
         Me.btn_cat_2.TabIndex = 91
+        Me.btn_cat_2.Text = "2"
         Me.btn_cat_2.UseVisualStyleBackColor = True
         'btn_cat_6
         Me.btn_cat_6.Location = New System.Drawing.Point(4, 420)
         Me.btn_cat_6.Name = "btn_cat_6"
         Me.btn_cat_6.Size = New System.Drawing.Size(128, 60)
         Me.btn_cat_6.TabIndex = 92
+        Me.btn_cat_6.Text = "6"
         Me.btn_cat_6.UseVisualStyleBackColor = True
         'btn_cat_4
         Me.btn_cat_4.Location = New System.Drawing.Point(4, 292)
         Me.btn_cat_4.Name = "btn_cat_4"
         Me.btn_cat_4.Size = New System.Drawing.Size(128, 60)
         Me.btn_cat_4.TabIndex = 93
+        Me.btn_cat_4.Text = "4"
         Me.btn_cat_4.UseVisualStyleBackColor = True
         'btn_cat_5
         Me.btn_cat_5.Location = New System.Drawing.Point(4, 356)
         Me.btn_cat_5.Name = "btn_cat_5"
         Me.btn_cat_5.Size = New System.Drawing.Size(128, 60)
         Me.btn_cat_5.TabIndex = 94
+        Me.btn_cat_5.Text = "5"
         Me.btn_cat_5.UseVisualStyleBackColor = True
         'btn_cat_3
         Me.btn_cat_3.Location = New System.Drawing.Point(4, 228)
         Me.btn_cat_3.Name = "btn_cat_3"
         Me.btn_cat_3.Size = New System.Drawing.Size(128, 60)
         Me.btn_cat_3.TabIndex = 95
+        Me.btn_cat_3.Text = "3"
         Me.btn_cat_3.UseVisualStyleBackColor = True
         'btn_pro_4
         Me.btn_pro_4.Location = New System.Drawing.Point(498, 4)
         Me.btn_pro_4.Name = "btn_pro_4"
         Me.btn_pro_4.Size = New System.Drawing.Size(116, 74)
         Me.btn_pro_4.TabIndex = 96
+        Me.btn_pro_4.Text = "4"
         Me.btn_pro_4.UseVisualStyleBackColor = True
         'lblDesc
         Me.lblDesc.Location = New System.Drawing.Point(744, 432)
         Me.lblDesc.Name = "lblDesc"
         Me.lblDesc.Size = New System.Drawing.Size(592, 20)
         Me.lblDesc.TabIndex = 97
-        Me.lblDesc.Text = "Description"
         'btnNoSale
         Me.btnNoSale.Location = New System.Drawing.Point(1042, 580)
         Me.btnNoSale.Name = "btnNoSale"
