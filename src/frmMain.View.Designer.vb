@@ -1019,6 +1019,7 @@ Partial Class frmMain
         Me.btn_recall_pro_1 = New System.Windows.Forms.Button()
         Me.lblSelect_Recall = New System.Windows.Forms.Label()
         Me.lblStatic_Recall = New System.Windows.Forms.Label()
+        Me.btnRecallMore = New System.Windows.Forms.Button()
         Me.xPanel_TillExpenses = New System.Windows.Forms.Panel()
         Me.inner_TillExpenses = New System.Windows.Forms.Panel()
         Me.btnCloseTillExpenses = New System.Windows.Forms.Button()
@@ -1261,7 +1262,6 @@ Partial Class frmMain
         Me.dgReservations = New System.Windows.Forms.DataGridView()
         Me.lblTimeNow = New System.Windows.Forms.Label()
         Me.btnOnlineOrdering = New System.Windows.Forms.Button()
-        Me.btnRecallMore = New System.Windows.Forms.Button()
         Me.lblTimeNowFloor = New System.Windows.Forms.Label()
         Me.lblPrinterLogsRight = New System.Windows.Forms.Label()
         Me.btnReservationDown = New System.Windows.Forms.Button()
@@ -1318,6 +1318,7 @@ Partial Class frmMain
         Me.tbl192 = New System.Windows.Forms.Button()
         Me.tbl191 = New System.Windows.Forms.Button()
         Me.btnGetTakeaway = New System.Windows.Forms.Button()
+        Me.btnRefresh = New System.Windows.Forms.Button()
         Me.xPanel_PrinterStatus = New System.Windows.Forms.Panel()
         Me.printerStatus1 = New System.Windows.Forms.PictureBox()
         Me.printerStatus2 = New System.Windows.Forms.PictureBox()
@@ -1477,7 +1478,6 @@ Partial Class frmMain
         Me.btn_left_cat_4 = New System.Windows.Forms.Button()
         Me.btn_left_cat_3 = New System.Windows.Forms.Button()
         Me.btn_left_cat_2 = New System.Windows.Forms.Button()
-        Me.btnRefresh = New System.Windows.Forms.Button()
         Me.btn_cat_1 = New System.Windows.Forms.Button()
         Me.btnSelectTable = New System.Windows.Forms.Button()
         Me.lblProduct = New System.Windows.Forms.Label()
@@ -8259,6 +8259,7 @@ Partial Class frmMain
         Me.inner_Recall.Controls.Add(Me.btn_recall_pro_1)
         Me.inner_Recall.Controls.Add(Me.lblSelect_Recall)
         Me.inner_Recall.Controls.Add(Me.lblStatic_Recall)
+        Me.inner_Recall.Controls.Add(Me.btnRecallMore)
         Me.inner_Recall.Location = New System.Drawing.Point(0, 0)
         Me.inner_Recall.Name = "inner_Recall"
         Me.inner_Recall.Size = New System.Drawing.Size(1342, 712)
@@ -8467,6 +8468,13 @@ Partial Class frmMain
         Me.lblStatic_Recall.Name = "lblStatic_Recall"
         Me.lblStatic_Recall.Size = New System.Drawing.Size(120, 24)
         Me.lblStatic_Recall.TabIndex = 33
+        'btnRecallMore
+        Me.btnRecallMore.Location = New System.Drawing.Point(987, 8)
+        Me.btnRecallMore.Name = "btnRecallMore"
+        Me.btnRecallMore.Size = New System.Drawing.Size(123, 54)
+        Me.btnRecallMore.TabIndex = 34
+        Me.btnRecallMore.Text = "Recall More"
+        Me.btnRecallMore.UseVisualStyleBackColor = True
         'xPanel_TillExpenses
         Me.xPanel_TillExpenses.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.xPanel_TillExpenses.Controls.Add(Me.inner_TillExpenses)
@@ -9870,7 +9878,6 @@ Partial Class frmMain
         Me.xPanel_Floor.Controls.Add(Me.dgReservations)
         Me.xPanel_Floor.Controls.Add(Me.lblTimeNow)
         Me.xPanel_Floor.Controls.Add(Me.btnOnlineOrdering)
-        Me.xPanel_Floor.Controls.Add(Me.btnRecallMore)
         Me.xPanel_Floor.Controls.Add(Me.lblTimeNowFloor)
         Me.xPanel_Floor.Controls.Add(Me.lblPrinterLogsRight)
         Me.xPanel_Floor.Controls.Add(Me.btnReservationDown)
@@ -9927,6 +9934,7 @@ Partial Class frmMain
         Me.xPanel_Floor.Controls.Add(Me.tbl192)
         Me.xPanel_Floor.Controls.Add(Me.tbl191)
         Me.xPanel_Floor.Controls.Add(Me.btnGetTakeaway)
+        Me.xPanel_Floor.Controls.Add(Me.btnRefresh)
         Me.xPanel_Floor.Controls.Add(Me.xPanel_PrinterStatus)
         Me.xPanel_Floor.Controls.Add(Me.Panel3)
         Me.xPanel_Floor.Controls.Add(Me.btn1)
@@ -10403,22 +10411,22 @@ Partial Class frmMain
         Me.btn5.Text = "Tab"
         Me.btn5.UseVisualStyleBackColor = True
         'lblReservation2
-        Me.lblReservation2.Location = New System.Drawing.Point(1078, 438)
+        Me.lblReservation2.Location = New System.Drawing.Point(1078, 338)
         Me.lblReservation2.Name = "lblReservation2"
         Me.lblReservation2.Size = New System.Drawing.Size(262, 22)
         Me.lblReservation2.TabIndex = 33
         'lblReservation3
-        Me.lblReservation3.Location = New System.Drawing.Point(1078, 464)
+        Me.lblReservation3.Location = New System.Drawing.Point(1078, 364)
         Me.lblReservation3.Name = "lblReservation3"
         Me.lblReservation3.Size = New System.Drawing.Size(262, 22)
         Me.lblReservation3.TabIndex = 34
         'lblReservation1
-        Me.lblReservation1.Location = New System.Drawing.Point(1078, 412)
+        Me.lblReservation1.Location = New System.Drawing.Point(1078, 312)
         Me.lblReservation1.Name = "lblReservation1"
         Me.lblReservation1.Size = New System.Drawing.Size(262, 22)
         Me.lblReservation1.TabIndex = 35
         'btnFloorMapDGVisible
-        Me.btnFloorMapDGVisible.Location = New System.Drawing.Point(1078, 538)
+        Me.btnFloorMapDGVisible.Location = New System.Drawing.Point(1078, 430)
         Me.btnFloorMapDGVisible.Name = "btnFloorMapDGVisible"
         Me.btnFloorMapDGVisible.Size = New System.Drawing.Size(129, 44)
         Me.btnFloorMapDGVisible.TabIndex = 36
@@ -10431,7 +10439,7 @@ Partial Class frmMain
         Me.dgReservations.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgReservations.Location = New System.Drawing.Point(1078, 8)
         Me.dgReservations.Name = "dgReservations"
-        Me.dgReservations.Size = New System.Drawing.Size(262, 400)
+        Me.dgReservations.Size = New System.Drawing.Size(262, 300)
         Me.dgReservations.TabIndex = 37
         'lblTimeNow
         Me.lblTimeNow.Location = New System.Drawing.Point(760, 30)
@@ -10439,407 +10447,407 @@ Partial Class frmMain
         Me.lblTimeNow.Size = New System.Drawing.Size(300, 22)
         Me.lblTimeNow.TabIndex = 38
         'btnOnlineOrdering
-        Me.btnOnlineOrdering.Location = New System.Drawing.Point(1078, 586)
+        Me.btnOnlineOrdering.Location = New System.Drawing.Point(282, 4)
         Me.btnOnlineOrdering.Name = "btnOnlineOrdering"
-        Me.btnOnlineOrdering.Size = New System.Drawing.Size(129, 44)
+        Me.btnOnlineOrdering.Size = New System.Drawing.Size(120, 48)
         Me.btnOnlineOrdering.TabIndex = 39
         Me.btnOnlineOrdering.Text = "Online Ordering"
         Me.btnOnlineOrdering.UseVisualStyleBackColor = True
-        'btnRecallMore
-        Me.btnRecallMore.Location = New System.Drawing.Point(1211, 538)
-        Me.btnRecallMore.Name = "btnRecallMore"
-        Me.btnRecallMore.Size = New System.Drawing.Size(129, 44)
-        Me.btnRecallMore.TabIndex = 40
-        Me.btnRecallMore.Text = "Recall More"
-        Me.btnRecallMore.UseVisualStyleBackColor = True
         'lblTimeNowFloor
         Me.lblTimeNowFloor.Location = New System.Drawing.Point(760, 4)
         Me.lblTimeNowFloor.Name = "lblTimeNowFloor"
         Me.lblTimeNowFloor.Size = New System.Drawing.Size(300, 22)
-        Me.lblTimeNowFloor.TabIndex = 41
+        Me.lblTimeNowFloor.TabIndex = 40
         'lblPrinterLogsRight
-        Me.lblPrinterLogsRight.Location = New System.Drawing.Point(760, 57)
+        Me.lblPrinterLogsRight.Location = New System.Drawing.Point(1078, 478)
         Me.lblPrinterLogsRight.Name = "lblPrinterLogsRight"
-        Me.lblPrinterLogsRight.Size = New System.Drawing.Size(310, 60)
-        Me.lblPrinterLogsRight.TabIndex = 42
+        Me.lblPrinterLogsRight.Size = New System.Drawing.Size(262, 228)
+        Me.lblPrinterLogsRight.TabIndex = 41
         'btnReservationDown
-        Me.btnReservationDown.Location = New System.Drawing.Point(1211, 490)
+        Me.btnReservationDown.Location = New System.Drawing.Point(1211, 382)
         Me.btnReservationDown.Name = "btnReservationDown"
         Me.btnReservationDown.Size = New System.Drawing.Size(129, 44)
-        Me.btnReservationDown.TabIndex = 43
+        Me.btnReservationDown.TabIndex = 42
         Me.btnReservationDown.Text = "Reservation Down"
         Me.btnReservationDown.UseVisualStyleBackColor = True
         'btnReservationUp
-        Me.btnReservationUp.Location = New System.Drawing.Point(1078, 490)
+        Me.btnReservationUp.Location = New System.Drawing.Point(1078, 382)
         Me.btnReservationUp.Name = "btnReservationUp"
         Me.btnReservationUp.Size = New System.Drawing.Size(129, 44)
-        Me.btnReservationUp.TabIndex = 44
+        Me.btnReservationUp.TabIndex = 43
         Me.btnReservationUp.Text = "Reservation Up"
         Me.btnReservationUp.UseVisualStyleBackColor = True
         'tbl151
         Me.tbl151.Location = New System.Drawing.Point(136, 266)
         Me.tbl151.Name = "tbl151"
         Me.tbl151.Size = New System.Drawing.Size(60, 42)
-        Me.tbl151.TabIndex = 45
+        Me.tbl151.TabIndex = 44
         Me.tbl151.Text = "151"
         Me.tbl151.UseVisualStyleBackColor = True
         'btn6
         Me.btn6.Location = New System.Drawing.Point(404, 57)
         Me.btn6.Name = "btn6"
         Me.btn6.Size = New System.Drawing.Size(100, 60)
-        Me.btn6.TabIndex = 46
+        Me.btn6.TabIndex = 45
         Me.btn6.Text = "6"
         Me.btn6.UseVisualStyleBackColor = True
         'tbl152
         Me.tbl152.Location = New System.Drawing.Point(202, 266)
         Me.tbl152.Name = "tbl152"
         Me.tbl152.Size = New System.Drawing.Size(60, 42)
-        Me.tbl152.TabIndex = 47
+        Me.tbl152.TabIndex = 46
         Me.tbl152.Text = "152"
         Me.tbl152.UseVisualStyleBackColor = True
         'tbl160
         Me.tbl160.Location = New System.Drawing.Point(730, 266)
         Me.tbl160.Name = "tbl160"
         Me.tbl160.Size = New System.Drawing.Size(60, 42)
-        Me.tbl160.TabIndex = 48
+        Me.tbl160.TabIndex = 47
         Me.tbl160.Text = "160"
         Me.tbl160.UseVisualStyleBackColor = True
         'tbl159
         Me.tbl159.Location = New System.Drawing.Point(664, 266)
         Me.tbl159.Name = "tbl159"
         Me.tbl159.Size = New System.Drawing.Size(60, 42)
-        Me.tbl159.TabIndex = 49
+        Me.tbl159.TabIndex = 48
         Me.tbl159.Text = "159"
         Me.tbl159.UseVisualStyleBackColor = True
         'tbl158
         Me.tbl158.Location = New System.Drawing.Point(598, 266)
         Me.tbl158.Name = "tbl158"
         Me.tbl158.Size = New System.Drawing.Size(60, 42)
-        Me.tbl158.TabIndex = 50
+        Me.tbl158.TabIndex = 49
         Me.tbl158.Text = "158"
         Me.tbl158.UseVisualStyleBackColor = True
         'tbl157
         Me.tbl157.Location = New System.Drawing.Point(532, 266)
         Me.tbl157.Name = "tbl157"
         Me.tbl157.Size = New System.Drawing.Size(60, 42)
-        Me.tbl157.TabIndex = 51
+        Me.tbl157.TabIndex = 50
         Me.tbl157.Text = "157"
         Me.tbl157.UseVisualStyleBackColor = True
         'tbl156
         Me.tbl156.Location = New System.Drawing.Point(466, 266)
         Me.tbl156.Name = "tbl156"
         Me.tbl156.Size = New System.Drawing.Size(60, 42)
-        Me.tbl156.TabIndex = 52
+        Me.tbl156.TabIndex = 51
         Me.tbl156.Text = "156"
         Me.tbl156.UseVisualStyleBackColor = True
         'tbl155
         Me.tbl155.Location = New System.Drawing.Point(400, 266)
         Me.tbl155.Name = "tbl155"
         Me.tbl155.Size = New System.Drawing.Size(60, 42)
-        Me.tbl155.TabIndex = 53
+        Me.tbl155.TabIndex = 52
         Me.tbl155.Text = "155"
         Me.tbl155.UseVisualStyleBackColor = True
         'tbl154
         Me.tbl154.Location = New System.Drawing.Point(334, 266)
         Me.tbl154.Name = "tbl154"
         Me.tbl154.Size = New System.Drawing.Size(60, 42)
-        Me.tbl154.TabIndex = 54
+        Me.tbl154.TabIndex = 53
         Me.tbl154.Text = "154"
         Me.tbl154.UseVisualStyleBackColor = True
         'tbl153
         Me.tbl153.Location = New System.Drawing.Point(268, 266)
         Me.tbl153.Name = "tbl153"
         Me.tbl153.Size = New System.Drawing.Size(60, 42)
-        Me.tbl153.TabIndex = 55
+        Me.tbl153.TabIndex = 54
         Me.tbl153.Text = "153"
         Me.tbl153.UseVisualStyleBackColor = True
         'tbl170
         Me.tbl170.Location = New System.Drawing.Point(334, 314)
         Me.tbl170.Name = "tbl170"
         Me.tbl170.Size = New System.Drawing.Size(60, 42)
-        Me.tbl170.TabIndex = 56
+        Me.tbl170.TabIndex = 55
         Me.tbl170.Text = "170"
         Me.tbl170.UseVisualStyleBackColor = True
         'tbl169
         Me.tbl169.Location = New System.Drawing.Point(268, 314)
         Me.tbl169.Name = "tbl169"
         Me.tbl169.Size = New System.Drawing.Size(60, 42)
-        Me.tbl169.TabIndex = 57
+        Me.tbl169.TabIndex = 56
         Me.tbl169.Text = "169"
         Me.tbl169.UseVisualStyleBackColor = True
         'tbl168
         Me.tbl168.Location = New System.Drawing.Point(202, 314)
         Me.tbl168.Name = "tbl168"
         Me.tbl168.Size = New System.Drawing.Size(60, 42)
-        Me.tbl168.TabIndex = 58
+        Me.tbl168.TabIndex = 57
         Me.tbl168.Text = "168"
         Me.tbl168.UseVisualStyleBackColor = True
         'tbl167
         Me.tbl167.Location = New System.Drawing.Point(136, 314)
         Me.tbl167.Name = "tbl167"
         Me.tbl167.Size = New System.Drawing.Size(60, 42)
-        Me.tbl167.TabIndex = 59
+        Me.tbl167.TabIndex = 58
         Me.tbl167.Text = "167"
         Me.tbl167.UseVisualStyleBackColor = True
         'tbl166
         Me.tbl166.Location = New System.Drawing.Point(70, 314)
         Me.tbl166.Name = "tbl166"
         Me.tbl166.Size = New System.Drawing.Size(60, 42)
-        Me.tbl166.TabIndex = 60
+        Me.tbl166.TabIndex = 59
         Me.tbl166.Text = "166"
         Me.tbl166.UseVisualStyleBackColor = True
         'tbl165
         Me.tbl165.Location = New System.Drawing.Point(4, 314)
         Me.tbl165.Name = "tbl165"
         Me.tbl165.Size = New System.Drawing.Size(60, 42)
-        Me.tbl165.TabIndex = 61
+        Me.tbl165.TabIndex = 60
         Me.tbl165.Text = "165"
         Me.tbl165.UseVisualStyleBackColor = True
         'tbl164
         Me.tbl164.Location = New System.Drawing.Point(994, 266)
         Me.tbl164.Name = "tbl164"
         Me.tbl164.Size = New System.Drawing.Size(60, 42)
-        Me.tbl164.TabIndex = 62
+        Me.tbl164.TabIndex = 61
         Me.tbl164.Text = "164"
         Me.tbl164.UseVisualStyleBackColor = True
         'tbl163
         Me.tbl163.Location = New System.Drawing.Point(928, 266)
         Me.tbl163.Name = "tbl163"
         Me.tbl163.Size = New System.Drawing.Size(60, 42)
-        Me.tbl163.TabIndex = 63
+        Me.tbl163.TabIndex = 62
         Me.tbl163.Text = "163"
         Me.tbl163.UseVisualStyleBackColor = True
         'tbl162
         Me.tbl162.Location = New System.Drawing.Point(862, 266)
         Me.tbl162.Name = "tbl162"
         Me.tbl162.Size = New System.Drawing.Size(60, 42)
-        Me.tbl162.TabIndex = 64
+        Me.tbl162.TabIndex = 63
         Me.tbl162.Text = "162"
         Me.tbl162.UseVisualStyleBackColor = True
         'tbl161
         Me.tbl161.Location = New System.Drawing.Point(796, 266)
         Me.tbl161.Name = "tbl161"
         Me.tbl161.Size = New System.Drawing.Size(60, 42)
-        Me.tbl161.TabIndex = 65
+        Me.tbl161.TabIndex = 64
         Me.tbl161.Text = "161"
         Me.tbl161.UseVisualStyleBackColor = True
         'tbl180
         Me.tbl180.Location = New System.Drawing.Point(994, 314)
         Me.tbl180.Name = "tbl180"
         Me.tbl180.Size = New System.Drawing.Size(60, 42)
-        Me.tbl180.TabIndex = 66
+        Me.tbl180.TabIndex = 65
         Me.tbl180.Text = "180"
         Me.tbl180.UseVisualStyleBackColor = True
         'tbl179
         Me.tbl179.Location = New System.Drawing.Point(928, 314)
         Me.tbl179.Name = "tbl179"
         Me.tbl179.Size = New System.Drawing.Size(60, 42)
-        Me.tbl179.TabIndex = 67
+        Me.tbl179.TabIndex = 66
         Me.tbl179.Text = "179"
         Me.tbl179.UseVisualStyleBackColor = True
         'tbl178
         Me.tbl178.Location = New System.Drawing.Point(862, 314)
         Me.tbl178.Name = "tbl178"
         Me.tbl178.Size = New System.Drawing.Size(60, 42)
-        Me.tbl178.TabIndex = 68
+        Me.tbl178.TabIndex = 67
         Me.tbl178.Text = "178"
         Me.tbl178.UseVisualStyleBackColor = True
         'tbl177
         Me.tbl177.Location = New System.Drawing.Point(796, 314)
         Me.tbl177.Name = "tbl177"
         Me.tbl177.Size = New System.Drawing.Size(60, 42)
-        Me.tbl177.TabIndex = 69
+        Me.tbl177.TabIndex = 68
         Me.tbl177.Text = "177"
         Me.tbl177.UseVisualStyleBackColor = True
         'tbl176
         Me.tbl176.Location = New System.Drawing.Point(730, 314)
         Me.tbl176.Name = "tbl176"
         Me.tbl176.Size = New System.Drawing.Size(60, 42)
-        Me.tbl176.TabIndex = 70
+        Me.tbl176.TabIndex = 69
         Me.tbl176.Text = "176"
         Me.tbl176.UseVisualStyleBackColor = True
         'tbl175
         Me.tbl175.Location = New System.Drawing.Point(664, 314)
         Me.tbl175.Name = "tbl175"
         Me.tbl175.Size = New System.Drawing.Size(60, 42)
-        Me.tbl175.TabIndex = 71
+        Me.tbl175.TabIndex = 70
         Me.tbl175.Text = "175"
         Me.tbl175.UseVisualStyleBackColor = True
         'tbl174
         Me.tbl174.Location = New System.Drawing.Point(598, 314)
         Me.tbl174.Name = "tbl174"
         Me.tbl174.Size = New System.Drawing.Size(60, 42)
-        Me.tbl174.TabIndex = 72
+        Me.tbl174.TabIndex = 71
         Me.tbl174.Text = "174"
         Me.tbl174.UseVisualStyleBackColor = True
         'tbl173
         Me.tbl173.Location = New System.Drawing.Point(532, 314)
         Me.tbl173.Name = "tbl173"
         Me.tbl173.Size = New System.Drawing.Size(60, 42)
-        Me.tbl173.TabIndex = 73
+        Me.tbl173.TabIndex = 72
         Me.tbl173.Text = "173"
         Me.tbl173.UseVisualStyleBackColor = True
         'tbl172
         Me.tbl172.Location = New System.Drawing.Point(466, 314)
         Me.tbl172.Name = "tbl172"
         Me.tbl172.Size = New System.Drawing.Size(60, 42)
-        Me.tbl172.TabIndex = 74
+        Me.tbl172.TabIndex = 73
         Me.tbl172.Text = "172"
         Me.tbl172.UseVisualStyleBackColor = True
         'tbl171
         Me.tbl171.Location = New System.Drawing.Point(400, 314)
         Me.tbl171.Name = "tbl171"
         Me.tbl171.Size = New System.Drawing.Size(60, 42)
-        Me.tbl171.TabIndex = 75
+        Me.tbl171.TabIndex = 74
         Me.tbl171.Text = "171"
         Me.tbl171.UseVisualStyleBackColor = True
         'tbl190
         Me.tbl190.Location = New System.Drawing.Point(598, 362)
         Me.tbl190.Name = "tbl190"
         Me.tbl190.Size = New System.Drawing.Size(60, 42)
-        Me.tbl190.TabIndex = 76
+        Me.tbl190.TabIndex = 75
         Me.tbl190.Text = "190"
         Me.tbl190.UseVisualStyleBackColor = True
         'tbl189
         Me.tbl189.Location = New System.Drawing.Point(532, 362)
         Me.tbl189.Name = "tbl189"
         Me.tbl189.Size = New System.Drawing.Size(60, 42)
-        Me.tbl189.TabIndex = 77
+        Me.tbl189.TabIndex = 76
         Me.tbl189.Text = "189"
         Me.tbl189.UseVisualStyleBackColor = True
         'tbl188
         Me.tbl188.Location = New System.Drawing.Point(466, 362)
         Me.tbl188.Name = "tbl188"
         Me.tbl188.Size = New System.Drawing.Size(60, 42)
-        Me.tbl188.TabIndex = 78
+        Me.tbl188.TabIndex = 77
         Me.tbl188.Text = "188"
         Me.tbl188.UseVisualStyleBackColor = True
         'tbl187
         Me.tbl187.Location = New System.Drawing.Point(400, 362)
         Me.tbl187.Name = "tbl187"
         Me.tbl187.Size = New System.Drawing.Size(60, 42)
-        Me.tbl187.TabIndex = 79
+        Me.tbl187.TabIndex = 78
         Me.tbl187.Text = "187"
         Me.tbl187.UseVisualStyleBackColor = True
         'tbl186
         Me.tbl186.Location = New System.Drawing.Point(334, 362)
         Me.tbl186.Name = "tbl186"
         Me.tbl186.Size = New System.Drawing.Size(60, 42)
-        Me.tbl186.TabIndex = 80
+        Me.tbl186.TabIndex = 79
         Me.tbl186.Text = "186"
         Me.tbl186.UseVisualStyleBackColor = True
         'tbl185
         Me.tbl185.Location = New System.Drawing.Point(268, 362)
         Me.tbl185.Name = "tbl185"
         Me.tbl185.Size = New System.Drawing.Size(60, 42)
-        Me.tbl185.TabIndex = 81
+        Me.tbl185.TabIndex = 80
         Me.tbl185.Text = "185"
         Me.tbl185.UseVisualStyleBackColor = True
         'tbl184
         Me.tbl184.Location = New System.Drawing.Point(202, 362)
         Me.tbl184.Name = "tbl184"
         Me.tbl184.Size = New System.Drawing.Size(60, 42)
-        Me.tbl184.TabIndex = 82
+        Me.tbl184.TabIndex = 81
         Me.tbl184.Text = "184"
         Me.tbl184.UseVisualStyleBackColor = True
         'tbl183
         Me.tbl183.Location = New System.Drawing.Point(136, 362)
         Me.tbl183.Name = "tbl183"
         Me.tbl183.Size = New System.Drawing.Size(60, 42)
-        Me.tbl183.TabIndex = 83
+        Me.tbl183.TabIndex = 82
         Me.tbl183.Text = "183"
         Me.tbl183.UseVisualStyleBackColor = True
         'tbl182
         Me.tbl182.Location = New System.Drawing.Point(70, 362)
         Me.tbl182.Name = "tbl182"
         Me.tbl182.Size = New System.Drawing.Size(60, 42)
-        Me.tbl182.TabIndex = 84
+        Me.tbl182.TabIndex = 83
         Me.tbl182.Text = "182"
         Me.tbl182.UseVisualStyleBackColor = True
         'tbl181
         Me.tbl181.Location = New System.Drawing.Point(4, 362)
         Me.tbl181.Name = "tbl181"
         Me.tbl181.Size = New System.Drawing.Size(60, 42)
-        Me.tbl181.TabIndex = 85
+        Me.tbl181.TabIndex = 84
         Me.tbl181.Text = "181"
         Me.tbl181.UseVisualStyleBackColor = True
         'tbl200
         Me.tbl200.Location = New System.Drawing.Point(202, 410)
         Me.tbl200.Name = "tbl200"
         Me.tbl200.Size = New System.Drawing.Size(60, 42)
-        Me.tbl200.TabIndex = 86
+        Me.tbl200.TabIndex = 85
         Me.tbl200.Text = "200"
         Me.tbl200.UseVisualStyleBackColor = True
         'tbl199
         Me.tbl199.Location = New System.Drawing.Point(136, 410)
         Me.tbl199.Name = "tbl199"
         Me.tbl199.Size = New System.Drawing.Size(60, 42)
-        Me.tbl199.TabIndex = 87
+        Me.tbl199.TabIndex = 86
         Me.tbl199.Text = "199"
         Me.tbl199.UseVisualStyleBackColor = True
         'tbl198
         Me.tbl198.Location = New System.Drawing.Point(70, 410)
         Me.tbl198.Name = "tbl198"
         Me.tbl198.Size = New System.Drawing.Size(60, 42)
-        Me.tbl198.TabIndex = 88
+        Me.tbl198.TabIndex = 87
         Me.tbl198.Text = "198"
         Me.tbl198.UseVisualStyleBackColor = True
         'tbl197
         Me.tbl197.Location = New System.Drawing.Point(4, 410)
         Me.tbl197.Name = "tbl197"
         Me.tbl197.Size = New System.Drawing.Size(60, 42)
-        Me.tbl197.TabIndex = 89
+        Me.tbl197.TabIndex = 88
         Me.tbl197.Text = "197"
         Me.tbl197.UseVisualStyleBackColor = True
         'tbl196
         Me.tbl196.Location = New System.Drawing.Point(994, 362)
         Me.tbl196.Name = "tbl196"
         Me.tbl196.Size = New System.Drawing.Size(60, 42)
-        Me.tbl196.TabIndex = 90
+        Me.tbl196.TabIndex = 89
         Me.tbl196.Text = "196"
         Me.tbl196.UseVisualStyleBackColor = True
         'tbl195
         Me.tbl195.Location = New System.Drawing.Point(928, 362)
         Me.tbl195.Name = "tbl195"
         Me.tbl195.Size = New System.Drawing.Size(60, 42)
-        Me.tbl195.TabIndex = 91
+        Me.tbl195.TabIndex = 90
         Me.tbl195.Text = "195"
         Me.tbl195.UseVisualStyleBackColor = True
         'tbl194
         Me.tbl194.Location = New System.Drawing.Point(862, 362)
         Me.tbl194.Name = "tbl194"
         Me.tbl194.Size = New System.Drawing.Size(60, 42)
-        Me.tbl194.TabIndex = 92
+        Me.tbl194.TabIndex = 91
         Me.tbl194.Text = "194"
         Me.tbl194.UseVisualStyleBackColor = True
         'tbl193
         Me.tbl193.Location = New System.Drawing.Point(796, 362)
         Me.tbl193.Name = "tbl193"
         Me.tbl193.Size = New System.Drawing.Size(60, 42)
-        Me.tbl193.TabIndex = 93
+        Me.tbl193.TabIndex = 92
         Me.tbl193.Text = "193"
         Me.tbl193.UseVisualStyleBackColor = True
         'tbl192
         Me.tbl192.Location = New System.Drawing.Point(730, 362)
         Me.tbl192.Name = "tbl192"
         Me.tbl192.Size = New System.Drawing.Size(60, 42)
-        Me.tbl192.TabIndex = 94
+        Me.tbl192.TabIndex = 93
         Me.tbl192.Text = "192"
         Me.tbl192.UseVisualStyleBackColor = True
         'tbl191
         Me.tbl191.Location = New System.Drawing.Point(664, 362)
         Me.tbl191.Name = "tbl191"
         Me.tbl191.Size = New System.Drawing.Size(60, 42)
-        Me.tbl191.TabIndex = 95
+        Me.tbl191.TabIndex = 94
         Me.tbl191.Text = "191"
         Me.tbl191.UseVisualStyleBackColor = True
         'btnGetTakeaway
         Me.btnGetTakeaway.Location = New System.Drawing.Point(506, 57)
         Me.btnGetTakeaway.Name = "btnGetTakeaway"
         Me.btnGetTakeaway.Size = New System.Drawing.Size(132, 60)
-        Me.btnGetTakeaway.TabIndex = 96
+        Me.btnGetTakeaway.TabIndex = 95
         Me.btnGetTakeaway.Text = "Get Takeaway"
         Me.btnGetTakeaway.UseVisualStyleBackColor = True
+        'btnRefresh
+        Me.btnRefresh.Location = New System.Drawing.Point(640, 4)
+        Me.btnRefresh.Name = "btnRefresh"
+        Me.btnRefresh.Size = New System.Drawing.Size(100, 48)
+        Me.btnRefresh.TabIndex = 96
+        Me.btnRefresh.Text = "Refresh"
+        Me.btnRefresh.UseVisualStyleBackColor = True
         'xPanel_PrinterStatus
         Me.xPanel_PrinterStatus.Controls.Add(Me.printerStatus1)
         Me.xPanel_PrinterStatus.Controls.Add(Me.printerStatus2)
@@ -11596,7 +11604,6 @@ Partial Class frmMain
         Me.xPanel_Main.Controls.Add(Me.btn_left_cat_4)
         Me.xPanel_Main.Controls.Add(Me.btn_left_cat_3)
         Me.xPanel_Main.Controls.Add(Me.btn_left_cat_2)
-        Me.xPanel_Main.Controls.Add(Me.btnRefresh)
         Me.xPanel_Main.Controls.Add(Me.btn_cat_1)
         Me.xPanel_Main.Controls.Add(Me.btnSelectTable)
         Me.xPanel_Main.Controls.Add(Me.lblProduct)
@@ -12029,282 +12036,275 @@ Partial Class frmMain
         Me.btn_left_cat_2.TabIndex = 57
         Me.btn_left_cat_2.Text = "Page 2"
         Me.btn_left_cat_2.UseVisualStyleBackColor = True
-        'btnRefresh
-        Me.btnRefresh.Location = New System.Drawing.Point(424, 662)
-        Me.btnRefresh.Name = "btnRefresh"
-        Me.btnRefresh.Size = New System.Drawing.Size(101, 40)
-        Me.btnRefresh.TabIndex = 58
-        Me.btnRefresh.Text = "Refresh"
-        Me.btnRefresh.UseVisualStyleBackColor = True
         'btn_cat_1
         Me.btn_cat_1.Location = New System.Drawing.Point(4, 100)
         Me.btn_cat_1.Name = "btn_cat_1"
         Me.btn_cat_1.Size = New System.Drawing.Size(128, 60)
-        Me.btn_cat_1.TabIndex = 59
+        Me.btn_cat_1.TabIndex = 58
         Me.btn_cat_1.Text = "1"
         Me.btn_cat_1.UseVisualStyleBackColor = True
         'btnSelectTable
         Me.btnSelectTable.Location = New System.Drawing.Point(744, 4)
         Me.btnSelectTable.Name = "btnSelectTable"
         Me.btnSelectTable.Size = New System.Drawing.Size(145, 44)
-        Me.btnSelectTable.TabIndex = 60
+        Me.btnSelectTable.TabIndex = 59
         Me.btnSelectTable.Text = "Select Table"
         Me.btnSelectTable.UseVisualStyleBackColor = True
         'lblProduct
         Me.lblProduct.Location = New System.Drawing.Point(744, 52)
         Me.lblProduct.Name = "lblProduct"
         Me.lblProduct.Size = New System.Drawing.Size(592, 22)
-        Me.lblProduct.TabIndex = 61
+        Me.lblProduct.TabIndex = 60
         Me.lblProduct.Text = "Product"
         'btnFirstPage
         Me.btnFirstPage.Location = New System.Drawing.Point(4, 488)
         Me.btnFirstPage.Name = "btnFirstPage"
         Me.btnFirstPage.Size = New System.Drawing.Size(62, 56)
-        Me.btnFirstPage.TabIndex = 62
+        Me.btnFirstPage.TabIndex = 61
         Me.btnFirstPage.Text = "First Page"
         Me.btnFirstPage.UseVisualStyleBackColor = True
         'btnNextPage
         Me.btnNextPage.Location = New System.Drawing.Point(70, 488)
         Me.btnNextPage.Name = "btnNextPage"
         Me.btnNextPage.Size = New System.Drawing.Size(62, 56)
-        Me.btnNextPage.TabIndex = 63
+        Me.btnNextPage.TabIndex = 62
         Me.btnNextPage.Text = "Next Page"
         Me.btnNextPage.UseVisualStyleBackColor = True
         'btn_pro_34
         Me.btn_pro_34.Location = New System.Drawing.Point(498, 472)
         Me.btn_pro_34.Name = "btn_pro_34"
         Me.btn_pro_34.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_34.TabIndex = 64
+        Me.btn_pro_34.TabIndex = 63
         Me.btn_pro_34.UseVisualStyleBackColor = True
         'btn_pro_33
         Me.btn_pro_33.Location = New System.Drawing.Point(378, 472)
         Me.btn_pro_33.Name = "btn_pro_33"
         Me.btn_pro_33.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_33.TabIndex = 65
+        Me.btn_pro_33.TabIndex = 64
         Me.btn_pro_33.UseVisualStyleBackColor = True
         'btn_pro_32
         Me.btn_pro_32.Location = New System.Drawing.Point(258, 472)
         Me.btn_pro_32.Name = "btn_pro_32"
         Me.btn_pro_32.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_32.TabIndex = 66
+        Me.btn_pro_32.TabIndex = 65
         Me.btn_pro_32.UseVisualStyleBackColor = True
         'btn_pro_31
         Me.btn_pro_31.Location = New System.Drawing.Point(138, 472)
         Me.btn_pro_31.Name = "btn_pro_31"
         Me.btn_pro_31.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_31.TabIndex = 67
+        Me.btn_pro_31.TabIndex = 66
         Me.btn_pro_31.UseVisualStyleBackColor = True
         'btn_pro_29
         Me.btn_pro_29.Location = New System.Drawing.Point(498, 394)
         Me.btn_pro_29.Name = "btn_pro_29"
         Me.btn_pro_29.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_29.TabIndex = 68
+        Me.btn_pro_29.TabIndex = 67
         Me.btn_pro_29.UseVisualStyleBackColor = True
         'btn_pro_28
         Me.btn_pro_28.Location = New System.Drawing.Point(378, 394)
         Me.btn_pro_28.Name = "btn_pro_28"
         Me.btn_pro_28.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_28.TabIndex = 69
+        Me.btn_pro_28.TabIndex = 68
         Me.btn_pro_28.UseVisualStyleBackColor = True
         'btn_pro_27
         Me.btn_pro_27.Location = New System.Drawing.Point(258, 394)
         Me.btn_pro_27.Name = "btn_pro_27"
         Me.btn_pro_27.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_27.TabIndex = 70
+        Me.btn_pro_27.TabIndex = 69
         Me.btn_pro_27.UseVisualStyleBackColor = True
         'btn_pro_26
         Me.btn_pro_26.Location = New System.Drawing.Point(138, 394)
         Me.btn_pro_26.Name = "btn_pro_26"
         Me.btn_pro_26.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_26.TabIndex = 71
+        Me.btn_pro_26.TabIndex = 70
         Me.btn_pro_26.UseVisualStyleBackColor = True
         'btn_pro_24
         Me.btn_pro_24.Location = New System.Drawing.Point(498, 316)
         Me.btn_pro_24.Name = "btn_pro_24"
         Me.btn_pro_24.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_24.TabIndex = 72
+        Me.btn_pro_24.TabIndex = 71
         Me.btn_pro_24.UseVisualStyleBackColor = True
         'btn_pro_23
         Me.btn_pro_23.Location = New System.Drawing.Point(378, 316)
         Me.btn_pro_23.Name = "btn_pro_23"
         Me.btn_pro_23.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_23.TabIndex = 73
+        Me.btn_pro_23.TabIndex = 72
         Me.btn_pro_23.UseVisualStyleBackColor = True
         'btn_pro_22
         Me.btn_pro_22.Location = New System.Drawing.Point(258, 316)
         Me.btn_pro_22.Name = "btn_pro_22"
         Me.btn_pro_22.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_22.TabIndex = 74
+        Me.btn_pro_22.TabIndex = 73
         Me.btn_pro_22.UseVisualStyleBackColor = True
         'btn_pro_21
         Me.btn_pro_21.Location = New System.Drawing.Point(138, 316)
         Me.btn_pro_21.Name = "btn_pro_21"
         Me.btn_pro_21.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_21.TabIndex = 75
+        Me.btn_pro_21.TabIndex = 74
         Me.btn_pro_21.UseVisualStyleBackColor = True
         'btn_pro_19
         Me.btn_pro_19.Location = New System.Drawing.Point(498, 238)
         Me.btn_pro_19.Name = "btn_pro_19"
         Me.btn_pro_19.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_19.TabIndex = 76
+        Me.btn_pro_19.TabIndex = 75
         Me.btn_pro_19.UseVisualStyleBackColor = True
         'btn_pro_18
         Me.btn_pro_18.Location = New System.Drawing.Point(378, 238)
         Me.btn_pro_18.Name = "btn_pro_18"
         Me.btn_pro_18.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_18.TabIndex = 77
+        Me.btn_pro_18.TabIndex = 76
         Me.btn_pro_18.UseVisualStyleBackColor = True
         'btn_pro_17
         Me.btn_pro_17.Location = New System.Drawing.Point(258, 238)
         Me.btn_pro_17.Name = "btn_pro_17"
         Me.btn_pro_17.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_17.TabIndex = 78
+        Me.btn_pro_17.TabIndex = 77
         Me.btn_pro_17.UseVisualStyleBackColor = True
         'btn_pro_16
         Me.btn_pro_16.Location = New System.Drawing.Point(138, 238)
         Me.btn_pro_16.Name = "btn_pro_16"
         Me.btn_pro_16.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_16.TabIndex = 79
+        Me.btn_pro_16.TabIndex = 78
         Me.btn_pro_16.UseVisualStyleBackColor = True
         'btn_pro_14
         Me.btn_pro_14.Location = New System.Drawing.Point(498, 160)
         Me.btn_pro_14.Name = "btn_pro_14"
         Me.btn_pro_14.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_14.TabIndex = 80
+        Me.btn_pro_14.TabIndex = 79
         Me.btn_pro_14.UseVisualStyleBackColor = True
         'btn_pro_13
         Me.btn_pro_13.Location = New System.Drawing.Point(378, 160)
         Me.btn_pro_13.Name = "btn_pro_13"
         Me.btn_pro_13.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_13.TabIndex = 81
+        Me.btn_pro_13.TabIndex = 80
         Me.btn_pro_13.UseVisualStyleBackColor = True
         'btn_pro_12
         Me.btn_pro_12.Location = New System.Drawing.Point(258, 160)
         Me.btn_pro_12.Name = "btn_pro_12"
         Me.btn_pro_12.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_12.TabIndex = 82
+        Me.btn_pro_12.TabIndex = 81
         Me.btn_pro_12.UseVisualStyleBackColor = True
         'btn_pro_11
         Me.btn_pro_11.Location = New System.Drawing.Point(138, 160)
         Me.btn_pro_11.Name = "btn_pro_11"
         Me.btn_pro_11.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_11.TabIndex = 83
+        Me.btn_pro_11.TabIndex = 82
         Me.btn_pro_11.UseVisualStyleBackColor = True
         'btn_pro_9
         Me.btn_pro_9.Location = New System.Drawing.Point(498, 82)
         Me.btn_pro_9.Name = "btn_pro_9"
         Me.btn_pro_9.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_9.TabIndex = 84
+        Me.btn_pro_9.TabIndex = 83
         Me.btn_pro_9.Text = "9"
         Me.btn_pro_9.UseVisualStyleBackColor = True
         'btn_pro_8
         Me.btn_pro_8.Location = New System.Drawing.Point(378, 82)
         Me.btn_pro_8.Name = "btn_pro_8"
         Me.btn_pro_8.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_8.TabIndex = 85
+        Me.btn_pro_8.TabIndex = 84
         Me.btn_pro_8.Text = "8"
         Me.btn_pro_8.UseVisualStyleBackColor = True
         'btn_pro_7
         Me.btn_pro_7.Location = New System.Drawing.Point(258, 82)
         Me.btn_pro_7.Name = "btn_pro_7"
         Me.btn_pro_7.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_7.TabIndex = 86
+        Me.btn_pro_7.TabIndex = 85
         Me.btn_pro_7.Text = "7"
         Me.btn_pro_7.UseVisualStyleBackColor = True
         'btn_pro_6
         Me.btn_pro_6.Location = New System.Drawing.Point(138, 82)
         Me.btn_pro_6.Name = "btn_pro_6"
         Me.btn_pro_6.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_6.TabIndex = 87
+        Me.btn_pro_6.TabIndex = 86
         Me.btn_pro_6.Text = "6"
         Me.btn_pro_6.UseVisualStyleBackColor = True
         'btn_pro_3
         Me.btn_pro_3.Location = New System.Drawing.Point(378, 4)
         Me.btn_pro_3.Name = "btn_pro_3"
         Me.btn_pro_3.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_3.TabIndex = 88
+        Me.btn_pro_3.TabIndex = 87
         Me.btn_pro_3.Text = "3"
         Me.btn_pro_3.UseVisualStyleBackColor = True
         'btn_pro_2
         Me.btn_pro_2.Location = New System.Drawing.Point(258, 4)
         Me.btn_pro_2.Name = "btn_pro_2"
         Me.btn_pro_2.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_2.TabIndex = 89
+        Me.btn_pro_2.TabIndex = 88
         Me.btn_pro_2.Text = "2"
         Me.btn_pro_2.UseVisualStyleBackColor = True
         'btn_pro_1
         Me.btn_pro_1.Location = New System.Drawing.Point(138, 4)
         Me.btn_pro_1.Name = "btn_pro_1"
         Me.btn_pro_1.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_1.TabIndex = 90
+        Me.btn_pro_1.TabIndex = 89
         Me.btn_pro_1.Text = "1"
         Me.btn_pro_1.UseVisualStyleBackColor = True
         'btn_cat_2
         Me.btn_cat_2.Location = New System.Drawing.Point(4, 164)
         Me.btn_cat_2.Name = "btn_cat_2"
         Me.btn_cat_2.Size = New System.Drawing.Size(128, 60)
-        Me.btn_cat_2.TabIndex = 91
+        Me.btn_cat_2.TabIndex = 90
         Me.btn_cat_2.Text = "2"
         Me.btn_cat_2.UseVisualStyleBackColor = True
         'btn_cat_6
         Me.btn_cat_6.Location = New System.Drawing.Point(4, 420)
         Me.btn_cat_6.Name = "btn_cat_6"
         Me.btn_cat_6.Size = New System.Drawing.Size(128, 60)
-        Me.btn_cat_6.TabIndex = 92
+        Me.btn_cat_6.TabIndex = 91
         Me.btn_cat_6.Text = "6"
         Me.btn_cat_6.UseVisualStyleBackColor = True
         'btn_cat_4
         Me.btn_cat_4.Location = New System.Drawing.Point(4, 292)
         Me.btn_cat_4.Name = "btn_cat_4"
         Me.btn_cat_4.Size = New System.Drawing.Size(128, 60)
-        Me.btn_cat_4.TabIndex = 93
+        Me.btn_cat_4.TabIndex = 92
         Me.btn_cat_4.Text = "4"
         Me.btn_cat_4.UseVisualStyleBackColor = True
         'btn_cat_5
         Me.btn_cat_5.Location = New System.Drawing.Point(4, 356)
         Me.btn_cat_5.Name = "btn_cat_5"
         Me.btn_cat_5.Size = New System.Drawing.Size(128, 60)
-        Me.btn_cat_5.TabIndex = 94
+        Me.btn_cat_5.TabIndex = 93
         Me.btn_cat_5.Text = "5"
         Me.btn_cat_5.UseVisualStyleBackColor = True
         'btn_cat_3
         Me.btn_cat_3.Location = New System.Drawing.Point(4, 228)
         Me.btn_cat_3.Name = "btn_cat_3"
         Me.btn_cat_3.Size = New System.Drawing.Size(128, 60)
-        Me.btn_cat_3.TabIndex = 95
+        Me.btn_cat_3.TabIndex = 94
         Me.btn_cat_3.Text = "3"
         Me.btn_cat_3.UseVisualStyleBackColor = True
         'btn_pro_4
         Me.btn_pro_4.Location = New System.Drawing.Point(498, 4)
         Me.btn_pro_4.Name = "btn_pro_4"
         Me.btn_pro_4.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_4.TabIndex = 96
+        Me.btn_pro_4.TabIndex = 95
         Me.btn_pro_4.Text = "4"
         Me.btn_pro_4.UseVisualStyleBackColor = True
         'lblDesc
         Me.lblDesc.Location = New System.Drawing.Point(744, 432)
         Me.lblDesc.Name = "lblDesc"
         Me.lblDesc.Size = New System.Drawing.Size(592, 20)
-        Me.lblDesc.TabIndex = 97
+        Me.lblDesc.TabIndex = 96
         'btnNoSale
         Me.btnNoSale.Location = New System.Drawing.Point(1042, 580)
         Me.btnNoSale.Name = "btnNoSale"
         Me.btnNoSale.Size = New System.Drawing.Size(145, 58)
-        Me.btnNoSale.TabIndex = 98
+        Me.btnNoSale.TabIndex = 97
         Me.btnNoSale.Text = "No Sale"
         Me.btnNoSale.UseVisualStyleBackColor = True
         'btn_show_options
         Me.btn_show_options.Location = New System.Drawing.Point(1191, 580)
         Me.btn_show_options.Name = "btn_show_options"
         Me.btn_show_options.Size = New System.Drawing.Size(145, 58)
-        Me.btn_show_options.TabIndex = 99
+        Me.btn_show_options.TabIndex = 98
         Me.btn_show_options.Text = "Options"
         Me.btn_show_options.UseVisualStyleBackColor = True
         'lblCustomersTable
         Me.lblCustomersTable.Location = New System.Drawing.Point(744, 76)
         Me.lblCustomersTable.Name = "lblCustomersTable"
         Me.lblCustomersTable.Size = New System.Drawing.Size(400, 20)
-        Me.lblCustomersTable.TabIndex = 100
+        Me.lblCustomersTable.TabIndex = 99
         '
         'Timer2
         '
