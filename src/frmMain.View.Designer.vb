@@ -7525,6 +7525,7 @@ Partial Class frmMain
         Me.t_trialCode.Name = "t_trialCode"
         Me.t_trialCode.Size = New System.Drawing.Size(240, 26)
         Me.t_trialCode.TabIndex = 3
+        Me.t_trialCode.Text = "Enter code here.."
         'xPanel_Split
         Me.xPanel_Split.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.xPanel_Split.Controls.Add(Me.pnlHideSplit)
