@@ -1,3 +1,4 @@
+Imports JALRATIX.Common.mainFunctions
 Imports JALRATIX.Common
 Imports JALRATIX.DTO.Printing
 Imports JALRATIX.DTO.Customer

@@ -321,7 +321,7 @@ Partial Public Class frmMain
                 Me.btnDisplayOrderItems.Visible = True
                 Me.dgTableCart.Visible = False
                 xPanel_TableOptions.Location = New Point(15, 20)
-                Call btnAddTips_Click(sender, e)
+                Call btnTableAddTips_Click(sender, e)
 
             ElseIf goBackAfterLogin = 10 Then
                 xPanel_Login.Location = New Point(5000, 5000)
