@@ -101,6 +101,7 @@ Partial Public Class frmMain
         addNewDBFieldsNew()
         SetSettings()
 
+        checkAllOK()
         startNewOrder()
         frmStartup.Hide()
         xPanel_LoginFirst.Location = New Point(loginFirstX, loginFirstY)
