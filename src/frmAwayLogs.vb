@@ -1,0 +1,3 @@
+Public Class frmAwayLogs
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmFree
+
+End Class

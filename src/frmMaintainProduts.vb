@@ -1,0 +1,3 @@
+Public Class frmMaintainProduts
+
+End Class

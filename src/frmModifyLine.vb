@@ -1,0 +1,3 @@
+Public Class frmModifyLine
+
+End Class

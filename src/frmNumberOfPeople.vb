@@ -1,0 +1,3 @@
+Public Class frmNumberOfPeople
+
+End Class

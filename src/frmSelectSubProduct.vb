@@ -1,0 +1,3 @@
+Public Class frmSelectSubProduct
+
+End Class

@@ -1,0 +1,14 @@
+Public Class frmTableIsBooked
+
+    Public Sub me_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+        If e.KeyChar = Chr(27) Then
+            e.Handled = True
+            Close()
+        End If
+    End Sub
+
+    Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
+        Close()
+    End Sub
+
+End Class
