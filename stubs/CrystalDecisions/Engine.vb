@@ -95,15 +95,17 @@ Namespace CrystalDecisions.CrystalReports.Engine
             Dim output As New System.Text.StringBuilder
             Dim first As Object = If(_rows.Count > 0, _rows(0), Nothing)
             For Each band As Band In _bands
-                For Each row As Object In If(band.Details, _rows, New List(Of Object) From {first})
-                    Dim columns As List(Of String()) = band.Objects.Select(Function(o) o.Render(Me, row)).Where(Function(v) v IsNot Nothing AndAlso v <> "").Select(Function(v) v.Replace(vbCrLf, vbLf).Split(vbLf(0))).ToList()
-                    If columns.Count = 0 Then Continue For
-                    Dim widths As List(Of Integer) = columns.Select(Function(c) c.Max(Function(s) s.Length) + 2).ToList()
-                    For r As Integer = 0 To columns.Max(Function(c) c.Length) - 1
+                ' One row of cells per data row (the first row only outside details); a cell may hold several lines.
+                Dim table As List(Of List(Of String())) = If(band.Details, _rows, New List(Of Object) From {first}).Select(Function(row) band.Objects.Select(Function(o) If(o.Render(Me, row), "").Replace(vbCrLf, vbLf).Split(vbLf(0))).ToList()).ToList()
+                Dim used As List(Of Integer) = Enumerable.Range(0, band.Objects.Count).Where(Function(c) table.Any(Function(t) t(c).Any(Function(s) s <> ""))).ToList()
+                If used.Count = 0 Then Continue For
+                Dim widths As Dictionary(Of Integer, Integer) = used.ToDictionary(Function(c) c, Function(c) table.Max(Function(t) t(c).Max(Function(s) s.Length)) + 2)
+                For Each cells As List(Of String()) In table
+                    For r As Integer = 0 To used.Max(Function(c) cells(c).Length) - 1
                         Dim lineText As String = ""
-                        For c As Integer = 0 To columns.Count - 1
-                            Dim cell As String = If(r < columns(c).Length, columns(c)(r), "")
-                            lineText &= If(c < columns.Count - 1, cell.PadRight(widths(c)), cell)
+                        For Each c As Integer In used
+                            Dim cell As String = If(r < cells(c).Length, cells(c)(r), "")
+                            lineText &= If(c <> used.Last(), cell.PadRight(widths(c)), cell)
                         Next
                         output.AppendLine(lineText.TrimEnd())
                     Next
