@@ -2,6 +2,11 @@ Imports System.IO
 Imports JALRATIX.Common
 Imports JALRATIX.DTO.Printing
 
+<CollectionDefinition("Print spool", DisableParallelization:=True)>
+Public Class PrintSpoolCollection
+End Class
+
+<Collection("Print spool")>
 Public Class PrintingTests
     Private ReadOnly spool As String = Path.Combine(Path.GetTempPath(), "JALRATIX-spool-test-" & Guid.NewGuid().ToString("N"))
 
