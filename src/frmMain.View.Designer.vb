@@ -2748,6 +2748,8 @@ Partial Class frmMain
         Me.Label2_customer.TabIndex = 49
         Me.Label2_customer.Text = "Label 2"
         'cboSearchOption_customer
+        Me.cboSearchOption_customer.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboSearchOption_customer.Items.AddRange(New Object() {"Name / Phone Number", "Show All", "customer ID"})
         Me.cboSearchOption_customer.Location = New System.Drawing.Point(384, 40)
         Me.cboSearchOption_customer.Name = "cboSearchOption_customer"
         Me.cboSearchOption_customer.Size = New System.Drawing.Size(240, 26)
@@ -4885,6 +4887,7 @@ Partial Class frmMain
         Me.rd6_CustomPizza.TabIndex = 22
         Me.rd6_CustomPizza.UseVisualStyleBackColor = True
         'cboQty_CustomPizza
+        Me.cboQty_CustomPizza.Items.AddRange(New Object() {"1", "2", "3", "4", "5", "6", "7", "8", "9"})
         Me.cboQty_CustomPizza.Location = New System.Drawing.Point(256, 42)
         Me.cboQty_CustomPizza.Name = "cboQty_CustomPizza"
         Me.cboQty_CustomPizza.Size = New System.Drawing.Size(240, 26)
@@ -5695,7 +5698,6 @@ Partial Class frmMain
         Me.lblTotal_2_i.Name = "lblTotal_2_i"
         Me.lblTotal_2_i.Size = New System.Drawing.Size(120, 24)
         Me.lblTotal_2_i.TabIndex = 8
-        Me.lblTotal_2_i.Text = "Total"
         'btnClearLast_i
         Me.btnClearLast_i.Location = New System.Drawing.Point(196, 388)
         Me.btnClearLast_i.Name = "btnClearLast_i"
@@ -5924,6 +5926,8 @@ Partial Class frmMain
         Me.t_postcode.Size = New System.Drawing.Size(240, 26)
         Me.t_postcode.TabIndex = 4
         'cboType
+        Me.cboType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboType.Items.AddRange(New Object() {"Street", "Road", "Avenue", "Drive", "Court", "Place", "Crescent", "Lane", "Parade", "Way", "Close", "Terrace"})
         Me.cboType.Location = New System.Drawing.Point(504, 42)
         Me.cboType.Name = "cboType"
         Me.cboType.Size = New System.Drawing.Size(240, 26)
@@ -8626,7 +8630,6 @@ Partial Class frmMain
         Me.lblAmount_TillExpenses.Name = "lblAmount_TillExpenses"
         Me.lblAmount_TillExpenses.Size = New System.Drawing.Size(120, 24)
         Me.lblAmount_TillExpenses.TabIndex = 6
-        Me.lblAmount_TillExpenses.Text = "Amount"
         'btn_4_TillExpenses
         Me.btn_4_TillExpenses.Location = New System.Drawing.Point(715, 82)
         Me.btn_4_TillExpenses.Name = "btn_4_TillExpenses"
@@ -9017,7 +9020,6 @@ Partial Class frmMain
         Me.lblFloat_TillReport.Name = "lblFloat_TillReport"
         Me.lblFloat_TillReport.Size = New System.Drawing.Size(120, 24)
         Me.lblFloat_TillReport.TabIndex = 4
-        Me.lblFloat_TillReport.Text = "Float"
         'btnCloseSession_TillReport
         Me.btnCloseSession_TillReport.Location = New System.Drawing.Point(915, 8)
         Me.btnCloseSession_TillReport.Name = "btnCloseSession_TillReport"
