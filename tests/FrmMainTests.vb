@@ -49,6 +49,7 @@ Public Class FrmMainTests
         Try
             key.SetValue("serverIP", address)
             If key.GetValue("isSQL") Is Nothing Then key.SetValue("isSQL", "1")
+            key.Close()
 
             Dim appType As Type = GetType(JALRATIX.frmMain).Assembly.GetType("JALRATIX.My.MyApplication", True)
             Dim app As Object = Activator.CreateInstance(appType, True)
@@ -67,6 +68,7 @@ Public Class FrmMainTests
             Assert.Equal(New Drawing.Point(5000, 5000), control(main, "Panel1_Login_New").Location)
             main.Dispose()
         Finally
+            key = Registry.LocalMachine.CreateSubKey("SOFTWARE\POS Inc.")
             If oldServer Is Nothing Then key.DeleteValue("serverIP", False) Else key.SetValue("serverIP", oldServer)
             key.Close()
             server.Kill()
