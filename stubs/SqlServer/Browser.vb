@@ -31,9 +31,8 @@ Public Module Browser
             Catch ex As SocketException
                 Continue While
             End Try
-            ' 2/3: list all instances; 4: one instance by name (zero-terminated).
-            Dim ok = req.Length > 0 AndAlso (req(0) = 2 OrElse req(0) = 3 OrElse
-                (req(0) = 4 AndAlso Text.Encoding.ASCII.GetString(req, 1, req.Length - 1).TrimEnd(ChrW(0)).Equals(Instance, StringComparison.OrdinalIgnoreCase)))
+            ' 4: the TCP port of one instance, by name (zero-terminated).
+            Dim ok = req.Length > 0 AndAlso req(0) = 4 AndAlso Text.Encoding.ASCII.GetString(req, 1, req.Length - 1).TrimEnd(ChrW(0)).Equals(Instance, StringComparison.OrdinalIgnoreCase)
             If ok Then udp.Send(reply, reply.Length, from)
         End While
     End Sub

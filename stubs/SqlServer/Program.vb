@@ -28,7 +28,6 @@ Public Module Engine
         For Each s In {"PRAGMA journal_mode=WAL", "PRAGMA synchronous=NORMAL",
             "CREATE TEMP VIEW information_schema_tables AS SELECT 'simplyTouch' AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, name AS TABLE_NAME, CASE type WHEN 'view' THEN 'VIEW' ELSE 'BASE TABLE' END AS TABLE_TYPE FROM sqlite_master WHERE type IN ('table','view') AND name NOT LIKE 'sqlite%'",
             "CREATE TEMP VIEW information_schema_columns AS SELECT 'simplyTouch' AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, m.name AS TABLE_NAME, p.name AS COLUMN_NAME, p.cid + 1 AS ORDINAL_POSITION, p.type AS DATA_TYPE, CASE p.""notnull"" WHEN 1 THEN 'NO' ELSE 'YES' END AS IS_NULLABLE FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type = 'table'",
-            "CREATE TEMP VIEW sys_tables AS SELECT name, rowid AS object_id FROM sqlite_master WHERE type = 'table'",
             "CREATE TEMP VIEW sys_indexes AS SELECT name, tbl_name AS table_name FROM sqlite_master WHERE type = 'index'"}
             Using c = Conn.CreateCommand() : c.CommandText = s : c.ExecuteNonQuery() : End Using
         Next
@@ -119,11 +118,10 @@ Public Module Engine
         Dim res As New List(Of Result)
         SyncLock Gate
             If Not vars.ContainsKey("@__ident") Then vars("@__ident") = DBNull.Value
-            Dim stmts = SplitStatements(sql), i = 0
             Try
-                While i < stmts.Count
-                    RunUnit(stmts, i, vars, res, True)
-                End While
+                For Each s In SplitStatements(sql)
+                    RunStatement(s, vars, res)
+                Next
             Catch ex As Exception
                 res.Add(New Result With {.Err = ex.Message})
             End Try
@@ -133,33 +131,6 @@ Public Module Engine
 
     Function Word(s As List(Of Tok), k As Integer) As String
         Return If(k < s.Count, s(k).Up, "")
-    End Function
-
-    ' Runs (or, with run False, skips) the statement at i with IF / ELSE / BEGIN … END around it.
-    Sub RunUnit(stmts As List(Of List(Of Tok)), ByRef i As Integer, vars As Dictionary(Of String, Object), res As List(Of Result), run As Boolean)
-        Dim s = stmts(i) : i += 1
-        Select Case Word(s, 0)
-            Case "IF"
-                Dim cond = run AndAlso Truth(Scalar(s.GetRange(1, s.Count - 1), vars))
-                If i < stmts.Count Then RunUnit(stmts, i, vars, res, run AndAlso cond)
-                If i < stmts.Count AndAlso Word(stmts(i), 0) = "ELSE" Then
-                    Dim e = stmts(i)
-                    If e.Count > 1 Then stmts(i) = e.GetRange(1, e.Count - 1) Else i += 1
-                    If i < stmts.Count Then RunUnit(stmts, i, vars, res, run AndAlso Not cond)
-                End If
-            Case "BEGIN"
-                If s.Count > 1 Then Exit Select ' BEGIN TRAN: each statement commits on its own here
-                While i < stmts.Count AndAlso Word(stmts(i), 0) <> "END"
-                    RunUnit(stmts, i, vars, res, run)
-                End While
-                i += 1
-            Case Else
-                If run Then RunStatement(s, vars, res)
-        End Select
-    End Sub
-
-    Function Truth(v As Object) As Boolean
-        Return v IsNot Nothing AndAlso Not IsDBNull(v) AndAlso CDbl(v) <> 0
     End Function
 
     Function StrVars(vars As Dictionary(Of String, Object)) As HashSet(Of String)
@@ -176,8 +147,6 @@ Public Module Engine
     Sub RunStatement(s As List(Of Tok), vars As Dictionary(Of String, Object), res As List(Of Result))
         Dim w0 = Word(s, 0)
         Select Case w0
-            Case "USE", "PRINT", "COMMIT", "ROLLBACK", "RETURN", "GO", "END", "ELSE"
-                Return
             Case "DECLARE"
                 Dim k = 1
                 While k + 1 < s.Count
@@ -202,21 +171,12 @@ Public Module Engine
                     Dim q = Scalar(s.GetRange(1, s.Count - 1), vars)
                     If Not IsDBNull(q) Then
                         Dim inner = New Dictionary(Of String, Object) From {{"@__ident", vars("@__ident")}}
-                        Dim st = SplitStatements(CStr(q)), j = 0
-                        While j < st.Count : RunUnit(st, j, inner, res, True) : End While
+                        For Each st In SplitStatements(CStr(q)) : RunStatement(st, inner, res) : Next
                     End If
-                    Return
-                End If
-                If Word(s, 1) = "SP_RENAME" Then
-                    Dim a = s.Where(Function(t) t.Kind = "S"c).Select(Function(t) t.Text).ToList()
-                    Dim parts = a(0).Split("."c)
-                    Dim sq = If(parts.Length > 1, $"ALTER TABLE [{parts(parts.Length - 2)}] RENAME COLUMN [{parts.Last()}] TO [{a(1)}]", $"ALTER TABLE [{a(0)}] RENAME TO [{a(1)}]")
-                    Exec(sq, vars, "ALTER") : SchemaDirty = True
                     Return
                 End If
                 Throw New Exception("Could not find stored procedure '" & Word(s, 1).ToLowerInvariant() & "'.")
             Case "CREATE", "ALTER", "DROP"
-                If Word(s, 1) = "DATABASE" Then Return
                 SchemaDirty = True
         End Select
         If SchemaDirty Then LoadColumns()
@@ -318,14 +278,8 @@ Module Program
             Select Case args(i)
                 Case "--port" : i += 1 : port = CInt(args(i))
                 Case "--db" : i += 1 : db = args(i)
-                Case "--trace" : Engine.Trace = True
-                Case "--show"
-                    For Each st In SplitStatements(IO.File.ReadAllText(args(i + 1)))
-                        Console.WriteLine(String.Join(" ", st.Select(Function(t) t.ToString())) & vbLf & "  => " & String.Join(vbLf & "  => ", ToSqlite(st, New HashSet(Of String))))
-                    Next
-                    Return 0
                 Case "--init" : i += 1 : inits.Add(args(i))
-                Case "--listen" : i += 1 : listen.Add(IPAddress.Parse(args(i)))
+                Case "--trace" : Engine.Trace = True
                 Case "--host-addresses"
                     ' Mono resolves the machine's own name (Environment.UserDomainName) to its non-loopback interface addresses.
                     For Each ni In NetworkInformation.NetworkInterface.GetAllNetworkInterfaces()
@@ -335,7 +289,7 @@ Module Program
                         Next
                     Next
                 Case Else
-                    Console.Error.WriteLine("usage: SqlServer [--port N] [--db FILE] [--init FILE]... [--listen ADDRESS]... [--host-addresses] [--trace]")
+                    Console.Error.WriteLine("usage: SqlServer [--port N] [--db FILE] [--init FILE]... [--host-addresses] [--trace]")
                     Return 2
             End Select
             i += 1

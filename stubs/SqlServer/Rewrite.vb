@@ -134,15 +134,13 @@ Public Module Rewrite
                 Dim starts = False
                 Select Case u
                     Case "CASE" : caseDepth += 1
-                    Case "END" : If caseDepth > 0 Then caseDepth -= 1 : cur.Add(t) : Continue For
-                        starts = True
-                    Case "INSERT", "DECLARE", "EXEC", "EXECUTE", "CREATE", "ALTER", "USE", "BEGIN", "ELSE", "PRINT", "TRUNCATE", "RETURN", "COMMIT", "ROLLBACK"
-                        starts = True
-                    Case "DELETE", "UPDATE", "DROP", "IF" : starts = Not ddl
+                    Case "END" : caseDepth -= 1 : cur.Add(t) : Continue For
+                    Case "INSERT", "DECLARE", "EXEC", "EXECUTE", "CREATE", "ALTER" : starts = True
+                    Case "DELETE", "UPDATE", "DROP" : starts = Not ddl
                     Case "SET" : starts = Not ddl AndAlso Not (first = "UPDATE" AndAlso Not seenSet)
                         seenSet = True
                     Case "SELECT"
-                        starts = first <> "WITH" AndAlso Not {"UNION", "ALL", "EXCEPT", "INTERSECT"}.Contains(prev) AndAlso
+                        starts = Not {"UNION", "ALL", "EXCEPT", "INTERSECT"}.Contains(prev) AndAlso
                             Not (first = "INSERT" AndAlso Not seenSel AndAlso Not seenValues)
                         seenSel = True
                     Case "VALUES" : seenValues = True
@@ -263,10 +261,8 @@ Public Module Rewrite
                             End If
                         End If
                         t.Text = "coalesce" : g(i + 1) = Join(a)
-                    Case "DATEADD", "DATEDIFF", "DATEPART", "DATENAME"
+                    Case "DATEADD", "DATEDIFF", "DATEPART"
                         If grp.Count > 0 AndAlso TypeOf grp(0) Is Tok AndAlso CType(grp(0), Tok).Kind = "I"c Then grp(0) = New Tok("S"c, CType(grp(0), Tok).Up.ToLowerInvariant())
-                    Case "LEN" : t.Text = "length"
-                    Case "SUBSTRING" : t.Text = "substr"
                     Case "NOW", "GETDATE", "SYSDATETIME"
                         If grp.Count = 0 Then g(i) = New Tok("R"c, NowSql) : g.RemoveAt(i + 1)
                     Case "SCOPE_IDENTITY"
@@ -310,12 +306,10 @@ Public Module Rewrite
                 i += 1 : Continue While
             ElseIf t.Up = "COLLATE" Then
                 i += 2 : Continue While
-            ElseIf (t.Up = "INFORMATION_SCHEMA" OrElse t.Up = "SYS") AndAlso nx.Is_(".") Then
+            ElseIf (t.Up = "INFORMATION_SCHEMA" OrElse t.Up = "SYS") AndAlso nx.Is_(".") Then ' INFORMATION_SCHEMA.TABLES/COLUMNS, sys.indexes
                 r.Add(New Tok("I"c, t.Up.ToLowerInvariant() & "_" & nx2.Up.ToLowerInvariant())) : i += 3 : Continue While
             ElseIf t.Up = "@@IDENTITY" Then
                 r.Add(New Tok("I"c, "@__ident"))
-            ElseIf t.Up = "@@ROWCOUNT" Then
-                r.Add(New Tok("I"c, "@__rowcount"))
             ElseIf t.Up = "CURRENT_TIMESTAMP" Then
                 r.Add(New Tok("R"c, NowSql))
             ElseIf t.Kind = "I"c AndAlso t.Text.StartsWith("@") Then
@@ -332,27 +326,24 @@ Public Module Rewrite
         Return r
     End Function
 
-    ' A column definition of CREATE TABLE / ALTER TABLE ADD.
-    Function ColumnDef(c As List(Of Object), ByRef identity As Boolean) As List(Of Object)
+    ' A column definition of CREATE TABLE / ALTER TABLE ADD; an IDENTITY(seed, 1) column gives its seed.
+    Function ColumnDef(c As List(Of Object), ByRef seed As String) As List(Of Object)
         Dim r As New List(Of Object) From {c(0)}
-        If c.Any(Function(o) TypeOf o Is Tok AndAlso CType(o, Tok).Up = "IDENTITY") Then
-            identity = True
+        Dim k = c.FindIndex(Function(o) TypeOf o Is Tok AndAlso CType(o, Tok).Up = "IDENTITY")
+        If k > 0 Then
+            seed = If(k + 1 < c.Count AndAlso TypeOf c(k + 1) Is List(Of Object), CType(c(k + 1), List(Of Object))(0).ToString(), "1")
             r.Add(New Tok("R"c, "integer PRIMARY KEY AUTOINCREMENT"))
             Return r
         End If
-        Dim k = 1
-        If k < c.Count AndAlso TypeOf c(k) Is Tok Then
-            Dim typ = TokAt(c, k).Text.Trim("["c, "]"c).ToLowerInvariant() : k += 1
-            If k < c.Count AndAlso TypeOf c(k) Is List(Of Object) Then
-                Dim a = CType(c(k), List(Of Object)) : k += 1
-                If Not a.Any(Function(o) TypeOf o Is Tok AndAlso CType(o, Tok).Up = "MAX") Then typ &= Flat(a, True)
-            End If
-            r.Add(New Tok("R"c, typ))
-            If TypeClass(typ) = "text" Then r.Add(New Tok("R"c, "COLLATE NOCASE"))
+        Dim typ = TokAt(c, 1).Text.Trim("["c, "]"c).ToLowerInvariant()
+        k = 2
+        If k < c.Count AndAlso TypeOf c(k) Is List(Of Object) Then
+            Dim a = CType(c(k), List(Of Object)) : k += 1
+            If Not a.Any(Function(o) TypeOf o Is Tok AndAlso CType(o, Tok).Up = "MAX") Then typ &= Flat(a, True)
         End If
-        For j = k To c.Count - 1
-            If Not TokAt(c, j).Is_("CLUSTERED", "NONCLUSTERED", "ROWGUIDCOL", "SPARSE") Then r.Add(c(j))
-        Next
+        r.Add(New Tok("R"c, typ))
+        If TypeClass(typ) = "text" Then r.Add(New Tok("R"c, "COLLATE NOCASE"))
+        r.AddRange(c.Skip(k))
         Return r
     End Function
 
@@ -362,36 +353,14 @@ Public Module Rewrite
         Fix(g, strVars)
         Dim w0 = TokAt(g, 0).Up, w1 = TokAt(g, 1).Up
         If w0 = "CREATE" AndAlso w1 = "TABLE" Then
-            Dim k = g.FindIndex(Function(o) TypeOf o Is List(Of Object))
-            Dim cols = Args(CType(g(k), List(Of Object))), identity = False, defs As New List(Of List(Of Object))
-            For Each c In cols
-                If c.Count > 0 AndAlso Not TokAt(c, 0).Is_("CONSTRAINT", "PRIMARY", "UNIQUE", "FOREIGN", "CHECK", "INDEX") Then defs.Add(ColumnDef(c, identity))
-            Next
-            For Each c In cols
-                If c.Count > 0 AndAlso TokAt(c, 0).Is_("CONSTRAINT", "PRIMARY", "UNIQUE", "FOREIGN", "CHECK") AndAlso Not (identity AndAlso c.Any(Function(o) TypeOf o Is Tok AndAlso CType(o, Tok).Up = "PRIMARY")) Then
-                    defs.Add(c.Where(Function(o) Not (TypeOf o Is Tok AndAlso CType(o, Tok).Is_("CLUSTERED", "NONCLUSTERED"))).ToList())
-                End If
-            Next
-            Return New List(Of String) From {Flat(g.GetRange(0, k)) & " " & Flat(Join(defs), True)}
+            Dim k = g.FindIndex(Function(o) TypeOf o Is List(Of Object)), seed As String = Nothing
+            Dim defs = Args(CType(g(k), List(Of Object))).Select(Function(c) ColumnDef(c, seed)).ToList()
+            Dim res As New List(Of String) From {Flat(g.GetRange(0, k)) & " " & Flat(Join(defs), True)}
+            If seed IsNot Nothing AndAlso seed <> "1" Then res.Add($"INSERT INTO sqlite_sequence (name, seq) VALUES ('{g(k - 1).ToString().Trim("["c, "]"c)}', {seed} - 1)")
+            Return res
         End If
-        If w0 = "CREATE" Then
-            Dim k = g.FindIndex(Function(o) TypeOf o Is List(Of Object))
-            Dim r = g.Where(Function(o) Not (TypeOf o Is Tok AndAlso CType(o, Tok).Is_("CLUSTERED", "NONCLUSTERED"))).ToList()
-            If w1 <> "VIEW" AndAlso k >= 0 Then r = g.GetRange(0, k + 1).Where(Function(o) Not (TypeOf o Is Tok AndAlso CType(o, Tok).Is_("CLUSTERED", "NONCLUSTERED"))).ToList()
-            Return New List(Of String) From {Flat(r)}
-        End If
-        If w0 = "ALTER" AndAlso w1 = "TABLE" Then
-            Dim op = TokAt(g, 3).Up
-            If op = "ADD" Then
-                Dim res As New List(Of String), identity = False
-                For Each c In Args(g.GetRange(4, g.Count - 4))
-                    If TokAt(c, 0).Up = "COLUMN" Then c.RemoveAt(0)
-                    If TokAt(c, 0).Is_("CONSTRAINT", "PRIMARY", "UNIQUE", "FOREIGN", "CHECK") Then Continue For
-                    res.Add("ALTER TABLE " & g(2).ToString() & " ADD COLUMN " & Flat(ColumnDef(c, identity)))
-                Next
-                Return res
-            End If
-            If op = "ALTER" OrElse op = "WITH" OrElse op = "NOCHECK" OrElse op = "CHECK" Then Return New List(Of String)
+        If w0 = "ALTER" AndAlso w1 = "TABLE" AndAlso TokAt(g, 3).Up = "ADD" Then
+            Return New List(Of String) From {"ALTER TABLE " & g(2).ToString() & " ADD COLUMN " & Flat(ColumnDef(g.GetRange(4, g.Count - 4), Nothing))}
         End If
         Return New List(Of String) From {Flat(g)}
     End Function

@@ -162,70 +162,52 @@ Public Module Tds
             Results(Engine.RunBatch(CStr(values(0)), vars), True, o)
         End Sub
 
-        ' One parameter value of an RPC: TYPE_INFO then the value, as SqlClient sends them.
+        ' One parameter value of an RPC: TYPE_INFO then the value, as AddWithValue makes them
+        ' (Integer/Long, Double, Decimal, Boolean, Date, String, DBNull; the statement itself may come as ntext).
         Function ReadValue(m As Byte(), ByRef p As Integer) As Object
-            Dim t = m(p) : p += 1
-            Dim fixedLen = New Dictionary(Of Integer, Integer) From {{&H30, 1}, {&H34, 2}, {&H38, 4}, {&H7F, 8}, {&H3E, 8}, {&H3B, 4}, {&H32, 1}, {&H3D, 8}, {&H3A, 4}, {&H3C, 8}, {&H7A, 4}, {&H1F, 0}}
-            Dim len As Integer, scale = 0, real = t
+            Dim t = m(p), len As Integer, scale = 0
+            p += 1
             Select Case t
-                Case &H26, &H6D, &H68, &H6F, &H6E, &H24
+                Case &H26, &H6D, &H68, &H6F
                     p += 1 : len = m(p) : p += 1
                 Case &H6A, &H6C
                     scale = m(p + 2) : p += 3 : len = m(p) : p += 1
-                Case &HE7, &HEF, &HA7, &HAF, &HA5, &HAD
-                    Dim max = BitConverter.ToUInt16(m, p) : p += 2
-                    If t <> &HA5 AndAlso t <> &HAD Then p += 5
-                    Dim bytes As Byte()
-                    If max = &HFFFF Then
-                        Dim total = BitConverter.ToUInt64(m, p) : p += 8
-                        If total = ULong.MaxValue Then Return DBNull.Value
-                        Dim ms As New MemoryStream
-                        Do
-                            Dim cl = BitConverter.ToInt32(m, p) : p += 4
-                            If cl = 0 Then Exit Do
-                            ms.Write(m, p, cl) : p += cl
-                        Loop
-                        bytes = ms.ToArray()
-                    Else
+                Case &HE7
+                    Dim max = BitConverter.ToUInt16(m, p) : p += 7
+                    If max <> &HFFFF Then
                         len = BitConverter.ToUInt16(m, p) : p += 2
                         If len = &HFFFF Then Return DBNull.Value
-                        bytes = m.Skip(p).Take(len).ToArray() : p += len
+                        p += len
+                        Return Encoding.Unicode.GetString(m, p - len, len)
                     End If
-                    Return If(t = &HA5 OrElse t = &HAD, CObj(bytes), If(t = &HE7 OrElse t = &HEF, Encoding.Unicode.GetString(bytes), Encoding.Latin1.GetString(bytes)))
-                Case &H63, &H23, &H22
-                    p += 4 : If t <> &H22 Then p += 5
-                    len = BitConverter.ToInt32(m, p) : p += 4
+                    Dim total = BitConverter.ToUInt64(m, p) : p += 8
+                    If total = ULong.MaxValue Then Return DBNull.Value
+                    Dim sb As New StringBuilder
+                    Do
+                        Dim cl = BitConverter.ToInt32(m, p) : p += 4
+                        If cl = 0 Then Return sb.ToString()
+                        sb.Append(Encoding.Unicode.GetString(m, p, cl)) : p += cl
+                    Loop
+                Case &H63
+                    p += 9 : len = BitConverter.ToInt32(m, p) : p += 4
                     If len < 0 Then Return DBNull.Value
                     p += len
-                    Return If(t = &H22, CObj(m.Skip(p - len).Take(len).ToArray()), If(t = &H63, Encoding.Unicode.GetString(m, p - len, len), Encoding.Latin1.GetString(m, p - len, len)))
-                Case &H28 : len = m(p) : p += 1
-                Case &H29, &H2A, &H2B : scale = m(p) : len = m(p + 1) : p += 2
+                    Return Encoding.Unicode.GetString(m, p - len, len)
                 Case Else
-                    If Not fixedLen.ContainsKey(t) Then Throw New IOException("parameter type " & t)
-                    len = fixedLen(t)
-                    real = If(t = &H3E OrElse t = &H3B, &H6D, If(t = &H3D OrElse t = &H3A, &H6F, If(t = &H32, &H68, If(t = &H3C OrElse t = &H7A, &H6E, &H26))))
+                    Throw New IOException("parameter type " & t)
             End Select
             Dim st = p : p += len
             If len = 0 Then Return DBNull.Value
-            Select Case real
+            Select Case t
                 Case &H26 : Return If(len = 1, CLng(m(st)), If(len = 2, CLng(BitConverter.ToInt16(m, st)), If(len = 4, CLng(BitConverter.ToInt32(m, st)), BitConverter.ToInt64(m, st))))
                 Case &H6D : Return If(len = 4, CDbl(BitConverter.ToSingle(m, st)), BitConverter.ToDouble(m, st))
                 Case &H68 : Return CLng(If(m(st) <> 0, 1, 0))
-                Case &H6E : Return If(len = 4, BitConverter.ToInt32(m, st), (CLng(BitConverter.ToInt32(m, st)) << 32) Or BitConverter.ToUInt32(m, st + 4)) / 10000.0
                 Case &H6F
                     If len = 4 Then Return Day0.AddDays(BitConverter.ToUInt16(m, st)).AddMinutes(BitConverter.ToUInt16(m, st + 2)).ToString(IsoFormat)
                     Return Day0.AddDays(BitConverter.ToInt32(m, st)).AddMilliseconds(Math.Round(BitConverter.ToUInt32(m, st + 4) * 10 / 3.0)).ToString(IsoFormat)
-                Case &H6A, &H6C
+                Case Else
                     Dim mag As New Numerics.BigInteger(m.Skip(st + 1).Take(len - 1).Concat(New Byte() {0}).ToArray())
                     Return If(m(st) = 1, 1, -1) * CDbl(mag) / Math.Pow(10, scale)
-                Case &H24 : Return New Guid(m.Skip(st).Take(16).ToArray()).ToString()
-                Case &H28, &H2A
-                    Dim dl = If(real = &H28, 0, len - 3)
-                    Dim days = m(st + dl) Or (CInt(m(st + dl + 1)) << 8) Or (CInt(m(st + dl + 2)) << 16)
-                    Dim tm As Long = 0
-                    For k = dl - 1 To 0 Step -1 : tm = (tm << 8) Or m(st + k) : Next
-                    Return New DateTime(1, 1, 1).AddDays(days).AddTicks(CLng(tm * Math.Pow(10, 7 - scale))).ToString(IsoFormat)
-                Case Else : Return DBNull.Value
             End Select
         End Function
 
