@@ -136,11 +136,9 @@ CREATE TABLE [deletedOrders] (
 GO
 
 CREATE TABLE [tips] (
-    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     t_orderID int NULL,
     t_tip float NULL,
-    t_cash_drawer nvarchar(100) NULL,
-    t_date datetime NULL
+    t_cash_drawer nvarchar(100) NULL
 )
 GO
 
@@ -224,8 +222,7 @@ CREATE TABLE [giftVouchers] (
     t_amount float NULL,
     t_paidBy nvarchar(50) NULL,
     t_staffID int NULL,
-    t_date datetime NULL,
-    t_used int NULL
+    t_date datetime NULL
 )
 GO
 
@@ -602,11 +599,7 @@ CREATE TABLE [otherSettings] (
     t_page_2 nvarchar(50) NULL,
     t_page_3 nvarchar(50) NULL,
     t_page_4 nvarchar(50) NULL,
-    t_restType int NULL,
-    t_inside nvarchar(50) NULL,
-    t_outside nvarchar(50) NULL,
-    t_upstairs nvarchar(50) NULL,
-    t_downstairs nvarchar(50) NULL
+    t_restType int NULL
 )
 GO
 
