@@ -150,7 +150,7 @@ Public Module Engine
             Case "DECLARE"
                 Dim k = 1
                 While k + 1 < s.Count
-                    Dim name = s(k).Text, e = k + 1, depth = 0
+                    Dim name = s(k).Text.ToLowerInvariant(), e = k + 1, depth = 0
                     If s(e).Up = "AS" Then e += 1
                     vars("%type%" & name) = TypeClass(s(e).Text)
                     While e < s.Count AndAlso Not (depth = 0 AndAlso s(e).Is_(","))

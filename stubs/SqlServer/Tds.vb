@@ -72,7 +72,8 @@ Public Module Tds
                     End Select
                     Send(o)
                 Loop
-            Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is SocketException OrElse TypeOf ex Is ObjectDisposedException
+            Catch ex As Exception
+                If Not (TypeOf ex Is IOException OrElse TypeOf ex Is SocketException OrElse TypeOf ex Is ObjectDisposedException) Then Console.Error.WriteLine(ex.ToString())
             Finally
                 c.Close()
             End Try
@@ -145,10 +146,11 @@ Public Module Tds
                 proc = Encoding.Unicode.GetString(msg, p, 2 * n) : p += 2 * n
             End If
             p += 2
-            Dim names As New List(Of String), values As New List(Of Object)
+            Dim names As New List(Of String), values As New List(Of Object), given As New List(Of Boolean)
             While p < msg.Length
                 n = msg(p) : p += 1
-                names.Add(Encoding.Unicode.GetString(msg, p, 2 * n).ToLowerInvariant()) : p += 2 * n + 1
+                names.Add(Encoding.Unicode.GetString(msg, p, 2 * n).ToLowerInvariant()) : p += 2 * n
+                given.Add((msg(p) And 2) = 0) : p += 1 ' a parameter whose Value is Nothing comes flagged "default": not supplied
                 values.Add(ReadValue(msg, p))
             End While
             If Not proc.ToLowerInvariant().EndsWith("sp_executesql") OrElse values.Count = 0 Then
@@ -157,7 +159,7 @@ Public Module Tds
             End If
             Dim vars As New Dictionary(Of String, Object)
             For k = 2 To values.Count - 1
-                vars(names(k)) = If(TypeOf values(k) Is String, NormDate(CStr(values(k))), values(k))
+                If given(k) Then vars(names(k)) = If(TypeOf values(k) Is String, NormDate(CStr(values(k))), values(k))
             Next
             Results(Engine.RunBatch(CStr(values(0)), vars), True, o)
         End Sub
