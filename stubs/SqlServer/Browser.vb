@@ -6,7 +6,8 @@ Imports System.Net.Sockets
 Public Module Browser
     Public Const Instance As String = "SIMPLYTOUCH"
 
-    Public Sub Start(addrs As List(Of IPAddress), port As Integer)
+    Public Function Start(addrs As List(Of IPAddress), port As Integer) As List(Of IPAddress)
+        Dim bound As New List(Of IPAddress)
         For Each a In addrs
             Dim udp As UdpClient
             Try
@@ -17,8 +18,10 @@ Public Module Browser
             End Try
             Dim t As New Threading.Thread(Sub() Serve(udp, port)) With {.IsBackground = True}
             t.Start()
+            bound.Add(a)
         Next
-    End Sub
+        Return bound
+    End Function
 
     Sub Serve(udp As UdpClient, port As Integer)
         Dim answer = Text.Encoding.ASCII.GetBytes($"ServerName;{Environment.MachineName.ToUpperInvariant()};InstanceName;{Instance};IsClustered;No;Version;16.0.1000.6;tcp;{port};;")

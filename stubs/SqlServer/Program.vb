@@ -25,77 +25,58 @@ Public Module Engine
         Conn.CreateFunction("datepart", New Func(Of String, Object, Object)(Function(p, v) If(ParseDate(v).HasValue, CObj(DatePart(p, ParseDate(v).Value)), Nothing)), True)
         Conn.CreateFunction("dateadd", New Func(Of String, Object, Object, Object)(Function(p, n, v) If(ParseDate(v).HasValue AndAlso n IsNot Nothing AndAlso Not IsDBNull(n), DateAdd(p, CLng(n), ParseDate(v).Value).ToString(IsoFormat), Nothing)), True)
         Conn.CreateFunction("datediff", New Func(Of String, Object, Object, Object)(Function(p, a, b) If(ParseDate(a).HasValue AndAlso ParseDate(b).HasValue, CObj(DateDiff(p, ParseDate(a).Value, ParseDate(b).Value)), Nothing)), True)
-        For Each s In {"PRAGMA journal_mode=WAL", "PRAGMA synchronous=NORMAL",
-            "CREATE TEMP VIEW information_schema_tables AS SELECT 'simplyTouch' AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, name AS TABLE_NAME, CASE type WHEN 'view' THEN 'VIEW' ELSE 'BASE TABLE' END AS TABLE_TYPE FROM sqlite_master WHERE type IN ('table','view') AND name NOT LIKE 'sqlite%'",
-            "CREATE TEMP VIEW information_schema_columns AS SELECT 'simplyTouch' AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, m.name AS TABLE_NAME, p.name AS COLUMN_NAME, p.cid + 1 AS ORDINAL_POSITION, p.type AS DATA_TYPE, CASE p.""notnull"" WHEN 1 THEN 'NO' ELSE 'YES' END AS IS_NULLABLE FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type = 'table'",
-            "CREATE TEMP VIEW sys_indexes AS SELECT name, tbl_name AS table_name FROM sqlite_master WHERE type = 'index'"}
+        ' The catalogue lookups of dbFieldsDAOImpl: INFORMATION_SCHEMA.TABLES / COLUMNS and sys.indexes.
+        For Each s In {"PRAGMA synchronous=OFF",
+            "CREATE TEMP VIEW information_schema_tables AS SELECT name AS TABLE_NAME FROM sqlite_master WHERE type = 'table' AND name NOT LIKE 'sqlite%'",
+            "CREATE TEMP VIEW information_schema_columns AS SELECT m.name AS TABLE_NAME, p.name AS COLUMN_NAME FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type = 'table' AND m.name NOT LIKE 'sqlite%'",
+            "CREATE TEMP VIEW sys_indexes AS SELECT name FROM sqlite_master WHERE type = 'index'"}
             Using c = Conn.CreateCommand() : c.CommandText = s : c.ExecuteNonQuery() : End Using
         Next
     End Sub
 
+    ' Date parts the program names: m, minute, mi, ss, hh (and their long forms).
     Function Unit(p As String) As String
         Select Case p.ToLowerInvariant()
             Case "year", "yy", "yyyy" : Return "y"
-            Case "quarter", "qq", "q" : Return "q"
             Case "month", "mm", "m" : Return "m"
-            Case "dayofyear", "dy", "y" : Return "dy"
-            Case "day", "dd", "d" : Return "d"
-            Case "week", "wk", "ww" : Return "w"
-            Case "weekday", "dw" : Return "dw"
             Case "hour", "hh" : Return "h"
             Case "minute", "mi", "n" : Return "n"
             Case "second", "ss", "s" : Return "s"
-            Case Else : Return "ms"
+            Case Else : Return "d"
         End Select
     End Function
 
     Function DatePart(p As String, d As DateTime) As Long
         Select Case Unit(p)
             Case "y" : Return d.Year
-            Case "q" : Return (d.Month + 2) \ 3
             Case "m" : Return d.Month
-            Case "dy" : Return d.DayOfYear
-            Case "d" : Return d.Day
-            Case "w" : Return (d.DayOfYear + CInt(New DateTime(d.Year, 1, 1).DayOfWeek) - 1) \ 7 + 1
-            Case "dw" : Return CInt(d.DayOfWeek) + 1
             Case "h" : Return d.Hour
             Case "n" : Return d.Minute
             Case "s" : Return d.Second
-            Case Else : Return d.Millisecond
+            Case Else : Return d.Day
         End Select
     End Function
 
     Function DateAdd(p As String, n As Long, d As DateTime) As DateTime
         Select Case Unit(p)
             Case "y" : Return d.AddYears(CInt(n))
-            Case "q" : Return d.AddMonths(CInt(n * 3))
             Case "m" : Return d.AddMonths(CInt(n))
-            Case "w" : Return d.AddDays(n * 7)
             Case "h" : Return d.AddHours(n)
             Case "n" : Return d.AddMinutes(n)
             Case "s" : Return d.AddSeconds(n)
-            Case "ms" : Return d.AddMilliseconds(n)
             Case Else : Return d.AddDays(n)
         End Select
     End Function
 
     ' SQL Server counts the unit boundaries crossed between a and b.
     Function DateDiff(p As String, a As DateTime, b As DateTime) As Long
-        Select Case Unit(p)
+        Dim u = Unit(p), unitTicks = If(u = "h", TimeSpan.TicksPerHour, If(u = "n", TimeSpan.TicksPerMinute, TimeSpan.TicksPerSecond))
+        Select Case u
             Case "y" : Return b.Year - a.Year
-            Case "q" : Return (b.Year * 4 + (b.Month - 1) \ 3) - (a.Year * 4 + (a.Month - 1) \ 3)
             Case "m" : Return (b.Year * 12 + b.Month) - (a.Year * 12 + a.Month)
-            Case "w" : Return (b.Date.AddDays(-CInt(b.DayOfWeek)) - a.Date.AddDays(-CInt(a.DayOfWeek))).Days \ 7
-            Case "h" : Return CLng((Trunc(b, TimeSpan.TicksPerHour) - Trunc(a, TimeSpan.TicksPerHour)) / TimeSpan.TicksPerHour)
-            Case "n" : Return CLng((Trunc(b, TimeSpan.TicksPerMinute) - Trunc(a, TimeSpan.TicksPerMinute)) / TimeSpan.TicksPerMinute)
-            Case "s" : Return CLng((Trunc(b, TimeSpan.TicksPerSecond) - Trunc(a, TimeSpan.TicksPerSecond)) / TimeSpan.TicksPerSecond)
-            Case "ms" : Return CLng((Trunc(b, TimeSpan.TicksPerMillisecond) - Trunc(a, TimeSpan.TicksPerMillisecond)) / TimeSpan.TicksPerMillisecond)
-            Case Else : Return (b.Date - a.Date).Days
+            Case "d" : Return (b.Date - a.Date).Days
+            Case Else : Return b.Ticks \ unitTicks - a.Ticks \ unitTicks
         End Select
-    End Function
-
-    Function Trunc(d As DateTime, unit As Long) As Long
-        Return d.Ticks - d.Ticks Mod unit
     End Function
 
     Sub LoadColumns()
@@ -176,15 +157,12 @@ Public Module Engine
                     Return
                 End If
                 Throw New Exception("Could not find stored procedure '" & Word(s, 1).ToLowerInvariant() & "'.")
-            Case "CREATE", "ALTER", "DROP"
-                SchemaDirty = True
         End Select
         If SchemaDirty Then LoadColumns()
         For Each q In ToSqlite(s, StrVars(vars))
             Dim r = Exec(q, vars, w0)
             If w0 = "INSERT" OrElse w0 = "UPDATE" OrElse w0 = "DELETE" OrElse r.IsQuery Then res.Add(r)
             If w0 = "INSERT" AndAlso r.Count > 0 Then vars("@__ident") = Exec("SELECT last_insert_rowid()", vars, "SELECT").Rows(0)(0)
-            If r.Count >= 0 Then vars("@__rowcount") = r.Count
         Next
         If w0 = "CREATE" OrElse w0 = "ALTER" OrElse w0 = "DROP" Then LoadColumns()
     End Sub
@@ -305,7 +283,7 @@ Module Program
                     If err IsNot Nothing Then
                         Console.Error.WriteLine(f & ": " & err.Err & vbLf & b.Trim())
                         Engine.Conn.Close() : SqliteConnection.ClearAllPools()
-                        For Each x In {db, db & "-wal", db & "-shm"} : IO.File.Delete(x) : Next
+                        IO.File.Delete(db)
                         Return 1
                     End If
                 Next
@@ -313,9 +291,9 @@ Module Program
             Next
         End If
         Dim addrs = listen.Distinct().ToList()
-        Browser.Start(addrs, port)
+        Dim udp = Browser.Start(addrs, port)
         Tds.Start(addrs, port)
-        Console.WriteLine($"SqlServer stand-in ready: instance SIMPLYTOUCH, TCP {port} and UDP 1434 on {String.Join(", ", addrs)}, database {IO.Path.GetFullPath(db)}")
+        Console.WriteLine($"SqlServer stand-in ready: instance SIMPLYTOUCH, TCP {port} on {String.Join(", ", addrs)}, UDP 1434 on {If(udp.Count = 0, "none", String.Join(", ", udp))}, database {IO.Path.GetFullPath(db)}")
         Threading.Thread.Sleep(Threading.Timeout.Infinite)
         Return 0
     End Function
