@@ -16,14 +16,14 @@ Public Module Browser
                 Console.Error.WriteLine($"UDP {a}:1434 is taken ({ex.Message}): no instance lookup there, TCP only")
                 Continue For
             End Try
-            Dim t As New Threading.Thread(Sub() Serve(udp, port)) With {.IsBackground = True}
+            Dim t As New Threading.Thread(Sub() Serve(udp, port, addrs)) With {.IsBackground = True}
             t.Start()
             bound.Add(a)
         Next
         Return bound
     End Function
 
-    Sub Serve(udp As UdpClient, port As Integer)
+    Sub Serve(udp As UdpClient, port As Integer, own As List(Of IPAddress))
         Dim answer = Text.Encoding.ASCII.GetBytes($"ServerName;{Environment.MachineName.ToUpperInvariant()};InstanceName;{Instance};IsClustered;No;Version;16.0.1000.6;tcp;{port};;")
         Dim reply = New Byte() {5, CByte(answer.Length And 255), CByte(answer.Length >> 8)}.Concat(answer).ToArray()
         While True
@@ -34,8 +34,8 @@ Public Module Browser
             Catch ex As SocketException
                 Continue While
             End Try
-            ' 4: the TCP port of one instance, by name (zero-terminated).
-            Dim ok = req.Length > 0 AndAlso req(0) = 4 AndAlso Text.Encoding.ASCII.GetString(req, 1, req.Length - 1).TrimEnd(ChrW(0)).Equals(Instance, StringComparison.OrdinalIgnoreCase)
+            ' 4: the TCP port of one instance, by name (zero-terminated); asked from this machine only.
+            Dim ok = (IPAddress.IsLoopback(from.Address) OrElse own.Contains(from.Address)) AndAlso req.Length > 0 AndAlso req(0) = 4 AndAlso Text.Encoding.ASCII.GetString(req, 1, req.Length - 1).TrimEnd(ChrW(0)).Equals(Instance, StringComparison.OrdinalIgnoreCase)
             If ok Then udp.Send(reply, reply.Length, from)
         End While
     End Sub

@@ -13,7 +13,8 @@ Public Module Tds
             l.Start()
             Dim t As New Threading.Thread(Sub()
                                               While True
-                                                  Dim c = l.AcceptTcpClient()
+                                                  Dim c = l.AcceptTcpClient(), peer = CType(c.Client.RemoteEndPoint, IPEndPoint).Address
+                                                  If Not (IPAddress.IsLoopback(peer) OrElse addrs.Contains(peer)) Then c.Close() : Continue While ' this machine only
                                                   Dim s As New Session With {.S = c.GetStream()}
                                                   Dim st As New Threading.Thread(Sub() s.Run(c)) With {.IsBackground = True}
                                                   st.Start()
