@@ -125,9 +125,9 @@ Public Module Rewrite
                     End Sub
         For Each t In Lex(sql)
             If t.Kind = "W"c Then Continue For
-            If t.Text = "(" Then depth += 1
-            If t.Text = ")" Then depth -= 1
-            If t.Text = ";" AndAlso t.Kind = "P"c AndAlso depth = 0 Then flush() : Continue For
+            If t.Is_("(") Then depth += 1
+            If t.Is_(")") Then depth -= 1
+            If t.Is_(";") AndAlso depth = 0 Then flush() : Continue For
             If depth = 0 AndAlso t.Kind = "I"c Then
                 Dim u = t.Up, first = If(cur.Count > 0, cur(0).Up, ""), prev = If(cur.Count > 0, cur(cur.Count - 1).Up, "")
                 Dim ddl = first = "CREATE" OrElse first = "ALTER" OrElse first = "DROP"
@@ -170,13 +170,8 @@ Public Module Rewrite
     End Function
 
     Function Flat(g As List(Of Object), Optional paren As Boolean = False) As String
-        Dim sb As New Text.StringBuilder(If(paren, "(", ""))
-        For Each o In g
-            If sb.Length > 0 AndAlso Not sb.ToString().EndsWith("(") Then sb.Append(" "c)
-            sb.Append(If(TypeOf o Is Tok, o.ToString(), Flat(CType(o, List(Of Object)), True)))
-        Next
-        If paren Then sb.Append(")"c)
-        Return sb.ToString()
+        Dim parts = g.Select(Function(o) If(TypeOf o Is Tok, o.ToString(), Flat(CType(o, List(Of Object)), True)))
+        Return If(paren, "(" & String.Join(" ", parts) & ")", String.Join(" ", parts))
     End Function
 
     Function TokAt(g As List(Of Object), i As Integer) As Tok

@@ -257,7 +257,7 @@ Public Module Tds
                         max(k) = r.Rows.Any(Function(row) Not IsDBNull(row(kk)) AndAlso Convert.ToString(row(kk), inv).Length > 4000)
                         o.B(&HE7) : o.U16(If(max(k), &HFFFF, 8000)) : o.B(Collation)
                 End Select
-                o.BVar(r.Names(k))
+                o.BVar(If(r.Names(k).Length > 128, "", r.Names(k))) ' an unnamed expression: SQLite names it by its text
             Next
             For Each row In r.Rows
                 o.B(&HD1)
