@@ -1,0 +1,84 @@
+Imports System.Data.SqlClient
+Imports System.Diagnostics
+Imports System.IO
+Imports JALRATIX.Common
+Imports JALRATIX.DAO.Customer
+Imports JALRATIX.DAO.simplyTouchForTakeaway
+
+' Tests here set the program's global Constants.dbConnectionString and open modal forms: one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' The SQL Server stand-in on a new database (schema and seed), shared by the tests below.
+''' </summary>
+Public Class FormsDbFixture
+    Implements IDisposable
+    Public server As Process
+
+    Public Sub New()
+        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
+        While Not File.Exists(Path.Combine(root, "JALRATIX.slnx"))
+            root = Path.GetDirectoryName(root.TrimEnd(Path.DirectorySeparatorChar))
+        End While
+        Dim port As Integer = 15330 + New Random().Next(500)
+        Dim exe As String = Directory.GetFiles(Path.Combine(root, "stubs", "SqlServer", "bin"), "SqlServer.dll", SearchOption.AllDirectories)(0)
+        Dim db As String = Path.Combine(Path.GetTempPath(), "forms_" & Guid.NewGuid().ToString("N") & ".db")
+        Dim info As New ProcessStartInfo("dotnet", String.Format("""{0}"" --port {1} --db ""{2}"" --init ""{3}"" --init ""{4}""", exe, port, db,
+                                         Path.Combine(root, "src", "Database", "schema.sql"), Path.Combine(root, "src", "Database", "seed.sql")))
+        info.UseShellExecute = False
+        info.RedirectStandardOutput = True
+        server = Process.Start(info)
+        server.StandardOutput.ReadLine()
+        Constants.dbConnectionString = "Data Source=127.0.0.1," & port & ";Initial Catalog=simplyTouch;User ID=sa;Password=x"
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        server.Kill()
+    End Sub
+End Class
+
+Public Class FormsDaoTests
+    Implements IClassFixture(Of FormsDbFixture)
+
+    Public Sub New(ByVal fixture As FormsDbFixture)
+    End Sub
+
+    <Fact>
+    Public Sub BackOfficePasswordIsAnAdminsPasscode()
+        Dim dao As New simplyTouchDAOImpl
+        Assert.Equal(1, dao.checkPassword("1234"))
+        Assert.Equal(0, dao.checkPassword("4321"))
+    End Sub
+
+    <Fact>
+    Public Sub GiftVoucherOffersWhatVoucherPaymentsLeftOfIt()
+        Using conn As New SqlConnection(Constants.dbConnectionString)
+            conn.Open()
+            Dim cmd As New SqlCommand("insert into giftVouchers (t_voucherID, t_amount, t_staffID, t_date, t_used) values ('GV77', 50, 1, {fn now()}, 0); insert into payments (t_orderID, t_paid, t_datePaid, t_paymentMethod, cashDrawer, paidBy, t_voucherID) values (1, 20, {fn now()}, 'Voucher', '', 1, 'GV77')", conn)
+            cmd.ExecuteNonQuery()
+        End Using
+        Dim voucher = New simplyTouchDAOImpl().getGiftVouchers().Single(Function(v) v.t_voucherIDProperty = "GV77")
+        Assert.Equal(30.0, CDbl(voucher.t_voucherAmountProperty))
+    End Sub
+
+    <Fact>
+    Public Sub AccountTopUpIsCreditRemaining()
+        Dim dao As New CustomerDAOImpl
+        Dim before As Double = dao.getTotalCreditRemaining(1777)
+        dao.rechargeAccount(1777, 25.5, "Cash")
+        Assert.Equal(before + 25.5, dao.getTotalCreditRemaining(1777))
+    End Sub
+
+    <Fact>
+    Public Sub SavedOptionsAreReadBack()
+        Dim dao As New simplyTouchDAOImpl
+        Dim options = dao.getOptions()
+        options.T_printerNameProperty = "KITCHEN 2"
+        options.alwaysPrintProperty = 1
+        dao.updateOptions(options)
+        Dim saved = dao.getOptions()
+        Assert.Equal("KITCHEN 2", saved.T_printerNameProperty)
+        Assert.Equal(1, saved.alwaysPrintProperty)
+    End Sub
+
+End Class
