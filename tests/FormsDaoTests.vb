@@ -5,7 +5,7 @@ Imports JALRATIX.Common
 Imports JALRATIX.DAO.Customer
 Imports JALRATIX.DAO.simplyTouchForTakeaway
 
-' Tests here set the program's global Constants.dbConnectionString and open modal forms: one at a time.
+' Tests here and in FormsTests set the program's global Constants.dbConnectionString and open modal forms: one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>

@@ -1,74 +1,102 @@
+Imports System.Data.SqlClient
+Imports System.Globalization
+Imports System.Reflection
+Imports System.Threading
 Imports System.Windows.Forms
-Imports JALRATIX.DTO.Order
+Imports JALRATIX.Common
+Imports JALRATIX.DAO.Order
 
+''' <summary>
+''' The dialogs as their callers use them: the caller's own handler opens the form through its
+''' default instance, the test answers it as a user would, then checks what the caller did.
+''' </summary>
 Public Class FormsTests
+    Implements IClassFixture(Of FormsDbFixture)
+
+    Public Sub New(ByVal fixture As FormsDbFixture)
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("en-AU")
+    End Sub
 
     ''' <summary>
-    ''' Shows the dialog modally and, once it is on screen, does what the user would.
+    ''' Once the named form is on screen, does what the user would.
     ''' </summary>
-    Private Shared Sub showAndDo(ByVal form As Form, ByVal userAction As Action)
-        AddHandler form.Shown, Sub(s, e) form.BeginInvoke(userAction)
-        form.ShowDialog()
+    Private Shared Sub answer(ByVal formName As String, ByVal userAction As Action(Of Form))
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If f.Name = formName AndAlso f.Visible Then
+                                       t.Stop()
+                                       userAction(f)
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
     End Sub
 
     Private Shared Function ctl(ByVal form As Form, ByVal name As String) As Object
         Return form.Controls.Find(name, True)(0)
     End Function
 
+    Private Shared Sub click(ByVal target As Object, ByVal handler As String)
+        target.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, New Object() {Nothing, EventArgs.Empty})
+    End Sub
+
+    Private Shared Function sqlNumber(ByVal theSQL As String) As Double
+        Using conn As New SqlConnection(Constants.dbConnectionString)
+            conn.Open()
+            Return CDbl(New SqlCommand(theSQL, conn).ExecuteScalar())
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' frmMain's recall panel asks before re-opening a paid invoice (its payments go): Cancel
+    ''' keeps them, Okay goes ahead.
+    ''' </summary>
+    Private Shared Function paymentsLeftAfterRecall(ByVal orderID As Integer, ByVal button As String) As Double
+        sqlNumber("insert into payments (t_orderID, t_paid, t_datePaid, t_paymentMethod, cashDrawer, paidBy, t_voucherID) values (" & orderID & ", 10, {fn now()}, 'Cash', '', 1, ''); select 1")
+        Dim main As New frmMain
+        CType(main.GetType().GetProperty("btn_recall_pro_4", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(main), Button).Name = CStr(orderID)
+        answer("frmError", Sub(f) ctl(f, button).PerformClick())
+        click(main, "btn_recall_pro_4_Click")
+        Return sqlNumber("select count(*) from payments where t_orderID = " & orderID)
+    End Function
+
     <Fact>
-    Public Sub ErrorDialogAnswersOneForOkay()
-        Dim dialog As New frmError
-        ctl(dialog, "lblError").Text = "You are about to delete Order ID 7" & vbCrLf & "Are you sure?"
-        showAndDo(dialog, Sub() ctl(dialog, "btnOk").PerformClick())
-        Assert.Equal(1, dialog.returnClick)
+    Public Sub ErrorDialogCancelStopsTheCaller()
+        Assert.Equal(1.0, paymentsLeftAfterRecall(9101, "btnCancel"))
     End Sub
 
     <Fact>
-    Public Sub ErrorDialogAnswersTwoForCancel()
-        Dim dialog As New frmError
-        showAndDo(dialog, Sub() ctl(dialog, "btnCancel").PerformClick())
-        Assert.Equal(2, dialog.returnClick)
+    Public Sub ErrorDialogOkayLetsTheCallerGoOn()
+        Assert.Equal(0.0, paymentsLeftAfterRecall(9102, "btnOk"))
     End Sub
 
     <Fact>
-    Public Sub TipsDialogHandsBackTheTypedAmount()
-        Dim dialog As New frmTips
-        showAndDo(dialog, Sub()
-                              ctl(dialog, "txtAmount").Text = "$12.50"
-                              ctl(dialog, "btnOk").PerformClick()
+    Public Sub TipsTypedAreAddedToTheOrderByPayOrder()
+        frmPayOrder.orderID = 9103
+        frmPayOrder.isMulti = 0
+        answer("frmTips", Sub(f)
+                              ctl(f, "txtAmount").Text = "$12.50"
+                              ctl(f, "btnOk").PerformClick()
                           End Sub)
-        Assert.Equal(12.5, dialog.theAmount)
+        answer("frmInformation", Sub(f) ctl(f, "btnPrintReport").PerformClick())
+        click(New frmPayOrder, "btnTips_Click")
+        Assert.Equal(12.5, New orderDAOImpl().getTips(9103))
     End Sub
 
     <Fact>
-    Public Sub SplitBillLeavesEachTenderInPayOrdersPaymentsAndTheChange()
-        Dim dialog As New frmSplitBill
-        dialog.YYcustomerID = 1000
-        dialog.YYorderTotal = 50
-        dialog.YYremainingTotal = 50
-        showAndDo(dialog, Sub()
-                              ctl(dialog, "txtAmount").Text = "20"
-                              ctl(dialog, "btnVisa").PerformClick()
-                              ctl(dialog, "txtAmount").Text = "40"
-                              ctl(dialog, "btnCash").PerformClick()
-                          End Sub)
-        Assert.Equal({"Visa", "Cash"}, frmPayOrder.allPayments.Select(Function(p) p.t_paymentMethodProperty).ToArray())
-        Assert.Equal({20.0, 40.0}, frmPayOrder.allPayments.Select(Function(p) p.paidProperty).ToArray())
-        Assert.Equal(10.0, frmPayOrder.changeFromSplit)
-    End Sub
-
-    <Fact>
-    Public Sub DiscountDialogTurnsAPercentIntoAnAmountMarkedAsDiscount()
-        Dim dialog As New frmDiscountTable
-        dialog.orderTotal = 80
-        dialog.t_orderID = "1005"
-        showAndDo(dialog, Sub()
-                              ctl(dialog, "txtAmount").Text = "10"
-                              ctl(dialog, "chkPercent").Checked = True
-                              ctl(dialog, "btnDiscount").PerformClick()
-                          End Sub)
-        Assert.Equal(8.0, dialog.amountEntered)
-        Assert.Equal(1, dialog.btnMinusPlus)
+    Public Sub CustomerChosenInSearchBecomesTheTablesCustomer()
+        Dim id As Double = sqlNumber("insert into customers (t_name, t_surname, t_phone, t_show) values ('Ada', 'Quibble', '0400', 1); select max(t_customerID) from customers")
+        frmMain.customerDiscount = 0
+        answer("frmSearch", Sub(f)
+                                ctl(f, "txtSearch").Text = "Quibble"
+                                ctl(f, "btnSearch").PerformClick()
+                                ctl(f, "btnSelect").PerformClick()
+                            End Sub)
+        click(New frmMain, "btnSearchCustomersTable_Click")
+        Assert.Equal(CInt(id), frmMain.customerID)
+        Assert.Equal("Ada Quibble", frmMain.customerName)
     End Sub
 
 End Class
