@@ -6,7 +6,7 @@ Imports Microsoft.Win32
 
 ''' <summary>
 ''' frmMain made by the program's start (My.MyApplication: Startup, then OnCreateMainForm) against
-''' its own SQL Server stand-in, whose address the registry's serverIP gives, as on a till.
+''' the SQL Server stand-in of test.sh on this machine (serverIP "."), as on a till.
 ''' </summary>
 Public Class FrmMainTests
 
@@ -23,31 +23,13 @@ Public Class FrmMainTests
         Next
     End Sub
 
-    Private Shared Function startServer(ByVal address As String, ByVal port As Integer) As Process
-        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
-        While Not File.Exists(Path.Combine(root, "JALRATIX.slnx"))
-            root = Path.GetDirectoryName(root.TrimEnd(Path.DirectorySeparatorChar))
-        End While
-        Dim exe As String = Directory.GetFiles(Path.Combine(root, "stubs", "SqlServer", "bin"), "SqlServer.dll", SearchOption.AllDirectories)(0)
-        Dim db As String = Path.Combine(Path.GetTempPath(), "frmmain_" & Guid.NewGuid().ToString("N") & ".db")
-        Dim info As New ProcessStartInfo("dotnet", String.Format("""{0}"" --port {1} --db ""{2}"" --listen {3} --init ""{4}"" --init ""{5}""", exe, port, db, address,
-                                         Path.Combine(root, "src", "Database", "schema.sql"), Path.Combine(root, "src", "Database", "seed.sql")))
-        info.UseShellExecute = False
-        info.RedirectStandardOutput = True
-        Dim server As Process = Process.Start(info)
-        Dim line As String = server.StandardOutput.ReadLine()
-        Assert.True(line IsNot Nothing AndAlso line.Contains("ready"), "stand-in did not start: " & line)
-        Return server
-    End Function
-
     <Fact>
     Public Sub StartsOnTheLoginScreenAndLogsInToTheFloor()
-        Dim address As String = "127.0.0.53"
-        Dim server As Process = startServer(address, 14900 + New Random().Next(90))
+        Dim address As String = Environment.UserDomainName
         Dim key As RegistryKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\POS Inc.")
         Dim oldServer As Object = key.GetValue("serverIP")
         Try
-            key.SetValue("serverIP", address)
+            key.SetValue("serverIP", ".")
             If key.GetValue("isSQL") Is Nothing Then key.SetValue("isSQL", "1")
             key.Close()
 
@@ -71,7 +53,6 @@ Public Class FrmMainTests
             key = Registry.LocalMachine.CreateSubKey("SOFTWARE\POS Inc.")
             If oldServer Is Nothing Then key.DeleteValue("serverIP", False) Else key.SetValue("serverIP", oldServer)
             key.Close()
-            server.Kill()
         End Try
     End Sub
 
