@@ -80,14 +80,16 @@ Public Module Engine
     End Function
 
     Sub LoadColumns()
-        Columns.Clear()
+        Columns.Clear() : Tables.Clear()
         Using c = Conn.CreateCommand()
-            c.CommandText = "SELECT p.name, p.type FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type = 'table'"
+            c.CommandText = "SELECT m.name, p.name, p.type FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type = 'table'"
             Using r = c.ExecuteReader()
                 While r.Read()
-                    Dim n = r.GetString(0).ToLowerInvariant(), t = TypeClass(r.GetString(1)), o As String = Nothing
+                    Dim tb = r.GetString(0).ToLowerInvariant(), n = r.GetString(1).ToLowerInvariant(), t = TypeClass(r.GetString(2)), o As String = Nothing
                     If t <> "text" AndAlso t <> "datetime" Then t = "n"
                     Columns(n) = If(Columns.TryGetValue(n, o) AndAlso o <> t, "?", t)
+                    If Not Tables.ContainsKey(tb) Then Tables(tb) = New Dictionary(Of String, String)
+                    Tables(tb)(n) = t
                 End While
             End Using
         End Using

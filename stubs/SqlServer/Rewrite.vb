@@ -28,6 +28,10 @@ Public Module Rewrite
     Const NowSql As String = "(strftime('%Y-%m-%d %H:%M:%f','now','localtime'))"
     ' Column name (lower case) -> type class of the tables in the database, for isnull and + typing
     Public Columns As New Dictionary(Of String, String)
+    Public Tables As New Dictionary(Of String, Dictionary(Of String, String))
+    ' Table and derived-table aliases of the statement being rewritten.
+    ReadOnly Aliases As New Dictionary(Of String, Object)
+    ReadOnly NotAlias As String() = {"WHERE", "ON", "LEFT", "RIGHT", "INNER", "OUTER", "JOIN", "CROSS", "GROUP", "ORDER", "UNION", "AND", "OR", "HAVING", "SELECT", "SET"}
 
     Public Function ParseDate(v As Object) As DateTime?
         If TypeOf v Is DateTime Then Return CType(v, DateTime)
@@ -213,6 +217,46 @@ Public Module Rewrite
         Return "?"
     End Function
 
+    Function Name(o As Object) As String
+        Return If(TypeOf o Is Tok AndAlso CType(o, Tok).Kind = "I"c, CType(o, Tok).Text.Trim("["c, "]"c).ToLowerInvariant(), "")
+    End Function
+
+    Sub FindAliases(g As List(Of Object))
+        For k = 0 To g.Count - 1
+            Dim q = TryCast(g(k), List(Of Object)), n = If(TokAt(g, k + 1).Up = "AS", k + 2, k + 1)
+            If q IsNot Nothing Then
+                FindAliases(q)
+                If TokAt(q, 0).Up = "SELECT" AndAlso TokAt(g, n).Kind = "I"c AndAlso Not NotAlias.Contains(TokAt(g, n).Up) Then Aliases(Name(g(n))) = q
+            ElseIf TokAt(g, k).Is_("FROM", "JOIN", ",") AndAlso Tables.ContainsKey(Name(TokAt(g, k + 1))) Then
+                Dim tb = Name(g(k + 1))
+                n = If(TokAt(g, k + 2).Up = "AS", k + 3, k + 2)
+                Aliases(tb) = tb
+                If TokAt(g, n).Kind = "I"c AndAlso Not NotAlias.Contains(TokAt(g, n).Up) Then Aliases(Name(g(n))) = tb
+            End If
+        Next
+    End Sub
+
+    ' Type class of a column, an A.column (through table and derived-table aliases) or a literal; "?" when unknown.
+    Function ExprType(e As List(Of Object), Optional depth As Integer = 0) As String
+        If e.Count = 1 Then Return ColType(e(0))
+        If e.Count <> 3 OrElse Not TokAt(e, 1).Is_(".") Then Return "?"
+        Dim src As Object = Nothing, v As String = Nothing, tbl As Dictionary(Of String, String) = Nothing, col = Name(e(2))
+        If depth < 5 AndAlso Aliases.TryGetValue(Name(e(0)), src) Then
+            If TypeOf src Is String Then Return If(Tables.TryGetValue(CStr(src), tbl) AndAlso tbl.TryGetValue(col, v), v, "?")
+            Dim g = CType(src, List(Of Object)), f = g.FindIndex(Function(o) Name(o) = "from")
+            For Each item In Args(g.GetRange(1, If(f < 0, g.Count, f) - 1))
+                Dim a = item.FindIndex(Function(o) Name(o) = "as")
+                If a < 0 AndAlso item.Count > 1 AndAlso Not TokAt(item, item.Count - 2).Is_(".") Then a = item.Count - 2
+                If Name(item.Last) = col Then Return ExprType(If(a < 0, item, item.GetRange(0, a + If(Name(item(a)) = "as", 0, 1))), depth + 1)
+                If item.Count = 3 AndAlso TokAt(item, 2).Is_("*") Then
+                    Dim r = ExprType(New List(Of Object) From {item(0), item(1), e(2)}, depth + 1)
+                    If r <> "?" Then Return r
+                End If
+            Next
+        End If
+        Return ColType(e(2))
+    End Function
+
     ' Rewrites one group (recursively) from T-SQL into SQLite.
     Sub Fix(g As List(Of Object), strVars As HashSet(Of String))
         For Each o In g
@@ -247,8 +291,7 @@ Public Module Rewrite
                     Case "ISNULL"
                         Dim a = Args(grp)
                         If a.Count = 2 AndAlso a(1).Count = 1 AndAlso TypeOf a(1)(0) Is Tok Then
-                            Dim kind = If(a(0).Count >= 1, ColType(a(0)(a(0).Count - 1)), "?"), b = CType(a(1)(0), Tok), dv As Double
-                            If a(0).Count > 1 AndAlso Not TokAt(a(0), a(0).Count - 2).Is_(".") Then kind = "?"
+                            Dim kind = ExprType(a(0)), b = CType(a(1)(0), Tok), dv As Double
                             If kind = "text" AndAlso b.Kind = "N"c Then
                                 a(1)(0) = New Tok("S"c, b.Text)
                             ElseIf kind <> "text" AndAlso kind <> "datetime" AndAlso b.Kind = "S"c AndAlso (b.Text = "" OrElse Double.TryParse(b.Text, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, dv)) Then
@@ -345,6 +388,8 @@ Public Module Rewrite
     ' Gives the SQLite statements for one T-SQL statement (DDL may become several or none).
     Public Function ToSqlite(stmt As List(Of Tok), strVars As HashSet(Of String)) As List(Of String)
         Dim p = 0, g = Tree(Prep(stmt), p)
+        Aliases.Clear()
+        FindAliases(g)
         Fix(g, strVars)
         Dim w0 = TokAt(g, 0).Up, w1 = TokAt(g, 1).Up
         If w0 = "CREATE" AndAlso w1 = "TABLE" Then
