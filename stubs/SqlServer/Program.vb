@@ -252,13 +252,14 @@ End Module
 
 Module Program
     Function Main(args As String()) As Integer
-        Dim port = 1433, db = "simplyTouch.db", inits As New List(Of String), listen As New List(Of IPAddress) From {IPAddress.Loopback}
+        Dim port = 1433, db = "simplyTouch.db", inits As New List(Of String), listen As New List(Of IPAddress)
         Dim i = 0
         While i < args.Length
             Select Case args(i)
                 Case "--port" : i += 1 : port = CInt(args(i))
                 Case "--db" : i += 1 : db = args(i)
                 Case "--init" : i += 1 : inits.Add(args(i))
+                Case "--listen" : i += 1 : listen.Add(IPAddress.Parse(args(i))) ' another loopback address, e.g. one per test
                 Case "--trace" : Engine.Trace = True
                 Case "--host-addresses"
                     ' Mono resolves the machine's own name (Environment.UserDomainName) to its non-loopback interface addresses.
@@ -269,7 +270,7 @@ Module Program
                         Next
                     Next
                 Case Else
-                    Console.Error.WriteLine("usage: SqlServer [--port N] [--db FILE] [--init FILE]... [--host-addresses] [--trace]")
+                    Console.Error.WriteLine("usage: SqlServer [--port N] [--db FILE] [--init FILE]... [--listen ADDRESS]... [--host-addresses] [--trace]")
                     Return 2
             End Select
             i += 1
@@ -292,6 +293,7 @@ Module Program
                 Using c = Engine.Conn.CreateCommand() : c.CommandText = "COMMIT" : c.ExecuteNonQuery() : End Using
             Next
         End If
+        If Not listen.Any(Function(a) IPAddress.IsLoopback(a)) Then listen.Insert(0, IPAddress.Loopback)
         Dim addrs = listen.Distinct().ToList()
         Dim udp = Browser.Start(addrs, port)
         Tds.Start(addrs, port)
