@@ -80,14 +80,16 @@ Public Module Engine
     End Function
 
     Sub LoadColumns()
-        Columns.Clear()
+        Columns.Clear() : Tables.Clear()
         Using c = Conn.CreateCommand()
-            c.CommandText = "SELECT p.name, p.type FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type = 'table'"
+            c.CommandText = "SELECT m.name, p.name, p.type FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type = 'table'"
             Using r = c.ExecuteReader()
                 While r.Read()
-                    Dim n = r.GetString(0).ToLowerInvariant(), t = TypeClass(r.GetString(1)), o As String = Nothing
+                    Dim tb = r.GetString(0).ToLowerInvariant(), n = r.GetString(1).ToLowerInvariant(), t = TypeClass(r.GetString(2)), o As String = Nothing
                     If t <> "text" AndAlso t <> "datetime" Then t = "n"
                     Columns(n) = If(Columns.TryGetValue(n, o) AndAlso o <> t, "?", t)
+                    If Not Tables.ContainsKey(tb) Then Tables(tb) = New Dictionary(Of String, String)
+                    Tables(tb)(n) = t
                 End While
             End Using
         End Using
@@ -250,13 +252,14 @@ End Module
 
 Module Program
     Function Main(args As String()) As Integer
-        Dim port = 1433, db = "simplyTouch.db", inits As New List(Of String), listen As New List(Of IPAddress) From {IPAddress.Loopback}
+        Dim port = 1433, db = "simplyTouch.db", inits As New List(Of String), listen As New List(Of IPAddress)
         Dim i = 0
         While i < args.Length
             Select Case args(i)
                 Case "--port" : i += 1 : port = CInt(args(i))
                 Case "--db" : i += 1 : db = args(i)
                 Case "--init" : i += 1 : inits.Add(args(i))
+                Case "--listen" : i += 1 : listen.Add(IPAddress.Parse(args(i))) ' another loopback address, e.g. one per test
                 Case "--trace" : Engine.Trace = True
                 Case "--host-addresses"
                     ' Mono resolves the machine's own name (Environment.UserDomainName) to its non-loopback interface addresses.
@@ -267,7 +270,7 @@ Module Program
                         Next
                     Next
                 Case Else
-                    Console.Error.WriteLine("usage: SqlServer [--port N] [--db FILE] [--init FILE]... [--host-addresses] [--trace]")
+                    Console.Error.WriteLine("usage: SqlServer [--port N] [--db FILE] [--init FILE]... [--listen ADDRESS]... [--host-addresses] [--trace]")
                     Return 2
             End Select
             i += 1
@@ -290,6 +293,7 @@ Module Program
                 Using c = Engine.Conn.CreateCommand() : c.CommandText = "COMMIT" : c.ExecuteNonQuery() : End Using
             Next
         End If
+        If Not listen.Any(Function(a) IPAddress.IsLoopback(a)) Then listen.Insert(0, IPAddress.Loopback)
         Dim addrs = listen.Distinct().ToList()
         Dim udp = Browser.Start(addrs, port)
         Tds.Start(addrs, port)
