@@ -136,9 +136,11 @@ CREATE TABLE [deletedOrders] (
 GO
 
 CREATE TABLE [tips] (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     t_orderID int NULL,
     t_tip float NULL,
-    t_cash_drawer nvarchar(100) NULL
+    t_cash_drawer nvarchar(100) NULL,
+    t_date datetime NULL
 )
 GO
 
@@ -222,7 +224,8 @@ CREATE TABLE [giftVouchers] (
     t_amount float NULL,
     t_paidBy nvarchar(50) NULL,
     t_staffID int NULL,
-    t_date datetime NULL
+    t_date datetime NULL,
+    t_used int NULL
 )
 GO
 
@@ -599,7 +602,11 @@ CREATE TABLE [otherSettings] (
     t_page_2 nvarchar(50) NULL,
     t_page_3 nvarchar(50) NULL,
     t_page_4 nvarchar(50) NULL,
-    t_restType int NULL
+    t_restType int NULL,
+    t_inside nvarchar(50) NULL,
+    t_outside nvarchar(50) NULL,
+    t_upstairs nvarchar(50) NULL,
+    t_downstairs nvarchar(50) NULL
 )
 GO
 

@@ -3,7 +3,7 @@
 -- dbFieldsDAOImpl grows quickProducts (140 -> 700) and appendItems (122 -> 427) at start.
 INSERT INTO [options] (t_printerName, t_sentToPrinterBar, t_sentToPrinterPizza, t_printerA, t_printerB, t_printerC, t_printerD, t_printerE, t_cashDrawer, alwaysPrint, customerDisplay, isPCEftpos, isTyro, outOfStockReminder, stockReminder, reLogout, staffDiscountNote) VALUES (N'', N'', N'', N'', N'', N'', N'', N'', N'Main Till', 0, 0, 0, 0, 0, 0, 0, 0);
 INSERT INTO [invoiceDetails] (t_businessName, t_abn, t_address, t_phone) VALUES (N'JALRATIX Cafe', N'00 000 000 000', N'1 Example Street', N'00 0000 0000');
-INSERT INTO [otherSettings] (t_font, t_orderOrTakeaway, t_page_1, t_page_2, t_page_3, t_page_4, t_restType) VALUES (12, 0, N'Page 1', N'Page 2', N'Page 3', N'Page 4', 0);
+INSERT INTO [otherSettings] (t_font, t_orderOrTakeaway, t_page_1, t_page_2, t_page_3, t_page_4, t_restType, t_inside, t_outside, t_upstairs, t_downstairs) VALUES (12, 0, N'Page 1', N'Page 2', N'Page 3', N'Page 4', 0, N'Inside', N'Outside', N'Upstairs', N'Downstairs');
 INSERT INTO [scaleSettings] (isActive, t_port, t_baudRate) VALUES (0, N'', 9600);
 INSERT INTO [docketOffers] (isEnabled, t_value, t_message, t_expiry) VALUES (0, 0, N'', 0);
 INSERT INTO [till] (t_orderID, t_paymentID, t_date) VALUES (0, 0, {fn now()});
