@@ -1,8 +1,11 @@
 # Sourced by test.sh and start.sh: starts the stand-ins (stubs/) in the background and points the
-# program's registry settings at this machine. DATA is the folder for their data files.
+# program's registry settings at this machine. Its argument is the folder for their data files.
+# JALRATIX_LISTEN=127.0.0.N keeps the SQL Server stand-in on that loopback address and sets
+# serverIP to it (else serverIP "." reaches it through this machine's name).
 standins_start() {
   local data="$1"; mkdir -p "$data"
-  dotnet stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll --db "$data/simplyTouch.db" --host-addresses \
+  local where="--host-addresses"; [ -n "${JALRATIX_LISTEN:-}" ] && where="--listen $JALRATIX_LISTEN"
+  dotnet stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll --db "$data/simplyTouch.db" $where \
     --init src/Database/schema.sql --init src/Database/seed.sql > "$data/sqlserver.log" 2>&1 &
   STANDIN_PIDS="$!"
   dotnet stubs/WebServices/bin/Debug/net10.0/WebServices.dll --data "$data/clocksapp.xml" > "$data/webservices.log" 2>&1 &
@@ -11,6 +14,6 @@ standins_start() {
   for log in sqlserver webservices; do
     for _ in $(seq 150); do grep -qiE "ready|listening" "$data/$log.log" 2>/dev/null && break; sleep 0.2; done
   done
-  csharp -e 'var k = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("Software\\POS Inc."); if (k.GetValue("serverIP") == null) k.SetValue("serverIP", "."); k.Close();'
+  SERVER_IP="${JALRATIX_LISTEN:-}" csharp -e 'var k = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("Software\\POS Inc."); var ip = System.Environment.GetEnvironmentVariable("SERVER_IP"); if (ip != "") k.SetValue("serverIP", ip); else if (k.GetValue("serverIP") == null) k.SetValue("serverIP", "."); k.Close();'
 }
 standins_stop() { kill $STANDIN_PIDS 2>/dev/null || true; }

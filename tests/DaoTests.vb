@@ -9,8 +9,7 @@ Imports JALRATIX.Common
 Public Class DaoTests
 
     Public Sub New()
-        ' The program's own connection string for serverIP "." (frmMain.11.vb checkClientOrServer).
-        Constants.dbConnectionString = "Data Source=" & System.Environment.UserDomainName.ToString & "\SIMPLYTOUCH;Initial Catalog=simplyTouch;Persist Security Info=True;User ID=sa;Password=<password>"
+        UseProgramDatabase()
     End Sub
 
     Private Shared Function Make(ByVal typeName As String) As Object
