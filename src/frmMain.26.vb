@@ -501,7 +501,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub btnVoucher_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnVoucher_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVoucher.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()

@@ -413,7 +413,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnSearchCustomersTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSearchCustomersTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearchCustomersTable.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then showBarcodeError()
         Else
@@ -504,7 +504,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnLoyalty_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnLoyalty_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoyalty_2.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then showBarcodeError()
         Else
@@ -586,7 +586,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnSplit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSplit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSplit.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then showBarcodeError()
         Else

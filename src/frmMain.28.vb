@@ -115,7 +115,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub btn5Dollars_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn5Dollars_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn5Dollars_2.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -165,7 +165,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub btn10Dollars_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn10Dollars_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn10Dollars_2.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -209,7 +209,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub btn20Dollars_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn20Dollars_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn20Dollars_2.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -255,7 +255,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub btn50Dollars_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn50Dollars_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn50Dollars_2.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then

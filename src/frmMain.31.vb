@@ -373,7 +373,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Moves the clicked item from the main list into the selected bill.
     ''' </summary>
-    Private Sub dgSplitMain_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub dgSplitMain_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dgSplitMain.CellMouseClick
         ' While barcodeFlag is 1, clicks do nothing; an error shows only if Enter was pressed.
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -488,7 +488,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Moves the clicked item from the selected bill back to the main list.
     ''' </summary>
-    Private Sub dgSplitSmall_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub dgSplitSmall_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dgSplitSmall.CellMouseClick
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 Call showBarcodeError()

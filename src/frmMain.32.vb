@@ -21,7 +21,7 @@ Partial Public Class frmMain
     Friend WithEvents btnBill_1 As System.Windows.Forms.Button
     Friend WithEvents lblSplitSelectedBill As System.Windows.Forms.Label
 
-    Private Sub btnBill_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBill_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBill_1.Click
         ' While barcodeFlag is 1, a click does not act on the bill. Only an error may be shown,
         ' and only when enterKeyPressed returns 1.
         If barcodeFlag = 1 Then
@@ -77,7 +77,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnBill_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBill_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBill_2.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -125,7 +125,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnBill_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBill_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBill_3.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -174,7 +174,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnBill_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBill_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBill_4.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -227,7 +227,7 @@ Partial Public Class frmMain
     End Sub
 
   
-    Private Sub btnVisa_Split_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnVisa_Split_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVisa_Split.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -237,7 +237,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnMasterCard_Split_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnMasterCard_Split_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMasterCard_Split.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -247,7 +247,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnAMEX_Split_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAMEX_Split_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAMEX_Split.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -257,7 +257,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnEFTPOS_Split_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnEFTPOS_Split_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEFTPOS_Split.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -267,7 +267,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnCASH_Split_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCASH_Split_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCASH_Split.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
