@@ -26,6 +26,7 @@ Partial Public Class frmMain
     ''' guest count, or it is opened if it is already in use.
     ''' </summary>
     Private Sub tbl1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbl151.Click, tbl152.Click, tbl160.Click, tbl159.Click, tbl158.Click, tbl157.Click, tbl156.Click, tbl155.Click, tbl154.Click, tbl153.Click,
+        tbl1.Click, tbl2.Click, tbl3.Click, tbl4.Click, tbl5.Click, tbl6.Click, tbl7.Click, tbl8.Click, tbl9.Click, tbl10.Click, tbl11.Click, tbl12.Click, tbl13.Click, tbl14.Click, tbl15.Click, tbl16.Click, tbl17.Click, tbl18.Click, tbl19.Click, tbl20.Click, tbl21.Click, tbl22.Click, tbl23.Click, tbl24.Click, tbl25.Click, tbl26.Click, tbl27.Click, tbl28.Click, tbl29.Click, tbl30.Click, tbl31.Click, tbl32.Click, tbl33.Click, tbl34.Click, tbl35.Click, tbl36.Click, tbl37.Click, tbl38.Click, tbl39.Click, tbl40.Click, tbl41.Click, tbl42.Click, tbl43.Click, tbl44.Click, tbl45.Click, tbl46.Click, tbl47.Click, tbl48.Click, tbl49.Click, tbl50.Click,
         tbl170.Click, tbl169.Click, tbl168.Click, tbl167.Click, tbl166.Click, tbl165.Click, tbl164.Click, tbl163.Click, tbl162.Click, tbl161.Click,
         tbl180.Click, tbl179.Click, tbl178.Click, tbl177.Click, tbl176.Click, tbl175.Click, tbl174.Click, tbl173.Click, tbl172.Click, tbl171.Click,
         tbl190.Click, tbl189.Click, tbl188.Click, tbl187.Click, tbl186.Click, tbl185.Click, tbl184.Click, tbl183.Click, tbl182.Click, tbl181.Click,

@@ -77,6 +77,7 @@ Partial Public Class frmMain
         Panel1_Login_New.Location = New Point(5000, 5000)
         xPanel_LoginFirst.Location = New Point(5000, 5000)
         doLoadFloorMap()
+        showLevel(levelSelected)
     End Sub
 
     ''' <summary>
@@ -88,9 +89,13 @@ Partial Public Class frmMain
         panelToHideFloor.Size = New Point(0, 0)
     End Sub
 
+    ''' <summary>
+    ''' Takes the level tables off the floor so only the tabs (tbl101-tbl150) show.
+    ''' </summary>
     Public Sub hideTables()
-        panelToHideFloor.Size = New Point(xPanel_Floor.Width, xPanel_Floor.Height)
-        xPanel_Floor.Visible = False
+        For Each b As Button In levelTables()
+            b.Visible = False
+        Next
     End Sub
 
     Public Sub showMainPanel()
