@@ -549,4 +549,86 @@ Partial Public Class frmMain
     End Sub
 #End Region
 
+#Region "Remaining panels"
+    ''' <summary>
+    ''' Same flow as btn_recall_pro_4_Click, for the invoice number held in the button's Name.
+    ''' </summary>
+    Private Sub btn_recall_pro_1to3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn_recall_pro_1.Click, btn_recall_pro_2.Click, btn_recall_pro_3.Click
+        If barcodePending() Then Exit Sub
+        Dim invoice As String = CType(sender, Button).Name
+        frmError.lblError.Text = "You are about to re-open Invoice#: " & invoice & vbNewLine & vbNewLine & "Are you sure you wish to continue?"
+        xPanel_Recall.Enabled = False
+        frmError.ShowDialog()
+        xPanel_Recall.Enabled = True
+        If frmError.returnClick = 2 Then Exit Sub
+        Dim tmp As New orderDAOImpl()
+        tmp.reOpenInvoice(invoice)
+        doRefresh_Recall()
+    End Sub
+
+    ''' <summary>
+    ''' The other pizza sizes, as rd1 and rd2: the size price joins the extra charges while checked.
+    ''' </summary>
+    Private Sub pizzaSize_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles rd3_CustomPizza.CheckedChanged, rd4_CustomPizza.CheckedChanged, rd6_CustomPizza.CheckedChanged, rd7_CustomPizza.CheckedChanged, rd8_CustomPizza.CheckedChanged, rd9_CustomPizza.CheckedChanged, rd10_CustomPizza.CheckedChanged
+        If barcodePending() Then Exit Sub
+        Dim rd As RadioButton = CType(sender, RadioButton)
+        If rd.Text.Contains("($") And rd.Text.Contains(").") Then
+            Dim pizzaPrice As Double = rd.Text.Substring(rd.Text.IndexOf("($") + 2, (rd.Text.IndexOf(").") - 1 - (rd.Text.IndexOf("($") + 2)))
+            If rd.Checked = True Then
+                lblHalf_CustomPizza.Text = String.Format("{0:C}", 0)
+                lblExtraCharges_CustomPizza.Text += pizzaPrice
+            Else
+                lblExtraCharges_CustomPizza.Text -= pizzaPrice
+            End If
+        End If
+        Try
+            lblExtraCharges_CustomPizza.Text = String.Format("{0:C}", CDbl(lblExtraCharges_CustomPizza.Text))
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The line editor's keyboard writes to the box entered last: "1" the price, "2" the notes.
+    ''' </summary>
+    Private Sub customize_t_product_Enter(ByVal sender As Object, ByVal e As EventArgs) Handles customize_t_product.Enter, customize_t_product.Click
+        If barcodePending() Then Exit Sub
+        str = "2"
+    End Sub
+
+    Private Sub customize_t_sellingPrice_Enter(ByVal sender As Object, ByVal e As EventArgs) Handles customize_t_sellingPrice.Enter
+        If barcodePending() Then Exit Sub
+        str = "1"
+    End Sub
+
+    Private Sub timesPanel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnTimes_Exit.Click, btnCancel.Click
+        xPanel_Times.Location = New Point(5000, 5000)
+    End Sub
+
+    Private Sub btnGiftVoucher2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnGiftVoucher2.Click
+        btnVoucher_Click(sender, e)
+    End Sub
+
+    Private Sub btnPayTakeaway_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnPayTakeaway.Click
+        If barcodePending() Then Exit Sub
+        makeDouble()
+        xPanel_Main.Enabled = False
+        xPanel_PayTakeaway.Location = New Point(147, 68)
+    End Sub
+
+    Private Sub btnWastage_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnWastage.Click
+        If barcodePending() Then Exit Sub
+        doHidePayTakeaway()
+        doWaste()
+    End Sub
+
+    ''' <summary>
+    ''' Sends the table's order to the kitchen; once printed, the table reopens on its payment.
+    ''' </summary>
+    Private Sub btnSendThenPay_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSendThenPay.Click
+        If barcodePending() Then Exit Sub
+        sendOrderThenPay = 1
+        beforeCreatingOrderCheckDiscount()
+    End Sub
+#End Region
+
 End Class
