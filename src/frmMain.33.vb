@@ -252,7 +252,7 @@ Partial Public Class frmMain
     ''' Submits the PIN typed on the masked keypad, clears it whatever the result, then reopens the
     ''' screen that goBackAfterLogin asked for.
     ''' </summary>
-    Private Sub btnLogin_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnLogin_Click(sender As System.Object, e As System.EventArgs) Handles btnLogin.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -361,7 +361,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub btnCancel_Login_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnCancel_Login_Click(sender As System.Object, e As System.EventArgs) Handles btnCancel_Login.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -443,7 +443,7 @@ Partial Public Class frmMain
         AmountEntered = 0
     End Sub
 
-    Private Sub btn_0_login_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_0_login_Click(sender As System.Object, e As System.EventArgs) Handles btn_0_login.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -460,7 +460,7 @@ Partial Public Class frmMain
         PopulateLabel()
     End Sub
 
-    Private Sub btn_1_login_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_1_login_Click(sender As System.Object, e As System.EventArgs) Handles btn_1_login.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -477,7 +477,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub btn_2_login_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_2_login_Click(sender As System.Object, e As System.EventArgs) Handles btn_2_login.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -492,7 +492,7 @@ Partial Public Class frmMain
         PopulateLabel()
     End Sub
 
-    Private Sub btn_3_login_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_3_login_Click(sender As System.Object, e As System.EventArgs) Handles btn_3_login.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -506,7 +506,7 @@ Partial Public Class frmMain
         PopulateLabel()
     End Sub
 
-    Private Sub btn_4_login_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_4_login_Click(sender As System.Object, e As System.EventArgs) Handles btn_4_login.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -522,7 +522,7 @@ Partial Public Class frmMain
         PopulateLabel()
     End Sub
 
-    Private Sub btn_5_login_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_5_login_Click(sender As System.Object, e As System.EventArgs) Handles btn_5_login.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -538,7 +538,7 @@ Partial Public Class frmMain
         PopulateLabel()
     End Sub
 
-    Private Sub btn_6_login_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_6_login_Click(sender As System.Object, e As System.EventArgs) Handles btn_6_login.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -554,7 +554,7 @@ Partial Public Class frmMain
         PopulateLabel()
     End Sub
 
-    Private Sub btn_7_login_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_7_login_Click(sender As System.Object, e As System.EventArgs) Handles btn_7_login.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -570,7 +570,7 @@ Partial Public Class frmMain
         PopulateLabel()
     End Sub
 
-    Private Sub btn_8_login_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_8_login_Click(sender As System.Object, e As System.EventArgs) Handles btn_8_login.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -587,7 +587,7 @@ Partial Public Class frmMain
         PopulateLabel()
     End Sub
 
-    Private Sub btn_9_login_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_9_login_Click(sender As System.Object, e As System.EventArgs) Handles btn_9_login.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -604,7 +604,7 @@ Partial Public Class frmMain
         PopulateLabel()
     End Sub
 
-    Private Sub btnClear_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnClear_Click(sender As System.Object, e As System.EventArgs) Handles btnClear.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then

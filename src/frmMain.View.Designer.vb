@@ -1,6 +1,19 @@
 Partial Class frmMain
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents btn_0_login As System.Windows.Forms.Button
+    Friend WithEvents btn_1_login As System.Windows.Forms.Button
+    Friend WithEvents btn_2_login As System.Windows.Forms.Button
+    Friend WithEvents btn_3_login As System.Windows.Forms.Button
+    Friend WithEvents btn_4_login As System.Windows.Forms.Button
+    Friend WithEvents btn_5_login As System.Windows.Forms.Button
+    Friend WithEvents btn_6_login As System.Windows.Forms.Button
+    Friend WithEvents btn_7_login As System.Windows.Forms.Button
+    Friend WithEvents btn_8_login As System.Windows.Forms.Button
+    Friend WithEvents btn_9_login As System.Windows.Forms.Button
+    Friend WithEvents btnClear As System.Windows.Forms.Button
+    Friend WithEvents btnLogin As System.Windows.Forms.Button
+    Friend WithEvents btnCancel_Login As System.Windows.Forms.Button
     Friend WithEvents btn1 As System.Windows.Forms.Button
     Friend WithEvents btn2 As System.Windows.Forms.Button
     Friend WithEvents btn3 As System.Windows.Forms.Button
@@ -909,6 +922,19 @@ Partial Class frmMain
         Me.xPanel_Login = New System.Windows.Forms.Panel()
         Me.lblNumberEntered = New System.Windows.Forms.Label()
         Me.lblWrongPass = New System.Windows.Forms.Label()
+        Me.btn_0_login = New System.Windows.Forms.Button()
+        Me.btn_1_login = New System.Windows.Forms.Button()
+        Me.btn_2_login = New System.Windows.Forms.Button()
+        Me.btn_3_login = New System.Windows.Forms.Button()
+        Me.btn_4_login = New System.Windows.Forms.Button()
+        Me.btn_5_login = New System.Windows.Forms.Button()
+        Me.btn_6_login = New System.Windows.Forms.Button()
+        Me.btn_7_login = New System.Windows.Forms.Button()
+        Me.btn_8_login = New System.Windows.Forms.Button()
+        Me.btn_9_login = New System.Windows.Forms.Button()
+        Me.btnClear = New System.Windows.Forms.Button()
+        Me.btnLogin = New System.Windows.Forms.Button()
+        Me.btnCancel_Login = New System.Windows.Forms.Button()
         Me.xPanel_PrinterLogs = New System.Windows.Forms.Panel()
         Me.inner_PrinterLogs = New System.Windows.Forms.Panel()
         Me.btnRefresh_PrinterLogs = New System.Windows.Forms.Button()
@@ -7742,6 +7768,19 @@ Partial Class frmMain
         Me.xPanel_Login.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.xPanel_Login.Controls.Add(Me.lblNumberEntered)
         Me.xPanel_Login.Controls.Add(Me.lblWrongPass)
+        Me.xPanel_Login.Controls.Add(Me.btn_0_login)
+        Me.xPanel_Login.Controls.Add(Me.btn_1_login)
+        Me.xPanel_Login.Controls.Add(Me.btn_2_login)
+        Me.xPanel_Login.Controls.Add(Me.btn_3_login)
+        Me.xPanel_Login.Controls.Add(Me.btn_4_login)
+        Me.xPanel_Login.Controls.Add(Me.btn_5_login)
+        Me.xPanel_Login.Controls.Add(Me.btn_6_login)
+        Me.xPanel_Login.Controls.Add(Me.btn_7_login)
+        Me.xPanel_Login.Controls.Add(Me.btn_8_login)
+        Me.xPanel_Login.Controls.Add(Me.btn_9_login)
+        Me.xPanel_Login.Controls.Add(Me.btnClear)
+        Me.xPanel_Login.Controls.Add(Me.btnLogin)
+        Me.xPanel_Login.Controls.Add(Me.btnCancel_Login)
         Me.xPanel_Login.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_Login.Name = "xPanel_Login"
         Me.xPanel_Login.Size = New System.Drawing.Size(816, 640)
@@ -7758,6 +7797,97 @@ Partial Class frmMain
         Me.lblWrongPass.TabIndex = 1
         Me.lblWrongPass.Text = "Wrong passcode!"
         Me.lblWrongPass.Visible = False
+        'btn_0_login
+        Me.btn_0_login.Location = New System.Drawing.Point(373, 475)
+        Me.btn_0_login.Name = "btn_0_login"
+        Me.btn_0_login.Size = New System.Drawing.Size(70, 60)
+        Me.btn_0_login.TabIndex = 2
+        Me.btn_0_login.Text = "0"
+        Me.btn_0_login.UseVisualStyleBackColor = True
+        'btn_1_login
+        Me.btn_1_login.Location = New System.Drawing.Point(300, 410)
+        Me.btn_1_login.Name = "btn_1_login"
+        Me.btn_1_login.Size = New System.Drawing.Size(70, 60)
+        Me.btn_1_login.TabIndex = 3
+        Me.btn_1_login.Text = "1"
+        Me.btn_1_login.UseVisualStyleBackColor = True
+        'btn_2_login
+        Me.btn_2_login.Location = New System.Drawing.Point(373, 410)
+        Me.btn_2_login.Name = "btn_2_login"
+        Me.btn_2_login.Size = New System.Drawing.Size(70, 60)
+        Me.btn_2_login.TabIndex = 4
+        Me.btn_2_login.Text = "2"
+        Me.btn_2_login.UseVisualStyleBackColor = True
+        'btn_3_login
+        Me.btn_3_login.Location = New System.Drawing.Point(446, 410)
+        Me.btn_3_login.Name = "btn_3_login"
+        Me.btn_3_login.Size = New System.Drawing.Size(70, 60)
+        Me.btn_3_login.TabIndex = 5
+        Me.btn_3_login.Text = "3"
+        Me.btn_3_login.UseVisualStyleBackColor = True
+        'btn_4_login
+        Me.btn_4_login.Location = New System.Drawing.Point(300, 345)
+        Me.btn_4_login.Name = "btn_4_login"
+        Me.btn_4_login.Size = New System.Drawing.Size(70, 60)
+        Me.btn_4_login.TabIndex = 6
+        Me.btn_4_login.Text = "4"
+        Me.btn_4_login.UseVisualStyleBackColor = True
+        'btn_5_login
+        Me.btn_5_login.Location = New System.Drawing.Point(373, 345)
+        Me.btn_5_login.Name = "btn_5_login"
+        Me.btn_5_login.Size = New System.Drawing.Size(70, 60)
+        Me.btn_5_login.TabIndex = 7
+        Me.btn_5_login.Text = "5"
+        Me.btn_5_login.UseVisualStyleBackColor = True
+        'btn_6_login
+        Me.btn_6_login.Location = New System.Drawing.Point(446, 345)
+        Me.btn_6_login.Name = "btn_6_login"
+        Me.btn_6_login.Size = New System.Drawing.Size(70, 60)
+        Me.btn_6_login.TabIndex = 8
+        Me.btn_6_login.Text = "6"
+        Me.btn_6_login.UseVisualStyleBackColor = True
+        'btn_7_login
+        Me.btn_7_login.Location = New System.Drawing.Point(300, 280)
+        Me.btn_7_login.Name = "btn_7_login"
+        Me.btn_7_login.Size = New System.Drawing.Size(70, 60)
+        Me.btn_7_login.TabIndex = 9
+        Me.btn_7_login.Text = "7"
+        Me.btn_7_login.UseVisualStyleBackColor = True
+        'btn_8_login
+        Me.btn_8_login.Location = New System.Drawing.Point(373, 280)
+        Me.btn_8_login.Name = "btn_8_login"
+        Me.btn_8_login.Size = New System.Drawing.Size(70, 60)
+        Me.btn_8_login.TabIndex = 10
+        Me.btn_8_login.Text = "8"
+        Me.btn_8_login.UseVisualStyleBackColor = True
+        'btn_9_login
+        Me.btn_9_login.Location = New System.Drawing.Point(446, 280)
+        Me.btn_9_login.Name = "btn_9_login"
+        Me.btn_9_login.Size = New System.Drawing.Size(70, 60)
+        Me.btn_9_login.TabIndex = 11
+        Me.btn_9_login.Text = "9"
+        Me.btn_9_login.UseVisualStyleBackColor = True
+        'btnClear
+        Me.btnClear.Location = New System.Drawing.Point(300, 475)
+        Me.btnClear.Name = "btnClear"
+        Me.btnClear.Size = New System.Drawing.Size(70, 60)
+        Me.btnClear.TabIndex = 12
+        Me.btnClear.Text = "Clear"
+        Me.btnClear.UseVisualStyleBackColor = True
+        'btnLogin
+        Me.btnLogin.Location = New System.Drawing.Point(446, 475)
+        Me.btnLogin.Name = "btnLogin"
+        Me.btnLogin.Size = New System.Drawing.Size(70, 60)
+        Me.btnLogin.TabIndex = 13
+        Me.btnLogin.Text = "Login"
+        Me.btnLogin.UseVisualStyleBackColor = True
+        'btnCancel_Login
+        Me.btnCancel_Login.Location = New System.Drawing.Point(300, 540)
+        Me.btnCancel_Login.Name = "btnCancel_Login"
+        Me.btnCancel_Login.Size = New System.Drawing.Size(216, 50)
+        Me.btnCancel_Login.TabIndex = 14
+        Me.btnCancel_Login.Text = "Cancel"
+        Me.btnCancel_Login.UseVisualStyleBackColor = True
         'xPanel_PrinterLogs
         Me.xPanel_PrinterLogs.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.xPanel_PrinterLogs.Controls.Add(Me.inner_PrinterLogs)
@@ -9916,6 +10046,10 @@ Partial Class frmMain
         Me.xPanel_Floor.Controls.Add(Me.lblReservation3)
         Me.xPanel_Floor.Controls.Add(Me.lblReservation1)
         Me.xPanel_Floor.Controls.Add(Me.btnFloorMapDGVisible)
+        Me.xPanel_Floor.Controls.Add(Me.lnkAddReservation)
+        Me.xPanel_Floor.Controls.Add(Me.lnkSearchBookings)
+        Me.xPanel_Floor.Controls.Add(Me.lnkOnlineBooking)
+        Me.xPanel_Floor.Controls.Add(Me.btnLogoutFromFloor)
         Me.xPanel_Floor.Controls.Add(Me.dgReservations)
         Me.xPanel_Floor.Controls.Add(Me.lblTimeNow)
         Me.xPanel_Floor.Controls.Add(Me.btnOnlineOrdering)
@@ -12376,6 +12510,9 @@ Partial Class frmMain
         Me.Panel2.Name = "Panel2"
         Me.Label14.Name = "Label14"
         Me.btnLogoutFromFloor.Name = "btnLogoutFromFloor"
+        Me.btnLogoutFromFloor.Location = New System.Drawing.Point(1211, 662)
+        Me.btnLogoutFromFloor.Size = New System.Drawing.Size(129, 44)
+        Me.btnLogoutFromFloor.Text = "Logout"
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox2.Name = "TextBox2"
         Me.Panel14.Name = "Panel14"
@@ -12511,8 +12648,17 @@ Partial Class frmMain
         Me.Button29.Name = "Button29"
         Me.Label159.Name = "Label159"
         Me.lnkOnlineBooking.Name = "lnkOnlineBooking"
+        Me.lnkOnlineBooking.Location = New System.Drawing.Point(1078, 662)
+        Me.lnkOnlineBooking.Size = New System.Drawing.Size(129, 20)
+        Me.lnkOnlineBooking.Text = "Online Booking"
         Me.lnkSearchBookings.Name = "lnkSearchBookings"
+        Me.lnkSearchBookings.Location = New System.Drawing.Point(1211, 612)
+        Me.lnkSearchBookings.Size = New System.Drawing.Size(129, 44)
+        Me.lnkSearchBookings.Text = "Search Bookings"
         Me.lnkAddReservation.Name = "lnkAddReservation"
+        Me.lnkAddReservation.Location = New System.Drawing.Point(1078, 612)
+        Me.lnkAddReservation.Size = New System.Drawing.Size(129, 44)
+        Me.lnkAddReservation.Text = "Add Reservation"
         Me.Panel22.Name = "Panel22"
         Me.Panel23.Name = "Panel23"
         Me.lblPrinterLogsRightSearch.Name = "lblPrinterLogsRightSearch"

@@ -1,7 +1,8 @@
 # Sourced by test.sh and start.sh: starts the stand-ins (stubs/) in the background and points the
 # program's registry settings at this machine. Its argument is the folder for their data files.
 # JALRATIX_LISTEN=127.0.0.N keeps the SQL Server stand-in on that loopback address and sets
-# serverIP to it (else serverIP "." reaches it through this machine's name).
+# serverIP to it (else serverIP "." reaches it through this machine's name). exe_path gets the
+# value the program's own first run writes (checkClientOrServer), so the subscription window holds.
 standins_start() {
   local data="$1"; mkdir -p "$data"
   local where="--host-addresses"; [ -n "${JALRATIX_LISTEN:-}" ] && where="--listen $JALRATIX_LISTEN"
@@ -14,6 +15,6 @@ standins_start() {
   for log in sqlserver webservices; do
     for _ in $(seq 150); do grep -qiE "ready|listening" "$data/$log.log" 2>/dev/null && break; sleep 0.2; done
   done
-  SERVER_IP="${JALRATIX_LISTEN:-}" csharp -e 'var k = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("Software\\POS Inc."); var ip = System.Environment.GetEnvironmentVariable("SERVER_IP"); if (ip != "") k.SetValue("serverIP", ip); else if (k.GetValue("serverIP") == null) k.SetValue("serverIP", "."); k.Close();'
+  SERVER_IP="${JALRATIX_LISTEN:-}" csharp -e 'var k = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("Software\\POS Inc."); var ip = System.Environment.GetEnvironmentVariable("SERVER_IP"); if (ip != "") k.SetValue("serverIP", ip); else if (k.GetValue("serverIP") == null) k.SetValue("serverIP", "."); if (k.GetValue("exe_path") == null) k.SetValue("exe_path", "wilplda.dll"); k.Close();'
 }
 standins_stop() { kill $STANDIN_PIDS 2>/dev/null || true; }
