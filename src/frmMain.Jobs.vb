@@ -6,4 +6,14 @@ Partial Public Class frmMain
         showNumpad()
     End Sub
 
+    Private Sub lnkAddReservation_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lnkAddReservation.Click
+        If barcodePending() Then Exit Sub
+        frmAddReservation.ShowDialog()
+    End Sub
+
+    Private Sub lnkSearchBookings_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lnkSearchBookings.Click
+        If barcodePending() Then Exit Sub
+        frmSearchReservation.ShowDialog()
+    End Sub
+
 End Class

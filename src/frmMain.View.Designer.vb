@@ -14,6 +14,9 @@ Partial Class frmMain
     Friend WithEvents btnClear As System.Windows.Forms.Button
     Friend WithEvents btnLogin As System.Windows.Forms.Button
     Friend WithEvents btnCancel_Login As System.Windows.Forms.Button
+    Friend WithEvents lblClocksAppIDCaption As System.Windows.Forms.Label
+    Friend WithEvents lblClocksPasscodeCaption As System.Windows.Forms.Label
+    Friend WithEvents lblClocksBranchCaption As System.Windows.Forms.Label
     Friend WithEvents btn1 As System.Windows.Forms.Button
     Friend WithEvents btn2 As System.Windows.Forms.Button
     Friend WithEvents btn3 As System.Windows.Forms.Button
@@ -920,6 +923,9 @@ Partial Class frmMain
         Me.dgSplitSmall = New System.Windows.Forms.DataGridView()
         Me.lblLocked = New System.Windows.Forms.Label()
         Me.xPanel_Login = New System.Windows.Forms.Panel()
+        Me.lblClocksAppIDCaption = New System.Windows.Forms.Label()
+        Me.lblClocksPasscodeCaption = New System.Windows.Forms.Label()
+        Me.lblClocksBranchCaption = New System.Windows.Forms.Label()
         Me.lblNumberEntered = New System.Windows.Forms.Label()
         Me.lblWrongPass = New System.Windows.Forms.Label()
         Me.btn_0_login = New System.Windows.Forms.Button()
@@ -9398,8 +9404,26 @@ Partial Class frmMain
         Me.lblAppID.Name = "lblAppID"
         Me.lblAppID.Size = New System.Drawing.Size(120, 24)
         Me.lblAppID.TabIndex = 2
+        'lblClocksAppIDCaption
+        Me.lblClocksAppIDCaption.Location = New System.Drawing.Point(8, 8)
+        Me.lblClocksAppIDCaption.Name = "lblClocksAppIDCaption"
+        Me.lblClocksAppIDCaption.Size = New System.Drawing.Size(116, 26)
+        Me.lblClocksAppIDCaption.Text = "App ID"
+        'lblClocksPasscodeCaption
+        Me.lblClocksPasscodeCaption.Location = New System.Drawing.Point(8, 42)
+        Me.lblClocksPasscodeCaption.Name = "lblClocksPasscodeCaption"
+        Me.lblClocksPasscodeCaption.Size = New System.Drawing.Size(116, 26)
+        Me.lblClocksPasscodeCaption.Text = "Passcode"
+        'lblClocksBranchCaption
+        Me.lblClocksBranchCaption.Location = New System.Drawing.Point(8, 76)
+        Me.lblClocksBranchCaption.Name = "lblClocksBranchCaption"
+        Me.lblClocksBranchCaption.Size = New System.Drawing.Size(116, 26)
+        Me.lblClocksBranchCaption.Text = "Branch Code"
         'pnlClocksLogin
         Me.pnlClocksLogin.Controls.Add(Me.btnLoginClocksApp)
+        Me.pnlClocksLogin.Controls.Add(Me.lblClocksAppIDCaption)
+        Me.pnlClocksLogin.Controls.Add(Me.lblClocksPasscodeCaption)
+        Me.pnlClocksLogin.Controls.Add(Me.lblClocksBranchCaption)
         Me.pnlClocksLogin.Controls.Add(Me.t_appPasscode)
         Me.pnlClocksLogin.Controls.Add(Me.t_appID)
         Me.pnlClocksLogin.Controls.Add(Me.t_branchCode)
@@ -9408,29 +9432,29 @@ Partial Class frmMain
         Me.pnlClocksLogin.Size = New System.Drawing.Size(700, 200)
         Me.pnlClocksLogin.TabIndex = 1
         'btnLoginClocksApp
-        Me.btnLoginClocksApp.Location = New System.Drawing.Point(256, 42)
+        Me.btnLoginClocksApp.Location = New System.Drawing.Point(380, 8)
         Me.btnLoginClocksApp.Name = "btnLoginClocksApp"
         Me.btnLoginClocksApp.Size = New System.Drawing.Size(168, 54)
         Me.btnLoginClocksApp.TabIndex = 0
         Me.btnLoginClocksApp.Text = "Login Clocks App"
         Me.btnLoginClocksApp.UseVisualStyleBackColor = True
         't_appPasscode
-        Me.t_appPasscode.Location = New System.Drawing.Point(8, 8)
+        Me.t_appPasscode.Location = New System.Drawing.Point(130, 42)
         Me.t_appPasscode.Name = "t_appPasscode"
         Me.t_appPasscode.Size = New System.Drawing.Size(240, 26)
         Me.t_appPasscode.TabIndex = 1
         't_appID
-        Me.t_appID.Location = New System.Drawing.Point(256, 8)
+        Me.t_appID.Location = New System.Drawing.Point(130, 8)
         Me.t_appID.Name = "t_appID"
         Me.t_appID.Size = New System.Drawing.Size(240, 26)
         Me.t_appID.TabIndex = 2
         't_branchCode
-        Me.t_branchCode.Location = New System.Drawing.Point(8, 42)
+        Me.t_branchCode.Location = New System.Drawing.Point(130, 76)
         Me.t_branchCode.Name = "t_branchCode"
         Me.t_branchCode.Size = New System.Drawing.Size(240, 26)
         Me.t_branchCode.TabIndex = 3
         'btnCloseClocksApp
-        Me.btnCloseClocksApp.Location = New System.Drawing.Point(130, 8)
+        Me.btnCloseClocksApp.Location = New System.Drawing.Point(1160, 640)
         Me.btnCloseClocksApp.Name = "btnCloseClocksApp"
         Me.btnCloseClocksApp.Size = New System.Drawing.Size(168, 54)
         Me.btnCloseClocksApp.TabIndex = 2
@@ -9521,7 +9545,7 @@ Partial Class frmMain
         Me.btnClocks_0.Text = "0"
         Me.btnClocks_0.UseVisualStyleBackColor = True
         'lnkGoClocksApp
-        Me.lnkGoClocksApp.Location = New System.Drawing.Point(8, 8)
+        Me.lnkGoClocksApp.Location = New System.Drawing.Point(8, 680)
         Me.lnkGoClocksApp.Name = "lnkGoClocksApp"
         Me.lnkGoClocksApp.Size = New System.Drawing.Size(114, 20)
         Me.lnkGoClocksApp.TabIndex = 15

@@ -47,87 +47,99 @@ Public Class StartLoginTests
     <Fact>
     Public Sub StartShowsTheSubscriptionAndAWrongPinThenTheKeyboardLogsIn()
         Dim main = startProgram()
-        Assert.StartsWith("POS Subscription expires in: ", control(main, "lblTrialDays").Text)
-        login(main, "98765")
-        Assert.True(control(main, "lblWrongPass_Login_New").Visible)
-        For Each k As Keys In {Keys.D1, Keys.NumPad2, Keys.D3, Keys.D4}
-            key(main, k)
-        Next
-        Assert.Equal("****", control(main, "lblNumberEntered_Login_New").Text)
-        key(main, Keys.Enter)
-        Assert.True(control(main, "xPanel_Floor").Visible)
-        click(main, "btnEnd")
-        Assert.True(control(main, "xPanel_Floor").Visible)
-        click(main, "btnLogoutFromFloor")
-        Assert.Equal(0, JALRATIX.frmMain.theStaffID)
-        Assert.True(control(main, "Panel1_Login_New").Location.X < 5000)
-        main.Dispose()
+        Try
+            Assert.StartsWith("POS Subscription expires in: ", control(main, "lblTrialDays").Text)
+            login(main, "98765")
+            Assert.True(control(main, "lblWrongPass_Login_New").Visible)
+            For Each k As Keys In {Keys.D1, Keys.NumPad2, Keys.D3, Keys.D4}
+                key(main, k)
+            Next
+            Assert.Equal("****", control(main, "lblNumberEntered_Login_New").Text)
+            key(main, Keys.Enter)
+            Assert.True(control(main, "xPanel_Floor").Visible)
+            click(main, "btnEnd")
+            Assert.True(control(main, "xPanel_Floor").Visible)
+            click(main, "btnLogoutFromFloor")
+            Assert.Equal(0, JALRATIX.frmMain.theStaffID)
+            Assert.True(control(main, "Panel1_Login_New").Location.X < 5000)
+        Finally
+            main.Dispose()
+        End Try
     End Sub
 
     <Fact>
     Public Sub ATableAsksForTheLoginFirstThenOpensTheCovers()
         Dim main = startProgram()
-        login(main, "1234")
-        Constants.isLoggedIn = 0
-        Assert.True(waitFor(Function() control(main, "tbl1").BackColor = Drawing.Color.FromArgb(51, 51, 51)))
-        control(main, "tbl1").Focus()
-        click(main, "tbl1")
-        Assert.True(control(main, "xPanel_Login").Location.X < 5000)
-        click(main, "btn_9_login", "btnLogin")
-        Assert.True(control(main, "lblWrongPass").Visible)
-        click(main, "btn_1_login", "btn_2_login", "btn_3_login", "btn_4_login", "btnLogin")
-        Assert.Equal(New Drawing.Point(5000, 5000), control(main, "xPanel_Login").Location)
-        Assert.True(control(main, "xPanel_covers").Location.X < 5000)
-        main.Dispose()
+        Try
+            login(main, "1234")
+            Constants.isLoggedIn = 0
+            Assert.True(waitFor(Function() control(main, "tbl1").BackColor = Drawing.Color.FromArgb(51, 51, 51)))
+            control(main, "tbl1").Focus()
+            click(main, "tbl1")
+            Assert.True(control(main, "xPanel_Login").Location.X < 5000)
+            click(main, "btn_9_login", "btnLogin")
+            Assert.True(control(main, "lblWrongPass").Visible)
+            click(main, "btn_1_login", "btn_2_login", "btn_3_login", "btn_4_login", "btnLogin")
+            Assert.Equal(New Drawing.Point(5000, 5000), control(main, "xPanel_Login").Location)
+            Assert.True(control(main, "xPanel_covers").Location.X < 5000)
+        Finally
+            main.Dispose()
+        End Try
     End Sub
 
     <Fact>
     Public Sub ClockInAndOutWithAPinOnTheLoginScreen()
         Dim main = startProgram()
-        If CInt(sql("select count(*) from productOptions")) = 0 Then sql("insert into productOptions (productID, t_type, t_typeDescription, t_item, t_itemExtra) values (1, 1, 'Size', 'Large', 0)")
-        Dim pin As Integer = 70000 + CInt(sql("select count(*) from staff"))
-        sql("insert into staff (t_name, t_passcode, t_admin, t_show) values ('clock tester', " & pin & ", 0, 1)")
-        Dim typePin = Sub(p As String)
-                          For Each d As Char In p
-                              click(main, "btn_" & d & "_Login_New")
-                          Next
-                      End Sub
-        typePin(pin.ToString())
-        click(main, "btnClockIn_Login_New")
-        Assert.Equal("Thanks Clock Tester, you've been clocked-in.", control(main, "lblClock_Login_New").Text)
-        Dim said As String = ""
-        answer("frmInformation", Sub(f)
-                                     said = f.Controls.Find("lblInformation", True)(0).Text
-                                     f.Close()
-                                 End Sub)
-        typePin(pin.ToString())
-        click(main, "btnClockIn_Login_New")
-        Assert.Equal("Hey Clock Tester, you're already clocked-in!", said)
-        typePin(pin.ToString())
-        click(main, "btnClockOut_Login_New")
-        Assert.Equal("Thanks Clock Tester, you've been clocked-out.", control(main, "lblClock_Login_New").Text)
-        Assert.Equal(1, CInt(sql("select count(*) from staffClock where t_staffName = 'Clock Tester' and t_clockOut is not null")))
-        answer("frmError", Sub(f)
-                               said = f.Controls.Find("lblError", True)(0).Text
-                               f.Close()
-                           End Sub)
-        typePin("98765")
-        click(main, "btnClockOut_Login_New")
-        Assert.Equal("Password: 98765 doesn't exist, please try again.", said)
-        main.Dispose()
+        Try
+            If CInt(sql("select count(*) from productOptions")) = 0 Then sql("insert into productOptions (productID, t_type, t_typeDescription, t_item, t_itemExtra) values (1, 1, 'Size', 'Large', 0)")
+            Dim pin As Integer = 70000 + CInt(sql("select count(*) from staff"))
+            sql("insert into staff (t_name, t_passcode, t_admin, t_show) values ('clock tester', " & pin & ", 0, 1)")
+            Dim typePin = Sub(p As String)
+                              For Each d As Char In p
+                                  click(main, "btn_" & d & "_Login_New")
+                              Next
+                          End Sub
+            typePin(pin.ToString())
+            click(main, "btnClockIn_Login_New")
+            Assert.Equal("Thanks Clock Tester, you've been clocked-in.", control(main, "lblClock_Login_New").Text)
+            Dim said As String = ""
+            answer("frmInformation", Sub(f)
+                                         said = f.Controls.Find("lblInformation", True)(0).Text
+                                         f.Close()
+                                     End Sub)
+            typePin(pin.ToString())
+            click(main, "btnClockIn_Login_New")
+            Assert.Equal("Hey Clock Tester, you're already clocked-in!", said)
+            typePin(pin.ToString())
+            click(main, "btnClockOut_Login_New")
+            Assert.Equal("Thanks Clock Tester, you've been clocked-out.", control(main, "lblClock_Login_New").Text)
+            Assert.Equal(1, CInt(sql("select count(*) from staffClock where t_staffName = 'Clock Tester' and t_clockOut is not null")))
+            answer("frmError", Sub(f)
+                                   said = f.Controls.Find("lblError", True)(0).Text
+                                   f.Close()
+                               End Sub)
+            typePin("98765")
+            click(main, "btnClockOut_Login_New")
+            Assert.Equal("Password: 98765 doesn't exist, please try again.", said)
+        Finally
+            main.Dispose()
+        End Try
     End Sub
 
     <Fact>
     Public Sub TheSubscriptionPanelAsksForACode()
         Dim main = startProgram()
-        CType(control(main, "lnkAddDays"), LinkLabel).GetType().GetMethod("OnLinkClicked", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control(main, "lnkAddDays"), New Object() {New LinkLabelLinkClickedEventArgs(Nothing)})
-        Assert.True(control(main, "xPanel_extendTrial").Location.X < 5000)
-        control(main, "t_trialCode").Text = " "
-        click(main, "btnExtendTrial")
-        Assert.Equal("Enter code here..", control(main, "t_trialCode").Text)
-        click(main, "btnCancelExtend")
-        Assert.True(control(main, "Panel1_Login_New").Location.X < 5000)
-        main.Dispose()
+        Try
+            CType(control(main, "lnkAddDays"), LinkLabel).GetType().GetMethod("OnLinkClicked", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control(main, "lnkAddDays"), New Object() {New LinkLabelLinkClickedEventArgs(Nothing)})
+            Assert.True(control(main, "xPanel_extendTrial").Location.X < 5000)
+            control(main, "t_trialCode").Text = " "
+            click(main, "btnExtendTrial")
+            Assert.Equal("Enter code here..", control(main, "t_trialCode").Text)
+            click(main, "btnCancelExtend")
+            Assert.True(control(main, "Panel1_Login_New").Location.X < 5000)
+        Finally
+            main.Dispose()
+        End Try
     End Sub
 
 End Class

@@ -100,5 +100,64 @@ Namespace DAO.Reservations
             Return theList
         End Function
 
+        ''' <summary>
+        ''' Saves a booking and marks its table busy in each half-hour slot from t_date for t_duration
+        ''' hours (reservationTimes); the new booking's ID, or 0.
+        ''' </summary>
+        Function addReservation(ByVal theDTO As reservationDTO) As Integer
+            Dim slots As New List(Of String)
+            Dim slot As Date = theDTO.t_dateProperty.AddMinutes(-(theDTO.t_dateProperty.Minute Mod 30))
+            While slot < theDTO.t_dateProperty.AddHours(theDTO.t_durationProperty) And slot.Date = theDTO.t_dateProperty.Date
+                slots.Add("t_" & slot.Hour & If(slot.Minute >= 30, "_half", ""))
+                slot = slot.AddMinutes(30)
+            End While
+            Dim cmd As New SqlCommand("insert into reservations (t_staffID, tableID, t_year, t_month, t_day, t_duration, t_notes, t_date, t_KitchenNotes) values (@staffID, @tableID, @year, @month, @day, @duration, @notes, @date, @kitchenNotes); select cast(scope_identity() as int) as ID", DBConnection)
+            cmd.Parameters.AddWithValue("@staffID", theDTO.t_staffIDProperty)
+            cmd.Parameters.AddWithValue("@tableID", theDTO.tableIDProperty)
+            cmd.Parameters.AddWithValue("@year", CInt(theDTO.t_yearProperty))
+            cmd.Parameters.AddWithValue("@month", CInt(theDTO.t_monthProperty))
+            cmd.Parameters.AddWithValue("@day", theDTO.t_dayProperty)
+            cmd.Parameters.AddWithValue("@duration", theDTO.t_durationProperty)
+            cmd.Parameters.AddWithValue("@notes", theDTO.t_notesProperty)
+            cmd.Parameters.AddWithValue("@date", theDTO.t_dateProperty)
+            cmd.Parameters.AddWithValue("@kitchenNotes", If(theDTO.t_KitchenNotesProperty, ""))
+            Dim theID As Integer = 0
+            Try
+                DBConnection.Open()
+                theID = CInt(cmd.ExecuteScalar())
+                Dim times As New SqlCommand("insert into reservationTimes (reservationID, tableID, t_year, t_month, t_day" & String.Concat(slots.Select(Function(c) ", " & c)) & ") values (@ID, @tableID, @year, @month, @day" & String.Concat(slots.Select(Function(c) ", 1")) & ")", DBConnection)
+                times.Parameters.AddWithValue("@ID", theID)
+                times.Parameters.AddWithValue("@tableID", theDTO.tableIDProperty)
+                times.Parameters.AddWithValue("@year", CInt(theDTO.t_yearProperty))
+                times.Parameters.AddWithValue("@month", CInt(theDTO.t_monthProperty))
+                times.Parameters.AddWithValue("@day", theDTO.t_dayProperty)
+                times.ExecuteNonQuery()
+            Catch ex As Exception
+                errorDAO.insertError("R4 " & ex.Message)
+            Finally
+                DBConnection.Close()
+            End Try
+            Return theID
+        End Function
+
+        Function addReservationContact(ByVal theDTO As reservationContactDTO) As Integer
+            Dim cmd As New SqlCommand("insert into reservationContacts (reservationID, t_name, t_contact, t_email, t_covers) values (@ID, @name, @contact, @email, @covers)", DBConnection)
+            cmd.Parameters.AddWithValue("@ID", theDTO.reservationIDProperty)
+            cmd.Parameters.AddWithValue("@name", theDTO.t_nameProperty)
+            cmd.Parameters.AddWithValue("@contact", theDTO.t_contactProperty)
+            cmd.Parameters.AddWithValue("@email", If(theDTO.t_emailProperty, ""))
+            cmd.Parameters.AddWithValue("@covers", CInt(Val(theDTO.t_coversProperty)))
+            Dim result As Integer = 0
+            Try
+                DBConnection.Open()
+                result = cmd.ExecuteNonQuery()
+            Catch ex As Exception
+                errorDAO.insertError("R5 " & ex.Message)
+            Finally
+                DBConnection.Close()
+            End Try
+            Return result
+        End Function
+
     End Class
 End Namespace
