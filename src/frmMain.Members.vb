@@ -106,6 +106,17 @@ Partial Public Class frmMain
         xPanel_Main.Location = New Point(15, 20)
         xPanel_Main.Enabled = True
         showMainPanel_2()
+        ' The staff member's default page for this time of day: t_from to t_until, else the
+        ' second slot t_from_2 to t_until_2 (which may run past midnight).
+        Dim h As Integer = Now.Hour
+        Dim second As Boolean = If(t_from_2 <= t_until_2, h >= t_from_2 And h < t_until_2, h >= t_from_2 Or h < t_until_2) And Not (h >= t_from And h < t_until)
+        catPage = If(second, defaultCat_2, defaultCat)
+        categoryClicked = If(second, defaultSubCat_2, defaultSubCat)
+        If catPage < 1 Or catPage > 4 Then catPage = 1
+        If categoryClicked < 1 Or categoryClicked > 6 Then categoryClicked = 1
+        productPage = 1
+        showFirstNextPageButtons(0)
+        populateAllProducts()
         btn_cat_1.Select()
     End Sub
 
@@ -234,6 +245,8 @@ Partial Public Class frmMain
 #Region "Cart and pay"
     Public Sub makeDouble()
         txtTotal.Text = orderTotal.ToString("c", New System.Globalization.CultureInfo(defaultCulture, False))
+        lblTotal.Text = txtTotal.Text
+        lblTotal_2.Text = lblTotal.Text
         txtChange.Text = (AmountEntered - orderTotal).ToString("c", New System.Globalization.CultureInfo(defaultCulture, False))
         If AmountEntered - orderTotal < 0 Then
             txtChange.BackColor = Color.FromArgb(255, 128, 128)
@@ -604,19 +617,38 @@ Partial Public Class frmMain
 #End Region
 
 #Region "Products"
-    Private Sub btn_cat_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_cat_1.Click
+    ''' <summary>
+    ''' A category of the page on screen: its products from the first product page. The page
+    ''' buttons call it for the page's first category.
+    ''' </summary>
+    Private Sub btn_cat_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_cat_1.Click, btn_cat_2.Click, btn_cat_3.Click, btn_cat_4.Click, btn_cat_5.Click, btn_cat_6.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then showBarcodeError()
             Exit Sub
         End If
-        categoryClicked = 1
+        Dim cats As Button() = {btn_cat_1, btn_cat_2, btn_cat_3, btn_cat_4, btn_cat_5, btn_cat_6}
+        categoryClicked = Math.Max(1, Array.IndexOf(cats, sender) + 1)
         productPage = 1
-        btn_cat_1.BackColor = Color.DimGray
-        For Each b As Button In New Button() {btn_cat_2, btn_cat_3, btn_cat_4, btn_cat_5, btn_cat_6}
+        For Each b As Button In cats
             b.BackColor = Color.FromArgb(64, 64, 64)
         Next
+        cats(categoryClicked - 1).BackColor = Color.DimGray
         showFirstNextPageButtons(0)
         populateAllProducts()
+    End Sub
+
+    ''' <summary>
+    ''' A product button puts its quick product (category on screen, slot on this page) in the cart.
+    ''' </summary>
+    Private Sub productButtons_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_pro_1.Click, btn_pro_2.Click, btn_pro_3.Click, btn_pro_4.Click, btn_pro_5.Click, btn_pro_6.Click, btn_pro_7.Click, btn_pro_8.Click, btn_pro_9.Click, btn_pro_10.Click, btn_pro_11.Click, btn_pro_12.Click, btn_pro_13.Click, btn_pro_14.Click, btn_pro_15.Click, btn_pro_16.Click, btn_pro_17.Click, btn_pro_18.Click, btn_pro_19.Click, btn_pro_20.Click, btn_pro_21.Click, btn_pro_22.Click, btn_pro_23.Click, btn_pro_24.Click, btn_pro_25.Click, btn_pro_26.Click, btn_pro_27.Click, btn_pro_28.Click, btn_pro_29.Click, btn_pro_30.Click, btn_pro_31.Click, btn_pro_32.Click, btn_pro_33.Click, btn_pro_34.Click, btn_pro_35.Click
+        If barcodeFlag = 1 Then
+            If enterKeyPressed() = 1 Then showBarcodeError()
+            Exit Sub
+        End If
+        Dim slot As Integer = Array.IndexOf(New Button() {btn_pro_1, btn_pro_2, btn_pro_3, btn_pro_4, btn_pro_5, btn_pro_6, btn_pro_7, btn_pro_8, btn_pro_9, btn_pro_10, btn_pro_11, btn_pro_12, btn_pro_13, btn_pro_14, btn_pro_15, btn_pro_16, btn_pro_17, btn_pro_18, btn_pro_19, btn_pro_20, btn_pro_21, btn_pro_22, btn_pro_23, btn_pro_24, btn_pro_25, btn_pro_26, btn_pro_27, btn_pro_28, btn_pro_29, btn_pro_30, btn_pro_31, btn_pro_32, btn_pro_33, btn_pro_34, btn_pro_35}, sender) + 1
+        Dim category As Integer = If(catPage = 1, categoryClicked, If(catPage = 3, categoryClicked + 12, If(catPage = 4, categoryClicked + 18, categoryClicked + 6)))
+        Dim productID As Integer = productDAO.getProductByQuick(category, (productPage - 1) * 35 + slot)
+        If productID > 0 Then updateCart(productID, "", 0.0)
     End Sub
 
     ''' <summary>

@@ -19,7 +19,14 @@ Public Class FrmMainTests
     Private Shared Sub click(ByVal form As Object, ByVal ParamArray names As String())
         For Each n As String In names
             CType(control(form, n), Button).PerformClick()
+            pump()
+        Next
+    End Sub
+
+    Private Shared Sub pump()
+        For k As Integer = 1 To 5
             Application.DoEvents()
+            Threading.Thread.Sleep(50)
         Next
     End Sub
 
@@ -41,7 +48,7 @@ Public Class FrmMainTests
     End Function
 
     <Fact>
-    Public Sub StartsOnTheLoginScreenAndLogsInToTheFloor()
+    Public Sub StartsLogsInAndTakesAnOrderAndATillExpense()
         Dim address As String = "127.0.0.53"
         Dim server As Process = startServer(address, 14900 + New Random().Next(90))
         Dim key As RegistryKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\POS Inc.")
@@ -57,7 +64,7 @@ Public Class FrmMainTests
             appType.GetMethod("OnCreateMainForm", Flags).Invoke(app, Nothing)
             Dim main As Form = CType(appType.GetProperty("MainForm", Flags).GetValue(app), Form)
             main.Show()
-            Application.DoEvents()
+            pump()
 
             Assert.True(control(main, "Panel1_Login_New").Location.X < 5000)
             click(main, "btn_1_Login_New", "btn_2_Login_New", "btn_3_Login_New", "btn_4_Login_New", "btnLogin_Login_New")
@@ -65,6 +72,30 @@ Public Class FrmMainTests
             Assert.Equal("Admin", JALRATIX.frmMain.theStaffName)
             Assert.True(control(main, "xPanel_Floor").Visible)
             Assert.Equal(New Drawing.Point(5000, 5000), control(main, "Panel1_Login_New").Location)
+
+            ' A free table asks for covers; a covers preset opens the order screen for that table,
+            ' where a product button puts the category's first product in the cart.
+            control(main, "tbl1").Focus()
+            click(main, "tbl1")
+            Assert.True(control(main, "xPanel_covers").Location.X < 5000)
+            control(main, "btn_2_covers").Focus()
+            click(main, "btn_2_covers")
+            Assert.True(control(main, "xPanel_Main").Visible)
+            Assert.Equal("TABLE: 1", control(main, "btnSelectTable").Text)
+            click(main, "btn_pro_1")
+            Assert.Equal("Coffee", JALRATIX.frmMain.cartDTO(0).t_productProperty)
+            Assert.Equal(String.Format("{0:C}", 4.5), control(main, "lblTotal").Text)
+
+            ' The till-expense keypad and note keyboard, then OK records the expense.
+            click(main, "btnTillExpenses_Main", "btn_1_TillExpenses", "btn_2_TillExpenses", "btn_Dot_TillExpenses", "btn_5_TillExpenses")
+            Assert.Equal(String.Format("{0:C}", 12.5), control(main, "lblAmount_TillExpenses").Text)
+            click(main, "tillExpenseNote_Button13", "tillExpenseNote_Button22")
+            click(main, "btnOK_TillExpenses")
+            Assert.Equal(New Drawing.Point(5000, 5000), control(main, "xPanel_TillExpenses").Location)
+            Using conn As New Data.SqlClient.SqlConnection(JALRATIX.Common.Constants.dbConnectionString)
+                conn.Open()
+                Assert.Equal("WA", CStr(New Data.SqlClient.SqlCommand("select t_notes from tillExpenses where t_total = 12.5", conn).ExecuteScalar()))
+            End Using
             main.Dispose()
         Finally
             If oldServer Is Nothing Then key.DeleteValue("serverIP", False) Else key.SetValue("serverIP", oldServer)
