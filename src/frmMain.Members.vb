@@ -192,11 +192,12 @@ Partial Public Class frmMain
         xPanel_Main.Enabled = True
     End Sub
 
+    ''' <summary>
+    ''' The till fills the screen; screenSize is its width, as the panels are placed from it.
+    ''' </summary>
     Public Sub doDraw()
         Me.WindowState = FormWindowState.Maximized
         Constants.screenSize = Screen.PrimaryScreen.Bounds.Width
-        xPanel_Main.Height = Screen.PrimaryScreen.Bounds.Height - 40
-        xPanel_Floor.Height = xPanel_Main.Height
     End Sub
 
     ''' <summary>
@@ -231,7 +232,7 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' nextAvailableID becomes the first free takeaway number (51-100) after today's last one;
-    ''' with 0 the order screen also shows it as the current takeaway.
+    ''' with 0 the new order becomes that takeaway until a table is chosen.
     ''' </summary>
     Public Sub getNextTakeawayID(ByVal isForOrder As Integer)
         Dim dao As New orderDAOImpl
@@ -239,6 +240,7 @@ Partial Public Class frmMain
         Dim notes As String = dao.getLastTakeawayID()
         If notes.Contains("TAKEAWAY: ") Then lastID = CInt(Val(notes.Substring(notes.IndexOf("TAKEAWAY: ") + 10)))
         nextAvailableID = dao.getNextAvailableTakeawayID(lastID)
+        If isForOrder = 0 Then TableTakeawaySelected = nextAvailableID
     End Sub
 #End Region
 
@@ -370,19 +372,11 @@ Partial Public Class frmMain
     Public Function createIngredientLog(ByVal orderID As Integer, ByVal stockSql As String) As List(Of DTO.Ingredients.ingredientLogDTO)
         Dim theList As New List(Of DTO.Ingredients.ingredientLogDTO)
         If stockSql Is Nothing OrElse stockSql.Trim = "" Then Return theList
-        Dim theCommand As New SqlCommand(stockSql, New SqlConnection(Constants.dbConnectionString))
-        Try
-            theCommand.Connection.Open()
-            theCommand.ExecuteNonQuery()
-            For Each s As String In stockSql.Split(";"c)
-                If s.Trim <> "" Then theList.Add(New DTO.Ingredients.ingredientLogDTO)
-            Next
-        Catch ex As Exception
-            Dim errorDAO As New DAO.simplyTouchForTakeaway.simplyTouchDAOImpl
-            errorDAO.insertError("IL1 " & orderID & " " & ex.Message)
-        Finally
-            theCommand.Connection.Close()
-        End Try
+        Dim stockDAO As New orderDAOImpl
+        stockDAO.updateBulkStock(stockSql)
+        For Each s As String In stockSql.Split(";"c)
+            If s.Trim <> "" Then theList.Add(New DTO.Ingredients.ingredientLogDTO)
+        Next
         Return theList
     End Function
 
