@@ -23,6 +23,20 @@ Public Class FrmMainTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' The table and covers handlers find the pressed button by its focus, as a touch gives it.
+    ''' </summary>
+    Private Shared Sub focus(ByVal form As Form, ByVal name As String)
+        Dim c As Control = control(form, name)
+        For k As Integer = 1 To 40
+            form.Activate()
+            c.Focus()
+            pump()
+            If c.Focused Then Exit Sub
+        Next
+        Assert.True(c.Focused, name & " takes no focus")
+    End Sub
+
     Private Shared Sub pump()
         For k As Integer = 1 To 5
             Application.DoEvents()
@@ -66,21 +80,21 @@ Public Class FrmMainTests
             main.Show()
             pump()
 
-            Assert.True(control(main, "Panel1_Login_New").Location.X < 5000)
+            Assert.True(control(main, "Panel1_Login_New").Location.X < 5000, "login")
             click(main, "btn_1_Login_New", "btn_2_Login_New", "btn_3_Login_New", "btn_4_Login_New", "btnLogin_Login_New")
 
             Assert.Equal("Admin", JALRATIX.frmMain.theStaffName)
-            Assert.True(control(main, "xPanel_Floor").Visible)
+            Assert.True(control(main, "xPanel_Floor").Visible, "floor")
             Assert.Equal(New Drawing.Point(5000, 5000), control(main, "Panel1_Login_New").Location)
 
             ' A free table asks for covers; a covers preset opens the order screen for that table,
             ' where a product button puts the category's first product in the cart.
-            control(main, "tbl1").Focus()
+            focus(main, "tbl1")
             click(main, "tbl1")
-            Assert.True(control(main, "xPanel_covers").Location.X < 5000)
-            control(main, "btn_2_covers").Focus()
+            Assert.True(control(main, "xPanel_covers").Location.X < 5000, "covers")
+            focus(main, "btn_2_covers")
             click(main, "btn_2_covers")
-            Assert.True(control(main, "xPanel_Main").Visible)
+            Assert.True(control(main, "xPanel_Main").Visible, "order screen")
             Assert.Equal("TABLE: 1", control(main, "btnSelectTable").Text)
             click(main, "btn_pro_1")
             Assert.Equal("Coffee", JALRATIX.frmMain.cartDTO(0).t_productProperty)
