@@ -1254,20 +1254,15 @@ Partial Class frmMain
         Me.tbl120 = New System.Windows.Forms.Button()
         Me.tbl134 = New System.Windows.Forms.Button()
         Me.tbl108 = New System.Windows.Forms.Button()
-        Me.btn5 = New System.Windows.Forms.Button()
         Me.lblReservation2 = New System.Windows.Forms.Label()
         Me.lblReservation3 = New System.Windows.Forms.Label()
         Me.lblReservation1 = New System.Windows.Forms.Label()
         Me.btnFloorMapDGVisible = New System.Windows.Forms.Button()
         Me.dgReservations = New System.Windows.Forms.DataGridView()
-        Me.lblTimeNow = New System.Windows.Forms.Label()
-        Me.btnOnlineOrdering = New System.Windows.Forms.Button()
-        Me.lblTimeNowFloor = New System.Windows.Forms.Label()
         Me.lblPrinterLogsRight = New System.Windows.Forms.Label()
         Me.btnReservationDown = New System.Windows.Forms.Button()
         Me.btnReservationUp = New System.Windows.Forms.Button()
         Me.tbl151 = New System.Windows.Forms.Button()
-        Me.btn6 = New System.Windows.Forms.Button()
         Me.tbl152 = New System.Windows.Forms.Button()
         Me.tbl160 = New System.Windows.Forms.Button()
         Me.tbl159 = New System.Windows.Forms.Button()
@@ -1317,8 +1312,6 @@ Partial Class frmMain
         Me.tbl193 = New System.Windows.Forms.Button()
         Me.tbl192 = New System.Windows.Forms.Button()
         Me.tbl191 = New System.Windows.Forms.Button()
-        Me.btnGetTakeaway = New System.Windows.Forms.Button()
-        Me.btnRefresh = New System.Windows.Forms.Button()
         Me.xPanel_PrinterStatus = New System.Windows.Forms.Panel()
         Me.printerStatus1 = New System.Windows.Forms.PictureBox()
         Me.printerStatus2 = New System.Windows.Forms.PictureBox()
@@ -1345,6 +1338,13 @@ Partial Class frmMain
         Me.printerStatusLink3 = New System.Windows.Forms.LinkLabel()
         Me.printerStatusLink2 = New System.Windows.Forms.LinkLabel()
         Me.Panel3 = New System.Windows.Forms.Panel()
+        Me.btn5 = New System.Windows.Forms.Button()
+        Me.lblTimeNow = New System.Windows.Forms.Label()
+        Me.btnOnlineOrdering = New System.Windows.Forms.Button()
+        Me.lblTimeNowFloor = New System.Windows.Forms.Label()
+        Me.btn6 = New System.Windows.Forms.Button()
+        Me.btnGetTakeaway = New System.Windows.Forms.Button()
+        Me.btnRefresh = New System.Windows.Forms.Button()
         Me.btn1 = New System.Windows.Forms.Button()
         Me.btn2 = New System.Windows.Forms.Button()
         Me.btn3 = New System.Windows.Forms.Button()
@@ -1843,6 +1843,7 @@ Partial Class frmMain
         Me.xPanel_Floor.SuspendLayout()
         Me.xPanel_covers.SuspendLayout()
         Me.xPanel_PrinterStatus.SuspendLayout()
+        Me.Panel3.SuspendLayout()
         Me.xPanel_Main.SuspendLayout()
         CType(Me.dgSearchResults, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.dg_BarcodeSearch, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -9911,20 +9912,15 @@ Partial Class frmMain
         Me.xPanel_Floor.Controls.Add(Me.tbl120)
         Me.xPanel_Floor.Controls.Add(Me.tbl134)
         Me.xPanel_Floor.Controls.Add(Me.tbl108)
-        Me.xPanel_Floor.Controls.Add(Me.btn5)
         Me.xPanel_Floor.Controls.Add(Me.lblReservation2)
         Me.xPanel_Floor.Controls.Add(Me.lblReservation3)
         Me.xPanel_Floor.Controls.Add(Me.lblReservation1)
         Me.xPanel_Floor.Controls.Add(Me.btnFloorMapDGVisible)
         Me.xPanel_Floor.Controls.Add(Me.dgReservations)
-        Me.xPanel_Floor.Controls.Add(Me.lblTimeNow)
-        Me.xPanel_Floor.Controls.Add(Me.btnOnlineOrdering)
-        Me.xPanel_Floor.Controls.Add(Me.lblTimeNowFloor)
         Me.xPanel_Floor.Controls.Add(Me.lblPrinterLogsRight)
         Me.xPanel_Floor.Controls.Add(Me.btnReservationDown)
         Me.xPanel_Floor.Controls.Add(Me.btnReservationUp)
         Me.xPanel_Floor.Controls.Add(Me.tbl151)
-        Me.xPanel_Floor.Controls.Add(Me.btn6)
         Me.xPanel_Floor.Controls.Add(Me.tbl152)
         Me.xPanel_Floor.Controls.Add(Me.tbl160)
         Me.xPanel_Floor.Controls.Add(Me.tbl159)
@@ -9974,14 +9970,8 @@ Partial Class frmMain
         Me.xPanel_Floor.Controls.Add(Me.tbl193)
         Me.xPanel_Floor.Controls.Add(Me.tbl192)
         Me.xPanel_Floor.Controls.Add(Me.tbl191)
-        Me.xPanel_Floor.Controls.Add(Me.btnGetTakeaway)
-        Me.xPanel_Floor.Controls.Add(Me.btnRefresh)
         Me.xPanel_Floor.Controls.Add(Me.xPanel_PrinterStatus)
         Me.xPanel_Floor.Controls.Add(Me.Panel3)
-        Me.xPanel_Floor.Controls.Add(Me.btn1)
-        Me.xPanel_Floor.Controls.Add(Me.btn2)
-        Me.xPanel_Floor.Controls.Add(Me.btn3)
-        Me.xPanel_Floor.Controls.Add(Me.btn4)
         Me.xPanel_Floor.Controls.Add(Me.tbl1)
         Me.xPanel_Floor.Controls.Add(Me.tbl2)
         Me.xPanel_Floor.Controls.Add(Me.tbl3)
@@ -10235,242 +10225,265 @@ Partial Class frmMain
         Me.panelToHideFloor.Size = New System.Drawing.Size(0, 0)
         Me.panelToHideFloor.TabIndex = 1
         'tbl116
-        Me.tbl116.Location = New System.Drawing.Point(202, 458)
+        Me.tbl116.Location = New System.Drawing.Point(612, 602)
         Me.tbl116.Name = "tbl116"
         Me.tbl116.Size = New System.Drawing.Size(60, 42)
         Me.tbl116.TabIndex = 2
         Me.tbl116.Text = "116"
+        Me.tbl116.Visible = False
         Me.tbl116.UseVisualStyleBackColor = True
         'tbl149
-        Me.tbl149.Location = New System.Drawing.Point(268, 554)
+        Me.tbl149.Location = New System.Drawing.Point(612, 602)
         Me.tbl149.Name = "tbl149"
         Me.tbl149.Size = New System.Drawing.Size(60, 42)
         Me.tbl149.TabIndex = 3
         Me.tbl149.Text = "149"
+        Me.tbl149.Visible = False
         Me.tbl149.UseVisualStyleBackColor = True
         'tbl142
-        Me.tbl142.Location = New System.Drawing.Point(862, 506)
+        Me.tbl142.Location = New System.Drawing.Point(612, 602)
         Me.tbl142.Name = "tbl142"
         Me.tbl142.Size = New System.Drawing.Size(60, 42)
         Me.tbl142.TabIndex = 4
         Me.tbl142.Text = "142"
+        Me.tbl142.Visible = False
         Me.tbl142.UseVisualStyleBackColor = True
         'tbl123
-        Me.tbl123.Location = New System.Drawing.Point(664, 458)
+        Me.tbl123.Location = New System.Drawing.Point(612, 602)
         Me.tbl123.Name = "tbl123"
         Me.tbl123.Size = New System.Drawing.Size(60, 42)
         Me.tbl123.TabIndex = 5
         Me.tbl123.Text = "123"
+        Me.tbl123.Visible = False
         Me.tbl123.UseVisualStyleBackColor = True
         'tbl137
-        Me.tbl137.Location = New System.Drawing.Point(532, 506)
+        Me.tbl137.Location = New System.Drawing.Point(612, 602)
         Me.tbl137.Name = "tbl137"
         Me.tbl137.Size = New System.Drawing.Size(60, 42)
         Me.tbl137.TabIndex = 6
         Me.tbl137.Text = "137"
+        Me.tbl137.Visible = False
         Me.tbl137.UseVisualStyleBackColor = True
         'tbl105
-        Me.tbl105.Location = New System.Drawing.Point(532, 410)
+        Me.tbl105.Location = New System.Drawing.Point(612, 602)
         Me.tbl105.Name = "tbl105"
         Me.tbl105.Size = New System.Drawing.Size(60, 42)
         Me.tbl105.TabIndex = 7
         Me.tbl105.Text = "105"
+        Me.tbl105.Visible = False
         Me.tbl105.UseVisualStyleBackColor = True
         'tbl111
-        Me.tbl111.Location = New System.Drawing.Point(928, 410)
+        Me.tbl111.Location = New System.Drawing.Point(612, 602)
         Me.tbl111.Name = "tbl111"
         Me.tbl111.Size = New System.Drawing.Size(60, 42)
         Me.tbl111.TabIndex = 8
         Me.tbl111.Text = "111"
+        Me.tbl111.Visible = False
         Me.tbl111.UseVisualStyleBackColor = True
         'tbl131
-        Me.tbl131.Location = New System.Drawing.Point(136, 506)
+        Me.tbl131.Location = New System.Drawing.Point(612, 602)
         Me.tbl131.Name = "tbl131"
         Me.tbl131.Size = New System.Drawing.Size(60, 42)
         Me.tbl131.TabIndex = 9
         Me.tbl131.Text = "131"
+        Me.tbl131.Visible = False
         Me.tbl131.UseVisualStyleBackColor = True
         'tbl117
-        Me.tbl117.Location = New System.Drawing.Point(268, 458)
+        Me.tbl117.Location = New System.Drawing.Point(612, 602)
         Me.tbl117.Name = "tbl117"
         Me.tbl117.Size = New System.Drawing.Size(60, 42)
         Me.tbl117.TabIndex = 10
         Me.tbl117.Text = "117"
+        Me.tbl117.Visible = False
         Me.tbl117.UseVisualStyleBackColor = True
         'tbl148
-        Me.tbl148.Location = New System.Drawing.Point(202, 554)
+        Me.tbl148.Location = New System.Drawing.Point(612, 602)
         Me.tbl148.Name = "tbl148"
         Me.tbl148.Size = New System.Drawing.Size(60, 42)
         Me.tbl148.TabIndex = 11
         Me.tbl148.Text = "148"
+        Me.tbl148.Visible = False
         Me.tbl148.UseVisualStyleBackColor = True
         'tbl143
-        Me.tbl143.Location = New System.Drawing.Point(928, 506)
+        Me.tbl143.Location = New System.Drawing.Point(612, 602)
         Me.tbl143.Name = "tbl143"
         Me.tbl143.Size = New System.Drawing.Size(60, 42)
         Me.tbl143.TabIndex = 12
         Me.tbl143.Text = "143"
+        Me.tbl143.Visible = False
         Me.tbl143.UseVisualStyleBackColor = True
         'tbl122
-        Me.tbl122.Location = New System.Drawing.Point(598, 458)
+        Me.tbl122.Location = New System.Drawing.Point(612, 602)
         Me.tbl122.Name = "tbl122"
         Me.tbl122.Size = New System.Drawing.Size(60, 42)
         Me.tbl122.TabIndex = 13
         Me.tbl122.Text = "122"
+        Me.tbl122.Visible = False
         Me.tbl122.UseVisualStyleBackColor = True
         'tbl136
-        Me.tbl136.Location = New System.Drawing.Point(466, 506)
+        Me.tbl136.Location = New System.Drawing.Point(612, 602)
         Me.tbl136.Name = "tbl136"
         Me.tbl136.Size = New System.Drawing.Size(60, 42)
         Me.tbl136.TabIndex = 14
         Me.tbl136.Text = "136"
+        Me.tbl136.Visible = False
         Me.tbl136.UseVisualStyleBackColor = True
         'tbl106
-        Me.tbl106.Location = New System.Drawing.Point(598, 410)
+        Me.tbl106.Location = New System.Drawing.Point(612, 602)
         Me.tbl106.Name = "tbl106"
         Me.tbl106.Size = New System.Drawing.Size(60, 42)
         Me.tbl106.TabIndex = 15
         Me.tbl106.Text = "106"
+        Me.tbl106.Visible = False
         Me.tbl106.UseVisualStyleBackColor = True
         'tbl110
-        Me.tbl110.Location = New System.Drawing.Point(862, 410)
+        Me.tbl110.Location = New System.Drawing.Point(612, 602)
         Me.tbl110.Name = "tbl110"
         Me.tbl110.Size = New System.Drawing.Size(60, 42)
         Me.tbl110.TabIndex = 16
         Me.tbl110.Text = "110"
+        Me.tbl110.Visible = False
         Me.tbl110.UseVisualStyleBackColor = True
         'tbl132
-        Me.tbl132.Location = New System.Drawing.Point(202, 506)
+        Me.tbl132.Location = New System.Drawing.Point(612, 602)
         Me.tbl132.Name = "tbl132"
         Me.tbl132.Size = New System.Drawing.Size(60, 42)
         Me.tbl132.TabIndex = 17
         Me.tbl132.Text = "132"
+        Me.tbl132.Visible = False
         Me.tbl132.UseVisualStyleBackColor = True
         'tbl118
-        Me.tbl118.Location = New System.Drawing.Point(334, 458)
+        Me.tbl118.Location = New System.Drawing.Point(612, 602)
         Me.tbl118.Name = "tbl118"
         Me.tbl118.Size = New System.Drawing.Size(60, 42)
         Me.tbl118.TabIndex = 18
         Me.tbl118.Text = "118"
+        Me.tbl118.Visible = False
         Me.tbl118.UseVisualStyleBackColor = True
         'tbl147
-        Me.tbl147.Location = New System.Drawing.Point(136, 554)
+        Me.tbl147.Location = New System.Drawing.Point(612, 602)
         Me.tbl147.Name = "tbl147"
         Me.tbl147.Size = New System.Drawing.Size(60, 42)
         Me.tbl147.TabIndex = 19
         Me.tbl147.Text = "147"
+        Me.tbl147.Visible = False
         Me.tbl147.UseVisualStyleBackColor = True
         'tbl144
-        Me.tbl144.Location = New System.Drawing.Point(994, 506)
+        Me.tbl144.Location = New System.Drawing.Point(612, 602)
         Me.tbl144.Name = "tbl144"
         Me.tbl144.Size = New System.Drawing.Size(60, 42)
         Me.tbl144.TabIndex = 20
         Me.tbl144.Text = "144"
+        Me.tbl144.Visible = False
         Me.tbl144.UseVisualStyleBackColor = True
         'tbl121
-        Me.tbl121.Location = New System.Drawing.Point(532, 458)
+        Me.tbl121.Location = New System.Drawing.Point(612, 602)
         Me.tbl121.Name = "tbl121"
         Me.tbl121.Size = New System.Drawing.Size(60, 42)
         Me.tbl121.TabIndex = 21
         Me.tbl121.Text = "121"
+        Me.tbl121.Visible = False
         Me.tbl121.UseVisualStyleBackColor = True
         'tbl135
-        Me.tbl135.Location = New System.Drawing.Point(400, 506)
+        Me.tbl135.Location = New System.Drawing.Point(612, 602)
         Me.tbl135.Name = "tbl135"
         Me.tbl135.Size = New System.Drawing.Size(60, 42)
         Me.tbl135.TabIndex = 22
         Me.tbl135.Text = "135"
+        Me.tbl135.Visible = False
         Me.tbl135.UseVisualStyleBackColor = True
         'tbl107
-        Me.tbl107.Location = New System.Drawing.Point(664, 410)
+        Me.tbl107.Location = New System.Drawing.Point(612, 602)
         Me.tbl107.Name = "tbl107"
         Me.tbl107.Size = New System.Drawing.Size(60, 42)
         Me.tbl107.TabIndex = 23
         Me.tbl107.Text = "107"
+        Me.tbl107.Visible = False
         Me.tbl107.UseVisualStyleBackColor = True
         'tbl109
-        Me.tbl109.Location = New System.Drawing.Point(796, 410)
+        Me.tbl109.Location = New System.Drawing.Point(612, 602)
         Me.tbl109.Name = "tbl109"
         Me.tbl109.Size = New System.Drawing.Size(60, 42)
         Me.tbl109.TabIndex = 24
         Me.tbl109.Text = "109"
+        Me.tbl109.Visible = False
         Me.tbl109.UseVisualStyleBackColor = True
         'tbl133
-        Me.tbl133.Location = New System.Drawing.Point(268, 506)
+        Me.tbl133.Location = New System.Drawing.Point(612, 602)
         Me.tbl133.Name = "tbl133"
         Me.tbl133.Size = New System.Drawing.Size(60, 42)
         Me.tbl133.TabIndex = 25
         Me.tbl133.Text = "133"
+        Me.tbl133.Visible = False
         Me.tbl133.UseVisualStyleBackColor = True
         'tbl119
-        Me.tbl119.Location = New System.Drawing.Point(400, 458)
+        Me.tbl119.Location = New System.Drawing.Point(612, 602)
         Me.tbl119.Name = "tbl119"
         Me.tbl119.Size = New System.Drawing.Size(60, 42)
         Me.tbl119.TabIndex = 26
         Me.tbl119.Text = "119"
+        Me.tbl119.Visible = False
         Me.tbl119.UseVisualStyleBackColor = True
         'tbl146
-        Me.tbl146.Location = New System.Drawing.Point(70, 554)
+        Me.tbl146.Location = New System.Drawing.Point(612, 602)
         Me.tbl146.Name = "tbl146"
         Me.tbl146.Size = New System.Drawing.Size(60, 42)
         Me.tbl146.TabIndex = 27
         Me.tbl146.Text = "146"
+        Me.tbl146.Visible = False
         Me.tbl146.UseVisualStyleBackColor = True
         'tbl145
-        Me.tbl145.Location = New System.Drawing.Point(4, 554)
+        Me.tbl145.Location = New System.Drawing.Point(612, 602)
         Me.tbl145.Name = "tbl145"
         Me.tbl145.Size = New System.Drawing.Size(60, 42)
         Me.tbl145.TabIndex = 28
         Me.tbl145.Text = "145"
+        Me.tbl145.Visible = False
         Me.tbl145.UseVisualStyleBackColor = True
         'tbl120
-        Me.tbl120.Location = New System.Drawing.Point(466, 458)
+        Me.tbl120.Location = New System.Drawing.Point(612, 602)
         Me.tbl120.Name = "tbl120"
         Me.tbl120.Size = New System.Drawing.Size(60, 42)
         Me.tbl120.TabIndex = 29
         Me.tbl120.Text = "120"
+        Me.tbl120.Visible = False
         Me.tbl120.UseVisualStyleBackColor = True
         'tbl134
-        Me.tbl134.Location = New System.Drawing.Point(334, 506)
+        Me.tbl134.Location = New System.Drawing.Point(612, 602)
         Me.tbl134.Name = "tbl134"
         Me.tbl134.Size = New System.Drawing.Size(60, 42)
         Me.tbl134.TabIndex = 30
         Me.tbl134.Text = "134"
+        Me.tbl134.Visible = False
         Me.tbl134.UseVisualStyleBackColor = True
         'tbl108
-        Me.tbl108.Location = New System.Drawing.Point(730, 410)
+        Me.tbl108.Location = New System.Drawing.Point(612, 602)
         Me.tbl108.Name = "tbl108"
         Me.tbl108.Size = New System.Drawing.Size(60, 42)
         Me.tbl108.TabIndex = 31
         Me.tbl108.Text = "108"
+        Me.tbl108.Visible = False
         Me.tbl108.UseVisualStyleBackColor = True
-        'btn5
-        Me.btn5.Location = New System.Drawing.Point(640, 57)
-        Me.btn5.Name = "btn5"
-        Me.btn5.Size = New System.Drawing.Size(100, 60)
-        Me.btn5.TabIndex = 32
-        Me.btn5.Text = "Tab"
-        Me.btn5.UseVisualStyleBackColor = True
         'lblReservation2
-        Me.lblReservation2.Location = New System.Drawing.Point(1078, 338)
+        Me.lblReservation2.Location = New System.Drawing.Point(774, 432)
         Me.lblReservation2.Name = "lblReservation2"
-        Me.lblReservation2.Size = New System.Drawing.Size(262, 22)
-        Me.lblReservation2.TabIndex = 33
+        Me.lblReservation2.Size = New System.Drawing.Size(150, 22)
+        Me.lblReservation2.TabIndex = 32
         'lblReservation3
-        Me.lblReservation3.Location = New System.Drawing.Point(1078, 364)
+        Me.lblReservation3.Location = New System.Drawing.Point(928, 432)
         Me.lblReservation3.Name = "lblReservation3"
-        Me.lblReservation3.Size = New System.Drawing.Size(262, 22)
-        Me.lblReservation3.TabIndex = 34
+        Me.lblReservation3.Size = New System.Drawing.Size(150, 22)
+        Me.lblReservation3.TabIndex = 33
         'lblReservation1
-        Me.lblReservation1.Location = New System.Drawing.Point(1078, 312)
+        Me.lblReservation1.Location = New System.Drawing.Point(620, 432)
         Me.lblReservation1.Name = "lblReservation1"
-        Me.lblReservation1.Size = New System.Drawing.Size(262, 22)
-        Me.lblReservation1.TabIndex = 35
+        Me.lblReservation1.Size = New System.Drawing.Size(150, 22)
+        Me.lblReservation1.TabIndex = 34
         'btnFloorMapDGVisible
-        Me.btnFloorMapDGVisible.Location = New System.Drawing.Point(1078, 430)
+        Me.btnFloorMapDGVisible.Location = New System.Drawing.Point(928, 460)
         Me.btnFloorMapDGVisible.Name = "btnFloorMapDGVisible"
-        Me.btnFloorMapDGVisible.Size = New System.Drawing.Size(129, 44)
-        Me.btnFloorMapDGVisible.TabIndex = 36
+        Me.btnFloorMapDGVisible.Size = New System.Drawing.Size(150, 44)
+        Me.btnFloorMapDGVisible.TabIndex = 35
         Me.btnFloorMapDGVisible.Text = "Floor Map DGVisible"
         Me.btnFloorMapDGVisible.UseVisualStyleBackColor = True
         'dgReservations
@@ -10478,417 +10491,379 @@ Partial Class frmMain
         Me.dgReservations.ReadOnly = True
         Me.dgReservations.RowHeadersVisible = False
         Me.dgReservations.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.dgReservations.Location = New System.Drawing.Point(1078, 8)
+        Me.dgReservations.Location = New System.Drawing.Point(620, 128)
         Me.dgReservations.Name = "dgReservations"
-        Me.dgReservations.Size = New System.Drawing.Size(262, 300)
-        Me.dgReservations.TabIndex = 37
-        'lblTimeNow
-        Me.lblTimeNow.Location = New System.Drawing.Point(760, 30)
-        Me.lblTimeNow.Name = "lblTimeNow"
-        Me.lblTimeNow.Size = New System.Drawing.Size(300, 22)
-        Me.lblTimeNow.TabIndex = 38
-        'btnOnlineOrdering
-        Me.btnOnlineOrdering.Location = New System.Drawing.Point(282, 4)
-        Me.btnOnlineOrdering.Name = "btnOnlineOrdering"
-        Me.btnOnlineOrdering.Size = New System.Drawing.Size(120, 48)
-        Me.btnOnlineOrdering.TabIndex = 39
-        Me.btnOnlineOrdering.Text = "Online Ordering"
-        Me.btnOnlineOrdering.UseVisualStyleBackColor = True
-        'lblTimeNowFloor
-        Me.lblTimeNowFloor.Location = New System.Drawing.Point(760, 4)
-        Me.lblTimeNowFloor.Name = "lblTimeNowFloor"
-        Me.lblTimeNowFloor.Size = New System.Drawing.Size(300, 22)
-        Me.lblTimeNowFloor.TabIndex = 40
+        Me.dgReservations.Size = New System.Drawing.Size(460, 300)
+        Me.dgReservations.TabIndex = 36
         'lblPrinterLogsRight
-        Me.lblPrinterLogsRight.Location = New System.Drawing.Point(1078, 478)
+        Me.lblPrinterLogsRight.Location = New System.Drawing.Point(1090, 128)
         Me.lblPrinterLogsRight.Name = "lblPrinterLogsRight"
-        Me.lblPrinterLogsRight.Size = New System.Drawing.Size(262, 228)
-        Me.lblPrinterLogsRight.TabIndex = 41
+        Me.lblPrinterLogsRight.Size = New System.Drawing.Size(248, 500)
+        Me.lblPrinterLogsRight.TabIndex = 37
         'btnReservationDown
-        Me.btnReservationDown.Location = New System.Drawing.Point(1211, 382)
+        Me.btnReservationDown.Location = New System.Drawing.Point(774, 460)
         Me.btnReservationDown.Name = "btnReservationDown"
-        Me.btnReservationDown.Size = New System.Drawing.Size(129, 44)
-        Me.btnReservationDown.TabIndex = 42
+        Me.btnReservationDown.Size = New System.Drawing.Size(150, 44)
+        Me.btnReservationDown.TabIndex = 38
         Me.btnReservationDown.Text = "Reservation Down"
         Me.btnReservationDown.UseVisualStyleBackColor = True
         'btnReservationUp
-        Me.btnReservationUp.Location = New System.Drawing.Point(1078, 382)
+        Me.btnReservationUp.Location = New System.Drawing.Point(620, 460)
         Me.btnReservationUp.Name = "btnReservationUp"
-        Me.btnReservationUp.Size = New System.Drawing.Size(129, 44)
-        Me.btnReservationUp.TabIndex = 43
+        Me.btnReservationUp.Size = New System.Drawing.Size(150, 44)
+        Me.btnReservationUp.TabIndex = 39
         Me.btnReservationUp.Text = "Reservation Up"
         Me.btnReservationUp.UseVisualStyleBackColor = True
         'tbl151
-        Me.tbl151.Location = New System.Drawing.Point(136, 266)
+        Me.tbl151.Location = New System.Drawing.Point(334, 244)
         Me.tbl151.Name = "tbl151"
         Me.tbl151.Size = New System.Drawing.Size(60, 42)
-        Me.tbl151.TabIndex = 44
+        Me.tbl151.TabIndex = 40
         Me.tbl151.Text = "151"
         Me.tbl151.UseVisualStyleBackColor = True
-        'btn6
-        Me.btn6.Location = New System.Drawing.Point(404, 57)
-        Me.btn6.Name = "btn6"
-        Me.btn6.Size = New System.Drawing.Size(100, 60)
-        Me.btn6.TabIndex = 45
-        Me.btn6.Text = "6"
-        Me.btn6.UseVisualStyleBackColor = True
         'tbl152
-        Me.tbl152.Location = New System.Drawing.Point(202, 266)
+        Me.tbl152.Location = New System.Drawing.Point(400, 244)
         Me.tbl152.Name = "tbl152"
         Me.tbl152.Size = New System.Drawing.Size(60, 42)
-        Me.tbl152.TabIndex = 46
+        Me.tbl152.TabIndex = 41
         Me.tbl152.Text = "152"
         Me.tbl152.UseVisualStyleBackColor = True
         'tbl160
-        Me.tbl160.Location = New System.Drawing.Point(730, 266)
+        Me.tbl160.Location = New System.Drawing.Point(334, 292)
         Me.tbl160.Name = "tbl160"
         Me.tbl160.Size = New System.Drawing.Size(60, 42)
-        Me.tbl160.TabIndex = 47
+        Me.tbl160.TabIndex = 42
         Me.tbl160.Text = "160"
         Me.tbl160.UseVisualStyleBackColor = True
         'tbl159
-        Me.tbl159.Location = New System.Drawing.Point(664, 266)
+        Me.tbl159.Location = New System.Drawing.Point(268, 292)
         Me.tbl159.Name = "tbl159"
         Me.tbl159.Size = New System.Drawing.Size(60, 42)
-        Me.tbl159.TabIndex = 48
+        Me.tbl159.TabIndex = 43
         Me.tbl159.Text = "159"
         Me.tbl159.UseVisualStyleBackColor = True
         'tbl158
-        Me.tbl158.Location = New System.Drawing.Point(598, 266)
+        Me.tbl158.Location = New System.Drawing.Point(202, 292)
         Me.tbl158.Name = "tbl158"
         Me.tbl158.Size = New System.Drawing.Size(60, 42)
-        Me.tbl158.TabIndex = 49
+        Me.tbl158.TabIndex = 44
         Me.tbl158.Text = "158"
         Me.tbl158.UseVisualStyleBackColor = True
         'tbl157
-        Me.tbl157.Location = New System.Drawing.Point(532, 266)
+        Me.tbl157.Location = New System.Drawing.Point(136, 292)
         Me.tbl157.Name = "tbl157"
         Me.tbl157.Size = New System.Drawing.Size(60, 42)
-        Me.tbl157.TabIndex = 50
+        Me.tbl157.TabIndex = 45
         Me.tbl157.Text = "157"
         Me.tbl157.UseVisualStyleBackColor = True
         'tbl156
-        Me.tbl156.Location = New System.Drawing.Point(466, 266)
+        Me.tbl156.Location = New System.Drawing.Point(70, 292)
         Me.tbl156.Name = "tbl156"
         Me.tbl156.Size = New System.Drawing.Size(60, 42)
-        Me.tbl156.TabIndex = 51
+        Me.tbl156.TabIndex = 46
         Me.tbl156.Text = "156"
         Me.tbl156.UseVisualStyleBackColor = True
         'tbl155
-        Me.tbl155.Location = New System.Drawing.Point(400, 266)
+        Me.tbl155.Location = New System.Drawing.Point(4, 292)
         Me.tbl155.Name = "tbl155"
         Me.tbl155.Size = New System.Drawing.Size(60, 42)
-        Me.tbl155.TabIndex = 52
+        Me.tbl155.TabIndex = 47
         Me.tbl155.Text = "155"
         Me.tbl155.UseVisualStyleBackColor = True
         'tbl154
-        Me.tbl154.Location = New System.Drawing.Point(334, 266)
+        Me.tbl154.Location = New System.Drawing.Point(532, 244)
         Me.tbl154.Name = "tbl154"
         Me.tbl154.Size = New System.Drawing.Size(60, 42)
-        Me.tbl154.TabIndex = 53
+        Me.tbl154.TabIndex = 48
         Me.tbl154.Text = "154"
         Me.tbl154.UseVisualStyleBackColor = True
         'tbl153
-        Me.tbl153.Location = New System.Drawing.Point(268, 266)
+        Me.tbl153.Location = New System.Drawing.Point(466, 244)
         Me.tbl153.Name = "tbl153"
         Me.tbl153.Size = New System.Drawing.Size(60, 42)
-        Me.tbl153.TabIndex = 54
+        Me.tbl153.TabIndex = 49
         Me.tbl153.Text = "153"
         Me.tbl153.UseVisualStyleBackColor = True
         'tbl170
-        Me.tbl170.Location = New System.Drawing.Point(334, 314)
+        Me.tbl170.Location = New System.Drawing.Point(400, 340)
         Me.tbl170.Name = "tbl170"
         Me.tbl170.Size = New System.Drawing.Size(60, 42)
-        Me.tbl170.TabIndex = 55
+        Me.tbl170.TabIndex = 50
         Me.tbl170.Text = "170"
         Me.tbl170.UseVisualStyleBackColor = True
         'tbl169
-        Me.tbl169.Location = New System.Drawing.Point(268, 314)
+        Me.tbl169.Location = New System.Drawing.Point(334, 340)
         Me.tbl169.Name = "tbl169"
         Me.tbl169.Size = New System.Drawing.Size(60, 42)
-        Me.tbl169.TabIndex = 56
+        Me.tbl169.TabIndex = 51
         Me.tbl169.Text = "169"
         Me.tbl169.UseVisualStyleBackColor = True
         'tbl168
-        Me.tbl168.Location = New System.Drawing.Point(202, 314)
+        Me.tbl168.Location = New System.Drawing.Point(268, 340)
         Me.tbl168.Name = "tbl168"
         Me.tbl168.Size = New System.Drawing.Size(60, 42)
-        Me.tbl168.TabIndex = 57
+        Me.tbl168.TabIndex = 52
         Me.tbl168.Text = "168"
         Me.tbl168.UseVisualStyleBackColor = True
         'tbl167
-        Me.tbl167.Location = New System.Drawing.Point(136, 314)
+        Me.tbl167.Location = New System.Drawing.Point(202, 340)
         Me.tbl167.Name = "tbl167"
         Me.tbl167.Size = New System.Drawing.Size(60, 42)
-        Me.tbl167.TabIndex = 58
+        Me.tbl167.TabIndex = 53
         Me.tbl167.Text = "167"
         Me.tbl167.UseVisualStyleBackColor = True
         'tbl166
-        Me.tbl166.Location = New System.Drawing.Point(70, 314)
+        Me.tbl166.Location = New System.Drawing.Point(136, 340)
         Me.tbl166.Name = "tbl166"
         Me.tbl166.Size = New System.Drawing.Size(60, 42)
-        Me.tbl166.TabIndex = 59
+        Me.tbl166.TabIndex = 54
         Me.tbl166.Text = "166"
         Me.tbl166.UseVisualStyleBackColor = True
         'tbl165
-        Me.tbl165.Location = New System.Drawing.Point(4, 314)
+        Me.tbl165.Location = New System.Drawing.Point(70, 340)
         Me.tbl165.Name = "tbl165"
         Me.tbl165.Size = New System.Drawing.Size(60, 42)
-        Me.tbl165.TabIndex = 60
+        Me.tbl165.TabIndex = 55
         Me.tbl165.Text = "165"
         Me.tbl165.UseVisualStyleBackColor = True
         'tbl164
-        Me.tbl164.Location = New System.Drawing.Point(994, 266)
+        Me.tbl164.Location = New System.Drawing.Point(4, 340)
         Me.tbl164.Name = "tbl164"
         Me.tbl164.Size = New System.Drawing.Size(60, 42)
-        Me.tbl164.TabIndex = 61
+        Me.tbl164.TabIndex = 56
         Me.tbl164.Text = "164"
         Me.tbl164.UseVisualStyleBackColor = True
         'tbl163
-        Me.tbl163.Location = New System.Drawing.Point(928, 266)
+        Me.tbl163.Location = New System.Drawing.Point(532, 292)
         Me.tbl163.Name = "tbl163"
         Me.tbl163.Size = New System.Drawing.Size(60, 42)
-        Me.tbl163.TabIndex = 62
+        Me.tbl163.TabIndex = 57
         Me.tbl163.Text = "163"
         Me.tbl163.UseVisualStyleBackColor = True
         'tbl162
-        Me.tbl162.Location = New System.Drawing.Point(862, 266)
+        Me.tbl162.Location = New System.Drawing.Point(466, 292)
         Me.tbl162.Name = "tbl162"
         Me.tbl162.Size = New System.Drawing.Size(60, 42)
-        Me.tbl162.TabIndex = 63
+        Me.tbl162.TabIndex = 58
         Me.tbl162.Text = "162"
         Me.tbl162.UseVisualStyleBackColor = True
         'tbl161
-        Me.tbl161.Location = New System.Drawing.Point(796, 266)
+        Me.tbl161.Location = New System.Drawing.Point(400, 292)
         Me.tbl161.Name = "tbl161"
         Me.tbl161.Size = New System.Drawing.Size(60, 42)
-        Me.tbl161.TabIndex = 64
+        Me.tbl161.TabIndex = 59
         Me.tbl161.Text = "161"
         Me.tbl161.UseVisualStyleBackColor = True
         'tbl180
-        Me.tbl180.Location = New System.Drawing.Point(994, 314)
+        Me.tbl180.Location = New System.Drawing.Point(466, 388)
         Me.tbl180.Name = "tbl180"
         Me.tbl180.Size = New System.Drawing.Size(60, 42)
-        Me.tbl180.TabIndex = 65
+        Me.tbl180.TabIndex = 60
         Me.tbl180.Text = "180"
         Me.tbl180.UseVisualStyleBackColor = True
         'tbl179
-        Me.tbl179.Location = New System.Drawing.Point(928, 314)
+        Me.tbl179.Location = New System.Drawing.Point(400, 388)
         Me.tbl179.Name = "tbl179"
         Me.tbl179.Size = New System.Drawing.Size(60, 42)
-        Me.tbl179.TabIndex = 66
+        Me.tbl179.TabIndex = 61
         Me.tbl179.Text = "179"
         Me.tbl179.UseVisualStyleBackColor = True
         'tbl178
-        Me.tbl178.Location = New System.Drawing.Point(862, 314)
+        Me.tbl178.Location = New System.Drawing.Point(334, 388)
         Me.tbl178.Name = "tbl178"
         Me.tbl178.Size = New System.Drawing.Size(60, 42)
-        Me.tbl178.TabIndex = 67
+        Me.tbl178.TabIndex = 62
         Me.tbl178.Text = "178"
         Me.tbl178.UseVisualStyleBackColor = True
         'tbl177
-        Me.tbl177.Location = New System.Drawing.Point(796, 314)
+        Me.tbl177.Location = New System.Drawing.Point(268, 388)
         Me.tbl177.Name = "tbl177"
         Me.tbl177.Size = New System.Drawing.Size(60, 42)
-        Me.tbl177.TabIndex = 68
+        Me.tbl177.TabIndex = 63
         Me.tbl177.Text = "177"
         Me.tbl177.UseVisualStyleBackColor = True
         'tbl176
-        Me.tbl176.Location = New System.Drawing.Point(730, 314)
+        Me.tbl176.Location = New System.Drawing.Point(202, 388)
         Me.tbl176.Name = "tbl176"
         Me.tbl176.Size = New System.Drawing.Size(60, 42)
-        Me.tbl176.TabIndex = 69
+        Me.tbl176.TabIndex = 64
         Me.tbl176.Text = "176"
         Me.tbl176.UseVisualStyleBackColor = True
         'tbl175
-        Me.tbl175.Location = New System.Drawing.Point(664, 314)
+        Me.tbl175.Location = New System.Drawing.Point(136, 388)
         Me.tbl175.Name = "tbl175"
         Me.tbl175.Size = New System.Drawing.Size(60, 42)
-        Me.tbl175.TabIndex = 70
+        Me.tbl175.TabIndex = 65
         Me.tbl175.Text = "175"
         Me.tbl175.UseVisualStyleBackColor = True
         'tbl174
-        Me.tbl174.Location = New System.Drawing.Point(598, 314)
+        Me.tbl174.Location = New System.Drawing.Point(70, 388)
         Me.tbl174.Name = "tbl174"
         Me.tbl174.Size = New System.Drawing.Size(60, 42)
-        Me.tbl174.TabIndex = 71
+        Me.tbl174.TabIndex = 66
         Me.tbl174.Text = "174"
         Me.tbl174.UseVisualStyleBackColor = True
         'tbl173
-        Me.tbl173.Location = New System.Drawing.Point(532, 314)
+        Me.tbl173.Location = New System.Drawing.Point(4, 388)
         Me.tbl173.Name = "tbl173"
         Me.tbl173.Size = New System.Drawing.Size(60, 42)
-        Me.tbl173.TabIndex = 72
+        Me.tbl173.TabIndex = 67
         Me.tbl173.Text = "173"
         Me.tbl173.UseVisualStyleBackColor = True
         'tbl172
-        Me.tbl172.Location = New System.Drawing.Point(466, 314)
+        Me.tbl172.Location = New System.Drawing.Point(532, 340)
         Me.tbl172.Name = "tbl172"
         Me.tbl172.Size = New System.Drawing.Size(60, 42)
-        Me.tbl172.TabIndex = 73
+        Me.tbl172.TabIndex = 68
         Me.tbl172.Text = "172"
         Me.tbl172.UseVisualStyleBackColor = True
         'tbl171
-        Me.tbl171.Location = New System.Drawing.Point(400, 314)
+        Me.tbl171.Location = New System.Drawing.Point(466, 340)
         Me.tbl171.Name = "tbl171"
         Me.tbl171.Size = New System.Drawing.Size(60, 42)
-        Me.tbl171.TabIndex = 74
+        Me.tbl171.TabIndex = 69
         Me.tbl171.Text = "171"
         Me.tbl171.UseVisualStyleBackColor = True
         'tbl190
-        Me.tbl190.Location = New System.Drawing.Point(598, 362)
+        Me.tbl190.Location = New System.Drawing.Point(532, 436)
         Me.tbl190.Name = "tbl190"
         Me.tbl190.Size = New System.Drawing.Size(60, 42)
-        Me.tbl190.TabIndex = 75
+        Me.tbl190.TabIndex = 70
         Me.tbl190.Text = "190"
         Me.tbl190.UseVisualStyleBackColor = True
         'tbl189
-        Me.tbl189.Location = New System.Drawing.Point(532, 362)
+        Me.tbl189.Location = New System.Drawing.Point(466, 436)
         Me.tbl189.Name = "tbl189"
         Me.tbl189.Size = New System.Drawing.Size(60, 42)
-        Me.tbl189.TabIndex = 76
+        Me.tbl189.TabIndex = 71
         Me.tbl189.Text = "189"
         Me.tbl189.UseVisualStyleBackColor = True
         'tbl188
-        Me.tbl188.Location = New System.Drawing.Point(466, 362)
+        Me.tbl188.Location = New System.Drawing.Point(400, 436)
         Me.tbl188.Name = "tbl188"
         Me.tbl188.Size = New System.Drawing.Size(60, 42)
-        Me.tbl188.TabIndex = 77
+        Me.tbl188.TabIndex = 72
         Me.tbl188.Text = "188"
         Me.tbl188.UseVisualStyleBackColor = True
         'tbl187
-        Me.tbl187.Location = New System.Drawing.Point(400, 362)
+        Me.tbl187.Location = New System.Drawing.Point(334, 436)
         Me.tbl187.Name = "tbl187"
         Me.tbl187.Size = New System.Drawing.Size(60, 42)
-        Me.tbl187.TabIndex = 78
+        Me.tbl187.TabIndex = 73
         Me.tbl187.Text = "187"
         Me.tbl187.UseVisualStyleBackColor = True
         'tbl186
-        Me.tbl186.Location = New System.Drawing.Point(334, 362)
+        Me.tbl186.Location = New System.Drawing.Point(268, 436)
         Me.tbl186.Name = "tbl186"
         Me.tbl186.Size = New System.Drawing.Size(60, 42)
-        Me.tbl186.TabIndex = 79
+        Me.tbl186.TabIndex = 74
         Me.tbl186.Text = "186"
         Me.tbl186.UseVisualStyleBackColor = True
         'tbl185
-        Me.tbl185.Location = New System.Drawing.Point(268, 362)
+        Me.tbl185.Location = New System.Drawing.Point(202, 436)
         Me.tbl185.Name = "tbl185"
         Me.tbl185.Size = New System.Drawing.Size(60, 42)
-        Me.tbl185.TabIndex = 80
+        Me.tbl185.TabIndex = 75
         Me.tbl185.Text = "185"
         Me.tbl185.UseVisualStyleBackColor = True
         'tbl184
-        Me.tbl184.Location = New System.Drawing.Point(202, 362)
+        Me.tbl184.Location = New System.Drawing.Point(136, 436)
         Me.tbl184.Name = "tbl184"
         Me.tbl184.Size = New System.Drawing.Size(60, 42)
-        Me.tbl184.TabIndex = 81
+        Me.tbl184.TabIndex = 76
         Me.tbl184.Text = "184"
         Me.tbl184.UseVisualStyleBackColor = True
         'tbl183
-        Me.tbl183.Location = New System.Drawing.Point(136, 362)
+        Me.tbl183.Location = New System.Drawing.Point(70, 436)
         Me.tbl183.Name = "tbl183"
         Me.tbl183.Size = New System.Drawing.Size(60, 42)
-        Me.tbl183.TabIndex = 82
+        Me.tbl183.TabIndex = 77
         Me.tbl183.Text = "183"
         Me.tbl183.UseVisualStyleBackColor = True
         'tbl182
-        Me.tbl182.Location = New System.Drawing.Point(70, 362)
+        Me.tbl182.Location = New System.Drawing.Point(4, 436)
         Me.tbl182.Name = "tbl182"
         Me.tbl182.Size = New System.Drawing.Size(60, 42)
-        Me.tbl182.TabIndex = 83
+        Me.tbl182.TabIndex = 78
         Me.tbl182.Text = "182"
         Me.tbl182.UseVisualStyleBackColor = True
         'tbl181
-        Me.tbl181.Location = New System.Drawing.Point(4, 362)
+        Me.tbl181.Location = New System.Drawing.Point(532, 388)
         Me.tbl181.Name = "tbl181"
         Me.tbl181.Size = New System.Drawing.Size(60, 42)
-        Me.tbl181.TabIndex = 84
+        Me.tbl181.TabIndex = 79
         Me.tbl181.Text = "181"
         Me.tbl181.UseVisualStyleBackColor = True
         'tbl200
-        Me.tbl200.Location = New System.Drawing.Point(202, 410)
+        Me.tbl200.Location = New System.Drawing.Point(4, 532)
         Me.tbl200.Name = "tbl200"
         Me.tbl200.Size = New System.Drawing.Size(60, 42)
-        Me.tbl200.TabIndex = 85
+        Me.tbl200.TabIndex = 80
         Me.tbl200.Text = "200"
         Me.tbl200.UseVisualStyleBackColor = True
         'tbl199
-        Me.tbl199.Location = New System.Drawing.Point(136, 410)
+        Me.tbl199.Location = New System.Drawing.Point(532, 484)
         Me.tbl199.Name = "tbl199"
         Me.tbl199.Size = New System.Drawing.Size(60, 42)
-        Me.tbl199.TabIndex = 86
+        Me.tbl199.TabIndex = 81
         Me.tbl199.Text = "199"
         Me.tbl199.UseVisualStyleBackColor = True
         'tbl198
-        Me.tbl198.Location = New System.Drawing.Point(70, 410)
+        Me.tbl198.Location = New System.Drawing.Point(466, 484)
         Me.tbl198.Name = "tbl198"
         Me.tbl198.Size = New System.Drawing.Size(60, 42)
-        Me.tbl198.TabIndex = 87
+        Me.tbl198.TabIndex = 82
         Me.tbl198.Text = "198"
         Me.tbl198.UseVisualStyleBackColor = True
         'tbl197
-        Me.tbl197.Location = New System.Drawing.Point(4, 410)
+        Me.tbl197.Location = New System.Drawing.Point(400, 484)
         Me.tbl197.Name = "tbl197"
         Me.tbl197.Size = New System.Drawing.Size(60, 42)
-        Me.tbl197.TabIndex = 88
+        Me.tbl197.TabIndex = 83
         Me.tbl197.Text = "197"
         Me.tbl197.UseVisualStyleBackColor = True
         'tbl196
-        Me.tbl196.Location = New System.Drawing.Point(994, 362)
+        Me.tbl196.Location = New System.Drawing.Point(334, 484)
         Me.tbl196.Name = "tbl196"
         Me.tbl196.Size = New System.Drawing.Size(60, 42)
-        Me.tbl196.TabIndex = 89
+        Me.tbl196.TabIndex = 84
         Me.tbl196.Text = "196"
         Me.tbl196.UseVisualStyleBackColor = True
         'tbl195
-        Me.tbl195.Location = New System.Drawing.Point(928, 362)
+        Me.tbl195.Location = New System.Drawing.Point(268, 484)
         Me.tbl195.Name = "tbl195"
         Me.tbl195.Size = New System.Drawing.Size(60, 42)
-        Me.tbl195.TabIndex = 90
+        Me.tbl195.TabIndex = 85
         Me.tbl195.Text = "195"
         Me.tbl195.UseVisualStyleBackColor = True
         'tbl194
-        Me.tbl194.Location = New System.Drawing.Point(862, 362)
+        Me.tbl194.Location = New System.Drawing.Point(202, 484)
         Me.tbl194.Name = "tbl194"
         Me.tbl194.Size = New System.Drawing.Size(60, 42)
-        Me.tbl194.TabIndex = 91
+        Me.tbl194.TabIndex = 86
         Me.tbl194.Text = "194"
         Me.tbl194.UseVisualStyleBackColor = True
         'tbl193
-        Me.tbl193.Location = New System.Drawing.Point(796, 362)
+        Me.tbl193.Location = New System.Drawing.Point(136, 484)
         Me.tbl193.Name = "tbl193"
         Me.tbl193.Size = New System.Drawing.Size(60, 42)
-        Me.tbl193.TabIndex = 92
+        Me.tbl193.TabIndex = 87
         Me.tbl193.Text = "193"
         Me.tbl193.UseVisualStyleBackColor = True
         'tbl192
-        Me.tbl192.Location = New System.Drawing.Point(730, 362)
+        Me.tbl192.Location = New System.Drawing.Point(70, 484)
         Me.tbl192.Name = "tbl192"
         Me.tbl192.Size = New System.Drawing.Size(60, 42)
-        Me.tbl192.TabIndex = 93
+        Me.tbl192.TabIndex = 88
         Me.tbl192.Text = "192"
         Me.tbl192.UseVisualStyleBackColor = True
         'tbl191
-        Me.tbl191.Location = New System.Drawing.Point(664, 362)
+        Me.tbl191.Location = New System.Drawing.Point(4, 484)
         Me.tbl191.Name = "tbl191"
         Me.tbl191.Size = New System.Drawing.Size(60, 42)
-        Me.tbl191.TabIndex = 94
+        Me.tbl191.TabIndex = 89
         Me.tbl191.Text = "191"
         Me.tbl191.UseVisualStyleBackColor = True
-        'btnGetTakeaway
-        Me.btnGetTakeaway.Location = New System.Drawing.Point(506, 57)
-        Me.btnGetTakeaway.Name = "btnGetTakeaway"
-        Me.btnGetTakeaway.Size = New System.Drawing.Size(132, 60)
-        Me.btnGetTakeaway.TabIndex = 95
-        Me.btnGetTakeaway.Text = "Get Takeaway"
-        Me.btnGetTakeaway.UseVisualStyleBackColor = True
-        'btnRefresh
-        Me.btnRefresh.Location = New System.Drawing.Point(640, 4)
-        Me.btnRefresh.Name = "btnRefresh"
-        Me.btnRefresh.Size = New System.Drawing.Size(100, 48)
-        Me.btnRefresh.TabIndex = 96
-        Me.btnRefresh.Text = "Refresh"
-        Me.btnRefresh.UseVisualStyleBackColor = True
         'xPanel_PrinterStatus
         Me.xPanel_PrinterStatus.Controls.Add(Me.printerStatus1)
         Me.xPanel_PrinterStatus.Controls.Add(Me.printerStatus2)
@@ -10914,676 +10889,752 @@ Partial Class frmMain
         Me.xPanel_PrinterStatus.Controls.Add(Me.printerStatusLink4)
         Me.xPanel_PrinterStatus.Controls.Add(Me.printerStatusLink3)
         Me.xPanel_PrinterStatus.Controls.Add(Me.printerStatusLink2)
-        Me.xPanel_PrinterStatus.Location = New System.Drawing.Point(8, 640)
+        Me.xPanel_PrinterStatus.Location = New System.Drawing.Point(620, 640)
         Me.xPanel_PrinterStatus.Name = "xPanel_PrinterStatus"
-        Me.xPanel_PrinterStatus.Size = New System.Drawing.Size(1060, 66)
-        Me.xPanel_PrinterStatus.TabIndex = 97
+        Me.xPanel_PrinterStatus.Size = New System.Drawing.Size(720, 48)
+        Me.xPanel_PrinterStatus.TabIndex = 90
         'printerStatus1
         Me.printerStatus1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.printerStatus1.Location = New System.Drawing.Point(4, 4)
+        Me.printerStatus1.Location = New System.Drawing.Point(0, 4)
         Me.printerStatus1.Name = "printerStatus1"
-        Me.printerStatus1.Size = New System.Drawing.Size(32, 32)
+        Me.printerStatus1.Size = New System.Drawing.Size(20, 20)
         Me.printerStatus1.TabIndex = 0
         'printerStatus2
         Me.printerStatus2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.printerStatus2.Location = New System.Drawing.Point(136, 4)
+        Me.printerStatus2.Location = New System.Drawing.Point(90, 4)
         Me.printerStatus2.Name = "printerStatus2"
-        Me.printerStatus2.Size = New System.Drawing.Size(32, 32)
+        Me.printerStatus2.Size = New System.Drawing.Size(20, 20)
         Me.printerStatus2.TabIndex = 1
         'printerStatus5
         Me.printerStatus5.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.printerStatus5.Location = New System.Drawing.Point(532, 4)
+        Me.printerStatus5.Location = New System.Drawing.Point(360, 4)
         Me.printerStatus5.Name = "printerStatus5"
-        Me.printerStatus5.Size = New System.Drawing.Size(32, 32)
+        Me.printerStatus5.Size = New System.Drawing.Size(20, 20)
         Me.printerStatus5.TabIndex = 2
         'printerStatus4
         Me.printerStatus4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.printerStatus4.Location = New System.Drawing.Point(400, 4)
+        Me.printerStatus4.Location = New System.Drawing.Point(270, 4)
         Me.printerStatus4.Name = "printerStatus4"
-        Me.printerStatus4.Size = New System.Drawing.Size(32, 32)
+        Me.printerStatus4.Size = New System.Drawing.Size(20, 20)
         Me.printerStatus4.TabIndex = 3
         'printerStatus3
         Me.printerStatus3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.printerStatus3.Location = New System.Drawing.Point(268, 4)
+        Me.printerStatus3.Location = New System.Drawing.Point(180, 4)
         Me.printerStatus3.Name = "printerStatus3"
-        Me.printerStatus3.Size = New System.Drawing.Size(32, 32)
+        Me.printerStatus3.Size = New System.Drawing.Size(20, 20)
         Me.printerStatus3.TabIndex = 4
         'printerStatus8
         Me.printerStatus8.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.printerStatus8.Location = New System.Drawing.Point(928, 4)
+        Me.printerStatus8.Location = New System.Drawing.Point(630, 4)
         Me.printerStatus8.Name = "printerStatus8"
-        Me.printerStatus8.Size = New System.Drawing.Size(32, 32)
+        Me.printerStatus8.Size = New System.Drawing.Size(20, 20)
         Me.printerStatus8.TabIndex = 5
         'printerStatus7
         Me.printerStatus7.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.printerStatus7.Location = New System.Drawing.Point(796, 4)
+        Me.printerStatus7.Location = New System.Drawing.Point(540, 4)
         Me.printerStatus7.Name = "printerStatus7"
-        Me.printerStatus7.Size = New System.Drawing.Size(32, 32)
+        Me.printerStatus7.Size = New System.Drawing.Size(20, 20)
         Me.printerStatus7.TabIndex = 6
         'printerStatus6
         Me.printerStatus6.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.printerStatus6.Location = New System.Drawing.Point(664, 4)
+        Me.printerStatus6.Location = New System.Drawing.Point(450, 4)
         Me.printerStatus6.Name = "printerStatus6"
-        Me.printerStatus6.Size = New System.Drawing.Size(32, 32)
+        Me.printerStatus6.Size = New System.Drawing.Size(20, 20)
         Me.printerStatus6.TabIndex = 7
         'printerStatusName1
-        Me.printerStatusName1.Location = New System.Drawing.Point(40, 4)
+        Me.printerStatusName1.Location = New System.Drawing.Point(22, 4)
         Me.printerStatusName1.Name = "printerStatusName1"
-        Me.printerStatusName1.Size = New System.Drawing.Size(90, 18)
+        Me.printerStatusName1.Size = New System.Drawing.Size(66, 18)
         Me.printerStatusName1.TabIndex = 8
         Me.printerStatusName1.Text = "Printer 1"
         'printerStatusName2
-        Me.printerStatusName2.Location = New System.Drawing.Point(172, 4)
+        Me.printerStatusName2.Location = New System.Drawing.Point(112, 4)
         Me.printerStatusName2.Name = "printerStatusName2"
-        Me.printerStatusName2.Size = New System.Drawing.Size(90, 18)
+        Me.printerStatusName2.Size = New System.Drawing.Size(66, 18)
         Me.printerStatusName2.TabIndex = 9
         Me.printerStatusName2.Text = "Printer 2"
         'printerStatusName8
-        Me.printerStatusName8.Location = New System.Drawing.Point(964, 4)
+        Me.printerStatusName8.Location = New System.Drawing.Point(652, 4)
         Me.printerStatusName8.Name = "printerStatusName8"
-        Me.printerStatusName8.Size = New System.Drawing.Size(90, 18)
+        Me.printerStatusName8.Size = New System.Drawing.Size(66, 18)
         Me.printerStatusName8.TabIndex = 10
         Me.printerStatusName8.Text = "Printer 8"
         'printerStatusName7
-        Me.printerStatusName7.Location = New System.Drawing.Point(832, 4)
+        Me.printerStatusName7.Location = New System.Drawing.Point(562, 4)
         Me.printerStatusName7.Name = "printerStatusName7"
-        Me.printerStatusName7.Size = New System.Drawing.Size(90, 18)
+        Me.printerStatusName7.Size = New System.Drawing.Size(66, 18)
         Me.printerStatusName7.TabIndex = 11
         Me.printerStatusName7.Text = "Printer 7"
         'printerStatusName6
-        Me.printerStatusName6.Location = New System.Drawing.Point(700, 4)
+        Me.printerStatusName6.Location = New System.Drawing.Point(472, 4)
         Me.printerStatusName6.Name = "printerStatusName6"
-        Me.printerStatusName6.Size = New System.Drawing.Size(90, 18)
+        Me.printerStatusName6.Size = New System.Drawing.Size(66, 18)
         Me.printerStatusName6.TabIndex = 12
         Me.printerStatusName6.Text = "Printer 6"
         'printerStatusName5
-        Me.printerStatusName5.Location = New System.Drawing.Point(568, 4)
+        Me.printerStatusName5.Location = New System.Drawing.Point(382, 4)
         Me.printerStatusName5.Name = "printerStatusName5"
-        Me.printerStatusName5.Size = New System.Drawing.Size(90, 18)
+        Me.printerStatusName5.Size = New System.Drawing.Size(66, 18)
         Me.printerStatusName5.TabIndex = 13
         Me.printerStatusName5.Text = "Printer 5"
         'printerStatusName4
-        Me.printerStatusName4.Location = New System.Drawing.Point(436, 4)
+        Me.printerStatusName4.Location = New System.Drawing.Point(292, 4)
         Me.printerStatusName4.Name = "printerStatusName4"
-        Me.printerStatusName4.Size = New System.Drawing.Size(90, 18)
+        Me.printerStatusName4.Size = New System.Drawing.Size(66, 18)
         Me.printerStatusName4.TabIndex = 14
         Me.printerStatusName4.Text = "Printer 4"
         'printerStatusName3
-        Me.printerStatusName3.Location = New System.Drawing.Point(304, 4)
+        Me.printerStatusName3.Location = New System.Drawing.Point(202, 4)
         Me.printerStatusName3.Name = "printerStatusName3"
-        Me.printerStatusName3.Size = New System.Drawing.Size(90, 18)
+        Me.printerStatusName3.Size = New System.Drawing.Size(66, 18)
         Me.printerStatusName3.TabIndex = 15
         Me.printerStatusName3.Text = "Printer 3"
         'printerStatusLink1
-        Me.printerStatusLink1.Location = New System.Drawing.Point(40, 24)
+        Me.printerStatusLink1.Location = New System.Drawing.Point(22, 26)
         Me.printerStatusLink1.Name = "printerStatusLink1"
-        Me.printerStatusLink1.Size = New System.Drawing.Size(90, 18)
+        Me.printerStatusLink1.Size = New System.Drawing.Size(66, 18)
         Me.printerStatusLink1.TabIndex = 16
         Me.printerStatusLink1.Text = "0"
         'printerStatusLink8
-        Me.printerStatusLink8.Location = New System.Drawing.Point(964, 24)
+        Me.printerStatusLink8.Location = New System.Drawing.Point(652, 26)
         Me.printerStatusLink8.Name = "printerStatusLink8"
-        Me.printerStatusLink8.Size = New System.Drawing.Size(90, 18)
+        Me.printerStatusLink8.Size = New System.Drawing.Size(66, 18)
         Me.printerStatusLink8.TabIndex = 17
         Me.printerStatusLink8.Text = "0"
         'printerStatusLink7
-        Me.printerStatusLink7.Location = New System.Drawing.Point(832, 24)
+        Me.printerStatusLink7.Location = New System.Drawing.Point(562, 26)
         Me.printerStatusLink7.Name = "printerStatusLink7"
-        Me.printerStatusLink7.Size = New System.Drawing.Size(90, 18)
+        Me.printerStatusLink7.Size = New System.Drawing.Size(66, 18)
         Me.printerStatusLink7.TabIndex = 18
         Me.printerStatusLink7.Text = "0"
         'printerStatusLink6
-        Me.printerStatusLink6.Location = New System.Drawing.Point(700, 24)
+        Me.printerStatusLink6.Location = New System.Drawing.Point(472, 26)
         Me.printerStatusLink6.Name = "printerStatusLink6"
-        Me.printerStatusLink6.Size = New System.Drawing.Size(90, 18)
+        Me.printerStatusLink6.Size = New System.Drawing.Size(66, 18)
         Me.printerStatusLink6.TabIndex = 19
         Me.printerStatusLink6.Text = "0"
         'printerStatusLink5
-        Me.printerStatusLink5.Location = New System.Drawing.Point(568, 24)
+        Me.printerStatusLink5.Location = New System.Drawing.Point(382, 26)
         Me.printerStatusLink5.Name = "printerStatusLink5"
-        Me.printerStatusLink5.Size = New System.Drawing.Size(90, 18)
+        Me.printerStatusLink5.Size = New System.Drawing.Size(66, 18)
         Me.printerStatusLink5.TabIndex = 20
         Me.printerStatusLink5.Text = "0"
         'printerStatusLink4
-        Me.printerStatusLink4.Location = New System.Drawing.Point(436, 24)
+        Me.printerStatusLink4.Location = New System.Drawing.Point(292, 26)
         Me.printerStatusLink4.Name = "printerStatusLink4"
-        Me.printerStatusLink4.Size = New System.Drawing.Size(90, 18)
+        Me.printerStatusLink4.Size = New System.Drawing.Size(66, 18)
         Me.printerStatusLink4.TabIndex = 21
         Me.printerStatusLink4.Text = "0"
         'printerStatusLink3
-        Me.printerStatusLink3.Location = New System.Drawing.Point(304, 24)
+        Me.printerStatusLink3.Location = New System.Drawing.Point(202, 26)
         Me.printerStatusLink3.Name = "printerStatusLink3"
-        Me.printerStatusLink3.Size = New System.Drawing.Size(90, 18)
+        Me.printerStatusLink3.Size = New System.Drawing.Size(66, 18)
         Me.printerStatusLink3.TabIndex = 22
         Me.printerStatusLink3.Text = "0"
         'printerStatusLink2
-        Me.printerStatusLink2.Location = New System.Drawing.Point(172, 24)
+        Me.printerStatusLink2.Location = New System.Drawing.Point(112, 26)
         Me.printerStatusLink2.Name = "printerStatusLink2"
-        Me.printerStatusLink2.Size = New System.Drawing.Size(90, 18)
+        Me.printerStatusLink2.Size = New System.Drawing.Size(66, 18)
         Me.printerStatusLink2.TabIndex = 23
         Me.printerStatusLink2.Text = "0"
         'Panel3
-        Me.Panel3.Location = New System.Drawing.Point(1078, 8)
+        Me.Panel3.Controls.Add(Me.btn5)
+        Me.Panel3.Controls.Add(Me.lblTimeNow)
+        Me.Panel3.Controls.Add(Me.btnOnlineOrdering)
+        Me.Panel3.Controls.Add(Me.lblTimeNowFloor)
+        Me.Panel3.Controls.Add(Me.btn6)
+        Me.Panel3.Controls.Add(Me.btnGetTakeaway)
+        Me.Panel3.Controls.Add(Me.btnRefresh)
+        Me.Panel3.Controls.Add(Me.btn1)
+        Me.Panel3.Controls.Add(Me.btn2)
+        Me.Panel3.Controls.Add(Me.btn3)
+        Me.Panel3.Controls.Add(Me.btn4)
+        Me.Panel3.Location = New System.Drawing.Point(620, 4)
         Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(262, 620)
-        Me.Panel3.TabIndex = 98
+        Me.Panel3.Size = New System.Drawing.Size(640, 118)
+        Me.Panel3.TabIndex = 91
+        'btn5
+        Me.btn5.Location = New System.Drawing.Point(506, 8)
+        Me.btn5.Name = "btn5"
+        Me.btn5.Size = New System.Drawing.Size(132, 45)
+        Me.btn5.TabIndex = 0
+        Me.btn5.Text = "Tab"
+        Me.btn5.UseVisualStyleBackColor = True
+        'lblTimeNow
+        Me.lblTimeNow.Location = New System.Drawing.Point(0, 30)
+        Me.lblTimeNow.Name = "lblTimeNow"
+        Me.lblTimeNow.Size = New System.Drawing.Size(270, 22)
+        Me.lblTimeNow.TabIndex = 1
+        'btnOnlineOrdering
+        Me.btnOnlineOrdering.Location = New System.Drawing.Point(282, 8)
+        Me.btnOnlineOrdering.Name = "btnOnlineOrdering"
+        Me.btnOnlineOrdering.Size = New System.Drawing.Size(120, 45)
+        Me.btnOnlineOrdering.TabIndex = 2
+        Me.btnOnlineOrdering.Text = "Online Ordering"
+        Me.btnOnlineOrdering.UseVisualStyleBackColor = True
+        'lblTimeNowFloor
+        Me.lblTimeNowFloor.Location = New System.Drawing.Point(0, 8)
+        Me.lblTimeNowFloor.Name = "lblTimeNowFloor"
+        Me.lblTimeNowFloor.Size = New System.Drawing.Size(270, 22)
+        Me.lblTimeNowFloor.TabIndex = 3
+        'btn6
+        Me.btn6.Location = New System.Drawing.Point(404, 57)
+        Me.btn6.Name = "btn6"
+        Me.btn6.Size = New System.Drawing.Size(100, 55)
+        Me.btn6.TabIndex = 4
+        Me.btn6.Text = "6"
+        Me.btn6.UseVisualStyleBackColor = True
+        'btnGetTakeaway
+        Me.btnGetTakeaway.Location = New System.Drawing.Point(506, 57)
+        Me.btnGetTakeaway.Name = "btnGetTakeaway"
+        Me.btnGetTakeaway.Size = New System.Drawing.Size(132, 55)
+        Me.btnGetTakeaway.TabIndex = 5
+        Me.btnGetTakeaway.Text = "Get Takeaway"
+        Me.btnGetTakeaway.UseVisualStyleBackColor = True
+        'btnRefresh
+        Me.btnRefresh.Location = New System.Drawing.Point(404, 8)
+        Me.btnRefresh.Name = "btnRefresh"
+        Me.btnRefresh.Size = New System.Drawing.Size(100, 45)
+        Me.btnRefresh.TabIndex = 6
+        Me.btnRefresh.Text = "Refresh"
+        Me.btnRefresh.UseVisualStyleBackColor = True
         'btn1
         Me.btn1.Location = New System.Drawing.Point(0, 57)
         Me.btn1.Name = "btn1"
-        Me.btn1.Size = New System.Drawing.Size(100, 60)
-        Me.btn1.TabIndex = 99
+        Me.btn1.Size = New System.Drawing.Size(100, 55)
+        Me.btn1.TabIndex = 7
         Me.btn1.Text = "1"
         Me.btn1.UseVisualStyleBackColor = True
         'btn2
         Me.btn2.Location = New System.Drawing.Point(101, 57)
         Me.btn2.Name = "btn2"
-        Me.btn2.Size = New System.Drawing.Size(100, 60)
-        Me.btn2.TabIndex = 100
+        Me.btn2.Size = New System.Drawing.Size(100, 55)
+        Me.btn2.TabIndex = 8
         Me.btn2.Text = "2"
         Me.btn2.UseVisualStyleBackColor = True
         'btn3
         Me.btn3.Location = New System.Drawing.Point(202, 57)
         Me.btn3.Name = "btn3"
-        Me.btn3.Size = New System.Drawing.Size(100, 60)
-        Me.btn3.TabIndex = 101
+        Me.btn3.Size = New System.Drawing.Size(100, 55)
+        Me.btn3.TabIndex = 9
         Me.btn3.Text = "3"
         Me.btn3.UseVisualStyleBackColor = True
         'btn4
         Me.btn4.Location = New System.Drawing.Point(303, 57)
         Me.btn4.Name = "btn4"
-        Me.btn4.Size = New System.Drawing.Size(100, 60)
-        Me.btn4.TabIndex = 102
+        Me.btn4.Size = New System.Drawing.Size(100, 55)
+        Me.btn4.TabIndex = 10
         Me.btn4.Text = "4"
         Me.btn4.UseVisualStyleBackColor = True
         'tbl1
-        Me.tbl1.Location = New System.Drawing.Point(4, 122)
+        Me.tbl1.Location = New System.Drawing.Point(4, 4)
         Me.tbl1.Name = "tbl1"
         Me.tbl1.Size = New System.Drawing.Size(60, 42)
-        Me.tbl1.TabIndex = 103
+        Me.tbl1.TabIndex = 92
         Me.tbl1.Text = "1"
         Me.tbl1.UseVisualStyleBackColor = True
         'tbl2
-        Me.tbl2.Location = New System.Drawing.Point(70, 122)
+        Me.tbl2.Location = New System.Drawing.Point(70, 4)
         Me.tbl2.Name = "tbl2"
         Me.tbl2.Size = New System.Drawing.Size(60, 42)
-        Me.tbl2.TabIndex = 104
+        Me.tbl2.TabIndex = 93
         Me.tbl2.Text = "2"
         Me.tbl2.UseVisualStyleBackColor = True
         'tbl3
-        Me.tbl3.Location = New System.Drawing.Point(136, 122)
+        Me.tbl3.Location = New System.Drawing.Point(136, 4)
         Me.tbl3.Name = "tbl3"
         Me.tbl3.Size = New System.Drawing.Size(60, 42)
-        Me.tbl3.TabIndex = 105
+        Me.tbl3.TabIndex = 94
         Me.tbl3.Text = "3"
         Me.tbl3.UseVisualStyleBackColor = True
         'tbl4
-        Me.tbl4.Location = New System.Drawing.Point(202, 122)
+        Me.tbl4.Location = New System.Drawing.Point(202, 4)
         Me.tbl4.Name = "tbl4"
         Me.tbl4.Size = New System.Drawing.Size(60, 42)
-        Me.tbl4.TabIndex = 106
+        Me.tbl4.TabIndex = 95
         Me.tbl4.Text = "4"
         Me.tbl4.UseVisualStyleBackColor = True
         'tbl5
-        Me.tbl5.Location = New System.Drawing.Point(268, 122)
+        Me.tbl5.Location = New System.Drawing.Point(268, 4)
         Me.tbl5.Name = "tbl5"
         Me.tbl5.Size = New System.Drawing.Size(60, 42)
-        Me.tbl5.TabIndex = 107
+        Me.tbl5.TabIndex = 96
         Me.tbl5.Text = "5"
         Me.tbl5.UseVisualStyleBackColor = True
         'tbl6
-        Me.tbl6.Location = New System.Drawing.Point(334, 122)
+        Me.tbl6.Location = New System.Drawing.Point(334, 4)
         Me.tbl6.Name = "tbl6"
         Me.tbl6.Size = New System.Drawing.Size(60, 42)
-        Me.tbl6.TabIndex = 108
+        Me.tbl6.TabIndex = 97
         Me.tbl6.Text = "6"
         Me.tbl6.UseVisualStyleBackColor = True
         'tbl7
-        Me.tbl7.Location = New System.Drawing.Point(400, 122)
+        Me.tbl7.Location = New System.Drawing.Point(400, 4)
         Me.tbl7.Name = "tbl7"
         Me.tbl7.Size = New System.Drawing.Size(60, 42)
-        Me.tbl7.TabIndex = 109
+        Me.tbl7.TabIndex = 98
         Me.tbl7.Text = "7"
         Me.tbl7.UseVisualStyleBackColor = True
         'tbl8
-        Me.tbl8.Location = New System.Drawing.Point(466, 122)
+        Me.tbl8.Location = New System.Drawing.Point(466, 4)
         Me.tbl8.Name = "tbl8"
         Me.tbl8.Size = New System.Drawing.Size(60, 42)
-        Me.tbl8.TabIndex = 110
+        Me.tbl8.TabIndex = 99
         Me.tbl8.Text = "8"
         Me.tbl8.UseVisualStyleBackColor = True
         'tbl9
-        Me.tbl9.Location = New System.Drawing.Point(532, 122)
+        Me.tbl9.Location = New System.Drawing.Point(532, 4)
         Me.tbl9.Name = "tbl9"
         Me.tbl9.Size = New System.Drawing.Size(60, 42)
-        Me.tbl9.TabIndex = 111
+        Me.tbl9.TabIndex = 100
         Me.tbl9.Text = "9"
         Me.tbl9.UseVisualStyleBackColor = True
         'tbl10
-        Me.tbl10.Location = New System.Drawing.Point(598, 122)
+        Me.tbl10.Location = New System.Drawing.Point(4, 52)
         Me.tbl10.Name = "tbl10"
         Me.tbl10.Size = New System.Drawing.Size(60, 42)
-        Me.tbl10.TabIndex = 112
+        Me.tbl10.TabIndex = 101
         Me.tbl10.Text = "10"
         Me.tbl10.UseVisualStyleBackColor = True
         'tbl11
-        Me.tbl11.Location = New System.Drawing.Point(664, 122)
+        Me.tbl11.Location = New System.Drawing.Point(70, 52)
         Me.tbl11.Name = "tbl11"
         Me.tbl11.Size = New System.Drawing.Size(60, 42)
-        Me.tbl11.TabIndex = 113
+        Me.tbl11.TabIndex = 102
         Me.tbl11.Text = "11"
         Me.tbl11.UseVisualStyleBackColor = True
         'tbl12
-        Me.tbl12.Location = New System.Drawing.Point(730, 122)
+        Me.tbl12.Location = New System.Drawing.Point(136, 52)
         Me.tbl12.Name = "tbl12"
         Me.tbl12.Size = New System.Drawing.Size(60, 42)
-        Me.tbl12.TabIndex = 114
+        Me.tbl12.TabIndex = 103
         Me.tbl12.Text = "12"
         Me.tbl12.UseVisualStyleBackColor = True
         'tbl13
-        Me.tbl13.Location = New System.Drawing.Point(796, 122)
+        Me.tbl13.Location = New System.Drawing.Point(202, 52)
         Me.tbl13.Name = "tbl13"
         Me.tbl13.Size = New System.Drawing.Size(60, 42)
-        Me.tbl13.TabIndex = 115
+        Me.tbl13.TabIndex = 104
         Me.tbl13.Text = "13"
         Me.tbl13.UseVisualStyleBackColor = True
         'tbl14
-        Me.tbl14.Location = New System.Drawing.Point(862, 122)
+        Me.tbl14.Location = New System.Drawing.Point(268, 52)
         Me.tbl14.Name = "tbl14"
         Me.tbl14.Size = New System.Drawing.Size(60, 42)
-        Me.tbl14.TabIndex = 116
+        Me.tbl14.TabIndex = 105
         Me.tbl14.Text = "14"
         Me.tbl14.UseVisualStyleBackColor = True
         'tbl15
-        Me.tbl15.Location = New System.Drawing.Point(928, 122)
+        Me.tbl15.Location = New System.Drawing.Point(334, 52)
         Me.tbl15.Name = "tbl15"
         Me.tbl15.Size = New System.Drawing.Size(60, 42)
-        Me.tbl15.TabIndex = 117
+        Me.tbl15.TabIndex = 106
         Me.tbl15.Text = "15"
         Me.tbl15.UseVisualStyleBackColor = True
         'tbl16
-        Me.tbl16.Location = New System.Drawing.Point(994, 122)
+        Me.tbl16.Location = New System.Drawing.Point(400, 52)
         Me.tbl16.Name = "tbl16"
         Me.tbl16.Size = New System.Drawing.Size(60, 42)
-        Me.tbl16.TabIndex = 118
+        Me.tbl16.TabIndex = 107
         Me.tbl16.Text = "16"
         Me.tbl16.UseVisualStyleBackColor = True
         'tbl17
-        Me.tbl17.Location = New System.Drawing.Point(4, 170)
+        Me.tbl17.Location = New System.Drawing.Point(466, 52)
         Me.tbl17.Name = "tbl17"
         Me.tbl17.Size = New System.Drawing.Size(60, 42)
-        Me.tbl17.TabIndex = 119
+        Me.tbl17.TabIndex = 108
         Me.tbl17.Text = "17"
         Me.tbl17.UseVisualStyleBackColor = True
         'tbl18
-        Me.tbl18.Location = New System.Drawing.Point(70, 170)
+        Me.tbl18.Location = New System.Drawing.Point(532, 52)
         Me.tbl18.Name = "tbl18"
         Me.tbl18.Size = New System.Drawing.Size(60, 42)
-        Me.tbl18.TabIndex = 120
+        Me.tbl18.TabIndex = 109
         Me.tbl18.Text = "18"
         Me.tbl18.UseVisualStyleBackColor = True
         'tbl19
-        Me.tbl19.Location = New System.Drawing.Point(136, 170)
+        Me.tbl19.Location = New System.Drawing.Point(4, 100)
         Me.tbl19.Name = "tbl19"
         Me.tbl19.Size = New System.Drawing.Size(60, 42)
-        Me.tbl19.TabIndex = 121
+        Me.tbl19.TabIndex = 110
         Me.tbl19.Text = "19"
         Me.tbl19.UseVisualStyleBackColor = True
         'tbl20
-        Me.tbl20.Location = New System.Drawing.Point(202, 170)
+        Me.tbl20.Location = New System.Drawing.Point(70, 100)
         Me.tbl20.Name = "tbl20"
         Me.tbl20.Size = New System.Drawing.Size(60, 42)
-        Me.tbl20.TabIndex = 122
+        Me.tbl20.TabIndex = 111
         Me.tbl20.Text = "20"
         Me.tbl20.UseVisualStyleBackColor = True
         'tbl21
-        Me.tbl21.Location = New System.Drawing.Point(268, 170)
+        Me.tbl21.Location = New System.Drawing.Point(136, 100)
         Me.tbl21.Name = "tbl21"
         Me.tbl21.Size = New System.Drawing.Size(60, 42)
-        Me.tbl21.TabIndex = 123
+        Me.tbl21.TabIndex = 112
         Me.tbl21.Text = "21"
         Me.tbl21.UseVisualStyleBackColor = True
         'tbl22
-        Me.tbl22.Location = New System.Drawing.Point(334, 170)
+        Me.tbl22.Location = New System.Drawing.Point(202, 100)
         Me.tbl22.Name = "tbl22"
         Me.tbl22.Size = New System.Drawing.Size(60, 42)
-        Me.tbl22.TabIndex = 124
+        Me.tbl22.TabIndex = 113
         Me.tbl22.Text = "22"
         Me.tbl22.UseVisualStyleBackColor = True
         'tbl23
-        Me.tbl23.Location = New System.Drawing.Point(400, 170)
+        Me.tbl23.Location = New System.Drawing.Point(268, 100)
         Me.tbl23.Name = "tbl23"
         Me.tbl23.Size = New System.Drawing.Size(60, 42)
-        Me.tbl23.TabIndex = 125
+        Me.tbl23.TabIndex = 114
         Me.tbl23.Text = "23"
         Me.tbl23.UseVisualStyleBackColor = True
         'tbl24
-        Me.tbl24.Location = New System.Drawing.Point(466, 170)
+        Me.tbl24.Location = New System.Drawing.Point(334, 100)
         Me.tbl24.Name = "tbl24"
         Me.tbl24.Size = New System.Drawing.Size(60, 42)
-        Me.tbl24.TabIndex = 126
+        Me.tbl24.TabIndex = 115
         Me.tbl24.Text = "24"
         Me.tbl24.UseVisualStyleBackColor = True
         'tbl25
-        Me.tbl25.Location = New System.Drawing.Point(532, 170)
+        Me.tbl25.Location = New System.Drawing.Point(400, 100)
         Me.tbl25.Name = "tbl25"
         Me.tbl25.Size = New System.Drawing.Size(60, 42)
-        Me.tbl25.TabIndex = 127
+        Me.tbl25.TabIndex = 116
         Me.tbl25.Text = "25"
         Me.tbl25.UseVisualStyleBackColor = True
         'tbl26
-        Me.tbl26.Location = New System.Drawing.Point(598, 170)
+        Me.tbl26.Location = New System.Drawing.Point(466, 100)
         Me.tbl26.Name = "tbl26"
         Me.tbl26.Size = New System.Drawing.Size(60, 42)
-        Me.tbl26.TabIndex = 128
+        Me.tbl26.TabIndex = 117
         Me.tbl26.Text = "26"
         Me.tbl26.UseVisualStyleBackColor = True
         'tbl27
-        Me.tbl27.Location = New System.Drawing.Point(664, 170)
+        Me.tbl27.Location = New System.Drawing.Point(532, 100)
         Me.tbl27.Name = "tbl27"
         Me.tbl27.Size = New System.Drawing.Size(60, 42)
-        Me.tbl27.TabIndex = 129
+        Me.tbl27.TabIndex = 118
         Me.tbl27.Text = "27"
         Me.tbl27.UseVisualStyleBackColor = True
         'tbl28
-        Me.tbl28.Location = New System.Drawing.Point(730, 170)
+        Me.tbl28.Location = New System.Drawing.Point(4, 148)
         Me.tbl28.Name = "tbl28"
         Me.tbl28.Size = New System.Drawing.Size(60, 42)
-        Me.tbl28.TabIndex = 130
+        Me.tbl28.TabIndex = 119
         Me.tbl28.Text = "28"
         Me.tbl28.UseVisualStyleBackColor = True
         'tbl29
-        Me.tbl29.Location = New System.Drawing.Point(796, 170)
+        Me.tbl29.Location = New System.Drawing.Point(70, 148)
         Me.tbl29.Name = "tbl29"
         Me.tbl29.Size = New System.Drawing.Size(60, 42)
-        Me.tbl29.TabIndex = 131
+        Me.tbl29.TabIndex = 120
         Me.tbl29.Text = "29"
         Me.tbl29.UseVisualStyleBackColor = True
         'tbl30
-        Me.tbl30.Location = New System.Drawing.Point(862, 170)
+        Me.tbl30.Location = New System.Drawing.Point(136, 148)
         Me.tbl30.Name = "tbl30"
         Me.tbl30.Size = New System.Drawing.Size(60, 42)
-        Me.tbl30.TabIndex = 132
+        Me.tbl30.TabIndex = 121
         Me.tbl30.Text = "30"
         Me.tbl30.UseVisualStyleBackColor = True
         'tbl31
-        Me.tbl31.Location = New System.Drawing.Point(928, 170)
+        Me.tbl31.Location = New System.Drawing.Point(202, 148)
         Me.tbl31.Name = "tbl31"
         Me.tbl31.Size = New System.Drawing.Size(60, 42)
-        Me.tbl31.TabIndex = 133
+        Me.tbl31.TabIndex = 122
         Me.tbl31.Text = "31"
         Me.tbl31.UseVisualStyleBackColor = True
         'tbl32
-        Me.tbl32.Location = New System.Drawing.Point(994, 170)
+        Me.tbl32.Location = New System.Drawing.Point(268, 148)
         Me.tbl32.Name = "tbl32"
         Me.tbl32.Size = New System.Drawing.Size(60, 42)
-        Me.tbl32.TabIndex = 134
+        Me.tbl32.TabIndex = 123
         Me.tbl32.Text = "32"
         Me.tbl32.UseVisualStyleBackColor = True
         'tbl33
-        Me.tbl33.Location = New System.Drawing.Point(4, 218)
+        Me.tbl33.Location = New System.Drawing.Point(334, 148)
         Me.tbl33.Name = "tbl33"
         Me.tbl33.Size = New System.Drawing.Size(60, 42)
-        Me.tbl33.TabIndex = 135
+        Me.tbl33.TabIndex = 124
         Me.tbl33.Text = "33"
         Me.tbl33.UseVisualStyleBackColor = True
         'tbl34
-        Me.tbl34.Location = New System.Drawing.Point(70, 218)
+        Me.tbl34.Location = New System.Drawing.Point(400, 148)
         Me.tbl34.Name = "tbl34"
         Me.tbl34.Size = New System.Drawing.Size(60, 42)
-        Me.tbl34.TabIndex = 136
+        Me.tbl34.TabIndex = 125
         Me.tbl34.Text = "34"
         Me.tbl34.UseVisualStyleBackColor = True
         'tbl35
-        Me.tbl35.Location = New System.Drawing.Point(136, 218)
+        Me.tbl35.Location = New System.Drawing.Point(466, 148)
         Me.tbl35.Name = "tbl35"
         Me.tbl35.Size = New System.Drawing.Size(60, 42)
-        Me.tbl35.TabIndex = 137
+        Me.tbl35.TabIndex = 126
         Me.tbl35.Text = "35"
         Me.tbl35.UseVisualStyleBackColor = True
         'tbl36
-        Me.tbl36.Location = New System.Drawing.Point(202, 218)
+        Me.tbl36.Location = New System.Drawing.Point(532, 148)
         Me.tbl36.Name = "tbl36"
         Me.tbl36.Size = New System.Drawing.Size(60, 42)
-        Me.tbl36.TabIndex = 138
+        Me.tbl36.TabIndex = 127
         Me.tbl36.Text = "36"
         Me.tbl36.UseVisualStyleBackColor = True
         'tbl37
-        Me.tbl37.Location = New System.Drawing.Point(268, 218)
+        Me.tbl37.Location = New System.Drawing.Point(4, 196)
         Me.tbl37.Name = "tbl37"
         Me.tbl37.Size = New System.Drawing.Size(60, 42)
-        Me.tbl37.TabIndex = 139
+        Me.tbl37.TabIndex = 128
         Me.tbl37.Text = "37"
         Me.tbl37.UseVisualStyleBackColor = True
         'tbl38
-        Me.tbl38.Location = New System.Drawing.Point(334, 218)
+        Me.tbl38.Location = New System.Drawing.Point(70, 196)
         Me.tbl38.Name = "tbl38"
         Me.tbl38.Size = New System.Drawing.Size(60, 42)
-        Me.tbl38.TabIndex = 140
+        Me.tbl38.TabIndex = 129
         Me.tbl38.Text = "38"
         Me.tbl38.UseVisualStyleBackColor = True
         'tbl39
-        Me.tbl39.Location = New System.Drawing.Point(400, 218)
+        Me.tbl39.Location = New System.Drawing.Point(136, 196)
         Me.tbl39.Name = "tbl39"
         Me.tbl39.Size = New System.Drawing.Size(60, 42)
-        Me.tbl39.TabIndex = 141
+        Me.tbl39.TabIndex = 130
         Me.tbl39.Text = "39"
         Me.tbl39.UseVisualStyleBackColor = True
         'tbl40
-        Me.tbl40.Location = New System.Drawing.Point(466, 218)
+        Me.tbl40.Location = New System.Drawing.Point(202, 196)
         Me.tbl40.Name = "tbl40"
         Me.tbl40.Size = New System.Drawing.Size(60, 42)
-        Me.tbl40.TabIndex = 142
+        Me.tbl40.TabIndex = 131
         Me.tbl40.Text = "40"
         Me.tbl40.UseVisualStyleBackColor = True
         'tbl41
-        Me.tbl41.Location = New System.Drawing.Point(532, 218)
+        Me.tbl41.Location = New System.Drawing.Point(268, 196)
         Me.tbl41.Name = "tbl41"
         Me.tbl41.Size = New System.Drawing.Size(60, 42)
-        Me.tbl41.TabIndex = 143
+        Me.tbl41.TabIndex = 132
         Me.tbl41.Text = "41"
         Me.tbl41.UseVisualStyleBackColor = True
         'tbl42
-        Me.tbl42.Location = New System.Drawing.Point(598, 218)
+        Me.tbl42.Location = New System.Drawing.Point(334, 196)
         Me.tbl42.Name = "tbl42"
         Me.tbl42.Size = New System.Drawing.Size(60, 42)
-        Me.tbl42.TabIndex = 144
+        Me.tbl42.TabIndex = 133
         Me.tbl42.Text = "42"
         Me.tbl42.UseVisualStyleBackColor = True
         'tbl43
-        Me.tbl43.Location = New System.Drawing.Point(664, 218)
+        Me.tbl43.Location = New System.Drawing.Point(400, 196)
         Me.tbl43.Name = "tbl43"
         Me.tbl43.Size = New System.Drawing.Size(60, 42)
-        Me.tbl43.TabIndex = 145
+        Me.tbl43.TabIndex = 134
         Me.tbl43.Text = "43"
         Me.tbl43.UseVisualStyleBackColor = True
         'tbl44
-        Me.tbl44.Location = New System.Drawing.Point(730, 218)
+        Me.tbl44.Location = New System.Drawing.Point(466, 196)
         Me.tbl44.Name = "tbl44"
         Me.tbl44.Size = New System.Drawing.Size(60, 42)
-        Me.tbl44.TabIndex = 146
+        Me.tbl44.TabIndex = 135
         Me.tbl44.Text = "44"
         Me.tbl44.UseVisualStyleBackColor = True
         'tbl45
-        Me.tbl45.Location = New System.Drawing.Point(796, 218)
+        Me.tbl45.Location = New System.Drawing.Point(532, 196)
         Me.tbl45.Name = "tbl45"
         Me.tbl45.Size = New System.Drawing.Size(60, 42)
-        Me.tbl45.TabIndex = 147
+        Me.tbl45.TabIndex = 136
         Me.tbl45.Text = "45"
         Me.tbl45.UseVisualStyleBackColor = True
         'tbl46
-        Me.tbl46.Location = New System.Drawing.Point(862, 218)
+        Me.tbl46.Location = New System.Drawing.Point(4, 244)
         Me.tbl46.Name = "tbl46"
         Me.tbl46.Size = New System.Drawing.Size(60, 42)
-        Me.tbl46.TabIndex = 148
+        Me.tbl46.TabIndex = 137
         Me.tbl46.Text = "46"
         Me.tbl46.UseVisualStyleBackColor = True
         'tbl47
-        Me.tbl47.Location = New System.Drawing.Point(928, 218)
+        Me.tbl47.Location = New System.Drawing.Point(70, 244)
         Me.tbl47.Name = "tbl47"
         Me.tbl47.Size = New System.Drawing.Size(60, 42)
-        Me.tbl47.TabIndex = 149
+        Me.tbl47.TabIndex = 138
         Me.tbl47.Text = "47"
         Me.tbl47.UseVisualStyleBackColor = True
         'tbl48
-        Me.tbl48.Location = New System.Drawing.Point(994, 218)
+        Me.tbl48.Location = New System.Drawing.Point(136, 244)
         Me.tbl48.Name = "tbl48"
         Me.tbl48.Size = New System.Drawing.Size(60, 42)
-        Me.tbl48.TabIndex = 150
+        Me.tbl48.TabIndex = 139
         Me.tbl48.Text = "48"
         Me.tbl48.UseVisualStyleBackColor = True
         'tbl49
-        Me.tbl49.Location = New System.Drawing.Point(4, 266)
+        Me.tbl49.Location = New System.Drawing.Point(202, 244)
         Me.tbl49.Name = "tbl49"
         Me.tbl49.Size = New System.Drawing.Size(60, 42)
-        Me.tbl49.TabIndex = 151
+        Me.tbl49.TabIndex = 140
         Me.tbl49.Text = "49"
         Me.tbl49.UseVisualStyleBackColor = True
         'tbl50
-        Me.tbl50.Location = New System.Drawing.Point(70, 266)
+        Me.tbl50.Location = New System.Drawing.Point(268, 244)
         Me.tbl50.Name = "tbl50"
         Me.tbl50.Size = New System.Drawing.Size(60, 42)
-        Me.tbl50.TabIndex = 152
+        Me.tbl50.TabIndex = 141
         Me.tbl50.Text = "50"
         Me.tbl50.UseVisualStyleBackColor = True
         'tbl101
-        Me.tbl101.Location = New System.Drawing.Point(268, 410)
+        Me.tbl101.Location = New System.Drawing.Point(612, 602)
         Me.tbl101.Name = "tbl101"
         Me.tbl101.Size = New System.Drawing.Size(60, 42)
-        Me.tbl101.TabIndex = 153
+        Me.tbl101.TabIndex = 142
         Me.tbl101.Text = "101"
+        Me.tbl101.Visible = False
         Me.tbl101.UseVisualStyleBackColor = True
         'tbl102
-        Me.tbl102.Location = New System.Drawing.Point(334, 410)
+        Me.tbl102.Location = New System.Drawing.Point(612, 602)
         Me.tbl102.Name = "tbl102"
         Me.tbl102.Size = New System.Drawing.Size(60, 42)
-        Me.tbl102.TabIndex = 154
+        Me.tbl102.TabIndex = 143
         Me.tbl102.Text = "102"
+        Me.tbl102.Visible = False
         Me.tbl102.UseVisualStyleBackColor = True
         'tbl103
-        Me.tbl103.Location = New System.Drawing.Point(400, 410)
+        Me.tbl103.Location = New System.Drawing.Point(612, 602)
         Me.tbl103.Name = "tbl103"
         Me.tbl103.Size = New System.Drawing.Size(60, 42)
-        Me.tbl103.TabIndex = 155
+        Me.tbl103.TabIndex = 144
         Me.tbl103.Text = "103"
+        Me.tbl103.Visible = False
         Me.tbl103.UseVisualStyleBackColor = True
         'tbl104
-        Me.tbl104.Location = New System.Drawing.Point(466, 410)
+        Me.tbl104.Location = New System.Drawing.Point(612, 602)
         Me.tbl104.Name = "tbl104"
         Me.tbl104.Size = New System.Drawing.Size(60, 42)
-        Me.tbl104.TabIndex = 156
+        Me.tbl104.TabIndex = 145
         Me.tbl104.Text = "104"
+        Me.tbl104.Visible = False
         Me.tbl104.UseVisualStyleBackColor = True
         'tbl112
-        Me.tbl112.Location = New System.Drawing.Point(994, 410)
+        Me.tbl112.Location = New System.Drawing.Point(612, 602)
         Me.tbl112.Name = "tbl112"
         Me.tbl112.Size = New System.Drawing.Size(60, 42)
-        Me.tbl112.TabIndex = 157
+        Me.tbl112.TabIndex = 146
         Me.tbl112.Text = "112"
+        Me.tbl112.Visible = False
         Me.tbl112.UseVisualStyleBackColor = True
         'tbl113
-        Me.tbl113.Location = New System.Drawing.Point(4, 458)
+        Me.tbl113.Location = New System.Drawing.Point(612, 602)
         Me.tbl113.Name = "tbl113"
         Me.tbl113.Size = New System.Drawing.Size(60, 42)
-        Me.tbl113.TabIndex = 158
+        Me.tbl113.TabIndex = 147
         Me.tbl113.Text = "113"
+        Me.tbl113.Visible = False
         Me.tbl113.UseVisualStyleBackColor = True
         'tbl114
-        Me.tbl114.Location = New System.Drawing.Point(70, 458)
+        Me.tbl114.Location = New System.Drawing.Point(612, 602)
         Me.tbl114.Name = "tbl114"
         Me.tbl114.Size = New System.Drawing.Size(60, 42)
-        Me.tbl114.TabIndex = 159
+        Me.tbl114.TabIndex = 148
         Me.tbl114.Text = "114"
+        Me.tbl114.Visible = False
         Me.tbl114.UseVisualStyleBackColor = True
         'tbl115
-        Me.tbl115.Location = New System.Drawing.Point(136, 458)
+        Me.tbl115.Location = New System.Drawing.Point(612, 602)
         Me.tbl115.Name = "tbl115"
         Me.tbl115.Size = New System.Drawing.Size(60, 42)
-        Me.tbl115.TabIndex = 160
+        Me.tbl115.TabIndex = 149
         Me.tbl115.Text = "115"
+        Me.tbl115.Visible = False
         Me.tbl115.UseVisualStyleBackColor = True
         'tbl124
-        Me.tbl124.Location = New System.Drawing.Point(730, 458)
+        Me.tbl124.Location = New System.Drawing.Point(612, 602)
         Me.tbl124.Name = "tbl124"
         Me.tbl124.Size = New System.Drawing.Size(60, 42)
-        Me.tbl124.TabIndex = 161
+        Me.tbl124.TabIndex = 150
         Me.tbl124.Text = "124"
+        Me.tbl124.Visible = False
         Me.tbl124.UseVisualStyleBackColor = True
         'tbl125
-        Me.tbl125.Location = New System.Drawing.Point(796, 458)
+        Me.tbl125.Location = New System.Drawing.Point(612, 602)
         Me.tbl125.Name = "tbl125"
         Me.tbl125.Size = New System.Drawing.Size(60, 42)
-        Me.tbl125.TabIndex = 162
+        Me.tbl125.TabIndex = 151
         Me.tbl125.Text = "125"
+        Me.tbl125.Visible = False
         Me.tbl125.UseVisualStyleBackColor = True
         'tbl126
-        Me.tbl126.Location = New System.Drawing.Point(862, 458)
+        Me.tbl126.Location = New System.Drawing.Point(612, 602)
         Me.tbl126.Name = "tbl126"
         Me.tbl126.Size = New System.Drawing.Size(60, 42)
-        Me.tbl126.TabIndex = 163
+        Me.tbl126.TabIndex = 152
         Me.tbl126.Text = "126"
+        Me.tbl126.Visible = False
         Me.tbl126.UseVisualStyleBackColor = True
         'tbl127
-        Me.tbl127.Location = New System.Drawing.Point(928, 458)
+        Me.tbl127.Location = New System.Drawing.Point(612, 602)
         Me.tbl127.Name = "tbl127"
         Me.tbl127.Size = New System.Drawing.Size(60, 42)
-        Me.tbl127.TabIndex = 164
+        Me.tbl127.TabIndex = 153
         Me.tbl127.Text = "127"
+        Me.tbl127.Visible = False
         Me.tbl127.UseVisualStyleBackColor = True
         'tbl128
-        Me.tbl128.Location = New System.Drawing.Point(994, 458)
+        Me.tbl128.Location = New System.Drawing.Point(612, 602)
         Me.tbl128.Name = "tbl128"
         Me.tbl128.Size = New System.Drawing.Size(60, 42)
-        Me.tbl128.TabIndex = 165
+        Me.tbl128.TabIndex = 154
         Me.tbl128.Text = "128"
+        Me.tbl128.Visible = False
         Me.tbl128.UseVisualStyleBackColor = True
         'tbl129
-        Me.tbl129.Location = New System.Drawing.Point(4, 506)
+        Me.tbl129.Location = New System.Drawing.Point(612, 602)
         Me.tbl129.Name = "tbl129"
         Me.tbl129.Size = New System.Drawing.Size(60, 42)
-        Me.tbl129.TabIndex = 166
+        Me.tbl129.TabIndex = 155
         Me.tbl129.Text = "129"
+        Me.tbl129.Visible = False
         Me.tbl129.UseVisualStyleBackColor = True
         'tbl130
-        Me.tbl130.Location = New System.Drawing.Point(70, 506)
+        Me.tbl130.Location = New System.Drawing.Point(612, 602)
         Me.tbl130.Name = "tbl130"
         Me.tbl130.Size = New System.Drawing.Size(60, 42)
-        Me.tbl130.TabIndex = 167
+        Me.tbl130.TabIndex = 156
         Me.tbl130.Text = "130"
+        Me.tbl130.Visible = False
         Me.tbl130.UseVisualStyleBackColor = True
         'tbl138
-        Me.tbl138.Location = New System.Drawing.Point(598, 506)
+        Me.tbl138.Location = New System.Drawing.Point(612, 602)
         Me.tbl138.Name = "tbl138"
         Me.tbl138.Size = New System.Drawing.Size(60, 42)
-        Me.tbl138.TabIndex = 168
+        Me.tbl138.TabIndex = 157
         Me.tbl138.Text = "138"
+        Me.tbl138.Visible = False
         Me.tbl138.UseVisualStyleBackColor = True
         'tbl139
-        Me.tbl139.Location = New System.Drawing.Point(664, 506)
+        Me.tbl139.Location = New System.Drawing.Point(612, 602)
         Me.tbl139.Name = "tbl139"
         Me.tbl139.Size = New System.Drawing.Size(60, 42)
-        Me.tbl139.TabIndex = 169
+        Me.tbl139.TabIndex = 158
         Me.tbl139.Text = "139"
+        Me.tbl139.Visible = False
         Me.tbl139.UseVisualStyleBackColor = True
         'tbl140
-        Me.tbl140.Location = New System.Drawing.Point(730, 506)
+        Me.tbl140.Location = New System.Drawing.Point(612, 602)
         Me.tbl140.Name = "tbl140"
         Me.tbl140.Size = New System.Drawing.Size(60, 42)
-        Me.tbl140.TabIndex = 170
+        Me.tbl140.TabIndex = 159
         Me.tbl140.Text = "140"
+        Me.tbl140.Visible = False
         Me.tbl140.UseVisualStyleBackColor = True
         'tbl141
-        Me.tbl141.Location = New System.Drawing.Point(796, 506)
+        Me.tbl141.Location = New System.Drawing.Point(612, 602)
         Me.tbl141.Name = "tbl141"
         Me.tbl141.Size = New System.Drawing.Size(60, 42)
-        Me.tbl141.TabIndex = 171
+        Me.tbl141.TabIndex = 160
         Me.tbl141.Text = "141"
+        Me.tbl141.Visible = False
         Me.tbl141.UseVisualStyleBackColor = True
         'tbl150
-        Me.tbl150.Location = New System.Drawing.Point(334, 554)
+        Me.tbl150.Location = New System.Drawing.Point(612, 602)
         Me.tbl150.Name = "tbl150"
         Me.tbl150.Size = New System.Drawing.Size(60, 42)
-        Me.tbl150.TabIndex = 172
+        Me.tbl150.TabIndex = 161
         Me.tbl150.Text = "150"
+        Me.tbl150.Visible = False
         Me.tbl150.UseVisualStyleBackColor = True
         'xPanel_Main
         Me.xPanel_Main.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
@@ -12688,6 +12739,7 @@ Partial Class frmMain
         CType(Me.printerStatus_Main, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.dgCart, System.ComponentModel.ISupportInitialize).EndInit()
         Me.xPanel_Main.ResumeLayout(False)
+        Me.Panel3.ResumeLayout(False)
         Me.xPanel_PrinterStatus.ResumeLayout(False)
         Me.xPanel_covers.ResumeLayout(False)
         Me.xPanel_Floor.ResumeLayout(False)
