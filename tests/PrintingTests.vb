@@ -58,4 +58,28 @@ Public Class PrintingTests
 
         Assert.Equal({"TEST CAFE", "Till 1", "Cash: $10.00", "Card: $5.00", "Total: $15.00", "Session 1", "Expenses", "Wages: $0.00", "Thank you"}, jobLines("Default"))
     End Sub
+    <Fact>
+    Public Sub StoredOrderReceiptListsItsItemsAndPayment()
+        ' Against the SQL Server stand-in with the program's schema and seed, as DaoTests.
+        Constants.dbConnectionString = "Data Source=" & Environment.UserDomainName & "\SIMPLYTOUCH;Initial Catalog=simplyTouch;Persist Security Info=True;User ID=sa;Password=<password>"
+        Assert.Equal(1, New DAO.simplyTouchForTakeaway.simplyTouchDAOImpl().setAllSettings())
+        Dim orders As New DAO.Order.orderDAOImpl
+        Dim id As Integer = orders.createOrder(New DTO.Order.orderDTO With {.t_customerProperty = "Cash Sale", .t_staffStringProperty = "Admin", .t_soldTo1Property = "", .t_soldTo2Property = "",
+            .t_soldTo3Property = "", .t_deliveredTo1Property = "", .t_deliveredTo2Property = "", .t_deliveredTo3Property = "", .t_orderNotesProperty = "TABLE: 5", .t_orderTotalProperty = 19.5, .t_customerIDProperty = 1000})
+        Assert.True(id > 0)
+        Dim items As New List(Of DTO.Order.orderItemsDTO) From {
+            New DTO.Order.orderItemsDTO With {.t_orderIDProperty = id, .t_productIDProperty = 3, .t_dscaProperty = "Burger", .t_qanaProperty = 1, .t_amtaProperty = 13.6364, .t_coprProperty = 13.6364, .t_taxProperty = 10},
+            New DTO.Order.orderItemsDTO With {.t_orderIDProperty = id, .t_productIDProperty = 1, .t_dscaProperty = "Coffee", .t_qanaProperty = 1, .t_amtaProperty = 4.0909, .t_coprProperty = 4.0909, .t_taxProperty = 10}}
+        orders.createOrderItems(items, items)
+        orders.addPayment(New DTO.Order.paymentDTO With {.t_orderIDProperty = id, .t_paymentMethodProperty = "Cash", .paidProperty = 19.5, .t_datePaidProperty = Now}, "")
+
+        doPrint.printReceipt_DTO = mainFunctions.printSmallReceipt(id, orders.getPaymentMethod(id, 1), "", 0, 0)
+        Assert.Single(doPrint.printReceipt_DTO)
+        doPrint.printReceipt()
+
+        Dim lines As String() = jobLines("Default")
+        Assert.Contains(lines, Function(l) l.StartsWith("1x Burger") AndAlso l.EndsWith("15.00"))
+        Assert.Contains(lines, Function(l) l.StartsWith("1x Coffee") AndAlso l.EndsWith("4.50"))
+        Assert.Contains(lines, Function(l) l.StartsWith("Cash: ") AndAlso l.Contains("19.50"))
+    End Sub
 End Class

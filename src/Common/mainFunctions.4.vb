@@ -208,7 +208,7 @@ Namespace Common
                                     ' rounded to a whole number and then truncated to a multiple
                                     ' of 5. Example: 12.34 at 0% tax gives 1234 \ 5 = 246, and 246
                                     ' / 20 = 12.30.
-                                    priceList = String.Format("{0:C}", CDbl((cart(c).t_sellingPriceProperty * (1 + cart(c).t_taxProperty / 100) * 100) \ 5 / 20))
+                                    priceList = String.Format("{0:C}", CDbl(((cart(c).t_sellingPriceProperty * (1 + cart(c).t_taxProperty / 100) * 100) \ 5) / 20))
                                 End If
                             Else
                                 ' Second and later rows of an item, such as note lines, are
@@ -231,7 +231,7 @@ Namespace Common
                                         If invoiceDTO.t_businessNameProperty.ToUpper.Contains("HAPPY CHEF") Or invoiceDTO.t_businessNameProperty.ToUpper.Contains("THE EAST") Or invoiceDTO.t_businessNameProperty.ToUpper.Contains("NEPTUNE ") Then
                                             priceList = String.Format("{0:C}", cart(c).t_sellingPriceProperty * (1 + cart(c).t_taxProperty / 100))
                                         Else
-                                            priceList = String.Format("{0:C}", CDbl((cart(c).t_sellingPriceProperty * (1 + cart(c).t_taxProperty / 100) * 100) \ 5 / 20))
+                                            priceList = String.Format("{0:C}", CDbl(((cart(c).t_sellingPriceProperty * (1 + cart(c).t_taxProperty / 100) * 100) \ 5) / 20))
                                         End If
                                     Else
 
