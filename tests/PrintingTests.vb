@@ -1,3 +1,4 @@
+Imports System.Windows.Forms
 Imports System.IO
 Imports JALRATIX.Common
 Imports JALRATIX.DTO.Printing
@@ -13,6 +14,8 @@ Public Class PrintingTests
     Public Sub New()
         Environment.SetEnvironmentVariable("JALRATIX_SPOOL", spool)
         Constants.invoiceDTO.t_businessNameProperty = "TEST CAFE"
+        ' The SQL Server stand-in with the program's schema and seed, as DaoTests.
+        Constants.dbConnectionString = "Data Source=" & Environment.UserDomainName & "\SIMPLYTOUCH;Initial Catalog=simplyTouch;Persist Security Info=True;User ID=sa;Password=<password>"
     End Sub
 
     Private Function jobLines(ByVal printer As String) As String()
@@ -58,12 +61,9 @@ Public Class PrintingTests
 
         Assert.Equal({"TEST CAFE", "Till 1", "Cash: $10.00", "Card: $5.00", "Total: $15.00", "Session 1", "Expenses", "Wages: $0.00", "Thank you"}, jobLines("Default"))
     End Sub
-    <Fact>
-    Public Sub StoredOrderReceiptListsItsItemsAndPayment()
-        ' Against the SQL Server stand-in with the program's schema and seed, as DaoTests.
-        Constants.dbConnectionString = "Data Source=" & Environment.UserDomainName & "\SIMPLYTOUCH;Initial Catalog=simplyTouch;Persist Security Info=True;User ID=sa;Password=<password>"
+    ' An order of a burger and a coffee (19.50) stored through the program's DAO.
+    Private Function storedOrder(ByVal orders As DAO.Order.orderDAOImpl) As Integer
         Assert.Equal(1, New DAO.simplyTouchForTakeaway.simplyTouchDAOImpl().setAllSettings())
-        Dim orders As New DAO.Order.orderDAOImpl
         Dim id As Integer = orders.createOrder(New DTO.Order.orderDTO With {.t_customerProperty = "Cash Sale", .t_staffStringProperty = "Admin", .t_soldTo1Property = "", .t_soldTo2Property = "",
             .t_soldTo3Property = "", .t_deliveredTo1Property = "", .t_deliveredTo2Property = "", .t_deliveredTo3Property = "", .t_orderNotesProperty = "TABLE: 5", .t_orderTotalProperty = 19.5, .t_customerIDProperty = 1000})
         Assert.True(id > 0)
@@ -71,6 +71,13 @@ Public Class PrintingTests
             New DTO.Order.orderItemsDTO With {.t_orderIDProperty = id, .t_productIDProperty = 3, .t_dscaProperty = "Burger", .t_qanaProperty = 1, .t_amtaProperty = 13.6364, .t_coprProperty = 13.6364, .t_taxProperty = 10},
             New DTO.Order.orderItemsDTO With {.t_orderIDProperty = id, .t_productIDProperty = 1, .t_dscaProperty = "Coffee", .t_qanaProperty = 1, .t_amtaProperty = 4.0909, .t_coprProperty = 4.0909, .t_taxProperty = 10}}
         orders.createOrderItems(items, items)
+        Return id
+    End Function
+
+    <Fact>
+    Public Sub StoredOrderReceiptListsItsItemsAndPayment()
+        Dim orders As New DAO.Order.orderDAOImpl
+        Dim id As Integer = storedOrder(orders)
         orders.addPayment(New DTO.Order.paymentDTO With {.t_orderIDProperty = id, .t_paymentMethodProperty = "Cash", .paidProperty = 19.5, .t_datePaidProperty = Now}, "")
 
         doPrint.printReceipt_DTO = mainFunctions.printSmallReceipt(id, orders.getPaymentMethod(id, 1), "", 0, 0)
@@ -81,5 +88,38 @@ Public Class PrintingTests
         Assert.Contains(lines, Function(l) l.StartsWith("1x Burger") AndAlso l.EndsWith("15.00"))
         Assert.Contains(lines, Function(l) l.StartsWith("1x Coffee") AndAlso l.EndsWith("4.50"))
         Assert.Contains(lines, Function(l) l.StartsWith("Cash: ") AndAlso l.Contains("19.50"))
+    End Sub
+
+    <Fact>
+    Public Sub TyroCardPaymentIsRecordedAndPrinted()
+        Dim orders As New DAO.Order.orderDAOImpl
+        Dim id As Integer = storedOrder(orders)
+        Constants.optionsDTO.isPCEftposProperty = 0
+        Constants.optionsDTO.isTyroProperty = 1
+        Constants.optionsDTO.T_printerNameProperty = "Receipt"
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        ' As frmMain does at start (frmMain.5.vb:75); the pay screen reads its amounts back as currency.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(Constants.defaultCulture, False)
+        Try
+            frmPayOrder.orderID = id
+            frmPayOrder.isMulti = 0
+            frmPayOrder.orderTotal = 19.5
+            frmPayOrder.orderRemaining = 19.5
+            Dim pay As New frmPayOrder
+            pay.Show()
+            CType(pay.Controls.Find("btnEftpos", True)(0), Button).PerformClick()
+            Assert.True(pay.IsDisposed)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+
+        Dim paid As DTO.Order.paymentDTO = Assert.Single(orders.getPayments(id))
+        Assert.Equal("Eftpos", paid.t_paymentMethodProperty)
+        Assert.Equal(19.5, paid.paidProperty)
+        Dim lines As String() = jobLines("Default")
+        Assert.Contains(lines, Function(l) l.StartsWith("Eftpos: ") AndAlso l.Contains("19.50"))
+        Assert.Contains("EFTPOS TRANS. DETAILS", lines)
+        Assert.Contains("PURCHASE  AUD 19.50", lines)
+        Assert.Equal({27, 112, 0, 25, 250}, File.ReadAllBytes(Assert.Single(Directory.GetFiles(spool, "Receipt_*.txt"))).Select(Function(b) CInt(b)))
     End Sub
 End Class
