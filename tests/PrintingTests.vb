@@ -90,6 +90,23 @@ Public Class PrintingTests
         Assert.Contains(lines, Function(l) l.StartsWith("Cash: ") AndAlso l.Contains("19.50"))
     End Sub
 
+    ' Opens the pay screen on the order, as frmMain would (culture as at start, frmMain.5.vb:75), and clicks a card button.
+    Private Sub payByCard(ByVal pay As frmPayOrder, ByVal id As Integer, ByVal button As String)
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(Constants.defaultCulture, False)
+        Try
+            frmPayOrder.orderID = id
+            frmPayOrder.isMulti = 0
+            frmPayOrder.orderTotal = 19.5
+            frmPayOrder.orderRemaining = 19.5
+            pay.Show()
+            CType(pay.Controls.Find(button, True)(0), Button).PerformClick()
+            Assert.True(pay.IsDisposed)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
     <Fact>
     Public Sub TyroCardPaymentIsRecordedAndPrinted()
         Dim orders As New DAO.Order.orderDAOImpl
@@ -97,21 +114,7 @@ Public Class PrintingTests
         Constants.optionsDTO.isPCEftposProperty = 0
         Constants.optionsDTO.isTyroProperty = 1
         Constants.optionsDTO.T_printerNameProperty = "Receipt"
-        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-        ' As frmMain does at start (frmMain.5.vb:75); the pay screen reads its amounts back as currency.
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(Constants.defaultCulture, False)
-        Try
-            frmPayOrder.orderID = id
-            frmPayOrder.isMulti = 0
-            frmPayOrder.orderTotal = 19.5
-            frmPayOrder.orderRemaining = 19.5
-            Dim pay As New frmPayOrder
-            pay.Show()
-            CType(pay.Controls.Find("btnEftpos", True)(0), Button).PerformClick()
-            Assert.True(pay.IsDisposed)
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = culture
-        End Try
+        payByCard(New frmPayOrder, id, "btnEftpos")
 
         Dim paid As DTO.Order.paymentDTO = Assert.Single(orders.getPayments(id))
         Assert.Equal("Eftpos", paid.t_paymentMethodProperty)
@@ -121,5 +124,19 @@ Public Class PrintingTests
         Assert.Contains("EFTPOS TRANS. DETAILS", lines)
         Assert.Contains("PURCHASE  AUD 19.50", lines)
         Assert.Equal({27, 112, 0, 25, 250}, File.ReadAllBytes(Assert.Single(Directory.GetFiles(spool, "Receipt_*.txt"))).Select(Function(b) CInt(b)))
+    End Sub
+
+    <Fact>
+    Public Sub PcEftposCardPaymentIsRecordedByThePayScreenThatStartedIt()
+        Dim orders As New DAO.Order.orderDAOImpl
+        Dim id As Integer = storedOrder(orders)
+        Constants.optionsDTO.isPCEftposProperty = 1
+        ' pcEftpos hands the result to the pay screen's default instance.
+        Dim forms As Object = GetType(frmPayOrder).Assembly.GetType("JALRATIX.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        payByCard(forms.frmPayOrder, id, "btnVisa")
+
+        Dim paid As DTO.Order.paymentDTO = Assert.Single(orders.getPayments(id))
+        Assert.Equal("Visa", paid.t_paymentMethodProperty)
+        Assert.Equal(19.5, paid.paidProperty)
     End Sub
 End Class
