@@ -41,6 +41,12 @@ Public Class FrmMainTests
         Dim main = startProgram()
         login(main, "1234")
 
+        ' The floor's refresh (Timer2) paints the free tables grey; until then a table counts as taken.
+        For k As Integer = 1 To 200
+            If control(main, "tbl2").BackColor = Drawing.Color.FromArgb(51, 51, 51) Then Exit For
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        Next
         ' A free table asks for covers; a covers preset opens the order screen for that table,
         ' where a product button puts the category's first product in the cart.
         touch(main, "tbl2")
