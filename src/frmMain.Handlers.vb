@@ -532,11 +532,12 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' The back office, after its own login.
+    ''' The back office; it opens on its own login (frmBack_Load).
     ''' </summary>
     Private Sub btnBackoffice_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnBackoffice.Click
         If barcodePending() Then Exit Sub
-        frmBackLogin.ShowDialog()
+        frmBack.Show()
+        frmBack.Activate()
     End Sub
 
     Private Sub t_appID_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles t_appID.GotFocus
