@@ -466,14 +466,6 @@ Partial Public Class frmMain
         showLevel(Array.IndexOf(New Button() {btn1, btn2, btn3, btn4, btn5, btn6}, sender) + 1)
     End Sub
 
-    ''' <summary>
-    ''' Redraws the table minutes from the last refresh; doColorAndMinuteTablesAndReservationColors
-    ''' stops this timer while it works.
-    ''' </summary>
-    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
-        If xPanel_Floor.Visible And theStaffID > 0 Then doColorAndMinuteTablesAndReservationColors()
-    End Sub
-
     Private Sub btnReservationUp_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnReservationUp.Click
         If barcodePending() Then Exit Sub
         If dgReservations.FirstDisplayedScrollingRowIndex > 0 Then dgReservations.FirstDisplayedScrollingRowIndex -= 1
