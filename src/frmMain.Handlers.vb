@@ -494,12 +494,11 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Back to the floor map from the order screen; the order on screen is dropped.
+    ''' Back to the floor map from the order screen, as Escape does there.
     ''' </summary>
     Private Sub btnShowFloor_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnShowFloor.Click
         If barcodePending() Then Exit Sub
         numberOfPeople = 0
-        startNewOrder()
         showFloorMap()
     End Sub
 
@@ -509,12 +508,6 @@ Partial Public Class frmMain
         dgTableCart.Visible = True
     End Sub
 
-    Private Sub dgReservations_CellMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles dgReservations.CellMouseClick
-        If barcodePending() Then Exit Sub
-        If e.RowIndex < 0 Then Exit Sub
-        frmInformation.lblInformation.Text = String.Join(" ", dgReservations.Rows(e.RowIndex).Cells.Cast(Of DataGridViewCell)().Where(Function(c) c.Visible).Select(Function(c) CStr(If(c.Value, ""))).ToArray())
-        hideThenShow(1)
-    End Sub
 #End Region
 
 #Region "Start"
