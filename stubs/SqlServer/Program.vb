@@ -25,89 +25,71 @@ Public Module Engine
         Conn.CreateFunction("datepart", New Func(Of String, Object, Object)(Function(p, v) If(ParseDate(v).HasValue, CObj(DatePart(p, ParseDate(v).Value)), Nothing)), True)
         Conn.CreateFunction("dateadd", New Func(Of String, Object, Object, Object)(Function(p, n, v) If(ParseDate(v).HasValue AndAlso n IsNot Nothing AndAlso Not IsDBNull(n), DateAdd(p, CLng(n), ParseDate(v).Value).ToString(IsoFormat), Nothing)), True)
         Conn.CreateFunction("datediff", New Func(Of String, Object, Object, Object)(Function(p, a, b) If(ParseDate(a).HasValue AndAlso ParseDate(b).HasValue, CObj(DateDiff(p, ParseDate(a).Value, ParseDate(b).Value)), Nothing)), True)
-        For Each s In {"PRAGMA journal_mode=WAL", "PRAGMA synchronous=NORMAL",
-            "CREATE TEMP VIEW information_schema_tables AS SELECT 'simplyTouch' AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, name AS TABLE_NAME, CASE type WHEN 'view' THEN 'VIEW' ELSE 'BASE TABLE' END AS TABLE_TYPE FROM sqlite_master WHERE type IN ('table','view') AND name NOT LIKE 'sqlite%'",
-            "CREATE TEMP VIEW information_schema_columns AS SELECT 'simplyTouch' AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, m.name AS TABLE_NAME, p.name AS COLUMN_NAME, p.cid + 1 AS ORDINAL_POSITION, p.type AS DATA_TYPE, CASE p.""notnull"" WHEN 1 THEN 'NO' ELSE 'YES' END AS IS_NULLABLE FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type = 'table'",
-            "CREATE TEMP VIEW sys_tables AS SELECT name, rowid AS object_id FROM sqlite_master WHERE type = 'table'",
-            "CREATE TEMP VIEW sys_indexes AS SELECT name, tbl_name AS table_name FROM sqlite_master WHERE type = 'index'"}
+        ' The catalogue lookups of dbFieldsDAOImpl: INFORMATION_SCHEMA.TABLES / COLUMNS and sys.indexes.
+        For Each s In {"PRAGMA synchronous=OFF",
+            "CREATE TEMP VIEW information_schema_tables AS SELECT name AS TABLE_NAME FROM sqlite_master WHERE type = 'table' AND name NOT LIKE 'sqlite%'",
+            "CREATE TEMP VIEW information_schema_columns AS SELECT m.name AS TABLE_NAME, p.name AS COLUMN_NAME FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type = 'table' AND m.name NOT LIKE 'sqlite%'",
+            "CREATE TEMP VIEW sys_indexes AS SELECT name FROM sqlite_master WHERE type = 'index'"}
             Using c = Conn.CreateCommand() : c.CommandText = s : c.ExecuteNonQuery() : End Using
         Next
     End Sub
 
+    ' Date parts the program names: m, minute, mi, ss, hh (and their long forms).
     Function Unit(p As String) As String
         Select Case p.ToLowerInvariant()
             Case "year", "yy", "yyyy" : Return "y"
-            Case "quarter", "qq", "q" : Return "q"
             Case "month", "mm", "m" : Return "m"
-            Case "dayofyear", "dy", "y" : Return "dy"
-            Case "day", "dd", "d" : Return "d"
-            Case "week", "wk", "ww" : Return "w"
-            Case "weekday", "dw" : Return "dw"
             Case "hour", "hh" : Return "h"
             Case "minute", "mi", "n" : Return "n"
             Case "second", "ss", "s" : Return "s"
-            Case Else : Return "ms"
+            Case Else : Return "d"
         End Select
     End Function
 
     Function DatePart(p As String, d As DateTime) As Long
         Select Case Unit(p)
             Case "y" : Return d.Year
-            Case "q" : Return (d.Month + 2) \ 3
             Case "m" : Return d.Month
-            Case "dy" : Return d.DayOfYear
-            Case "d" : Return d.Day
-            Case "w" : Return (d.DayOfYear + CInt(New DateTime(d.Year, 1, 1).DayOfWeek) - 1) \ 7 + 1
-            Case "dw" : Return CInt(d.DayOfWeek) + 1
             Case "h" : Return d.Hour
             Case "n" : Return d.Minute
             Case "s" : Return d.Second
-            Case Else : Return d.Millisecond
+            Case Else : Return d.Day
         End Select
     End Function
 
     Function DateAdd(p As String, n As Long, d As DateTime) As DateTime
         Select Case Unit(p)
             Case "y" : Return d.AddYears(CInt(n))
-            Case "q" : Return d.AddMonths(CInt(n * 3))
             Case "m" : Return d.AddMonths(CInt(n))
-            Case "w" : Return d.AddDays(n * 7)
             Case "h" : Return d.AddHours(n)
             Case "n" : Return d.AddMinutes(n)
             Case "s" : Return d.AddSeconds(n)
-            Case "ms" : Return d.AddMilliseconds(n)
             Case Else : Return d.AddDays(n)
         End Select
     End Function
 
     ' SQL Server counts the unit boundaries crossed between a and b.
     Function DateDiff(p As String, a As DateTime, b As DateTime) As Long
-        Select Case Unit(p)
+        Dim u = Unit(p), unitTicks = If(u = "h", TimeSpan.TicksPerHour, If(u = "n", TimeSpan.TicksPerMinute, TimeSpan.TicksPerSecond))
+        Select Case u
             Case "y" : Return b.Year - a.Year
-            Case "q" : Return (b.Year * 4 + (b.Month - 1) \ 3) - (a.Year * 4 + (a.Month - 1) \ 3)
             Case "m" : Return (b.Year * 12 + b.Month) - (a.Year * 12 + a.Month)
-            Case "w" : Return (b.Date.AddDays(-CInt(b.DayOfWeek)) - a.Date.AddDays(-CInt(a.DayOfWeek))).Days \ 7
-            Case "h" : Return CLng((Trunc(b, TimeSpan.TicksPerHour) - Trunc(a, TimeSpan.TicksPerHour)) / TimeSpan.TicksPerHour)
-            Case "n" : Return CLng((Trunc(b, TimeSpan.TicksPerMinute) - Trunc(a, TimeSpan.TicksPerMinute)) / TimeSpan.TicksPerMinute)
-            Case "s" : Return CLng((Trunc(b, TimeSpan.TicksPerSecond) - Trunc(a, TimeSpan.TicksPerSecond)) / TimeSpan.TicksPerSecond)
-            Case "ms" : Return CLng((Trunc(b, TimeSpan.TicksPerMillisecond) - Trunc(a, TimeSpan.TicksPerMillisecond)) / TimeSpan.TicksPerMillisecond)
-            Case Else : Return (b.Date - a.Date).Days
+            Case "d" : Return (b.Date - a.Date).Days
+            Case Else : Return b.Ticks \ unitTicks - a.Ticks \ unitTicks
         End Select
     End Function
 
-    Function Trunc(d As DateTime, unit As Long) As Long
-        Return d.Ticks - d.Ticks Mod unit
-    End Function
-
     Sub LoadColumns()
-        Columns.Clear()
+        Columns.Clear() : Tables.Clear()
         Using c = Conn.CreateCommand()
-            c.CommandText = "SELECT p.name, p.type FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type = 'table'"
+            c.CommandText = "SELECT m.name, p.name, p.type FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type = 'table'"
             Using r = c.ExecuteReader()
                 While r.Read()
-                    Dim n = r.GetString(0).ToLowerInvariant(), t = TypeClass(r.GetString(1)), o As String = Nothing
+                    Dim tb = r.GetString(0).ToLowerInvariant(), n = r.GetString(1).ToLowerInvariant(), t = TypeClass(r.GetString(2)), o As String = Nothing
                     If t <> "text" AndAlso t <> "datetime" Then t = "n"
                     Columns(n) = If(Columns.TryGetValue(n, o) AndAlso o <> t, "?", t)
+                    If Not Tables.ContainsKey(tb) Then Tables(tb) = New Dictionary(Of String, String)
+                    Tables(tb)(n) = t
                 End While
             End Using
         End Using
@@ -119,11 +101,10 @@ Public Module Engine
         Dim res As New List(Of Result)
         SyncLock Gate
             If Not vars.ContainsKey("@__ident") Then vars("@__ident") = DBNull.Value
-            Dim stmts = SplitStatements(sql), i = 0
             Try
-                While i < stmts.Count
-                    RunUnit(stmts, i, vars, res, True)
-                End While
+                For Each s In SplitStatements(sql)
+                    RunStatement(s, vars, res)
+                Next
             Catch ex As Exception
                 res.Add(New Result With {.Err = ex.Message})
             End Try
@@ -133,33 +114,6 @@ Public Module Engine
 
     Function Word(s As List(Of Tok), k As Integer) As String
         Return If(k < s.Count, s(k).Up, "")
-    End Function
-
-    ' Runs (or, with run False, skips) the statement at i with IF / ELSE / BEGIN … END around it.
-    Sub RunUnit(stmts As List(Of List(Of Tok)), ByRef i As Integer, vars As Dictionary(Of String, Object), res As List(Of Result), run As Boolean)
-        Dim s = stmts(i) : i += 1
-        Select Case Word(s, 0)
-            Case "IF"
-                Dim cond = run AndAlso Truth(Scalar(s.GetRange(1, s.Count - 1), vars))
-                If i < stmts.Count Then RunUnit(stmts, i, vars, res, run AndAlso cond)
-                If i < stmts.Count AndAlso Word(stmts(i), 0) = "ELSE" Then
-                    Dim e = stmts(i)
-                    If e.Count > 1 Then stmts(i) = e.GetRange(1, e.Count - 1) Else i += 1
-                    If i < stmts.Count Then RunUnit(stmts, i, vars, res, run AndAlso Not cond)
-                End If
-            Case "BEGIN"
-                If s.Count > 1 Then Exit Select ' BEGIN TRAN: each statement commits on its own here
-                While i < stmts.Count AndAlso Word(stmts(i), 0) <> "END"
-                    RunUnit(stmts, i, vars, res, run)
-                End While
-                i += 1
-            Case Else
-                If run Then RunStatement(s, vars, res)
-        End Select
-    End Sub
-
-    Function Truth(v As Object) As Boolean
-        Return v IsNot Nothing AndAlso Not IsDBNull(v) AndAlso CDbl(v) <> 0
     End Function
 
     Function StrVars(vars As Dictionary(Of String, Object)) As HashSet(Of String)
@@ -176,12 +130,10 @@ Public Module Engine
     Sub RunStatement(s As List(Of Tok), vars As Dictionary(Of String, Object), res As List(Of Result))
         Dim w0 = Word(s, 0)
         Select Case w0
-            Case "USE", "PRINT", "COMMIT", "ROLLBACK", "RETURN", "GO", "END", "ELSE"
-                Return
             Case "DECLARE"
                 Dim k = 1
                 While k + 1 < s.Count
-                    Dim name = s(k).Text, e = k + 1, depth = 0
+                    Dim name = s(k).Text.ToLowerInvariant(), e = k + 1, depth = 0
                     If s(e).Up = "AS" Then e += 1
                     vars("%type%" & name) = TypeClass(s(e).Text)
                     While e < s.Count AndAlso Not (depth = 0 AndAlso s(e).Is_(","))
@@ -202,29 +154,17 @@ Public Module Engine
                     Dim q = Scalar(s.GetRange(1, s.Count - 1), vars)
                     If Not IsDBNull(q) Then
                         Dim inner = New Dictionary(Of String, Object) From {{"@__ident", vars("@__ident")}}
-                        Dim st = SplitStatements(CStr(q)), j = 0
-                        While j < st.Count : RunUnit(st, j, inner, res, True) : End While
+                        For Each st In SplitStatements(CStr(q)) : RunStatement(st, inner, res) : Next
                     End If
                     Return
                 End If
-                If Word(s, 1) = "SP_RENAME" Then
-                    Dim a = s.Where(Function(t) t.Kind = "S"c).Select(Function(t) t.Text).ToList()
-                    Dim parts = a(0).Split("."c)
-                    Dim sq = If(parts.Length > 1, $"ALTER TABLE [{parts(parts.Length - 2)}] RENAME COLUMN [{parts.Last()}] TO [{a(1)}]", $"ALTER TABLE [{a(0)}] RENAME TO [{a(1)}]")
-                    Exec(sq, vars, "ALTER") : SchemaDirty = True
-                    Return
-                End If
                 Throw New Exception("Could not find stored procedure '" & Word(s, 1).ToLowerInvariant() & "'.")
-            Case "CREATE", "ALTER", "DROP"
-                If Word(s, 1) = "DATABASE" Then Return
-                SchemaDirty = True
         End Select
         If SchemaDirty Then LoadColumns()
         For Each q In ToSqlite(s, StrVars(vars))
             Dim r = Exec(q, vars, w0)
             If w0 = "INSERT" OrElse w0 = "UPDATE" OrElse w0 = "DELETE" OrElse r.IsQuery Then res.Add(r)
             If w0 = "INSERT" AndAlso r.Count > 0 Then vars("@__ident") = Exec("SELECT last_insert_rowid()", vars, "SELECT").Rows(0)(0)
-            If r.Count >= 0 Then vars("@__rowcount") = r.Count
         Next
         If w0 = "CREATE" OrElse w0 = "ALTER" OrElse w0 = "DROP" Then LoadColumns()
     End Sub
@@ -312,20 +252,15 @@ End Module
 
 Module Program
     Function Main(args As String()) As Integer
-        Dim port = 1433, db = "simplyTouch.db", inits As New List(Of String), listen As New List(Of IPAddress) From {IPAddress.Loopback}
+        Dim port = 1433, db = "simplyTouch.db", inits As New List(Of String), listen As New List(Of IPAddress)
         Dim i = 0
         While i < args.Length
             Select Case args(i)
                 Case "--port" : i += 1 : port = CInt(args(i))
                 Case "--db" : i += 1 : db = args(i)
-                Case "--trace" : Engine.Trace = True
-                Case "--show"
-                    For Each st In SplitStatements(IO.File.ReadAllText(args(i + 1)))
-                        Console.WriteLine(String.Join(" ", st.Select(Function(t) t.ToString())) & vbLf & "  => " & String.Join(vbLf & "  => ", ToSqlite(st, New HashSet(Of String))))
-                    Next
-                    Return 0
                 Case "--init" : i += 1 : inits.Add(args(i))
-                Case "--listen" : i += 1 : listen.Add(IPAddress.Parse(args(i)))
+                Case "--listen" : i += 1 : listen.Add(IPAddress.Parse(args(i))) ' another loopback address, e.g. one per test
+                Case "--trace" : Engine.Trace = True
                 Case "--host-addresses"
                     ' Mono resolves the machine's own name (Environment.UserDomainName) to its non-loopback interface addresses.
                     For Each ni In NetworkInformation.NetworkInterface.GetAllNetworkInterfaces()
@@ -351,17 +286,18 @@ Module Program
                     If err IsNot Nothing Then
                         Console.Error.WriteLine(f & ": " & err.Err & vbLf & b.Trim())
                         Engine.Conn.Close() : SqliteConnection.ClearAllPools()
-                        For Each x In {db, db & "-wal", db & "-shm"} : IO.File.Delete(x) : Next
+                        IO.File.Delete(db)
                         Return 1
                     End If
                 Next
                 Using c = Engine.Conn.CreateCommand() : c.CommandText = "COMMIT" : c.ExecuteNonQuery() : End Using
             Next
         End If
+        If Not listen.Any(Function(a) IPAddress.IsLoopback(a)) Then listen.Insert(0, IPAddress.Loopback)
         Dim addrs = listen.Distinct().ToList()
-        Browser.Start(addrs, port)
+        Dim udp = Browser.Start(addrs, port)
         Tds.Start(addrs, port)
-        Console.WriteLine($"SqlServer stand-in ready: instance SIMPLYTOUCH, TCP {port} and UDP 1434 on {String.Join(", ", addrs)}, database {IO.Path.GetFullPath(db)}")
+        Console.WriteLine($"SqlServer stand-in ready: instance SIMPLYTOUCH, TCP {port} on {String.Join(", ", addrs)}, UDP 1434 on {If(udp.Count = 0, "none", String.Join(", ", udp))}, database {IO.Path.GetFullPath(db)}")
         Threading.Thread.Sleep(Threading.Timeout.Infinite)
         Return 0
     End Function
