@@ -14,8 +14,7 @@ Public Class PrintingTests
     Public Sub New()
         Environment.SetEnvironmentVariable("JALRATIX_SPOOL", spool)
         Constants.invoiceDTO.t_businessNameProperty = "TEST CAFE"
-        ' The SQL Server stand-in with the program's schema and seed, as DaoTests.
-        Constants.dbConnectionString = "Data Source=" & Environment.UserDomainName & "\SIMPLYTOUCH;Initial Catalog=simplyTouch;Persist Security Info=True;User ID=sa;Password=<password>"
+        UseProgramDatabase()
     End Sub
 
     Private Function jobLines(ByVal printer As String) As String()
