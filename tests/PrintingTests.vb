@@ -9,12 +9,18 @@ End Class
 
 <Collection("Print spool")>
 Public Class PrintingTests
+    Implements IDisposable
+
     Private ReadOnly spool As String = Path.Combine(Path.GetTempPath(), "JALRATIX-spool-test-" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
         Environment.SetEnvironmentVariable("JALRATIX_SPOOL", spool)
         Constants.invoiceDTO.t_businessNameProperty = "TEST CAFE"
         UseProgramDatabase()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Directory.Exists(spool) Then Directory.Delete(spool, True)
     End Sub
 
     Private Function jobLines(ByVal printer As String) As String()
