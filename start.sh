@@ -9,8 +9,9 @@ export MONO_IOMAP=all
 dotnet build JALRATIX.slnx -nologo -v q
 . stubs/standins.sh
 standins_start "${JALRATIX_DATA:-$HOME/.jalratix}"
+cd src/bin/Debug/net48
 if [ -n "${DISPLAY:-}" ]; then
-  mono src/bin/Debug/net48/JALRATIX.exe
+  mono JALRATIX.exe
 else
-  xvfb-run -a -s "-screen 0 1366x768x24" mono src/bin/Debug/net48/JALRATIX.exe
+  xvfb-run -a -s "-screen 0 1366x768x24" mono JALRATIX.exe
 fi
