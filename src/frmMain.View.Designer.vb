@@ -11738,11 +11738,10 @@ Partial Class frmMain
         Me.xPanel_Main.Controls.Add(Me.btnNoSale)
         Me.xPanel_Main.Controls.Add(Me.btn_show_options)
         Me.xPanel_Main.Controls.Add(Me.lblCustomersTable)
-        Me.xPanel_Main.Location = New System.Drawing.Point(15, 20)
+        Me.xPanel_Main.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_Main.Name = "xPanel_Main"
         Me.xPanel_Main.Size = New System.Drawing.Size(1342, 712)
         Me.xPanel_Main.TabIndex = 46
-        Me.xPanel_Main.Visible = False
         'panelToHideMainForm
         Me.panelToHideMainForm.Location = New System.Drawing.Point(0, 0)
         Me.panelToHideMainForm.Name = "panelToHideMainForm"
