@@ -7552,12 +7552,12 @@ Partial Class frmMain
         'btnExtendTrial
         Me.btnExtendTrial.Location = New System.Drawing.Point(402, 8)
         Me.btnExtendTrial.Name = "btnExtendTrial"
-        Me.btnExtendTrial.Size = New System.Drawing.Size(132, 54)
+        Me.btnExtendTrial.Size = New System.Drawing.Size(204, 54)
         Me.btnExtendTrial.TabIndex = 1
-        Me.btnExtendTrial.Text = "Validating.."
+        Me.btnExtendTrial.Text = "Validate && Continue"
         Me.btnExtendTrial.UseVisualStyleBackColor = True
         'btnCancelExtend
-        Me.btnCancelExtend.Location = New System.Drawing.Point(542, 8)
+        Me.btnCancelExtend.Location = New System.Drawing.Point(614, 8)
         Me.btnCancelExtend.Name = "btnCancelExtend"
         Me.btnCancelExtend.Size = New System.Drawing.Size(141, 54)
         Me.btnCancelExtend.TabIndex = 2
@@ -7668,7 +7668,7 @@ Partial Class frmMain
         Me.btnBill_1.Name = "btnBill_1"
         Me.btnBill_1.Size = New System.Drawing.Size(196, 56)
         Me.btnBill_1.TabIndex = 10
-        Me.btnBill_1.Text = "Bill 1"
+        Me.btnBill_1.Text = "PAID"
         Me.btnBill_1.UseVisualStyleBackColor = True
         'lblSplitSelectedBill
         Me.lblSplitSelectedBill.Location = New System.Drawing.Point(564, 8)
