@@ -7552,12 +7552,12 @@ Partial Class frmMain
         'btnExtendTrial
         Me.btnExtendTrial.Location = New System.Drawing.Point(402, 8)
         Me.btnExtendTrial.Name = "btnExtendTrial"
-        Me.btnExtendTrial.Size = New System.Drawing.Size(132, 54)
+        Me.btnExtendTrial.Size = New System.Drawing.Size(204, 54)
         Me.btnExtendTrial.TabIndex = 1
-        Me.btnExtendTrial.Text = "Validating.."
+        Me.btnExtendTrial.Text = "Validate && Continue"
         Me.btnExtendTrial.UseVisualStyleBackColor = True
         'btnCancelExtend
-        Me.btnCancelExtend.Location = New System.Drawing.Point(542, 8)
+        Me.btnCancelExtend.Location = New System.Drawing.Point(614, 8)
         Me.btnCancelExtend.Name = "btnCancelExtend"
         Me.btnCancelExtend.Size = New System.Drawing.Size(141, 54)
         Me.btnCancelExtend.TabIndex = 2
@@ -7668,7 +7668,7 @@ Partial Class frmMain
         Me.btnBill_1.Name = "btnBill_1"
         Me.btnBill_1.Size = New System.Drawing.Size(196, 56)
         Me.btnBill_1.TabIndex = 10
-        Me.btnBill_1.Text = "Bill 1"
+        Me.btnBill_1.Text = "PAID"
         Me.btnBill_1.UseVisualStyleBackColor = True
         'lblSplitSelectedBill
         Me.lblSplitSelectedBill.Location = New System.Drawing.Point(564, 8)
@@ -11738,11 +11738,10 @@ Partial Class frmMain
         Me.xPanel_Main.Controls.Add(Me.btnNoSale)
         Me.xPanel_Main.Controls.Add(Me.btn_show_options)
         Me.xPanel_Main.Controls.Add(Me.lblCustomersTable)
-        Me.xPanel_Main.Location = New System.Drawing.Point(15, 20)
+        Me.xPanel_Main.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_Main.Name = "xPanel_Main"
         Me.xPanel_Main.Size = New System.Drawing.Size(1342, 712)
         Me.xPanel_Main.TabIndex = 46
-        Me.xPanel_Main.Visible = False
         'panelToHideMainForm
         Me.panelToHideMainForm.Location = New System.Drawing.Point(0, 0)
         Me.panelToHideMainForm.Name = "panelToHideMainForm"
