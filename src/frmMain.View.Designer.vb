@@ -9724,7 +9724,7 @@ Partial Class frmMain
         Me.Panel1_Login_New.Controls.Add(Me.btnLogin_Login_New)
         Me.Panel1_Login_New.Location = New System.Drawing.Point(5000, 5000)
         Me.Panel1_Login_New.Name = "Panel1_Login_New"
-        Me.Panel1_Login_New.Size = New System.Drawing.Size(500, 560)
+        Me.Panel1_Login_New.Size = New System.Drawing.Size(440, 560)
         Me.Panel1_Login_New.TabIndex = 43
         'lblLogin_Login_New
         Me.lblLogin_Login_New.Location = New System.Drawing.Point(8, 8)
@@ -9733,96 +9733,96 @@ Partial Class frmMain
         Me.lblLogin_Login_New.TabIndex = 0
         Me.lblLogin_Login_New.Text = "Login"
         'btnClear_Login_New
-        Me.btnClear_Login_New.Location = New System.Drawing.Point(100, 396)
+        Me.btnClear_Login_New.Location = New System.Drawing.Point(72, 396)
         Me.btnClear_Login_New.Name = "btnClear_Login_New"
         Me.btnClear_Login_New.Size = New System.Drawing.Size(96, 96)
         Me.btnClear_Login_New.TabIndex = 1
         Me.btnClear_Login_New.Text = "Clear"
         Me.btnClear_Login_New.UseVisualStyleBackColor = True
         'btn_7_Login_New
-        Me.btn_7_Login_New.Location = New System.Drawing.Point(100, 96)
+        Me.btn_7_Login_New.Location = New System.Drawing.Point(72, 96)
         Me.btn_7_Login_New.Name = "btn_7_Login_New"
         Me.btn_7_Login_New.Size = New System.Drawing.Size(96, 96)
         Me.btn_7_Login_New.TabIndex = 2
         Me.btn_7_Login_New.Text = "7"
         Me.btn_7_Login_New.UseVisualStyleBackColor = True
         'btn_8_Login_New
-        Me.btn_8_Login_New.Location = New System.Drawing.Point(200, 96)
+        Me.btn_8_Login_New.Location = New System.Drawing.Point(172, 96)
         Me.btn_8_Login_New.Name = "btn_8_Login_New"
         Me.btn_8_Login_New.Size = New System.Drawing.Size(96, 96)
         Me.btn_8_Login_New.TabIndex = 3
         Me.btn_8_Login_New.Text = "8"
         Me.btn_8_Login_New.UseVisualStyleBackColor = True
         'btn_9_Login_New
-        Me.btn_9_Login_New.Location = New System.Drawing.Point(300, 96)
+        Me.btn_9_Login_New.Location = New System.Drawing.Point(272, 96)
         Me.btn_9_Login_New.Name = "btn_9_Login_New"
         Me.btn_9_Login_New.Size = New System.Drawing.Size(96, 96)
         Me.btn_9_Login_New.TabIndex = 4
         Me.btn_9_Login_New.Text = "9"
         Me.btn_9_Login_New.UseVisualStyleBackColor = True
         'btn_0_Login_New
-        Me.btn_0_Login_New.Location = New System.Drawing.Point(200, 396)
+        Me.btn_0_Login_New.Location = New System.Drawing.Point(172, 396)
         Me.btn_0_Login_New.Name = "btn_0_Login_New"
         Me.btn_0_Login_New.Size = New System.Drawing.Size(96, 96)
         Me.btn_0_Login_New.TabIndex = 5
         Me.btn_0_Login_New.Text = "0"
         Me.btn_0_Login_New.UseVisualStyleBackColor = True
         'btn_4_Login_New
-        Me.btn_4_Login_New.Location = New System.Drawing.Point(100, 196)
+        Me.btn_4_Login_New.Location = New System.Drawing.Point(72, 196)
         Me.btn_4_Login_New.Name = "btn_4_Login_New"
         Me.btn_4_Login_New.Size = New System.Drawing.Size(96, 96)
         Me.btn_4_Login_New.TabIndex = 6
         Me.btn_4_Login_New.Text = "4"
         Me.btn_4_Login_New.UseVisualStyleBackColor = True
         'btn_3_Login_New
-        Me.btn_3_Login_New.Location = New System.Drawing.Point(300, 296)
+        Me.btn_3_Login_New.Location = New System.Drawing.Point(272, 296)
         Me.btn_3_Login_New.Name = "btn_3_Login_New"
         Me.btn_3_Login_New.Size = New System.Drawing.Size(96, 96)
         Me.btn_3_Login_New.TabIndex = 7
         Me.btn_3_Login_New.Text = "3"
         Me.btn_3_Login_New.UseVisualStyleBackColor = True
         'btn_5_Login_New
-        Me.btn_5_Login_New.Location = New System.Drawing.Point(200, 196)
+        Me.btn_5_Login_New.Location = New System.Drawing.Point(172, 196)
         Me.btn_5_Login_New.Name = "btn_5_Login_New"
         Me.btn_5_Login_New.Size = New System.Drawing.Size(96, 96)
         Me.btn_5_Login_New.TabIndex = 8
         Me.btn_5_Login_New.Text = "5"
         Me.btn_5_Login_New.UseVisualStyleBackColor = True
         'btn_2_Login_New
-        Me.btn_2_Login_New.Location = New System.Drawing.Point(200, 296)
+        Me.btn_2_Login_New.Location = New System.Drawing.Point(172, 296)
         Me.btn_2_Login_New.Name = "btn_2_Login_New"
         Me.btn_2_Login_New.Size = New System.Drawing.Size(96, 96)
         Me.btn_2_Login_New.TabIndex = 9
         Me.btn_2_Login_New.Text = "2"
         Me.btn_2_Login_New.UseVisualStyleBackColor = True
         'btn_6_Login_New
-        Me.btn_6_Login_New.Location = New System.Drawing.Point(300, 196)
+        Me.btn_6_Login_New.Location = New System.Drawing.Point(272, 196)
         Me.btn_6_Login_New.Name = "btn_6_Login_New"
         Me.btn_6_Login_New.Size = New System.Drawing.Size(96, 96)
         Me.btn_6_Login_New.TabIndex = 10
         Me.btn_6_Login_New.Text = "6"
         Me.btn_6_Login_New.UseVisualStyleBackColor = True
         'btn_1_Login_New
-        Me.btn_1_Login_New.Location = New System.Drawing.Point(100, 296)
+        Me.btn_1_Login_New.Location = New System.Drawing.Point(72, 296)
         Me.btn_1_Login_New.Name = "btn_1_Login_New"
         Me.btn_1_Login_New.Size = New System.Drawing.Size(96, 96)
         Me.btn_1_Login_New.TabIndex = 11
         Me.btn_1_Login_New.Text = "1"
         Me.btn_1_Login_New.UseVisualStyleBackColor = True
         'lblNumberEntered_Login_New
-        Me.lblNumberEntered_Login_New.Location = New System.Drawing.Point(100, 20)
+        Me.lblNumberEntered_Login_New.Location = New System.Drawing.Point(72, 20)
         Me.lblNumberEntered_Login_New.Name = "lblNumberEntered_Login_New"
-        Me.lblNumberEntered_Login_New.Size = New System.Drawing.Size(290, 40)
+        Me.lblNumberEntered_Login_New.Size = New System.Drawing.Size(296, 40)
         Me.lblNumberEntered_Login_New.TabIndex = 12
         'lblWrongPass_Login_New
-        Me.lblWrongPass_Login_New.Location = New System.Drawing.Point(100, 64)
+        Me.lblWrongPass_Login_New.Location = New System.Drawing.Point(72, 64)
         Me.lblWrongPass_Login_New.Name = "lblWrongPass_Login_New"
-        Me.lblWrongPass_Login_New.Size = New System.Drawing.Size(290, 24)
+        Me.lblWrongPass_Login_New.Size = New System.Drawing.Size(296, 24)
         Me.lblWrongPass_Login_New.TabIndex = 13
         Me.lblWrongPass_Login_New.Text = "Wrong passcode!"
         Me.lblWrongPass_Login_New.Visible = False
         'btnLogin_Login_New
-        Me.btnLogin_Login_New.Location = New System.Drawing.Point(300, 396)
+        Me.btnLogin_Login_New.Location = New System.Drawing.Point(272, 396)
         Me.btnLogin_Login_New.Name = "btnLogin_Login_New"
         Me.btnLogin_Login_New.Size = New System.Drawing.Size(96, 96)
         Me.btnLogin_Login_New.TabIndex = 14
