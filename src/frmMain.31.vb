@@ -71,7 +71,7 @@ Partial Public Class frmMain
                 ' Rounds down to a multiple of five cents after taking off the item's discount
                 ' share. For example, 12.37 becomes 1237 cents, 1237 \ 5 = 247, and 247 / 20 =
                 ' 12.35. The result is stored as currency-formatted text.
-                orderitems.t_amtaIncGSTProperty = String.Format("{0:C}", CLng(CDbl(allItems(i).t_amtaIncGst_Property - oneDiscount) * 100) \ 5 / 20)
+                orderitems.t_amtaIncGSTProperty = String.Format("{0:C}", (CLng(CDbl(allItems(i).t_amtaIncGst_Property - oneDiscount) * 100) \ 5) / 20)
                 orderitems.t_orderItemIDProperty = allItems(i).P1_Property
                 temporderItems.Add(orderitems)
             Next
@@ -373,7 +373,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Moves the clicked item from the main list into the selected bill.
     ''' </summary>
-    Private Sub dgSplitMain_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub dgSplitMain_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dgSplitMain.CellMouseClick
         ' While barcodeFlag is 1, clicks do nothing; an error shows only if Enter was pressed.
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -488,7 +488,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Moves the clicked item from the selected bill back to the main list.
     ''' </summary>
-    Private Sub dgSplitSmall_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub dgSplitSmall_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dgSplitSmall.CellMouseClick
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 Call showBarcodeError()
