@@ -1259,6 +1259,7 @@ Partial Class frmMain
         Me.lblReservation1 = New System.Windows.Forms.Label()
         Me.btnFloorMapDGVisible = New System.Windows.Forms.Button()
         Me.dgReservations = New System.Windows.Forms.DataGridView()
+        Me.btnBackoffice = New System.Windows.Forms.Button()
         Me.lblPrinterLogsRight = New System.Windows.Forms.Label()
         Me.btnReservationDown = New System.Windows.Forms.Button()
         Me.btnReservationUp = New System.Windows.Forms.Button()
@@ -1424,6 +1425,7 @@ Partial Class frmMain
         Me.btnPreview = New System.Windows.Forms.Button()
         Me.btnCalculator = New System.Windows.Forms.Button()
         Me.btnHelp2 = New System.Windows.Forms.Button()
+        Me.btnPayTakeaway = New System.Windows.Forms.Button()
         Me.btnShowFloor = New System.Windows.Forms.Button()
         Me.btnBarcodeSearch = New System.Windows.Forms.Button()
         Me.btnPayTake = New System.Windows.Forms.Button()
@@ -1534,7 +1536,6 @@ Partial Class frmMain
         Me.Label68 = New System.Windows.Forms.Label()
         Me.lbl1 = New System.Windows.Forms.Label()
         Me.Panel9 = New System.Windows.Forms.Panel()
-        Me.btnPayTakeaway = New System.Windows.Forms.Button()
         Me.Panel12 = New System.Windows.Forms.Panel()
         Me.Label78 = New System.Windows.Forms.Label()
         Me.Label77 = New System.Windows.Forms.Label()
@@ -1634,7 +1635,6 @@ Partial Class frmMain
         Me.Panel20 = New System.Windows.Forms.Panel()
         Me.pnlTop = New System.Windows.Forms.Panel()
         Me.pnlBottom = New System.Windows.Forms.Panel()
-        Me.btnBackoffice = New System.Windows.Forms.Button()
         Me.btnInformation = New System.Windows.Forms.Button()
         Me.Label132 = New System.Windows.Forms.Label()
         Me.Label133 = New System.Windows.Forms.Label()
@@ -9917,6 +9917,7 @@ Partial Class frmMain
         Me.xPanel_Floor.Controls.Add(Me.lblReservation1)
         Me.xPanel_Floor.Controls.Add(Me.btnFloorMapDGVisible)
         Me.xPanel_Floor.Controls.Add(Me.dgReservations)
+        Me.xPanel_Floor.Controls.Add(Me.btnBackoffice)
         Me.xPanel_Floor.Controls.Add(Me.lblPrinterLogsRight)
         Me.xPanel_Floor.Controls.Add(Me.btnReservationDown)
         Me.xPanel_Floor.Controls.Add(Me.btnReservationUp)
@@ -10495,373 +10496,380 @@ Partial Class frmMain
         Me.dgReservations.Name = "dgReservations"
         Me.dgReservations.Size = New System.Drawing.Size(460, 300)
         Me.dgReservations.TabIndex = 36
+        'btnBackoffice
+        Me.btnBackoffice.Location = New System.Drawing.Point(620, 508)
+        Me.btnBackoffice.Name = "btnBackoffice"
+        Me.btnBackoffice.Size = New System.Drawing.Size(150, 44)
+        Me.btnBackoffice.TabIndex = 37
+        Me.btnBackoffice.Text = "Backoffice"
+        Me.btnBackoffice.UseVisualStyleBackColor = True
         'lblPrinterLogsRight
         Me.lblPrinterLogsRight.Location = New System.Drawing.Point(1090, 128)
         Me.lblPrinterLogsRight.Name = "lblPrinterLogsRight"
         Me.lblPrinterLogsRight.Size = New System.Drawing.Size(248, 500)
-        Me.lblPrinterLogsRight.TabIndex = 37
+        Me.lblPrinterLogsRight.TabIndex = 38
         'btnReservationDown
         Me.btnReservationDown.Location = New System.Drawing.Point(774, 460)
         Me.btnReservationDown.Name = "btnReservationDown"
         Me.btnReservationDown.Size = New System.Drawing.Size(150, 44)
-        Me.btnReservationDown.TabIndex = 38
+        Me.btnReservationDown.TabIndex = 39
         Me.btnReservationDown.Text = "Reservation Down"
         Me.btnReservationDown.UseVisualStyleBackColor = True
         'btnReservationUp
         Me.btnReservationUp.Location = New System.Drawing.Point(620, 460)
         Me.btnReservationUp.Name = "btnReservationUp"
         Me.btnReservationUp.Size = New System.Drawing.Size(150, 44)
-        Me.btnReservationUp.TabIndex = 39
+        Me.btnReservationUp.TabIndex = 40
         Me.btnReservationUp.Text = "Reservation Up"
         Me.btnReservationUp.UseVisualStyleBackColor = True
         'tbl151
         Me.tbl151.Location = New System.Drawing.Point(334, 244)
         Me.tbl151.Name = "tbl151"
         Me.tbl151.Size = New System.Drawing.Size(60, 42)
-        Me.tbl151.TabIndex = 40
+        Me.tbl151.TabIndex = 41
         Me.tbl151.Text = "151"
         Me.tbl151.UseVisualStyleBackColor = True
         'tbl152
         Me.tbl152.Location = New System.Drawing.Point(400, 244)
         Me.tbl152.Name = "tbl152"
         Me.tbl152.Size = New System.Drawing.Size(60, 42)
-        Me.tbl152.TabIndex = 41
+        Me.tbl152.TabIndex = 42
         Me.tbl152.Text = "152"
         Me.tbl152.UseVisualStyleBackColor = True
         'tbl160
         Me.tbl160.Location = New System.Drawing.Point(334, 292)
         Me.tbl160.Name = "tbl160"
         Me.tbl160.Size = New System.Drawing.Size(60, 42)
-        Me.tbl160.TabIndex = 42
+        Me.tbl160.TabIndex = 43
         Me.tbl160.Text = "160"
         Me.tbl160.UseVisualStyleBackColor = True
         'tbl159
         Me.tbl159.Location = New System.Drawing.Point(268, 292)
         Me.tbl159.Name = "tbl159"
         Me.tbl159.Size = New System.Drawing.Size(60, 42)
-        Me.tbl159.TabIndex = 43
+        Me.tbl159.TabIndex = 44
         Me.tbl159.Text = "159"
         Me.tbl159.UseVisualStyleBackColor = True
         'tbl158
         Me.tbl158.Location = New System.Drawing.Point(202, 292)
         Me.tbl158.Name = "tbl158"
         Me.tbl158.Size = New System.Drawing.Size(60, 42)
-        Me.tbl158.TabIndex = 44
+        Me.tbl158.TabIndex = 45
         Me.tbl158.Text = "158"
         Me.tbl158.UseVisualStyleBackColor = True
         'tbl157
         Me.tbl157.Location = New System.Drawing.Point(136, 292)
         Me.tbl157.Name = "tbl157"
         Me.tbl157.Size = New System.Drawing.Size(60, 42)
-        Me.tbl157.TabIndex = 45
+        Me.tbl157.TabIndex = 46
         Me.tbl157.Text = "157"
         Me.tbl157.UseVisualStyleBackColor = True
         'tbl156
         Me.tbl156.Location = New System.Drawing.Point(70, 292)
         Me.tbl156.Name = "tbl156"
         Me.tbl156.Size = New System.Drawing.Size(60, 42)
-        Me.tbl156.TabIndex = 46
+        Me.tbl156.TabIndex = 47
         Me.tbl156.Text = "156"
         Me.tbl156.UseVisualStyleBackColor = True
         'tbl155
         Me.tbl155.Location = New System.Drawing.Point(4, 292)
         Me.tbl155.Name = "tbl155"
         Me.tbl155.Size = New System.Drawing.Size(60, 42)
-        Me.tbl155.TabIndex = 47
+        Me.tbl155.TabIndex = 48
         Me.tbl155.Text = "155"
         Me.tbl155.UseVisualStyleBackColor = True
         'tbl154
         Me.tbl154.Location = New System.Drawing.Point(532, 244)
         Me.tbl154.Name = "tbl154"
         Me.tbl154.Size = New System.Drawing.Size(60, 42)
-        Me.tbl154.TabIndex = 48
+        Me.tbl154.TabIndex = 49
         Me.tbl154.Text = "154"
         Me.tbl154.UseVisualStyleBackColor = True
         'tbl153
         Me.tbl153.Location = New System.Drawing.Point(466, 244)
         Me.tbl153.Name = "tbl153"
         Me.tbl153.Size = New System.Drawing.Size(60, 42)
-        Me.tbl153.TabIndex = 49
+        Me.tbl153.TabIndex = 50
         Me.tbl153.Text = "153"
         Me.tbl153.UseVisualStyleBackColor = True
         'tbl170
         Me.tbl170.Location = New System.Drawing.Point(400, 340)
         Me.tbl170.Name = "tbl170"
         Me.tbl170.Size = New System.Drawing.Size(60, 42)
-        Me.tbl170.TabIndex = 50
+        Me.tbl170.TabIndex = 51
         Me.tbl170.Text = "170"
         Me.tbl170.UseVisualStyleBackColor = True
         'tbl169
         Me.tbl169.Location = New System.Drawing.Point(334, 340)
         Me.tbl169.Name = "tbl169"
         Me.tbl169.Size = New System.Drawing.Size(60, 42)
-        Me.tbl169.TabIndex = 51
+        Me.tbl169.TabIndex = 52
         Me.tbl169.Text = "169"
         Me.tbl169.UseVisualStyleBackColor = True
         'tbl168
         Me.tbl168.Location = New System.Drawing.Point(268, 340)
         Me.tbl168.Name = "tbl168"
         Me.tbl168.Size = New System.Drawing.Size(60, 42)
-        Me.tbl168.TabIndex = 52
+        Me.tbl168.TabIndex = 53
         Me.tbl168.Text = "168"
         Me.tbl168.UseVisualStyleBackColor = True
         'tbl167
         Me.tbl167.Location = New System.Drawing.Point(202, 340)
         Me.tbl167.Name = "tbl167"
         Me.tbl167.Size = New System.Drawing.Size(60, 42)
-        Me.tbl167.TabIndex = 53
+        Me.tbl167.TabIndex = 54
         Me.tbl167.Text = "167"
         Me.tbl167.UseVisualStyleBackColor = True
         'tbl166
         Me.tbl166.Location = New System.Drawing.Point(136, 340)
         Me.tbl166.Name = "tbl166"
         Me.tbl166.Size = New System.Drawing.Size(60, 42)
-        Me.tbl166.TabIndex = 54
+        Me.tbl166.TabIndex = 55
         Me.tbl166.Text = "166"
         Me.tbl166.UseVisualStyleBackColor = True
         'tbl165
         Me.tbl165.Location = New System.Drawing.Point(70, 340)
         Me.tbl165.Name = "tbl165"
         Me.tbl165.Size = New System.Drawing.Size(60, 42)
-        Me.tbl165.TabIndex = 55
+        Me.tbl165.TabIndex = 56
         Me.tbl165.Text = "165"
         Me.tbl165.UseVisualStyleBackColor = True
         'tbl164
         Me.tbl164.Location = New System.Drawing.Point(4, 340)
         Me.tbl164.Name = "tbl164"
         Me.tbl164.Size = New System.Drawing.Size(60, 42)
-        Me.tbl164.TabIndex = 56
+        Me.tbl164.TabIndex = 57
         Me.tbl164.Text = "164"
         Me.tbl164.UseVisualStyleBackColor = True
         'tbl163
         Me.tbl163.Location = New System.Drawing.Point(532, 292)
         Me.tbl163.Name = "tbl163"
         Me.tbl163.Size = New System.Drawing.Size(60, 42)
-        Me.tbl163.TabIndex = 57
+        Me.tbl163.TabIndex = 58
         Me.tbl163.Text = "163"
         Me.tbl163.UseVisualStyleBackColor = True
         'tbl162
         Me.tbl162.Location = New System.Drawing.Point(466, 292)
         Me.tbl162.Name = "tbl162"
         Me.tbl162.Size = New System.Drawing.Size(60, 42)
-        Me.tbl162.TabIndex = 58
+        Me.tbl162.TabIndex = 59
         Me.tbl162.Text = "162"
         Me.tbl162.UseVisualStyleBackColor = True
         'tbl161
         Me.tbl161.Location = New System.Drawing.Point(400, 292)
         Me.tbl161.Name = "tbl161"
         Me.tbl161.Size = New System.Drawing.Size(60, 42)
-        Me.tbl161.TabIndex = 59
+        Me.tbl161.TabIndex = 60
         Me.tbl161.Text = "161"
         Me.tbl161.UseVisualStyleBackColor = True
         'tbl180
         Me.tbl180.Location = New System.Drawing.Point(466, 388)
         Me.tbl180.Name = "tbl180"
         Me.tbl180.Size = New System.Drawing.Size(60, 42)
-        Me.tbl180.TabIndex = 60
+        Me.tbl180.TabIndex = 61
         Me.tbl180.Text = "180"
         Me.tbl180.UseVisualStyleBackColor = True
         'tbl179
         Me.tbl179.Location = New System.Drawing.Point(400, 388)
         Me.tbl179.Name = "tbl179"
         Me.tbl179.Size = New System.Drawing.Size(60, 42)
-        Me.tbl179.TabIndex = 61
+        Me.tbl179.TabIndex = 62
         Me.tbl179.Text = "179"
         Me.tbl179.UseVisualStyleBackColor = True
         'tbl178
         Me.tbl178.Location = New System.Drawing.Point(334, 388)
         Me.tbl178.Name = "tbl178"
         Me.tbl178.Size = New System.Drawing.Size(60, 42)
-        Me.tbl178.TabIndex = 62
+        Me.tbl178.TabIndex = 63
         Me.tbl178.Text = "178"
         Me.tbl178.UseVisualStyleBackColor = True
         'tbl177
         Me.tbl177.Location = New System.Drawing.Point(268, 388)
         Me.tbl177.Name = "tbl177"
         Me.tbl177.Size = New System.Drawing.Size(60, 42)
-        Me.tbl177.TabIndex = 63
+        Me.tbl177.TabIndex = 64
         Me.tbl177.Text = "177"
         Me.tbl177.UseVisualStyleBackColor = True
         'tbl176
         Me.tbl176.Location = New System.Drawing.Point(202, 388)
         Me.tbl176.Name = "tbl176"
         Me.tbl176.Size = New System.Drawing.Size(60, 42)
-        Me.tbl176.TabIndex = 64
+        Me.tbl176.TabIndex = 65
         Me.tbl176.Text = "176"
         Me.tbl176.UseVisualStyleBackColor = True
         'tbl175
         Me.tbl175.Location = New System.Drawing.Point(136, 388)
         Me.tbl175.Name = "tbl175"
         Me.tbl175.Size = New System.Drawing.Size(60, 42)
-        Me.tbl175.TabIndex = 65
+        Me.tbl175.TabIndex = 66
         Me.tbl175.Text = "175"
         Me.tbl175.UseVisualStyleBackColor = True
         'tbl174
         Me.tbl174.Location = New System.Drawing.Point(70, 388)
         Me.tbl174.Name = "tbl174"
         Me.tbl174.Size = New System.Drawing.Size(60, 42)
-        Me.tbl174.TabIndex = 66
+        Me.tbl174.TabIndex = 67
         Me.tbl174.Text = "174"
         Me.tbl174.UseVisualStyleBackColor = True
         'tbl173
         Me.tbl173.Location = New System.Drawing.Point(4, 388)
         Me.tbl173.Name = "tbl173"
         Me.tbl173.Size = New System.Drawing.Size(60, 42)
-        Me.tbl173.TabIndex = 67
+        Me.tbl173.TabIndex = 68
         Me.tbl173.Text = "173"
         Me.tbl173.UseVisualStyleBackColor = True
         'tbl172
         Me.tbl172.Location = New System.Drawing.Point(532, 340)
         Me.tbl172.Name = "tbl172"
         Me.tbl172.Size = New System.Drawing.Size(60, 42)
-        Me.tbl172.TabIndex = 68
+        Me.tbl172.TabIndex = 69
         Me.tbl172.Text = "172"
         Me.tbl172.UseVisualStyleBackColor = True
         'tbl171
         Me.tbl171.Location = New System.Drawing.Point(466, 340)
         Me.tbl171.Name = "tbl171"
         Me.tbl171.Size = New System.Drawing.Size(60, 42)
-        Me.tbl171.TabIndex = 69
+        Me.tbl171.TabIndex = 70
         Me.tbl171.Text = "171"
         Me.tbl171.UseVisualStyleBackColor = True
         'tbl190
         Me.tbl190.Location = New System.Drawing.Point(532, 436)
         Me.tbl190.Name = "tbl190"
         Me.tbl190.Size = New System.Drawing.Size(60, 42)
-        Me.tbl190.TabIndex = 70
+        Me.tbl190.TabIndex = 71
         Me.tbl190.Text = "190"
         Me.tbl190.UseVisualStyleBackColor = True
         'tbl189
         Me.tbl189.Location = New System.Drawing.Point(466, 436)
         Me.tbl189.Name = "tbl189"
         Me.tbl189.Size = New System.Drawing.Size(60, 42)
-        Me.tbl189.TabIndex = 71
+        Me.tbl189.TabIndex = 72
         Me.tbl189.Text = "189"
         Me.tbl189.UseVisualStyleBackColor = True
         'tbl188
         Me.tbl188.Location = New System.Drawing.Point(400, 436)
         Me.tbl188.Name = "tbl188"
         Me.tbl188.Size = New System.Drawing.Size(60, 42)
-        Me.tbl188.TabIndex = 72
+        Me.tbl188.TabIndex = 73
         Me.tbl188.Text = "188"
         Me.tbl188.UseVisualStyleBackColor = True
         'tbl187
         Me.tbl187.Location = New System.Drawing.Point(334, 436)
         Me.tbl187.Name = "tbl187"
         Me.tbl187.Size = New System.Drawing.Size(60, 42)
-        Me.tbl187.TabIndex = 73
+        Me.tbl187.TabIndex = 74
         Me.tbl187.Text = "187"
         Me.tbl187.UseVisualStyleBackColor = True
         'tbl186
         Me.tbl186.Location = New System.Drawing.Point(268, 436)
         Me.tbl186.Name = "tbl186"
         Me.tbl186.Size = New System.Drawing.Size(60, 42)
-        Me.tbl186.TabIndex = 74
+        Me.tbl186.TabIndex = 75
         Me.tbl186.Text = "186"
         Me.tbl186.UseVisualStyleBackColor = True
         'tbl185
         Me.tbl185.Location = New System.Drawing.Point(202, 436)
         Me.tbl185.Name = "tbl185"
         Me.tbl185.Size = New System.Drawing.Size(60, 42)
-        Me.tbl185.TabIndex = 75
+        Me.tbl185.TabIndex = 76
         Me.tbl185.Text = "185"
         Me.tbl185.UseVisualStyleBackColor = True
         'tbl184
         Me.tbl184.Location = New System.Drawing.Point(136, 436)
         Me.tbl184.Name = "tbl184"
         Me.tbl184.Size = New System.Drawing.Size(60, 42)
-        Me.tbl184.TabIndex = 76
+        Me.tbl184.TabIndex = 77
         Me.tbl184.Text = "184"
         Me.tbl184.UseVisualStyleBackColor = True
         'tbl183
         Me.tbl183.Location = New System.Drawing.Point(70, 436)
         Me.tbl183.Name = "tbl183"
         Me.tbl183.Size = New System.Drawing.Size(60, 42)
-        Me.tbl183.TabIndex = 77
+        Me.tbl183.TabIndex = 78
         Me.tbl183.Text = "183"
         Me.tbl183.UseVisualStyleBackColor = True
         'tbl182
         Me.tbl182.Location = New System.Drawing.Point(4, 436)
         Me.tbl182.Name = "tbl182"
         Me.tbl182.Size = New System.Drawing.Size(60, 42)
-        Me.tbl182.TabIndex = 78
+        Me.tbl182.TabIndex = 79
         Me.tbl182.Text = "182"
         Me.tbl182.UseVisualStyleBackColor = True
         'tbl181
         Me.tbl181.Location = New System.Drawing.Point(532, 388)
         Me.tbl181.Name = "tbl181"
         Me.tbl181.Size = New System.Drawing.Size(60, 42)
-        Me.tbl181.TabIndex = 79
+        Me.tbl181.TabIndex = 80
         Me.tbl181.Text = "181"
         Me.tbl181.UseVisualStyleBackColor = True
         'tbl200
         Me.tbl200.Location = New System.Drawing.Point(4, 532)
         Me.tbl200.Name = "tbl200"
         Me.tbl200.Size = New System.Drawing.Size(60, 42)
-        Me.tbl200.TabIndex = 80
+        Me.tbl200.TabIndex = 81
         Me.tbl200.Text = "200"
         Me.tbl200.UseVisualStyleBackColor = True
         'tbl199
         Me.tbl199.Location = New System.Drawing.Point(532, 484)
         Me.tbl199.Name = "tbl199"
         Me.tbl199.Size = New System.Drawing.Size(60, 42)
-        Me.tbl199.TabIndex = 81
+        Me.tbl199.TabIndex = 82
         Me.tbl199.Text = "199"
         Me.tbl199.UseVisualStyleBackColor = True
         'tbl198
         Me.tbl198.Location = New System.Drawing.Point(466, 484)
         Me.tbl198.Name = "tbl198"
         Me.tbl198.Size = New System.Drawing.Size(60, 42)
-        Me.tbl198.TabIndex = 82
+        Me.tbl198.TabIndex = 83
         Me.tbl198.Text = "198"
         Me.tbl198.UseVisualStyleBackColor = True
         'tbl197
         Me.tbl197.Location = New System.Drawing.Point(400, 484)
         Me.tbl197.Name = "tbl197"
         Me.tbl197.Size = New System.Drawing.Size(60, 42)
-        Me.tbl197.TabIndex = 83
+        Me.tbl197.TabIndex = 84
         Me.tbl197.Text = "197"
         Me.tbl197.UseVisualStyleBackColor = True
         'tbl196
         Me.tbl196.Location = New System.Drawing.Point(334, 484)
         Me.tbl196.Name = "tbl196"
         Me.tbl196.Size = New System.Drawing.Size(60, 42)
-        Me.tbl196.TabIndex = 84
+        Me.tbl196.TabIndex = 85
         Me.tbl196.Text = "196"
         Me.tbl196.UseVisualStyleBackColor = True
         'tbl195
         Me.tbl195.Location = New System.Drawing.Point(268, 484)
         Me.tbl195.Name = "tbl195"
         Me.tbl195.Size = New System.Drawing.Size(60, 42)
-        Me.tbl195.TabIndex = 85
+        Me.tbl195.TabIndex = 86
         Me.tbl195.Text = "195"
         Me.tbl195.UseVisualStyleBackColor = True
         'tbl194
         Me.tbl194.Location = New System.Drawing.Point(202, 484)
         Me.tbl194.Name = "tbl194"
         Me.tbl194.Size = New System.Drawing.Size(60, 42)
-        Me.tbl194.TabIndex = 86
+        Me.tbl194.TabIndex = 87
         Me.tbl194.Text = "194"
         Me.tbl194.UseVisualStyleBackColor = True
         'tbl193
         Me.tbl193.Location = New System.Drawing.Point(136, 484)
         Me.tbl193.Name = "tbl193"
         Me.tbl193.Size = New System.Drawing.Size(60, 42)
-        Me.tbl193.TabIndex = 87
+        Me.tbl193.TabIndex = 88
         Me.tbl193.Text = "193"
         Me.tbl193.UseVisualStyleBackColor = True
         'tbl192
         Me.tbl192.Location = New System.Drawing.Point(70, 484)
         Me.tbl192.Name = "tbl192"
         Me.tbl192.Size = New System.Drawing.Size(60, 42)
-        Me.tbl192.TabIndex = 88
+        Me.tbl192.TabIndex = 89
         Me.tbl192.Text = "192"
         Me.tbl192.UseVisualStyleBackColor = True
         'tbl191
         Me.tbl191.Location = New System.Drawing.Point(4, 484)
         Me.tbl191.Name = "tbl191"
         Me.tbl191.Size = New System.Drawing.Size(60, 42)
-        Me.tbl191.TabIndex = 89
+        Me.tbl191.TabIndex = 90
         Me.tbl191.Text = "191"
         Me.tbl191.UseVisualStyleBackColor = True
         'xPanel_PrinterStatus
@@ -10892,7 +10900,7 @@ Partial Class frmMain
         Me.xPanel_PrinterStatus.Location = New System.Drawing.Point(620, 640)
         Me.xPanel_PrinterStatus.Name = "xPanel_PrinterStatus"
         Me.xPanel_PrinterStatus.Size = New System.Drawing.Size(720, 48)
-        Me.xPanel_PrinterStatus.TabIndex = 90
+        Me.xPanel_PrinterStatus.TabIndex = 91
         'printerStatus1
         Me.printerStatus1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.printerStatus1.Location = New System.Drawing.Point(0, 4)
@@ -11052,7 +11060,7 @@ Partial Class frmMain
         Me.Panel3.Location = New System.Drawing.Point(620, 4)
         Me.Panel3.Name = "Panel3"
         Me.Panel3.Size = New System.Drawing.Size(640, 118)
-        Me.Panel3.TabIndex = 91
+        Me.Panel3.TabIndex = 92
         'btn5
         Me.btn5.Location = New System.Drawing.Point(506, 8)
         Me.btn5.Name = "btn5"
@@ -11130,357 +11138,357 @@ Partial Class frmMain
         Me.tbl1.Location = New System.Drawing.Point(4, 4)
         Me.tbl1.Name = "tbl1"
         Me.tbl1.Size = New System.Drawing.Size(60, 42)
-        Me.tbl1.TabIndex = 92
+        Me.tbl1.TabIndex = 93
         Me.tbl1.Text = "1"
         Me.tbl1.UseVisualStyleBackColor = True
         'tbl2
         Me.tbl2.Location = New System.Drawing.Point(70, 4)
         Me.tbl2.Name = "tbl2"
         Me.tbl2.Size = New System.Drawing.Size(60, 42)
-        Me.tbl2.TabIndex = 93
+        Me.tbl2.TabIndex = 94
         Me.tbl2.Text = "2"
         Me.tbl2.UseVisualStyleBackColor = True
         'tbl3
         Me.tbl3.Location = New System.Drawing.Point(136, 4)
         Me.tbl3.Name = "tbl3"
         Me.tbl3.Size = New System.Drawing.Size(60, 42)
-        Me.tbl3.TabIndex = 94
+        Me.tbl3.TabIndex = 95
         Me.tbl3.Text = "3"
         Me.tbl3.UseVisualStyleBackColor = True
         'tbl4
         Me.tbl4.Location = New System.Drawing.Point(202, 4)
         Me.tbl4.Name = "tbl4"
         Me.tbl4.Size = New System.Drawing.Size(60, 42)
-        Me.tbl4.TabIndex = 95
+        Me.tbl4.TabIndex = 96
         Me.tbl4.Text = "4"
         Me.tbl4.UseVisualStyleBackColor = True
         'tbl5
         Me.tbl5.Location = New System.Drawing.Point(268, 4)
         Me.tbl5.Name = "tbl5"
         Me.tbl5.Size = New System.Drawing.Size(60, 42)
-        Me.tbl5.TabIndex = 96
+        Me.tbl5.TabIndex = 97
         Me.tbl5.Text = "5"
         Me.tbl5.UseVisualStyleBackColor = True
         'tbl6
         Me.tbl6.Location = New System.Drawing.Point(334, 4)
         Me.tbl6.Name = "tbl6"
         Me.tbl6.Size = New System.Drawing.Size(60, 42)
-        Me.tbl6.TabIndex = 97
+        Me.tbl6.TabIndex = 98
         Me.tbl6.Text = "6"
         Me.tbl6.UseVisualStyleBackColor = True
         'tbl7
         Me.tbl7.Location = New System.Drawing.Point(400, 4)
         Me.tbl7.Name = "tbl7"
         Me.tbl7.Size = New System.Drawing.Size(60, 42)
-        Me.tbl7.TabIndex = 98
+        Me.tbl7.TabIndex = 99
         Me.tbl7.Text = "7"
         Me.tbl7.UseVisualStyleBackColor = True
         'tbl8
         Me.tbl8.Location = New System.Drawing.Point(466, 4)
         Me.tbl8.Name = "tbl8"
         Me.tbl8.Size = New System.Drawing.Size(60, 42)
-        Me.tbl8.TabIndex = 99
+        Me.tbl8.TabIndex = 100
         Me.tbl8.Text = "8"
         Me.tbl8.UseVisualStyleBackColor = True
         'tbl9
         Me.tbl9.Location = New System.Drawing.Point(532, 4)
         Me.tbl9.Name = "tbl9"
         Me.tbl9.Size = New System.Drawing.Size(60, 42)
-        Me.tbl9.TabIndex = 100
+        Me.tbl9.TabIndex = 101
         Me.tbl9.Text = "9"
         Me.tbl9.UseVisualStyleBackColor = True
         'tbl10
         Me.tbl10.Location = New System.Drawing.Point(4, 52)
         Me.tbl10.Name = "tbl10"
         Me.tbl10.Size = New System.Drawing.Size(60, 42)
-        Me.tbl10.TabIndex = 101
+        Me.tbl10.TabIndex = 102
         Me.tbl10.Text = "10"
         Me.tbl10.UseVisualStyleBackColor = True
         'tbl11
         Me.tbl11.Location = New System.Drawing.Point(70, 52)
         Me.tbl11.Name = "tbl11"
         Me.tbl11.Size = New System.Drawing.Size(60, 42)
-        Me.tbl11.TabIndex = 102
+        Me.tbl11.TabIndex = 103
         Me.tbl11.Text = "11"
         Me.tbl11.UseVisualStyleBackColor = True
         'tbl12
         Me.tbl12.Location = New System.Drawing.Point(136, 52)
         Me.tbl12.Name = "tbl12"
         Me.tbl12.Size = New System.Drawing.Size(60, 42)
-        Me.tbl12.TabIndex = 103
+        Me.tbl12.TabIndex = 104
         Me.tbl12.Text = "12"
         Me.tbl12.UseVisualStyleBackColor = True
         'tbl13
         Me.tbl13.Location = New System.Drawing.Point(202, 52)
         Me.tbl13.Name = "tbl13"
         Me.tbl13.Size = New System.Drawing.Size(60, 42)
-        Me.tbl13.TabIndex = 104
+        Me.tbl13.TabIndex = 105
         Me.tbl13.Text = "13"
         Me.tbl13.UseVisualStyleBackColor = True
         'tbl14
         Me.tbl14.Location = New System.Drawing.Point(268, 52)
         Me.tbl14.Name = "tbl14"
         Me.tbl14.Size = New System.Drawing.Size(60, 42)
-        Me.tbl14.TabIndex = 105
+        Me.tbl14.TabIndex = 106
         Me.tbl14.Text = "14"
         Me.tbl14.UseVisualStyleBackColor = True
         'tbl15
         Me.tbl15.Location = New System.Drawing.Point(334, 52)
         Me.tbl15.Name = "tbl15"
         Me.tbl15.Size = New System.Drawing.Size(60, 42)
-        Me.tbl15.TabIndex = 106
+        Me.tbl15.TabIndex = 107
         Me.tbl15.Text = "15"
         Me.tbl15.UseVisualStyleBackColor = True
         'tbl16
         Me.tbl16.Location = New System.Drawing.Point(400, 52)
         Me.tbl16.Name = "tbl16"
         Me.tbl16.Size = New System.Drawing.Size(60, 42)
-        Me.tbl16.TabIndex = 107
+        Me.tbl16.TabIndex = 108
         Me.tbl16.Text = "16"
         Me.tbl16.UseVisualStyleBackColor = True
         'tbl17
         Me.tbl17.Location = New System.Drawing.Point(466, 52)
         Me.tbl17.Name = "tbl17"
         Me.tbl17.Size = New System.Drawing.Size(60, 42)
-        Me.tbl17.TabIndex = 108
+        Me.tbl17.TabIndex = 109
         Me.tbl17.Text = "17"
         Me.tbl17.UseVisualStyleBackColor = True
         'tbl18
         Me.tbl18.Location = New System.Drawing.Point(532, 52)
         Me.tbl18.Name = "tbl18"
         Me.tbl18.Size = New System.Drawing.Size(60, 42)
-        Me.tbl18.TabIndex = 109
+        Me.tbl18.TabIndex = 110
         Me.tbl18.Text = "18"
         Me.tbl18.UseVisualStyleBackColor = True
         'tbl19
         Me.tbl19.Location = New System.Drawing.Point(4, 100)
         Me.tbl19.Name = "tbl19"
         Me.tbl19.Size = New System.Drawing.Size(60, 42)
-        Me.tbl19.TabIndex = 110
+        Me.tbl19.TabIndex = 111
         Me.tbl19.Text = "19"
         Me.tbl19.UseVisualStyleBackColor = True
         'tbl20
         Me.tbl20.Location = New System.Drawing.Point(70, 100)
         Me.tbl20.Name = "tbl20"
         Me.tbl20.Size = New System.Drawing.Size(60, 42)
-        Me.tbl20.TabIndex = 111
+        Me.tbl20.TabIndex = 112
         Me.tbl20.Text = "20"
         Me.tbl20.UseVisualStyleBackColor = True
         'tbl21
         Me.tbl21.Location = New System.Drawing.Point(136, 100)
         Me.tbl21.Name = "tbl21"
         Me.tbl21.Size = New System.Drawing.Size(60, 42)
-        Me.tbl21.TabIndex = 112
+        Me.tbl21.TabIndex = 113
         Me.tbl21.Text = "21"
         Me.tbl21.UseVisualStyleBackColor = True
         'tbl22
         Me.tbl22.Location = New System.Drawing.Point(202, 100)
         Me.tbl22.Name = "tbl22"
         Me.tbl22.Size = New System.Drawing.Size(60, 42)
-        Me.tbl22.TabIndex = 113
+        Me.tbl22.TabIndex = 114
         Me.tbl22.Text = "22"
         Me.tbl22.UseVisualStyleBackColor = True
         'tbl23
         Me.tbl23.Location = New System.Drawing.Point(268, 100)
         Me.tbl23.Name = "tbl23"
         Me.tbl23.Size = New System.Drawing.Size(60, 42)
-        Me.tbl23.TabIndex = 114
+        Me.tbl23.TabIndex = 115
         Me.tbl23.Text = "23"
         Me.tbl23.UseVisualStyleBackColor = True
         'tbl24
         Me.tbl24.Location = New System.Drawing.Point(334, 100)
         Me.tbl24.Name = "tbl24"
         Me.tbl24.Size = New System.Drawing.Size(60, 42)
-        Me.tbl24.TabIndex = 115
+        Me.tbl24.TabIndex = 116
         Me.tbl24.Text = "24"
         Me.tbl24.UseVisualStyleBackColor = True
         'tbl25
         Me.tbl25.Location = New System.Drawing.Point(400, 100)
         Me.tbl25.Name = "tbl25"
         Me.tbl25.Size = New System.Drawing.Size(60, 42)
-        Me.tbl25.TabIndex = 116
+        Me.tbl25.TabIndex = 117
         Me.tbl25.Text = "25"
         Me.tbl25.UseVisualStyleBackColor = True
         'tbl26
         Me.tbl26.Location = New System.Drawing.Point(466, 100)
         Me.tbl26.Name = "tbl26"
         Me.tbl26.Size = New System.Drawing.Size(60, 42)
-        Me.tbl26.TabIndex = 117
+        Me.tbl26.TabIndex = 118
         Me.tbl26.Text = "26"
         Me.tbl26.UseVisualStyleBackColor = True
         'tbl27
         Me.tbl27.Location = New System.Drawing.Point(532, 100)
         Me.tbl27.Name = "tbl27"
         Me.tbl27.Size = New System.Drawing.Size(60, 42)
-        Me.tbl27.TabIndex = 118
+        Me.tbl27.TabIndex = 119
         Me.tbl27.Text = "27"
         Me.tbl27.UseVisualStyleBackColor = True
         'tbl28
         Me.tbl28.Location = New System.Drawing.Point(4, 148)
         Me.tbl28.Name = "tbl28"
         Me.tbl28.Size = New System.Drawing.Size(60, 42)
-        Me.tbl28.TabIndex = 119
+        Me.tbl28.TabIndex = 120
         Me.tbl28.Text = "28"
         Me.tbl28.UseVisualStyleBackColor = True
         'tbl29
         Me.tbl29.Location = New System.Drawing.Point(70, 148)
         Me.tbl29.Name = "tbl29"
         Me.tbl29.Size = New System.Drawing.Size(60, 42)
-        Me.tbl29.TabIndex = 120
+        Me.tbl29.TabIndex = 121
         Me.tbl29.Text = "29"
         Me.tbl29.UseVisualStyleBackColor = True
         'tbl30
         Me.tbl30.Location = New System.Drawing.Point(136, 148)
         Me.tbl30.Name = "tbl30"
         Me.tbl30.Size = New System.Drawing.Size(60, 42)
-        Me.tbl30.TabIndex = 121
+        Me.tbl30.TabIndex = 122
         Me.tbl30.Text = "30"
         Me.tbl30.UseVisualStyleBackColor = True
         'tbl31
         Me.tbl31.Location = New System.Drawing.Point(202, 148)
         Me.tbl31.Name = "tbl31"
         Me.tbl31.Size = New System.Drawing.Size(60, 42)
-        Me.tbl31.TabIndex = 122
+        Me.tbl31.TabIndex = 123
         Me.tbl31.Text = "31"
         Me.tbl31.UseVisualStyleBackColor = True
         'tbl32
         Me.tbl32.Location = New System.Drawing.Point(268, 148)
         Me.tbl32.Name = "tbl32"
         Me.tbl32.Size = New System.Drawing.Size(60, 42)
-        Me.tbl32.TabIndex = 123
+        Me.tbl32.TabIndex = 124
         Me.tbl32.Text = "32"
         Me.tbl32.UseVisualStyleBackColor = True
         'tbl33
         Me.tbl33.Location = New System.Drawing.Point(334, 148)
         Me.tbl33.Name = "tbl33"
         Me.tbl33.Size = New System.Drawing.Size(60, 42)
-        Me.tbl33.TabIndex = 124
+        Me.tbl33.TabIndex = 125
         Me.tbl33.Text = "33"
         Me.tbl33.UseVisualStyleBackColor = True
         'tbl34
         Me.tbl34.Location = New System.Drawing.Point(400, 148)
         Me.tbl34.Name = "tbl34"
         Me.tbl34.Size = New System.Drawing.Size(60, 42)
-        Me.tbl34.TabIndex = 125
+        Me.tbl34.TabIndex = 126
         Me.tbl34.Text = "34"
         Me.tbl34.UseVisualStyleBackColor = True
         'tbl35
         Me.tbl35.Location = New System.Drawing.Point(466, 148)
         Me.tbl35.Name = "tbl35"
         Me.tbl35.Size = New System.Drawing.Size(60, 42)
-        Me.tbl35.TabIndex = 126
+        Me.tbl35.TabIndex = 127
         Me.tbl35.Text = "35"
         Me.tbl35.UseVisualStyleBackColor = True
         'tbl36
         Me.tbl36.Location = New System.Drawing.Point(532, 148)
         Me.tbl36.Name = "tbl36"
         Me.tbl36.Size = New System.Drawing.Size(60, 42)
-        Me.tbl36.TabIndex = 127
+        Me.tbl36.TabIndex = 128
         Me.tbl36.Text = "36"
         Me.tbl36.UseVisualStyleBackColor = True
         'tbl37
         Me.tbl37.Location = New System.Drawing.Point(4, 196)
         Me.tbl37.Name = "tbl37"
         Me.tbl37.Size = New System.Drawing.Size(60, 42)
-        Me.tbl37.TabIndex = 128
+        Me.tbl37.TabIndex = 129
         Me.tbl37.Text = "37"
         Me.tbl37.UseVisualStyleBackColor = True
         'tbl38
         Me.tbl38.Location = New System.Drawing.Point(70, 196)
         Me.tbl38.Name = "tbl38"
         Me.tbl38.Size = New System.Drawing.Size(60, 42)
-        Me.tbl38.TabIndex = 129
+        Me.tbl38.TabIndex = 130
         Me.tbl38.Text = "38"
         Me.tbl38.UseVisualStyleBackColor = True
         'tbl39
         Me.tbl39.Location = New System.Drawing.Point(136, 196)
         Me.tbl39.Name = "tbl39"
         Me.tbl39.Size = New System.Drawing.Size(60, 42)
-        Me.tbl39.TabIndex = 130
+        Me.tbl39.TabIndex = 131
         Me.tbl39.Text = "39"
         Me.tbl39.UseVisualStyleBackColor = True
         'tbl40
         Me.tbl40.Location = New System.Drawing.Point(202, 196)
         Me.tbl40.Name = "tbl40"
         Me.tbl40.Size = New System.Drawing.Size(60, 42)
-        Me.tbl40.TabIndex = 131
+        Me.tbl40.TabIndex = 132
         Me.tbl40.Text = "40"
         Me.tbl40.UseVisualStyleBackColor = True
         'tbl41
         Me.tbl41.Location = New System.Drawing.Point(268, 196)
         Me.tbl41.Name = "tbl41"
         Me.tbl41.Size = New System.Drawing.Size(60, 42)
-        Me.tbl41.TabIndex = 132
+        Me.tbl41.TabIndex = 133
         Me.tbl41.Text = "41"
         Me.tbl41.UseVisualStyleBackColor = True
         'tbl42
         Me.tbl42.Location = New System.Drawing.Point(334, 196)
         Me.tbl42.Name = "tbl42"
         Me.tbl42.Size = New System.Drawing.Size(60, 42)
-        Me.tbl42.TabIndex = 133
+        Me.tbl42.TabIndex = 134
         Me.tbl42.Text = "42"
         Me.tbl42.UseVisualStyleBackColor = True
         'tbl43
         Me.tbl43.Location = New System.Drawing.Point(400, 196)
         Me.tbl43.Name = "tbl43"
         Me.tbl43.Size = New System.Drawing.Size(60, 42)
-        Me.tbl43.TabIndex = 134
+        Me.tbl43.TabIndex = 135
         Me.tbl43.Text = "43"
         Me.tbl43.UseVisualStyleBackColor = True
         'tbl44
         Me.tbl44.Location = New System.Drawing.Point(466, 196)
         Me.tbl44.Name = "tbl44"
         Me.tbl44.Size = New System.Drawing.Size(60, 42)
-        Me.tbl44.TabIndex = 135
+        Me.tbl44.TabIndex = 136
         Me.tbl44.Text = "44"
         Me.tbl44.UseVisualStyleBackColor = True
         'tbl45
         Me.tbl45.Location = New System.Drawing.Point(532, 196)
         Me.tbl45.Name = "tbl45"
         Me.tbl45.Size = New System.Drawing.Size(60, 42)
-        Me.tbl45.TabIndex = 136
+        Me.tbl45.TabIndex = 137
         Me.tbl45.Text = "45"
         Me.tbl45.UseVisualStyleBackColor = True
         'tbl46
         Me.tbl46.Location = New System.Drawing.Point(4, 244)
         Me.tbl46.Name = "tbl46"
         Me.tbl46.Size = New System.Drawing.Size(60, 42)
-        Me.tbl46.TabIndex = 137
+        Me.tbl46.TabIndex = 138
         Me.tbl46.Text = "46"
         Me.tbl46.UseVisualStyleBackColor = True
         'tbl47
         Me.tbl47.Location = New System.Drawing.Point(70, 244)
         Me.tbl47.Name = "tbl47"
         Me.tbl47.Size = New System.Drawing.Size(60, 42)
-        Me.tbl47.TabIndex = 138
+        Me.tbl47.TabIndex = 139
         Me.tbl47.Text = "47"
         Me.tbl47.UseVisualStyleBackColor = True
         'tbl48
         Me.tbl48.Location = New System.Drawing.Point(136, 244)
         Me.tbl48.Name = "tbl48"
         Me.tbl48.Size = New System.Drawing.Size(60, 42)
-        Me.tbl48.TabIndex = 139
+        Me.tbl48.TabIndex = 140
         Me.tbl48.Text = "48"
         Me.tbl48.UseVisualStyleBackColor = True
         'tbl49
         Me.tbl49.Location = New System.Drawing.Point(202, 244)
         Me.tbl49.Name = "tbl49"
         Me.tbl49.Size = New System.Drawing.Size(60, 42)
-        Me.tbl49.TabIndex = 140
+        Me.tbl49.TabIndex = 141
         Me.tbl49.Text = "49"
         Me.tbl49.UseVisualStyleBackColor = True
         'tbl50
         Me.tbl50.Location = New System.Drawing.Point(268, 244)
         Me.tbl50.Name = "tbl50"
         Me.tbl50.Size = New System.Drawing.Size(60, 42)
-        Me.tbl50.TabIndex = 141
+        Me.tbl50.TabIndex = 142
         Me.tbl50.Text = "50"
         Me.tbl50.UseVisualStyleBackColor = True
         'tbl101
         Me.tbl101.Location = New System.Drawing.Point(612, 602)
         Me.tbl101.Name = "tbl101"
         Me.tbl101.Size = New System.Drawing.Size(60, 42)
-        Me.tbl101.TabIndex = 142
+        Me.tbl101.TabIndex = 143
         Me.tbl101.Text = "101"
         Me.tbl101.Visible = False
         Me.tbl101.UseVisualStyleBackColor = True
@@ -11488,7 +11496,7 @@ Partial Class frmMain
         Me.tbl102.Location = New System.Drawing.Point(612, 602)
         Me.tbl102.Name = "tbl102"
         Me.tbl102.Size = New System.Drawing.Size(60, 42)
-        Me.tbl102.TabIndex = 143
+        Me.tbl102.TabIndex = 144
         Me.tbl102.Text = "102"
         Me.tbl102.Visible = False
         Me.tbl102.UseVisualStyleBackColor = True
@@ -11496,7 +11504,7 @@ Partial Class frmMain
         Me.tbl103.Location = New System.Drawing.Point(612, 602)
         Me.tbl103.Name = "tbl103"
         Me.tbl103.Size = New System.Drawing.Size(60, 42)
-        Me.tbl103.TabIndex = 144
+        Me.tbl103.TabIndex = 145
         Me.tbl103.Text = "103"
         Me.tbl103.Visible = False
         Me.tbl103.UseVisualStyleBackColor = True
@@ -11504,7 +11512,7 @@ Partial Class frmMain
         Me.tbl104.Location = New System.Drawing.Point(612, 602)
         Me.tbl104.Name = "tbl104"
         Me.tbl104.Size = New System.Drawing.Size(60, 42)
-        Me.tbl104.TabIndex = 145
+        Me.tbl104.TabIndex = 146
         Me.tbl104.Text = "104"
         Me.tbl104.Visible = False
         Me.tbl104.UseVisualStyleBackColor = True
@@ -11512,7 +11520,7 @@ Partial Class frmMain
         Me.tbl112.Location = New System.Drawing.Point(612, 602)
         Me.tbl112.Name = "tbl112"
         Me.tbl112.Size = New System.Drawing.Size(60, 42)
-        Me.tbl112.TabIndex = 146
+        Me.tbl112.TabIndex = 147
         Me.tbl112.Text = "112"
         Me.tbl112.Visible = False
         Me.tbl112.UseVisualStyleBackColor = True
@@ -11520,7 +11528,7 @@ Partial Class frmMain
         Me.tbl113.Location = New System.Drawing.Point(612, 602)
         Me.tbl113.Name = "tbl113"
         Me.tbl113.Size = New System.Drawing.Size(60, 42)
-        Me.tbl113.TabIndex = 147
+        Me.tbl113.TabIndex = 148
         Me.tbl113.Text = "113"
         Me.tbl113.Visible = False
         Me.tbl113.UseVisualStyleBackColor = True
@@ -11528,7 +11536,7 @@ Partial Class frmMain
         Me.tbl114.Location = New System.Drawing.Point(612, 602)
         Me.tbl114.Name = "tbl114"
         Me.tbl114.Size = New System.Drawing.Size(60, 42)
-        Me.tbl114.TabIndex = 148
+        Me.tbl114.TabIndex = 149
         Me.tbl114.Text = "114"
         Me.tbl114.Visible = False
         Me.tbl114.UseVisualStyleBackColor = True
@@ -11536,7 +11544,7 @@ Partial Class frmMain
         Me.tbl115.Location = New System.Drawing.Point(612, 602)
         Me.tbl115.Name = "tbl115"
         Me.tbl115.Size = New System.Drawing.Size(60, 42)
-        Me.tbl115.TabIndex = 149
+        Me.tbl115.TabIndex = 150
         Me.tbl115.Text = "115"
         Me.tbl115.Visible = False
         Me.tbl115.UseVisualStyleBackColor = True
@@ -11544,7 +11552,7 @@ Partial Class frmMain
         Me.tbl124.Location = New System.Drawing.Point(612, 602)
         Me.tbl124.Name = "tbl124"
         Me.tbl124.Size = New System.Drawing.Size(60, 42)
-        Me.tbl124.TabIndex = 150
+        Me.tbl124.TabIndex = 151
         Me.tbl124.Text = "124"
         Me.tbl124.Visible = False
         Me.tbl124.UseVisualStyleBackColor = True
@@ -11552,7 +11560,7 @@ Partial Class frmMain
         Me.tbl125.Location = New System.Drawing.Point(612, 602)
         Me.tbl125.Name = "tbl125"
         Me.tbl125.Size = New System.Drawing.Size(60, 42)
-        Me.tbl125.TabIndex = 151
+        Me.tbl125.TabIndex = 152
         Me.tbl125.Text = "125"
         Me.tbl125.Visible = False
         Me.tbl125.UseVisualStyleBackColor = True
@@ -11560,7 +11568,7 @@ Partial Class frmMain
         Me.tbl126.Location = New System.Drawing.Point(612, 602)
         Me.tbl126.Name = "tbl126"
         Me.tbl126.Size = New System.Drawing.Size(60, 42)
-        Me.tbl126.TabIndex = 152
+        Me.tbl126.TabIndex = 153
         Me.tbl126.Text = "126"
         Me.tbl126.Visible = False
         Me.tbl126.UseVisualStyleBackColor = True
@@ -11568,7 +11576,7 @@ Partial Class frmMain
         Me.tbl127.Location = New System.Drawing.Point(612, 602)
         Me.tbl127.Name = "tbl127"
         Me.tbl127.Size = New System.Drawing.Size(60, 42)
-        Me.tbl127.TabIndex = 153
+        Me.tbl127.TabIndex = 154
         Me.tbl127.Text = "127"
         Me.tbl127.Visible = False
         Me.tbl127.UseVisualStyleBackColor = True
@@ -11576,7 +11584,7 @@ Partial Class frmMain
         Me.tbl128.Location = New System.Drawing.Point(612, 602)
         Me.tbl128.Name = "tbl128"
         Me.tbl128.Size = New System.Drawing.Size(60, 42)
-        Me.tbl128.TabIndex = 154
+        Me.tbl128.TabIndex = 155
         Me.tbl128.Text = "128"
         Me.tbl128.Visible = False
         Me.tbl128.UseVisualStyleBackColor = True
@@ -11584,7 +11592,7 @@ Partial Class frmMain
         Me.tbl129.Location = New System.Drawing.Point(612, 602)
         Me.tbl129.Name = "tbl129"
         Me.tbl129.Size = New System.Drawing.Size(60, 42)
-        Me.tbl129.TabIndex = 155
+        Me.tbl129.TabIndex = 156
         Me.tbl129.Text = "129"
         Me.tbl129.Visible = False
         Me.tbl129.UseVisualStyleBackColor = True
@@ -11592,7 +11600,7 @@ Partial Class frmMain
         Me.tbl130.Location = New System.Drawing.Point(612, 602)
         Me.tbl130.Name = "tbl130"
         Me.tbl130.Size = New System.Drawing.Size(60, 42)
-        Me.tbl130.TabIndex = 156
+        Me.tbl130.TabIndex = 157
         Me.tbl130.Text = "130"
         Me.tbl130.Visible = False
         Me.tbl130.UseVisualStyleBackColor = True
@@ -11600,7 +11608,7 @@ Partial Class frmMain
         Me.tbl138.Location = New System.Drawing.Point(612, 602)
         Me.tbl138.Name = "tbl138"
         Me.tbl138.Size = New System.Drawing.Size(60, 42)
-        Me.tbl138.TabIndex = 157
+        Me.tbl138.TabIndex = 158
         Me.tbl138.Text = "138"
         Me.tbl138.Visible = False
         Me.tbl138.UseVisualStyleBackColor = True
@@ -11608,7 +11616,7 @@ Partial Class frmMain
         Me.tbl139.Location = New System.Drawing.Point(612, 602)
         Me.tbl139.Name = "tbl139"
         Me.tbl139.Size = New System.Drawing.Size(60, 42)
-        Me.tbl139.TabIndex = 158
+        Me.tbl139.TabIndex = 159
         Me.tbl139.Text = "139"
         Me.tbl139.Visible = False
         Me.tbl139.UseVisualStyleBackColor = True
@@ -11616,7 +11624,7 @@ Partial Class frmMain
         Me.tbl140.Location = New System.Drawing.Point(612, 602)
         Me.tbl140.Name = "tbl140"
         Me.tbl140.Size = New System.Drawing.Size(60, 42)
-        Me.tbl140.TabIndex = 159
+        Me.tbl140.TabIndex = 160
         Me.tbl140.Text = "140"
         Me.tbl140.Visible = False
         Me.tbl140.UseVisualStyleBackColor = True
@@ -11624,7 +11632,7 @@ Partial Class frmMain
         Me.tbl141.Location = New System.Drawing.Point(612, 602)
         Me.tbl141.Name = "tbl141"
         Me.tbl141.Size = New System.Drawing.Size(60, 42)
-        Me.tbl141.TabIndex = 160
+        Me.tbl141.TabIndex = 161
         Me.tbl141.Text = "141"
         Me.tbl141.Visible = False
         Me.tbl141.UseVisualStyleBackColor = True
@@ -11632,7 +11640,7 @@ Partial Class frmMain
         Me.tbl150.Location = New System.Drawing.Point(612, 602)
         Me.tbl150.Name = "tbl150"
         Me.tbl150.Size = New System.Drawing.Size(60, 42)
-        Me.tbl150.TabIndex = 161
+        Me.tbl150.TabIndex = 162
         Me.tbl150.Text = "150"
         Me.tbl150.Visible = False
         Me.tbl150.UseVisualStyleBackColor = True
@@ -11642,6 +11650,7 @@ Partial Class frmMain
         Me.xPanel_Main.Controls.Add(Me.btnPreview)
         Me.xPanel_Main.Controls.Add(Me.btnCalculator)
         Me.xPanel_Main.Controls.Add(Me.btnHelp2)
+        Me.xPanel_Main.Controls.Add(Me.btnPayTakeaway)
         Me.xPanel_Main.Controls.Add(Me.btnShowFloor)
         Me.xPanel_Main.Controls.Add(Me.btnBarcodeSearch)
         Me.xPanel_Main.Controls.Add(Me.btnPayTake)
@@ -11768,205 +11777,212 @@ Partial Class frmMain
         Me.btnHelp2.TabIndex = 3
         Me.btnHelp2.Text = "Help 2"
         Me.btnHelp2.UseVisualStyleBackColor = True
+        'btnPayTakeaway
+        Me.btnPayTakeaway.Location = New System.Drawing.Point(1191, 642)
+        Me.btnPayTakeaway.Name = "btnPayTakeaway"
+        Me.btnPayTakeaway.Size = New System.Drawing.Size(145, 58)
+        Me.btnPayTakeaway.TabIndex = 4
+        Me.btnPayTakeaway.Text = "Pay Takeaway"
+        Me.btnPayTakeaway.UseVisualStyleBackColor = True
         'btnShowFloor
         Me.btnShowFloor.Location = New System.Drawing.Point(1042, 642)
         Me.btnShowFloor.Name = "btnShowFloor"
         Me.btnShowFloor.Size = New System.Drawing.Size(145, 58)
-        Me.btnShowFloor.TabIndex = 4
+        Me.btnShowFloor.TabIndex = 5
         Me.btnShowFloor.Text = "Show Floor"
         Me.btnShowFloor.UseVisualStyleBackColor = True
         'btnBarcodeSearch
         Me.btnBarcodeSearch.Location = New System.Drawing.Point(893, 580)
         Me.btnBarcodeSearch.Name = "btnBarcodeSearch"
         Me.btnBarcodeSearch.Size = New System.Drawing.Size(145, 58)
-        Me.btnBarcodeSearch.TabIndex = 5
+        Me.btnBarcodeSearch.TabIndex = 6
         Me.btnBarcodeSearch.Text = "Barcode Search"
         Me.btnBarcodeSearch.UseVisualStyleBackColor = True
         'btnPayTake
         Me.btnPayTake.Location = New System.Drawing.Point(893, 642)
         Me.btnPayTake.Name = "btnPayTake"
         Me.btnPayTake.Size = New System.Drawing.Size(145, 58)
-        Me.btnPayTake.TabIndex = 6
+        Me.btnPayTake.TabIndex = 7
         Me.btnPayTake.Text = "Pay Take"
         Me.btnPayTake.UseVisualStyleBackColor = True
         'btnGiftVoucher2
         Me.btnGiftVoucher2.Location = New System.Drawing.Point(744, 642)
         Me.btnGiftVoucher2.Name = "btnGiftVoucher2"
         Me.btnGiftVoucher2.Size = New System.Drawing.Size(145, 58)
-        Me.btnGiftVoucher2.TabIndex = 7
+        Me.btnGiftVoucher2.TabIndex = 8
         Me.btnGiftVoucher2.Text = "Gift Voucher 2"
         Me.btnGiftVoucher2.UseVisualStyleBackColor = True
         'btnSendThenPay
         Me.btnSendThenPay.Location = New System.Drawing.Point(744, 518)
         Me.btnSendThenPay.Name = "btnSendThenPay"
         Me.btnSendThenPay.Size = New System.Drawing.Size(145, 58)
-        Me.btnSendThenPay.TabIndex = 8
+        Me.btnSendThenPay.TabIndex = 9
         Me.btnSendThenPay.Text = "Send Then Pay"
         Me.btnSendThenPay.UseVisualStyleBackColor = True
         'btn_entree
         Me.btn_entree.Location = New System.Drawing.Point(319, 574)
         Me.btn_entree.Name = "btn_entree"
         Me.btn_entree.Size = New System.Drawing.Size(101, 40)
-        Me.btn_entree.TabIndex = 9
+        Me.btn_entree.TabIndex = 10
         Me.btn_entree.Text = "Entree"
         Me.btn_entree.UseVisualStyleBackColor = True
         'btn_main
         Me.btn_main.Location = New System.Drawing.Point(424, 574)
         Me.btn_main.Name = "btn_main"
         Me.btn_main.Size = New System.Drawing.Size(101, 40)
-        Me.btn_main.TabIndex = 10
+        Me.btn_main.TabIndex = 11
         Me.btn_main.UseVisualStyleBackColor = True
         'printerLink_Main
         Me.printerLink_Main.Location = New System.Drawing.Point(252, 552)
         Me.printerLink_Main.Name = "printerLink_Main"
         Me.printerLink_Main.Size = New System.Drawing.Size(80, 20)
-        Me.printerLink_Main.TabIndex = 11
+        Me.printerLink_Main.TabIndex = 12
         'printerName_Main
         Me.printerName_Main.Location = New System.Drawing.Point(28, 552)
         Me.printerName_Main.Name = "printerName_Main"
         Me.printerName_Main.Size = New System.Drawing.Size(220, 20)
-        Me.printerName_Main.TabIndex = 12
+        Me.printerName_Main.TabIndex = 13
         'printerStatus_Main
         Me.printerStatus_Main.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.printerStatus_Main.Location = New System.Drawing.Point(4, 552)
         Me.printerStatus_Main.Name = "printerStatus_Main"
         Me.printerStatus_Main.Size = New System.Drawing.Size(20, 20)
-        Me.printerStatus_Main.TabIndex = 13
+        Me.printerStatus_Main.TabIndex = 14
         'btn_desssert
         Me.btn_desssert.Location = New System.Drawing.Point(529, 574)
         Me.btn_desssert.Name = "btn_desssert"
         Me.btn_desssert.Size = New System.Drawing.Size(101, 40)
-        Me.btn_desssert.TabIndex = 14
+        Me.btn_desssert.TabIndex = 15
         Me.btn_desssert.Text = "Desssert"
         Me.btn_desssert.UseVisualStyleBackColor = True
         'btn_sides
         Me.btn_sides.Location = New System.Drawing.Point(634, 574)
         Me.btn_sides.Name = "btn_sides"
         Me.btn_sides.Size = New System.Drawing.Size(101, 40)
-        Me.btn_sides.TabIndex = 15
+        Me.btn_sides.TabIndex = 16
         Me.btn_sides.Text = "Sides"
         Me.btn_sides.UseVisualStyleBackColor = True
         'btnReprintTable_Main
         Me.btnReprintTable_Main.Location = New System.Drawing.Point(4, 618)
         Me.btnReprintTable_Main.Name = "btnReprintTable_Main"
         Me.btnReprintTable_Main.Size = New System.Drawing.Size(101, 40)
-        Me.btnReprintTable_Main.TabIndex = 16
+        Me.btnReprintTable_Main.TabIndex = 17
         Me.btnReprintTable_Main.Text = "Reprint Table"
         Me.btnReprintTable_Main.UseVisualStyleBackColor = True
         'btnMergeOrder_Main
         Me.btnMergeOrder_Main.Location = New System.Drawing.Point(109, 618)
         Me.btnMergeOrder_Main.Name = "btnMergeOrder_Main"
         Me.btnMergeOrder_Main.Size = New System.Drawing.Size(101, 40)
-        Me.btnMergeOrder_Main.TabIndex = 17
+        Me.btnMergeOrder_Main.TabIndex = 18
         Me.btnMergeOrder_Main.Text = "Merge Order"
         Me.btnMergeOrder_Main.UseVisualStyleBackColor = True
         'btnDeleteOrder_Main
         Me.btnDeleteOrder_Main.Location = New System.Drawing.Point(214, 618)
         Me.btnDeleteOrder_Main.Name = "btnDeleteOrder_Main"
         Me.btnDeleteOrder_Main.Size = New System.Drawing.Size(101, 40)
-        Me.btnDeleteOrder_Main.TabIndex = 18
+        Me.btnDeleteOrder_Main.TabIndex = 19
         Me.btnDeleteOrder_Main.Text = "Delete Order"
         Me.btnDeleteOrder_Main.UseVisualStyleBackColor = True
         'btnViewOrder_Main
         Me.btnViewOrder_Main.Location = New System.Drawing.Point(319, 618)
         Me.btnViewOrder_Main.Name = "btnViewOrder_Main"
         Me.btnViewOrder_Main.Size = New System.Drawing.Size(101, 40)
-        Me.btnViewOrder_Main.TabIndex = 19
+        Me.btnViewOrder_Main.TabIndex = 20
         Me.btnViewOrder_Main.Text = "View Order"
         Me.btnViewOrder_Main.UseVisualStyleBackColor = True
         'btnReCallOrder_Main
         Me.btnReCallOrder_Main.Location = New System.Drawing.Point(424, 618)
         Me.btnReCallOrder_Main.Name = "btnReCallOrder_Main"
         Me.btnReCallOrder_Main.Size = New System.Drawing.Size(101, 40)
-        Me.btnReCallOrder_Main.TabIndex = 20
+        Me.btnReCallOrder_Main.TabIndex = 21
         Me.btnReCallOrder_Main.Text = "Re Call Order"
         Me.btnReCallOrder_Main.UseVisualStyleBackColor = True
         'btnTillExpenses_Main
         Me.btnTillExpenses_Main.Location = New System.Drawing.Point(529, 618)
         Me.btnTillExpenses_Main.Name = "btnTillExpenses_Main"
         Me.btnTillExpenses_Main.Size = New System.Drawing.Size(101, 40)
-        Me.btnTillExpenses_Main.TabIndex = 21
+        Me.btnTillExpenses_Main.TabIndex = 22
         Me.btnTillExpenses_Main.Text = "Till Expenses"
         Me.btnTillExpenses_Main.UseVisualStyleBackColor = True
         'btnTillReport_Main
         Me.btnTillReport_Main.Location = New System.Drawing.Point(634, 618)
         Me.btnTillReport_Main.Name = "btnTillReport_Main"
         Me.btnTillReport_Main.Size = New System.Drawing.Size(101, 40)
-        Me.btnTillReport_Main.TabIndex = 22
+        Me.btnTillReport_Main.TabIndex = 23
         Me.btnTillReport_Main.Text = "Till Report"
         Me.btnTillReport_Main.UseVisualStyleBackColor = True
         'btnEnablePositionPanel
         Me.btnEnablePositionPanel.Location = New System.Drawing.Point(4, 662)
         Me.btnEnablePositionPanel.Name = "btnEnablePositionPanel"
         Me.btnEnablePositionPanel.Size = New System.Drawing.Size(101, 40)
-        Me.btnEnablePositionPanel.TabIndex = 23
+        Me.btnEnablePositionPanel.TabIndex = 24
         Me.btnEnablePositionPanel.Text = "Enable Position Panel"
         Me.btnEnablePositionPanel.UseVisualStyleBackColor = True
         'btnPOSSettings
         Me.btnPOSSettings.Location = New System.Drawing.Point(109, 662)
         Me.btnPOSSettings.Name = "btnPOSSettings"
         Me.btnPOSSettings.Size = New System.Drawing.Size(101, 40)
-        Me.btnPOSSettings.TabIndex = 24
+        Me.btnPOSSettings.TabIndex = 25
         Me.btnPOSSettings.Text = "POSSettings"
         Me.btnPOSSettings.UseVisualStyleBackColor = True
         'btnCalculatorEqual
         Me.btnCalculatorEqual.Location = New System.Drawing.Point(214, 662)
         Me.btnCalculatorEqual.Name = "btnCalculatorEqual"
         Me.btnCalculatorEqual.Size = New System.Drawing.Size(101, 40)
-        Me.btnCalculatorEqual.TabIndex = 25
+        Me.btnCalculatorEqual.TabIndex = 26
         Me.btnCalculatorEqual.Text = "Calculator Equal"
         Me.btnCalculatorEqual.UseVisualStyleBackColor = True
         'lnkSupportReply
         Me.lnkSupportReply.Location = New System.Drawing.Point(340, 552)
         Me.lnkSupportReply.Name = "lnkSupportReply"
         Me.lnkSupportReply.Size = New System.Drawing.Size(390, 20)
-        Me.lnkSupportReply.TabIndex = 26
+        Me.lnkSupportReply.TabIndex = 27
         Me.lnkSupportReply.Text = "Support Reply"
         Me.lnkSupportReply.Visible = False
         'btnAddNewCustomer
         Me.btnAddNewCustomer.Location = New System.Drawing.Point(1042, 4)
         Me.btnAddNewCustomer.Name = "btnAddNewCustomer"
         Me.btnAddNewCustomer.Size = New System.Drawing.Size(145, 44)
-        Me.btnAddNewCustomer.TabIndex = 27
+        Me.btnAddNewCustomer.TabIndex = 28
         Me.btnAddNewCustomer.Text = "Add New Customer"
         Me.btnAddNewCustomer.UseVisualStyleBackColor = True
         'lnkCustomerStatement
         Me.lnkCustomerStatement.Location = New System.Drawing.Point(1150, 76)
         Me.lnkCustomerStatement.Name = "lnkCustomerStatement"
         Me.lnkCustomerStatement.Size = New System.Drawing.Size(186, 20)
-        Me.lnkCustomerStatement.TabIndex = 28
+        Me.lnkCustomerStatement.TabIndex = 29
         Me.lnkCustomerStatement.Text = "Customer Statement"
         'btnInviteSMS
         Me.btnInviteSMS.Location = New System.Drawing.Point(319, 662)
         Me.btnInviteSMS.Name = "btnInviteSMS"
         Me.btnInviteSMS.Size = New System.Drawing.Size(101, 40)
-        Me.btnInviteSMS.TabIndex = 29
+        Me.btnInviteSMS.TabIndex = 30
         Me.btnInviteSMS.Text = "Invite SMS"
         Me.btnInviteSMS.UseVisualStyleBackColor = True
         'btnMyCustomer
         Me.btnMyCustomer.Location = New System.Drawing.Point(893, 4)
         Me.btnMyCustomer.Name = "btnMyCustomer"
         Me.btnMyCustomer.Size = New System.Drawing.Size(145, 44)
-        Me.btnMyCustomer.TabIndex = 30
+        Me.btnMyCustomer.TabIndex = 31
         Me.btnMyCustomer.Text = "Select Customer"
         Me.btnMyCustomer.UseVisualStyleBackColor = True
         'btnDelivery
         Me.btnDelivery.Location = New System.Drawing.Point(1191, 4)
         Me.btnDelivery.Name = "btnDelivery"
         Me.btnDelivery.Size = New System.Drawing.Size(145, 44)
-        Me.btnDelivery.TabIndex = 31
+        Me.btnDelivery.TabIndex = 32
         Me.btnDelivery.Text = "Delivery"
         Me.btnDelivery.UseVisualStyleBackColor = True
         'panelEmailTop
         Me.panelEmailTop.Location = New System.Drawing.Point(744, 98)
         Me.panelEmailTop.Name = "panelEmailTop"
         Me.panelEmailTop.Size = New System.Drawing.Size(592, 0)
-        Me.panelEmailTop.TabIndex = 32
+        Me.panelEmailTop.TabIndex = 33
         'txtDiscount
         Me.txtDiscount.Location = New System.Drawing.Point(960, 404)
         Me.txtDiscount.Name = "txtDiscount"
         Me.txtDiscount.Size = New System.Drawing.Size(110, 26)
-        Me.txtDiscount.TabIndex = 33
+        Me.txtDiscount.TabIndex = 34
         'dgCart
         Me.dgCart.AllowUserToAddRows = False
         Me.dgCart.ReadOnly = True
@@ -11975,427 +11991,427 @@ Partial Class frmMain
         Me.dgCart.Location = New System.Drawing.Point(744, 98)
         Me.dgCart.Name = "dgCart"
         Me.dgCart.Size = New System.Drawing.Size(592, 300)
-        Me.dgCart.TabIndex = 34
+        Me.dgCart.TabIndex = 35
         'btn_pro_35
         Me.btn_pro_35.Location = New System.Drawing.Point(618, 472)
         Me.btn_pro_35.Name = "btn_pro_35"
         Me.btn_pro_35.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_35.TabIndex = 35
+        Me.btn_pro_35.TabIndex = 36
         Me.btn_pro_35.UseVisualStyleBackColor = True
         'btn_pro_30
         Me.btn_pro_30.Location = New System.Drawing.Point(618, 394)
         Me.btn_pro_30.Name = "btn_pro_30"
         Me.btn_pro_30.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_30.TabIndex = 36
+        Me.btn_pro_30.TabIndex = 37
         Me.btn_pro_30.UseVisualStyleBackColor = True
         'btn_pro_25
         Me.btn_pro_25.Location = New System.Drawing.Point(618, 316)
         Me.btn_pro_25.Name = "btn_pro_25"
         Me.btn_pro_25.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_25.TabIndex = 37
+        Me.btn_pro_25.TabIndex = 38
         Me.btn_pro_25.UseVisualStyleBackColor = True
         'btn_pro_20
         Me.btn_pro_20.Location = New System.Drawing.Point(618, 238)
         Me.btn_pro_20.Name = "btn_pro_20"
         Me.btn_pro_20.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_20.TabIndex = 38
+        Me.btn_pro_20.TabIndex = 39
         Me.btn_pro_20.UseVisualStyleBackColor = True
         'btn_pro_15
         Me.btn_pro_15.Location = New System.Drawing.Point(618, 160)
         Me.btn_pro_15.Name = "btn_pro_15"
         Me.btn_pro_15.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_15.TabIndex = 39
+        Me.btn_pro_15.TabIndex = 40
         Me.btn_pro_15.UseVisualStyleBackColor = True
         'btn_pro_10
         Me.btn_pro_10.Location = New System.Drawing.Point(618, 82)
         Me.btn_pro_10.Name = "btn_pro_10"
         Me.btn_pro_10.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_10.TabIndex = 40
+        Me.btn_pro_10.TabIndex = 41
         Me.btn_pro_10.UseVisualStyleBackColor = True
         'btn_pro_5
         Me.btn_pro_5.Location = New System.Drawing.Point(618, 4)
         Me.btn_pro_5.Name = "btn_pro_5"
         Me.btn_pro_5.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_5.TabIndex = 41
+        Me.btn_pro_5.TabIndex = 42
         Me.btn_pro_5.Text = "5"
         Me.btn_pro_5.UseVisualStyleBackColor = True
         'lblTotal
         Me.lblTotal.Location = New System.Drawing.Point(804, 404)
         Me.lblTotal.Name = "lblTotal"
         Me.lblTotal.Size = New System.Drawing.Size(150, 26)
-        Me.lblTotal.TabIndex = 42
+        Me.lblTotal.TabIndex = 43
         Me.lblTotal.Text = "$0.00"
         'btn_print_half_way
         Me.btn_print_half_way.Location = New System.Drawing.Point(744, 580)
         Me.btn_print_half_way.Name = "btn_print_half_way"
         Me.btn_print_half_way.Size = New System.Drawing.Size(145, 58)
-        Me.btn_print_half_way.TabIndex = 43
+        Me.btn_print_half_way.TabIndex = 44
         Me.btn_print_half_way.Text = "Print half way"
         Me.btn_print_half_way.UseVisualStyleBackColor = True
         'btnAppend
         Me.btnAppend.Location = New System.Drawing.Point(1042, 518)
         Me.btnAppend.Name = "btnAppend"
         Me.btnAppend.Size = New System.Drawing.Size(145, 58)
-        Me.btnAppend.TabIndex = 44
+        Me.btnAppend.TabIndex = 45
         Me.btnAppend.Text = "Append"
         Me.btnAppend.UseVisualStyleBackColor = True
         'lblLastOrderTotal
         Me.lblLastOrderTotal.Location = New System.Drawing.Point(1196, 404)
         Me.lblLastOrderTotal.Name = "lblLastOrderTotal"
         Me.lblLastOrderTotal.Size = New System.Drawing.Size(140, 24)
-        Me.lblLastOrderTotal.TabIndex = 45
+        Me.lblLastOrderTotal.TabIndex = 46
         Me.lblLastOrderTotal.Text = "$0.00"
         'lblLastOrder
         Me.lblLastOrder.Location = New System.Drawing.Point(1076, 404)
         Me.lblLastOrder.Name = "lblLastOrder"
         Me.lblLastOrder.Size = New System.Drawing.Size(120, 24)
-        Me.lblLastOrder.TabIndex = 46
+        Me.lblLastOrder.TabIndex = 47
         Me.lblLastOrder.Text = "Last order:"
         'btn_show_pay
         Me.btn_show_pay.Location = New System.Drawing.Point(1191, 456)
         Me.btn_show_pay.Name = "btn_show_pay"
         Me.btn_show_pay.Size = New System.Drawing.Size(145, 58)
-        Me.btn_show_pay.TabIndex = 47
+        Me.btn_show_pay.TabIndex = 48
         Me.btn_show_pay.Text = "Pay"
         Me.btn_show_pay.UseVisualStyleBackColor = True
         'btnAddDiscount
         Me.btnAddDiscount.Location = New System.Drawing.Point(1191, 518)
         Me.btnAddDiscount.Name = "btnAddDiscount"
         Me.btnAddDiscount.Size = New System.Drawing.Size(145, 58)
-        Me.btnAddDiscount.TabIndex = 48
+        Me.btnAddDiscount.TabIndex = 49
         Me.btnAddDiscount.Text = "Add Discount"
         Me.btnAddDiscount.UseVisualStyleBackColor = True
         'btnAccount_2
         Me.btnAccount_2.Location = New System.Drawing.Point(1042, 456)
         Me.btnAccount_2.Name = "btnAccount_2"
         Me.btnAccount_2.Size = New System.Drawing.Size(145, 58)
-        Me.btnAccount_2.TabIndex = 49
+        Me.btnAccount_2.TabIndex = 50
         Me.btnAccount_2.Text = "Account"
         Me.btnAccount_2.UseVisualStyleBackColor = True
         'lblTot
         Me.lblTot.Location = New System.Drawing.Point(744, 404)
         Me.lblTot.Name = "lblTot"
         Me.lblTot.Size = New System.Drawing.Size(60, 26)
-        Me.lblTot.TabIndex = 50
+        Me.lblTot.TabIndex = 51
         Me.lblTot.Text = "Total:"
         'btnEftpos_2
         Me.btnEftpos_2.Location = New System.Drawing.Point(893, 456)
         Me.btnEftpos_2.Name = "btnEftpos_2"
         Me.btnEftpos_2.Size = New System.Drawing.Size(145, 58)
-        Me.btnEftpos_2.TabIndex = 51
+        Me.btnEftpos_2.TabIndex = 52
         Me.btnEftpos_2.Text = "EFTPOS"
         Me.btnEftpos_2.UseVisualStyleBackColor = True
         'btnCash_2
         Me.btnCash_2.Location = New System.Drawing.Point(744, 456)
         Me.btnCash_2.Name = "btnCash_2"
         Me.btnCash_2.Size = New System.Drawing.Size(145, 58)
-        Me.btnCash_2.TabIndex = 52
+        Me.btnCash_2.TabIndex = 53
         Me.btnCash_2.Text = "Cash"
         Me.btnCash_2.UseVisualStyleBackColor = True
         'btnAppendTakeaway
         Me.btnAppendTakeaway.Location = New System.Drawing.Point(893, 518)
         Me.btnAppendTakeaway.Name = "btnAppendTakeaway"
         Me.btnAppendTakeaway.Size = New System.Drawing.Size(145, 58)
-        Me.btnAppendTakeaway.TabIndex = 53
+        Me.btnAppendTakeaway.TabIndex = 54
         Me.btnAppendTakeaway.Text = "Append Takeaway"
         Me.btnAppendTakeaway.UseVisualStyleBackColor = True
         'btn_left_cat_1
         Me.btn_left_cat_1.Location = New System.Drawing.Point(4, 4)
         Me.btn_left_cat_1.Name = "btn_left_cat_1"
         Me.btn_left_cat_1.Size = New System.Drawing.Size(62, 44)
-        Me.btn_left_cat_1.TabIndex = 54
+        Me.btn_left_cat_1.TabIndex = 55
         Me.btn_left_cat_1.Text = "Page 1"
         Me.btn_left_cat_1.UseVisualStyleBackColor = True
         'btn_left_cat_4
         Me.btn_left_cat_4.Location = New System.Drawing.Point(70, 52)
         Me.btn_left_cat_4.Name = "btn_left_cat_4"
         Me.btn_left_cat_4.Size = New System.Drawing.Size(62, 44)
-        Me.btn_left_cat_4.TabIndex = 55
+        Me.btn_left_cat_4.TabIndex = 56
         Me.btn_left_cat_4.Text = "Page 4"
         Me.btn_left_cat_4.UseVisualStyleBackColor = True
         'btn_left_cat_3
         Me.btn_left_cat_3.Location = New System.Drawing.Point(4, 52)
         Me.btn_left_cat_3.Name = "btn_left_cat_3"
         Me.btn_left_cat_3.Size = New System.Drawing.Size(62, 44)
-        Me.btn_left_cat_3.TabIndex = 56
+        Me.btn_left_cat_3.TabIndex = 57
         Me.btn_left_cat_3.Text = "Page 3"
         Me.btn_left_cat_3.UseVisualStyleBackColor = True
         'btn_left_cat_2
         Me.btn_left_cat_2.Location = New System.Drawing.Point(70, 4)
         Me.btn_left_cat_2.Name = "btn_left_cat_2"
         Me.btn_left_cat_2.Size = New System.Drawing.Size(62, 44)
-        Me.btn_left_cat_2.TabIndex = 57
+        Me.btn_left_cat_2.TabIndex = 58
         Me.btn_left_cat_2.Text = "Page 2"
         Me.btn_left_cat_2.UseVisualStyleBackColor = True
         'btn_cat_1
         Me.btn_cat_1.Location = New System.Drawing.Point(4, 100)
         Me.btn_cat_1.Name = "btn_cat_1"
         Me.btn_cat_1.Size = New System.Drawing.Size(128, 60)
-        Me.btn_cat_1.TabIndex = 58
+        Me.btn_cat_1.TabIndex = 59
         Me.btn_cat_1.Text = "1"
         Me.btn_cat_1.UseVisualStyleBackColor = True
         'btnSelectTable
         Me.btnSelectTable.Location = New System.Drawing.Point(744, 4)
         Me.btnSelectTable.Name = "btnSelectTable"
         Me.btnSelectTable.Size = New System.Drawing.Size(145, 44)
-        Me.btnSelectTable.TabIndex = 59
+        Me.btnSelectTable.TabIndex = 60
         Me.btnSelectTable.Text = "Select Table"
         Me.btnSelectTable.UseVisualStyleBackColor = True
         'lblProduct
         Me.lblProduct.Location = New System.Drawing.Point(744, 52)
         Me.lblProduct.Name = "lblProduct"
         Me.lblProduct.Size = New System.Drawing.Size(592, 22)
-        Me.lblProduct.TabIndex = 60
+        Me.lblProduct.TabIndex = 61
         Me.lblProduct.Text = "Product"
         'btnFirstPage
         Me.btnFirstPage.Location = New System.Drawing.Point(4, 488)
         Me.btnFirstPage.Name = "btnFirstPage"
         Me.btnFirstPage.Size = New System.Drawing.Size(62, 56)
-        Me.btnFirstPage.TabIndex = 61
+        Me.btnFirstPage.TabIndex = 62
         Me.btnFirstPage.Text = "First Page"
         Me.btnFirstPage.UseVisualStyleBackColor = True
         'btnNextPage
         Me.btnNextPage.Location = New System.Drawing.Point(70, 488)
         Me.btnNextPage.Name = "btnNextPage"
         Me.btnNextPage.Size = New System.Drawing.Size(62, 56)
-        Me.btnNextPage.TabIndex = 62
+        Me.btnNextPage.TabIndex = 63
         Me.btnNextPage.Text = "Next Page"
         Me.btnNextPage.UseVisualStyleBackColor = True
         'btn_pro_34
         Me.btn_pro_34.Location = New System.Drawing.Point(498, 472)
         Me.btn_pro_34.Name = "btn_pro_34"
         Me.btn_pro_34.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_34.TabIndex = 63
+        Me.btn_pro_34.TabIndex = 64
         Me.btn_pro_34.UseVisualStyleBackColor = True
         'btn_pro_33
         Me.btn_pro_33.Location = New System.Drawing.Point(378, 472)
         Me.btn_pro_33.Name = "btn_pro_33"
         Me.btn_pro_33.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_33.TabIndex = 64
+        Me.btn_pro_33.TabIndex = 65
         Me.btn_pro_33.UseVisualStyleBackColor = True
         'btn_pro_32
         Me.btn_pro_32.Location = New System.Drawing.Point(258, 472)
         Me.btn_pro_32.Name = "btn_pro_32"
         Me.btn_pro_32.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_32.TabIndex = 65
+        Me.btn_pro_32.TabIndex = 66
         Me.btn_pro_32.UseVisualStyleBackColor = True
         'btn_pro_31
         Me.btn_pro_31.Location = New System.Drawing.Point(138, 472)
         Me.btn_pro_31.Name = "btn_pro_31"
         Me.btn_pro_31.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_31.TabIndex = 66
+        Me.btn_pro_31.TabIndex = 67
         Me.btn_pro_31.UseVisualStyleBackColor = True
         'btn_pro_29
         Me.btn_pro_29.Location = New System.Drawing.Point(498, 394)
         Me.btn_pro_29.Name = "btn_pro_29"
         Me.btn_pro_29.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_29.TabIndex = 67
+        Me.btn_pro_29.TabIndex = 68
         Me.btn_pro_29.UseVisualStyleBackColor = True
         'btn_pro_28
         Me.btn_pro_28.Location = New System.Drawing.Point(378, 394)
         Me.btn_pro_28.Name = "btn_pro_28"
         Me.btn_pro_28.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_28.TabIndex = 68
+        Me.btn_pro_28.TabIndex = 69
         Me.btn_pro_28.UseVisualStyleBackColor = True
         'btn_pro_27
         Me.btn_pro_27.Location = New System.Drawing.Point(258, 394)
         Me.btn_pro_27.Name = "btn_pro_27"
         Me.btn_pro_27.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_27.TabIndex = 69
+        Me.btn_pro_27.TabIndex = 70
         Me.btn_pro_27.UseVisualStyleBackColor = True
         'btn_pro_26
         Me.btn_pro_26.Location = New System.Drawing.Point(138, 394)
         Me.btn_pro_26.Name = "btn_pro_26"
         Me.btn_pro_26.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_26.TabIndex = 70
+        Me.btn_pro_26.TabIndex = 71
         Me.btn_pro_26.UseVisualStyleBackColor = True
         'btn_pro_24
         Me.btn_pro_24.Location = New System.Drawing.Point(498, 316)
         Me.btn_pro_24.Name = "btn_pro_24"
         Me.btn_pro_24.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_24.TabIndex = 71
+        Me.btn_pro_24.TabIndex = 72
         Me.btn_pro_24.UseVisualStyleBackColor = True
         'btn_pro_23
         Me.btn_pro_23.Location = New System.Drawing.Point(378, 316)
         Me.btn_pro_23.Name = "btn_pro_23"
         Me.btn_pro_23.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_23.TabIndex = 72
+        Me.btn_pro_23.TabIndex = 73
         Me.btn_pro_23.UseVisualStyleBackColor = True
         'btn_pro_22
         Me.btn_pro_22.Location = New System.Drawing.Point(258, 316)
         Me.btn_pro_22.Name = "btn_pro_22"
         Me.btn_pro_22.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_22.TabIndex = 73
+        Me.btn_pro_22.TabIndex = 74
         Me.btn_pro_22.UseVisualStyleBackColor = True
         'btn_pro_21
         Me.btn_pro_21.Location = New System.Drawing.Point(138, 316)
         Me.btn_pro_21.Name = "btn_pro_21"
         Me.btn_pro_21.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_21.TabIndex = 74
+        Me.btn_pro_21.TabIndex = 75
         Me.btn_pro_21.UseVisualStyleBackColor = True
         'btn_pro_19
         Me.btn_pro_19.Location = New System.Drawing.Point(498, 238)
         Me.btn_pro_19.Name = "btn_pro_19"
         Me.btn_pro_19.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_19.TabIndex = 75
+        Me.btn_pro_19.TabIndex = 76
         Me.btn_pro_19.UseVisualStyleBackColor = True
         'btn_pro_18
         Me.btn_pro_18.Location = New System.Drawing.Point(378, 238)
         Me.btn_pro_18.Name = "btn_pro_18"
         Me.btn_pro_18.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_18.TabIndex = 76
+        Me.btn_pro_18.TabIndex = 77
         Me.btn_pro_18.UseVisualStyleBackColor = True
         'btn_pro_17
         Me.btn_pro_17.Location = New System.Drawing.Point(258, 238)
         Me.btn_pro_17.Name = "btn_pro_17"
         Me.btn_pro_17.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_17.TabIndex = 77
+        Me.btn_pro_17.TabIndex = 78
         Me.btn_pro_17.UseVisualStyleBackColor = True
         'btn_pro_16
         Me.btn_pro_16.Location = New System.Drawing.Point(138, 238)
         Me.btn_pro_16.Name = "btn_pro_16"
         Me.btn_pro_16.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_16.TabIndex = 78
+        Me.btn_pro_16.TabIndex = 79
         Me.btn_pro_16.UseVisualStyleBackColor = True
         'btn_pro_14
         Me.btn_pro_14.Location = New System.Drawing.Point(498, 160)
         Me.btn_pro_14.Name = "btn_pro_14"
         Me.btn_pro_14.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_14.TabIndex = 79
+        Me.btn_pro_14.TabIndex = 80
         Me.btn_pro_14.UseVisualStyleBackColor = True
         'btn_pro_13
         Me.btn_pro_13.Location = New System.Drawing.Point(378, 160)
         Me.btn_pro_13.Name = "btn_pro_13"
         Me.btn_pro_13.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_13.TabIndex = 80
+        Me.btn_pro_13.TabIndex = 81
         Me.btn_pro_13.UseVisualStyleBackColor = True
         'btn_pro_12
         Me.btn_pro_12.Location = New System.Drawing.Point(258, 160)
         Me.btn_pro_12.Name = "btn_pro_12"
         Me.btn_pro_12.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_12.TabIndex = 81
+        Me.btn_pro_12.TabIndex = 82
         Me.btn_pro_12.UseVisualStyleBackColor = True
         'btn_pro_11
         Me.btn_pro_11.Location = New System.Drawing.Point(138, 160)
         Me.btn_pro_11.Name = "btn_pro_11"
         Me.btn_pro_11.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_11.TabIndex = 82
+        Me.btn_pro_11.TabIndex = 83
         Me.btn_pro_11.UseVisualStyleBackColor = True
         'btn_pro_9
         Me.btn_pro_9.Location = New System.Drawing.Point(498, 82)
         Me.btn_pro_9.Name = "btn_pro_9"
         Me.btn_pro_9.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_9.TabIndex = 83
+        Me.btn_pro_9.TabIndex = 84
         Me.btn_pro_9.Text = "9"
         Me.btn_pro_9.UseVisualStyleBackColor = True
         'btn_pro_8
         Me.btn_pro_8.Location = New System.Drawing.Point(378, 82)
         Me.btn_pro_8.Name = "btn_pro_8"
         Me.btn_pro_8.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_8.TabIndex = 84
+        Me.btn_pro_8.TabIndex = 85
         Me.btn_pro_8.Text = "8"
         Me.btn_pro_8.UseVisualStyleBackColor = True
         'btn_pro_7
         Me.btn_pro_7.Location = New System.Drawing.Point(258, 82)
         Me.btn_pro_7.Name = "btn_pro_7"
         Me.btn_pro_7.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_7.TabIndex = 85
+        Me.btn_pro_7.TabIndex = 86
         Me.btn_pro_7.Text = "7"
         Me.btn_pro_7.UseVisualStyleBackColor = True
         'btn_pro_6
         Me.btn_pro_6.Location = New System.Drawing.Point(138, 82)
         Me.btn_pro_6.Name = "btn_pro_6"
         Me.btn_pro_6.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_6.TabIndex = 86
+        Me.btn_pro_6.TabIndex = 87
         Me.btn_pro_6.Text = "6"
         Me.btn_pro_6.UseVisualStyleBackColor = True
         'btn_pro_3
         Me.btn_pro_3.Location = New System.Drawing.Point(378, 4)
         Me.btn_pro_3.Name = "btn_pro_3"
         Me.btn_pro_3.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_3.TabIndex = 87
+        Me.btn_pro_3.TabIndex = 88
         Me.btn_pro_3.Text = "3"
         Me.btn_pro_3.UseVisualStyleBackColor = True
         'btn_pro_2
         Me.btn_pro_2.Location = New System.Drawing.Point(258, 4)
         Me.btn_pro_2.Name = "btn_pro_2"
         Me.btn_pro_2.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_2.TabIndex = 88
+        Me.btn_pro_2.TabIndex = 89
         Me.btn_pro_2.Text = "2"
         Me.btn_pro_2.UseVisualStyleBackColor = True
         'btn_pro_1
         Me.btn_pro_1.Location = New System.Drawing.Point(138, 4)
         Me.btn_pro_1.Name = "btn_pro_1"
         Me.btn_pro_1.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_1.TabIndex = 89
+        Me.btn_pro_1.TabIndex = 90
         Me.btn_pro_1.Text = "1"
         Me.btn_pro_1.UseVisualStyleBackColor = True
         'btn_cat_2
         Me.btn_cat_2.Location = New System.Drawing.Point(4, 164)
         Me.btn_cat_2.Name = "btn_cat_2"
         Me.btn_cat_2.Size = New System.Drawing.Size(128, 60)
-        Me.btn_cat_2.TabIndex = 90
+        Me.btn_cat_2.TabIndex = 91
         Me.btn_cat_2.Text = "2"
         Me.btn_cat_2.UseVisualStyleBackColor = True
         'btn_cat_6
         Me.btn_cat_6.Location = New System.Drawing.Point(4, 420)
         Me.btn_cat_6.Name = "btn_cat_6"
         Me.btn_cat_6.Size = New System.Drawing.Size(128, 60)
-        Me.btn_cat_6.TabIndex = 91
+        Me.btn_cat_6.TabIndex = 92
         Me.btn_cat_6.Text = "6"
         Me.btn_cat_6.UseVisualStyleBackColor = True
         'btn_cat_4
         Me.btn_cat_4.Location = New System.Drawing.Point(4, 292)
         Me.btn_cat_4.Name = "btn_cat_4"
         Me.btn_cat_4.Size = New System.Drawing.Size(128, 60)
-        Me.btn_cat_4.TabIndex = 92
+        Me.btn_cat_4.TabIndex = 93
         Me.btn_cat_4.Text = "4"
         Me.btn_cat_4.UseVisualStyleBackColor = True
         'btn_cat_5
         Me.btn_cat_5.Location = New System.Drawing.Point(4, 356)
         Me.btn_cat_5.Name = "btn_cat_5"
         Me.btn_cat_5.Size = New System.Drawing.Size(128, 60)
-        Me.btn_cat_5.TabIndex = 93
+        Me.btn_cat_5.TabIndex = 94
         Me.btn_cat_5.Text = "5"
         Me.btn_cat_5.UseVisualStyleBackColor = True
         'btn_cat_3
         Me.btn_cat_3.Location = New System.Drawing.Point(4, 228)
         Me.btn_cat_3.Name = "btn_cat_3"
         Me.btn_cat_3.Size = New System.Drawing.Size(128, 60)
-        Me.btn_cat_3.TabIndex = 94
+        Me.btn_cat_3.TabIndex = 95
         Me.btn_cat_3.Text = "3"
         Me.btn_cat_3.UseVisualStyleBackColor = True
         'btn_pro_4
         Me.btn_pro_4.Location = New System.Drawing.Point(498, 4)
         Me.btn_pro_4.Name = "btn_pro_4"
         Me.btn_pro_4.Size = New System.Drawing.Size(116, 74)
-        Me.btn_pro_4.TabIndex = 95
+        Me.btn_pro_4.TabIndex = 96
         Me.btn_pro_4.Text = "4"
         Me.btn_pro_4.UseVisualStyleBackColor = True
         'lblDesc
         Me.lblDesc.Location = New System.Drawing.Point(744, 432)
         Me.lblDesc.Name = "lblDesc"
         Me.lblDesc.Size = New System.Drawing.Size(592, 20)
-        Me.lblDesc.TabIndex = 96
+        Me.lblDesc.TabIndex = 97
         'btnNoSale
         Me.btnNoSale.Location = New System.Drawing.Point(1042, 580)
         Me.btnNoSale.Name = "btnNoSale"
         Me.btnNoSale.Size = New System.Drawing.Size(145, 58)
-        Me.btnNoSale.TabIndex = 97
+        Me.btnNoSale.TabIndex = 98
         Me.btnNoSale.Text = "No Sale"
         Me.btnNoSale.UseVisualStyleBackColor = True
         'btn_show_options
         Me.btn_show_options.Location = New System.Drawing.Point(1191, 580)
         Me.btn_show_options.Name = "btn_show_options"
         Me.btn_show_options.Size = New System.Drawing.Size(145, 58)
-        Me.btn_show_options.TabIndex = 98
+        Me.btn_show_options.TabIndex = 99
         Me.btn_show_options.Text = "Options"
         Me.btn_show_options.UseVisualStyleBackColor = True
         'lblCustomersTable
         Me.lblCustomersTable.Location = New System.Drawing.Point(744, 76)
         Me.lblCustomersTable.Name = "lblCustomersTable"
         Me.lblCustomersTable.Size = New System.Drawing.Size(400, 20)
-        Me.lblCustomersTable.TabIndex = 99
+        Me.lblCustomersTable.TabIndex = 100
         '
         'Timer2
         '
@@ -12411,7 +12427,6 @@ Partial Class frmMain
         Me.Label68.Name = "Label68"
         Me.lbl1.Name = "lbl1"
         Me.Panel9.Name = "Panel9"
-        Me.btnPayTakeaway.Name = "btnPayTakeaway"
         Me.Panel12.Name = "Panel12"
         Me.Label78.Name = "Label78"
         Me.Label77.Name = "Label77"
@@ -12511,7 +12526,6 @@ Partial Class frmMain
         Me.Panel20.Name = "Panel20"
         Me.pnlTop.Name = "pnlTop"
         Me.pnlBottom.Name = "pnlBottom"
-        Me.btnBackoffice.Name = "btnBackoffice"
         Me.btnInformation.Name = "btnInformation"
         Me.Label132.Name = "Label132"
         Me.Label133.Name = "Label133"
