@@ -466,14 +466,6 @@ Partial Public Class frmMain
         showLevel(Array.IndexOf(New Button() {btn1, btn2, btn3, btn4, btn5, btn6}, sender) + 1)
     End Sub
 
-    ''' <summary>
-    ''' Redraws the table minutes from the last refresh; doColorAndMinuteTablesAndReservationColors
-    ''' stops this timer while it works.
-    ''' </summary>
-    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
-        If xPanel_Floor.Visible And theStaffID > 0 Then doColorAndMinuteTablesAndReservationColors()
-    End Sub
-
     Private Sub btnReservationUp_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnReservationUp.Click
         If barcodePending() Then Exit Sub
         If dgReservations.FirstDisplayedScrollingRowIndex > 0 Then dgReservations.FirstDisplayedScrollingRowIndex -= 1
@@ -502,12 +494,11 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Back to the floor map from the order screen; the order on screen is dropped.
+    ''' Back to the floor map from the order screen, as Escape does there.
     ''' </summary>
     Private Sub btnShowFloor_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnShowFloor.Click
         If barcodePending() Then Exit Sub
         numberOfPeople = 0
-        startNewOrder()
         showFloorMap()
     End Sub
 
@@ -517,12 +508,6 @@ Partial Public Class frmMain
         dgTableCart.Visible = True
     End Sub
 
-    Private Sub dgReservations_CellMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles dgReservations.CellMouseClick
-        If barcodePending() Then Exit Sub
-        If e.RowIndex < 0 Then Exit Sub
-        frmInformation.lblInformation.Text = String.Join(" ", dgReservations.Rows(e.RowIndex).Cells.Cast(Of DataGridViewCell)().Where(Function(c) c.Visible).Select(Function(c) CStr(If(c.Value, ""))).ToArray())
-        hideThenShow(1)
-    End Sub
 #End Region
 
 #Region "Start"
@@ -532,11 +517,12 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' The back office, after its own login.
+    ''' The back office; it opens on its own login (frmBack_Load).
     ''' </summary>
     Private Sub btnBackoffice_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnBackoffice.Click
         If barcodePending() Then Exit Sub
-        frmBackLogin.ShowDialog()
+        frmBack.Show()
+        frmBack.Activate()
     End Sub
 
     Private Sub t_appID_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles t_appID.GotFocus
