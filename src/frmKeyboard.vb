@@ -33,7 +33,11 @@ Public Class frmKeyboard
 
     Private Sub frmKeyboard_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If pnlKeys.Controls.Count = 0 Then
-            For Each key As Char In "1234567890QWERTYUIOPASDFGHJKLZXCVBNM.,-@&/"
+            For Each key As Char In "1234567890|QWERTYUIOP|ASDFGHJKL@|ZXCVBNM.,-&/"
+                If key = "|" Then
+                    pnlKeys.SetFlowBreak(pnlKeys.Controls(pnlKeys.Controls.Count - 1), True)
+                    Continue For
+                End If
                 Dim btnKey As New Button
                 btnKey.Text = key
                 btnKey.Size = New Size(76, 56)

@@ -20,7 +20,10 @@ Public Class FormsDbFixture
         While Not File.Exists(Path.Combine(root, "JALRATIX.slnx"))
             root = Path.GetDirectoryName(root.TrimEnd(Path.DirectorySeparatorChar))
         End While
-        Dim port As Integer = 15330 + New Random().Next(500)
+        Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        free.Start()
+        Dim port As Integer = CType(free.LocalEndpoint, Net.IPEndPoint).Port
+        free.Stop()
         Dim exe As String = Directory.GetFiles(Path.Combine(root, "stubs", "SqlServer", "bin"), "SqlServer.dll", SearchOption.AllDirectories)(0)
         Dim db As String = Path.Combine(Path.GetTempPath(), "forms_" & Guid.NewGuid().ToString("N") & ".db")
         Dim info As New ProcessStartInfo("dotnet", String.Format("""{0}"" --port {1} --db ""{2}"" --init ""{3}"" --init ""{4}""", exe, port, db,
@@ -28,8 +31,10 @@ Public Class FormsDbFixture
         info.UseShellExecute = False
         info.RedirectStandardOutput = True
         server = Process.Start(info)
-        server.StandardOutput.ReadLine()
+        Dim line As String = server.StandardOutput.ReadLine()
+        If line Is Nothing OrElse Not line.Contains("ready") Then Throw New Exception("stand-in did not start: " & line)
         Constants.dbConnectionString = "Data Source=127.0.0.1," & port & ";Initial Catalog=simplyTouch;User ID=sa;Password=x"
+        Call New simplyTouchDAOImpl().setAllSettings()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -11,10 +11,19 @@ Imports JALRATIX.DAO.Order
 ''' default instance, the test answers it as a user would, then checks what the caller did.
 ''' </summary>
 Public Class FormsTests
-    Implements IClassFixture(Of FormsDbFixture)
+    Implements IClassFixture(Of FormsDbFixture), IDisposable
 
+    Private ReadOnly culture As CultureInfo = Thread.CurrentThread.CurrentCulture
+
+    ''' <summary>
+    ''' Amounts are typed and shown as the program's default culture writes them.
+    ''' </summary>
     Public Sub New(ByVal fixture As FormsDbFixture)
-        Thread.CurrentThread.CurrentCulture = New CultureInfo("en-AU")
+        Thread.CurrentThread.CurrentCulture = New CultureInfo(Constants.defaultCulture)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Thread.CurrentThread.CurrentCulture = culture
     End Sub
 
     ''' <summary>
@@ -97,6 +106,31 @@ Public Class FormsTests
         click(New frmMain, "btnSearchCustomersTable_Click")
         Assert.Equal(CInt(id), frmMain.customerID)
         Assert.Equal("Ada Quibble", frmMain.customerName)
+    End Sub
+
+    ''' <summary>
+    ''' frmMain's $ button lists the open takeaways; the one chosen opens in frmPayOrder, whose Split
+    ''' button takes the bill in two tenders (5 on Visa, the rest in cash).
+    ''' </summary>
+    <Fact>
+    Public Sub TakeawayChosenOnTheFloorPlanIsPaidInSplitTenders()
+        sqlNumber("insert into orders (t_orderID, t_orderNotes, t_orderTotal, t_discount, t_show, t_date, t_customerID, t_staff) values (12345, 'TAKEAWAY: 5', 20, 0, 1, {fn now()}, 1000, 1); select 1")
+        answer("floorPlanTakeaway", Sub(f)
+                                        answer("frmPayOrder", Sub(pay)
+                                                                  answer("frmSplitBill", Sub(split)
+                                                                                             ctl(split, "txtAmount").Text = "5"
+                                                                                             ctl(split, "btnVisa").PerformClick()
+                                                                                             ctl(split, "btnCash").PerformClick()
+                                                                                         End Sub)
+                                                                  ctl(pay, "btnSplit").PerformClick()
+                                                                  If pay.Visible Then pay.Close()
+                                                              End Sub)
+                                        CType(CType(ctl(f, "Panel2"), Control).Controls(0), Button).PerformClick()
+                                        f.Close()
+                                    End Sub)
+        click(New frmMain, "btnPayTake_Click")
+        Assert.Equal(5.0, sqlNumber("select sum(t_paid) from payments where t_orderID = 12345 and t_paymentMethod = 'Visa'"))
+        Assert.Equal(15.0, sqlNumber("select sum(t_paid) from payments where t_orderID = 12345 and t_paymentMethod = 'Cash'"))
     End Sub
 
 End Class
