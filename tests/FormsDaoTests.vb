@@ -2,7 +2,6 @@ Imports System.Data.SqlClient
 Imports System.Diagnostics
 Imports System.IO
 Imports JALRATIX.Common
-Imports JALRATIX.DAO.Customer
 Imports JALRATIX.DAO.simplyTouchForTakeaway
 
 ' Tests here and in FormsTests set the program's global Constants.dbConnectionString and open modal forms: one at a time.
@@ -49,13 +48,6 @@ Public Class FormsDaoTests
     End Sub
 
     <Fact>
-    Public Sub BackOfficePasswordIsAnAdminsPasscode()
-        Dim dao As New simplyTouchDAOImpl
-        Assert.Equal(1, dao.checkPassword("1234"))
-        Assert.Equal(0, dao.checkPassword("4321"))
-    End Sub
-
-    <Fact>
     Public Sub GiftVoucherOffersWhatVoucherPaymentsLeftOfIt()
         Using conn As New SqlConnection(Constants.dbConnectionString)
             conn.Open()
@@ -64,26 +56,6 @@ Public Class FormsDaoTests
         End Using
         Dim voucher = New simplyTouchDAOImpl().getGiftVouchers().Single(Function(v) v.t_voucherIDProperty = "GV77")
         Assert.Equal(30.0, CDbl(voucher.t_voucherAmountProperty))
-    End Sub
-
-    <Fact>
-    Public Sub AccountTopUpIsCreditRemaining()
-        Dim dao As New CustomerDAOImpl
-        Dim before As Double = dao.getTotalCreditRemaining(1777)
-        dao.rechargeAccount(1777, 25.5, "Cash")
-        Assert.Equal(before + 25.5, dao.getTotalCreditRemaining(1777))
-    End Sub
-
-    <Fact>
-    Public Sub SavedOptionsAreReadBack()
-        Dim dao As New simplyTouchDAOImpl
-        Dim options = dao.getOptions()
-        options.T_printerNameProperty = "KITCHEN 2"
-        options.alwaysPrintProperty = 1
-        dao.updateOptions(options)
-        Dim saved = dao.getOptions()
-        Assert.Equal("KITCHEN 2", saved.T_printerNameProperty)
-        Assert.Equal(1, saved.alwaysPrintProperty)
     End Sub
 
 End Class

@@ -47,9 +47,13 @@ Public Class FormsTests
         Return form.Controls.Find(name, True)(0)
     End Function
 
-    Private Shared Sub click(ByVal target As Object, ByVal handler As String)
-        target.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, New Object() {Nothing, EventArgs.Empty})
+    Private Shared Sub click(ByVal target As Object, ByVal handler As String, Optional ByVal e As EventArgs = Nothing)
+        target.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, New Object() {Nothing, If(e, EventArgs.Empty)})
     End Sub
+
+    Private Shared Function member(ByVal target As Object, ByVal name As String) As Object
+        Return target.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(target)
+    End Function
 
     Private Shared Function sqlNumber(ByVal theSQL As String) As Double
         Using conn As New SqlConnection(Constants.dbConnectionString)
@@ -131,6 +135,88 @@ Public Class FormsTests
         click(New frmMain, "btnPayTake_Click")
         Assert.Equal(5.0, sqlNumber("select sum(t_paid) from payments where t_orderID = 12345 and t_paymentMethod = 'Visa'"))
         Assert.Equal(15.0, sqlNumber("select sum(t_paid) from payments where t_orderID = 12345 and t_paymentMethod = 'Cash'"))
+    End Sub
+
+    ''' <summary>
+    ''' The customer statement link tops up the customer's account in frmRechargeLoyaltyFrontend,
+    ''' then shows the new balance on the Account button.
+    ''' </summary>
+    <Fact>
+    Public Sub AccountTopUpShowsOnTheAccountButton()
+        frmMain.customerID = 1888
+        frmMain.customerName = "Ada Quibble"
+        answer("frmRechargeLoyaltyFrontend", Sub(f)
+                                                 ctl(f, "txtAmount").Text = "25"
+                                                 ctl(f, "btnCash").PerformClick()
+                                                 ctl(f, "btnClose").PerformClick()
+                                             End Sub)
+        Dim main As New frmMain
+        click(main, "lnkCustomerStatement_LinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))
+        Assert.Equal("Account" & vbCrLf & "$25.00", member(main, "btnLoyalty").Text)
+    End Sub
+
+    ''' <summary>
+    ''' On the pay-table screen ($50 left), the gift voucher chosen pays its $30 balance.
+    ''' </summary>
+    <Fact>
+    Public Sub GiftVoucherChosenPaysPartOfTheTable()
+        sqlNumber("insert into giftVouchers (t_voucherID, t_amount, t_staffID, t_date, t_used) values ('GV9', 30, 1, {fn now()}, 0); select 1")
+        Dim main As New frmMain
+        member(main, "lblTableNumber").Text = "5"
+        member(main, "txtTotal_2").Text = "$50.00"
+        main.GetType().GetField("YYremainingTotal", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(main, 50.0)
+        answer("frmGiftVouchers", Sub(f)
+                                      CType(ctl(f, "dg_Vouchers"), DataGridView).Rows(0).Selected = True
+                                      ctl(f, "btnApply").PerformClick()
+                                  End Sub)
+        click(main, "btnVoucher_Click")
+        Assert.Equal("GV9", frmMain.voucherToUse.Last().t_voucherIDProperty)
+        Assert.Equal("$20.00", member(main, "txtTotal_2").Text)
+    End Sub
+
+    ''' <summary>
+    ''' The back office opens on its login; an admin's passcode (not another) opens the dashboard, and closing the
+    ''' dashboard (frmDashboard's own FormClosing) brings the login back.
+    ''' </summary>
+    <Fact>
+    Public Sub BackOfficeLoginOpensTheDashboard()
+        Dim myForms = GetType(frmTips).Assembly.GetType("JALRATIX.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        Dim back As Form = member(myForms, "frmBack")
+        back.Show()
+        Dim login As Form = back.MdiChildren.Single()
+        ctl(login, "txtPassword").Text = "4321"
+        ctl(login, "btnLogin").PerformClick()
+        Assert.False(member(back, "MenuStrip1").Visible)
+        ctl(login, "txtPassword").Text = "1234"
+        ctl(login, "btnLogin").PerformClick()
+        Application.DoEvents()
+        Assert.Equal("frmDashboard", back.MdiChildren.Single().Name)
+        Assert.True(member(back, "MenuStrip1").Visible)
+        back.MdiChildren.Single().Close()
+        Application.DoEvents()
+        Assert.Equal("frmBackLogin", back.MdiChildren.Single().Name)
+        back.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The POS settings button edits the stored options; they are saved and in force at once.
+    ''' </summary>
+    <Fact>
+    Public Sub PosSettingsSavedAreInForce()
+        answer("frmOptions", Sub(f)
+                                 Dim options As JALRATIX.DTO.SimplyTouchForTakeaway.optionsDTO = CType(ctl(f, "pgOptions"), PropertyGrid).SelectedObject
+                                 options.T_printerNameProperty = "KITCHEN 2"
+                                 options.alwaysPrintProperty = 1
+                                 ctl(f, "btnSave").PerformClick()
+                             End Sub)
+        Dim before = Constants.optionsDTO
+        click(New frmMain, "btnPOSSettings_Click")
+        Dim inForce = Constants.optionsDTO
+        Constants.optionsDTO = before
+        Assert.Equal("KITCHEN 2", inForce.T_printerNameProperty)
+        Dim saved = New JALRATIX.DAO.simplyTouchForTakeaway.simplyTouchDAOImpl().getOptions()
+        Assert.Equal("KITCHEN 2", saved.T_printerNameProperty)
+        Assert.Equal(1, saved.alwaysPrintProperty)
     End Sub
 
 End Class
