@@ -77,6 +77,7 @@ Partial Public Class frmMain
         Panel1_Login_New.Location = New Point(5000, 5000)
         xPanel_LoginFirst.Location = New Point(5000, 5000)
         doLoadFloorMap()
+        showLevel(levelSelected)
     End Sub
 
     ''' <summary>
@@ -88,9 +89,13 @@ Partial Public Class frmMain
         panelToHideFloor.Size = New Point(0, 0)
     End Sub
 
+    ''' <summary>
+    ''' Takes the level tables off the floor so only the tabs (tbl101-tbl150) show.
+    ''' </summary>
     Public Sub hideTables()
-        panelToHideFloor.Size = New Point(xPanel_Floor.Width, xPanel_Floor.Height)
-        xPanel_Floor.Visible = False
+        For Each b As Button In levelTables()
+            b.Visible = False
+        Next
     End Sub
 
     Public Sub showMainPanel()
@@ -101,6 +106,17 @@ Partial Public Class frmMain
         xPanel_Main.Location = New Point(15, 20)
         xPanel_Main.Enabled = True
         showMainPanel_2()
+        ' The staff member's default page for this time of day: t_from to t_until, else the
+        ' second slot t_from_2 to t_until_2 (which may run past midnight).
+        Dim h As Integer = Now.Hour
+        Dim second As Boolean = If(t_from_2 <= t_until_2, h >= t_from_2 And h < t_until_2, h >= t_from_2 Or h < t_until_2) And Not (h >= t_from And h < t_until)
+        catPage = If(second, defaultCat_2, defaultCat)
+        categoryClicked = If(second, defaultSubCat_2, defaultSubCat)
+        If catPage < 1 Or catPage > 4 Then catPage = 1
+        If categoryClicked < 1 Or categoryClicked > 6 Then categoryClicked = 1
+        productPage = 1
+        showFirstNextPageButtons(0)
+        populateAllProducts()
         btn_cat_1.Select()
     End Sub
 
@@ -176,11 +192,12 @@ Partial Public Class frmMain
         xPanel_Main.Enabled = True
     End Sub
 
+    ''' <summary>
+    ''' The till fills the screen; screenSize is its width, as the panels are placed from it.
+    ''' </summary>
     Public Sub doDraw()
         Me.WindowState = FormWindowState.Maximized
         Constants.screenSize = Screen.PrimaryScreen.Bounds.Width
-        xPanel_Main.Height = Screen.PrimaryScreen.Bounds.Height - 40
-        xPanel_Floor.Height = xPanel_Main.Height
     End Sub
 
     ''' <summary>
@@ -215,7 +232,7 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' nextAvailableID becomes the first free takeaway number (51-100) after today's last one;
-    ''' with 0 the order screen also shows it as the current takeaway.
+    ''' with 0 the new order becomes that takeaway until a table is chosen.
     ''' </summary>
     Public Sub getNextTakeawayID(ByVal isForOrder As Integer)
         Dim dao As New orderDAOImpl
@@ -223,12 +240,15 @@ Partial Public Class frmMain
         Dim notes As String = dao.getLastTakeawayID()
         If notes.Contains("TAKEAWAY: ") Then lastID = CInt(Val(notes.Substring(notes.IndexOf("TAKEAWAY: ") + 10)))
         nextAvailableID = dao.getNextAvailableTakeawayID(lastID)
+        If isForOrder = 0 Then TableTakeawaySelected = nextAvailableID
     End Sub
 #End Region
 
 #Region "Cart and pay"
     Public Sub makeDouble()
         txtTotal.Text = orderTotal.ToString("c", New System.Globalization.CultureInfo(defaultCulture, False))
+        lblTotal.Text = txtTotal.Text
+        lblTotal_2.Text = lblTotal.Text
         txtChange.Text = (AmountEntered - orderTotal).ToString("c", New System.Globalization.CultureInfo(defaultCulture, False))
         If AmountEntered - orderTotal < 0 Then
             txtChange.BackColor = Color.FromArgb(255, 128, 128)
@@ -352,19 +372,11 @@ Partial Public Class frmMain
     Public Function createIngredientLog(ByVal orderID As Integer, ByVal stockSql As String) As List(Of DTO.Ingredients.ingredientLogDTO)
         Dim theList As New List(Of DTO.Ingredients.ingredientLogDTO)
         If stockSql Is Nothing OrElse stockSql.Trim = "" Then Return theList
-        Dim theCommand As New SqlCommand(stockSql, New SqlConnection(Constants.dbConnectionString))
-        Try
-            theCommand.Connection.Open()
-            theCommand.ExecuteNonQuery()
-            For Each s As String In stockSql.Split(";"c)
-                If s.Trim <> "" Then theList.Add(New DTO.Ingredients.ingredientLogDTO)
-            Next
-        Catch ex As Exception
-            Dim errorDAO As New DAO.simplyTouchForTakeaway.simplyTouchDAOImpl
-            errorDAO.insertError("IL1 " & orderID & " " & ex.Message)
-        Finally
-            theCommand.Connection.Close()
-        End Try
+        Dim stockDAO As New orderDAOImpl
+        stockDAO.updateBulkStock(stockSql)
+        For Each s As String In stockSql.Split(";"c)
+            If s.Trim <> "" Then theList.Add(New DTO.Ingredients.ingredientLogDTO)
+        Next
         Return theList
     End Function
 
@@ -599,19 +611,38 @@ Partial Public Class frmMain
 #End Region
 
 #Region "Products"
-    Private Sub btn_cat_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_cat_1.Click
+    ''' <summary>
+    ''' A category of the page on screen: its products from the first product page. The page
+    ''' buttons call it for the page's first category.
+    ''' </summary>
+    Private Sub btn_cat_1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_cat_1.Click, btn_cat_2.Click, btn_cat_3.Click, btn_cat_4.Click, btn_cat_5.Click, btn_cat_6.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then showBarcodeError()
             Exit Sub
         End If
-        categoryClicked = 1
+        Dim cats As Button() = {btn_cat_1, btn_cat_2, btn_cat_3, btn_cat_4, btn_cat_5, btn_cat_6}
+        categoryClicked = Math.Max(1, Array.IndexOf(cats, sender) + 1)
         productPage = 1
-        btn_cat_1.BackColor = Color.DimGray
-        For Each b As Button In New Button() {btn_cat_2, btn_cat_3, btn_cat_4, btn_cat_5, btn_cat_6}
+        For Each b As Button In cats
             b.BackColor = Color.FromArgb(64, 64, 64)
         Next
+        cats(categoryClicked - 1).BackColor = Color.DimGray
         showFirstNextPageButtons(0)
         populateAllProducts()
+    End Sub
+
+    ''' <summary>
+    ''' A product button puts its quick product (category on screen, slot on this page) in the cart.
+    ''' </summary>
+    Private Sub productButtons_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_pro_1.Click, btn_pro_2.Click, btn_pro_3.Click, btn_pro_4.Click, btn_pro_5.Click, btn_pro_6.Click, btn_pro_7.Click, btn_pro_8.Click, btn_pro_9.Click, btn_pro_10.Click, btn_pro_11.Click, btn_pro_12.Click, btn_pro_13.Click, btn_pro_14.Click, btn_pro_15.Click, btn_pro_16.Click, btn_pro_17.Click, btn_pro_18.Click, btn_pro_19.Click, btn_pro_20.Click, btn_pro_21.Click, btn_pro_22.Click, btn_pro_23.Click, btn_pro_24.Click, btn_pro_25.Click, btn_pro_26.Click, btn_pro_27.Click, btn_pro_28.Click, btn_pro_29.Click, btn_pro_30.Click, btn_pro_31.Click, btn_pro_32.Click, btn_pro_33.Click, btn_pro_34.Click, btn_pro_35.Click
+        If barcodeFlag = 1 Then
+            If enterKeyPressed() = 1 Then showBarcodeError()
+            Exit Sub
+        End If
+        Dim slot As Integer = Array.IndexOf(New Button() {btn_pro_1, btn_pro_2, btn_pro_3, btn_pro_4, btn_pro_5, btn_pro_6, btn_pro_7, btn_pro_8, btn_pro_9, btn_pro_10, btn_pro_11, btn_pro_12, btn_pro_13, btn_pro_14, btn_pro_15, btn_pro_16, btn_pro_17, btn_pro_18, btn_pro_19, btn_pro_20, btn_pro_21, btn_pro_22, btn_pro_23, btn_pro_24, btn_pro_25, btn_pro_26, btn_pro_27, btn_pro_28, btn_pro_29, btn_pro_30, btn_pro_31, btn_pro_32, btn_pro_33, btn_pro_34, btn_pro_35}, sender) + 1
+        Dim category As Integer = If(catPage = 1, categoryClicked, If(catPage = 3, categoryClicked + 12, If(catPage = 4, categoryClicked + 18, categoryClicked + 6)))
+        Dim productID As Integer = productDAO.getProductByQuick(category, (productPage - 1) * 35 + slot)
+        If productID > 0 Then updateCart(productID, "", 0.0)
     End Sub
 
     ''' <summary>

@@ -9,8 +9,7 @@ Imports JALRATIX.Common
 Public Class DaoTests
 
     Public Sub New()
-        ' The program's own connection string for serverIP "." (frmMain.11.vb checkClientOrServer).
-        Constants.dbConnectionString = "Data Source=" & System.Environment.UserDomainName.ToString & "\SIMPLYTOUCH;Initial Catalog=simplyTouch;Persist Security Info=True;User ID=sa;Password=<password>"
+        UseProgramDatabase()
     End Sub
 
     Private Shared Function Make(ByVal typeName As String) As Object
@@ -129,6 +128,8 @@ Public Class DaoTests
 
     <Fact>
     Public Sub DeliveryStreetsBySuburb()
+        Dim fields As New DAO.DB.dbFieldsDAOImpl
+        If fields.checkDeliveryTable = 1 Then fields.createDeliveryTable()
         Sql("insert into deliveryAddress (t_postcode, t_suburb, t_street) values ('3999', 'Testvale', 'Long Road'); insert into deliveryAddress (t_postcode, t_suburb, t_street) values ('3999', 'Otherton', 'Short Lane')")
         Dim dao As New DAO.Order.deliveryAddressDAOImpl
         Assert.Equal(0, dao.checkIfDeliveryAddressExist)

@@ -28,6 +28,10 @@ Public Module Rewrite
     Const NowSql As String = "(strftime('%Y-%m-%d %H:%M:%f','now','localtime'))"
     ' Column name (lower case) -> type class of the tables in the database, for isnull and + typing
     Public Columns As New Dictionary(Of String, String)
+    Public Tables As New Dictionary(Of String, Dictionary(Of String, String))
+    ' Table and derived-table aliases of the statement being rewritten.
+    ReadOnly Aliases As New Dictionary(Of String, Object)
+    ReadOnly NotAlias As String() = {"WHERE", "ON", "LEFT", "RIGHT", "INNER", "OUTER", "JOIN", "CROSS", "GROUP", "ORDER", "UNION", "AND", "OR", "HAVING", "SELECT", "SET"}
 
     Public Function ParseDate(v As Object) As DateTime?
         If TypeOf v Is DateTime Then Return CType(v, DateTime)
@@ -125,24 +129,22 @@ Public Module Rewrite
                     End Sub
         For Each t In Lex(sql)
             If t.Kind = "W"c Then Continue For
-            If t.Text = "(" Then depth += 1
-            If t.Text = ")" Then depth -= 1
-            If t.Text = ";" AndAlso t.Kind = "P"c AndAlso depth = 0 Then flush() : Continue For
+            If t.Is_("(") Then depth += 1
+            If t.Is_(")") Then depth -= 1
+            If t.Is_(";") AndAlso depth = 0 Then flush() : Continue For
             If depth = 0 AndAlso t.Kind = "I"c Then
                 Dim u = t.Up, first = If(cur.Count > 0, cur(0).Up, ""), prev = If(cur.Count > 0, cur(cur.Count - 1).Up, "")
                 Dim ddl = first = "CREATE" OrElse first = "ALTER" OrElse first = "DROP"
                 Dim starts = False
                 Select Case u
                     Case "CASE" : caseDepth += 1
-                    Case "END" : If caseDepth > 0 Then caseDepth -= 1 : cur.Add(t) : Continue For
-                        starts = True
-                    Case "INSERT", "DECLARE", "EXEC", "EXECUTE", "CREATE", "ALTER", "USE", "BEGIN", "ELSE", "PRINT", "TRUNCATE", "RETURN", "COMMIT", "ROLLBACK"
-                        starts = True
-                    Case "DELETE", "UPDATE", "DROP", "IF" : starts = Not ddl
+                    Case "END" : caseDepth -= 1 : cur.Add(t) : Continue For
+                    Case "INSERT", "DECLARE", "EXEC", "EXECUTE", "CREATE", "ALTER" : starts = True
+                    Case "DELETE", "UPDATE", "DROP" : starts = Not ddl
                     Case "SET" : starts = Not ddl AndAlso Not (first = "UPDATE" AndAlso Not seenSet)
                         seenSet = True
                     Case "SELECT"
-                        starts = first <> "WITH" AndAlso Not {"UNION", "ALL", "EXCEPT", "INTERSECT"}.Contains(prev) AndAlso
+                        starts = Not {"UNION", "ALL", "EXCEPT", "INTERSECT"}.Contains(prev) AndAlso
                             Not (first = "INSERT" AndAlso Not seenSel AndAlso Not seenValues)
                         seenSel = True
                     Case "VALUES" : seenValues = True
@@ -172,13 +174,8 @@ Public Module Rewrite
     End Function
 
     Function Flat(g As List(Of Object), Optional paren As Boolean = False) As String
-        Dim sb As New Text.StringBuilder(If(paren, "(", ""))
-        For Each o In g
-            If sb.Length > 0 AndAlso Not sb.ToString().EndsWith("(") Then sb.Append(" "c)
-            sb.Append(If(TypeOf o Is Tok, o.ToString(), Flat(CType(o, List(Of Object)), True)))
-        Next
-        If paren Then sb.Append(")"c)
-        Return sb.ToString()
+        Dim parts = g.Select(Function(o) If(TypeOf o Is Tok, o.ToString(), Flat(CType(o, List(Of Object)), True)))
+        Return If(paren, "(" & String.Join(" ", parts) & ")", String.Join(" ", parts))
     End Function
 
     Function TokAt(g As List(Of Object), i As Integer) As Tok
@@ -220,6 +217,46 @@ Public Module Rewrite
         Return "?"
     End Function
 
+    Function Name(o As Object) As String
+        Return If(TypeOf o Is Tok AndAlso CType(o, Tok).Kind = "I"c, CType(o, Tok).Text.Trim("["c, "]"c).ToLowerInvariant(), "")
+    End Function
+
+    Sub FindAliases(g As List(Of Object))
+        For k = 0 To g.Count - 1
+            Dim q = TryCast(g(k), List(Of Object)), n = If(TokAt(g, k + 1).Up = "AS", k + 2, k + 1)
+            If q IsNot Nothing Then
+                FindAliases(q)
+                If TokAt(q, 0).Up = "SELECT" AndAlso TokAt(g, n).Kind = "I"c AndAlso Not NotAlias.Contains(TokAt(g, n).Up) Then Aliases(Name(g(n))) = q
+            ElseIf TokAt(g, k).Is_("FROM", "JOIN", ",") AndAlso Tables.ContainsKey(Name(TokAt(g, k + 1))) Then
+                Dim tb = Name(g(k + 1))
+                n = If(TokAt(g, k + 2).Up = "AS", k + 3, k + 2)
+                Aliases(tb) = tb
+                If TokAt(g, n).Kind = "I"c AndAlso Not NotAlias.Contains(TokAt(g, n).Up) Then Aliases(Name(g(n))) = tb
+            End If
+        Next
+    End Sub
+
+    ' Type class of a column, an A.column (through table and derived-table aliases) or a literal; "?" when unknown.
+    Function ExprType(e As List(Of Object), Optional depth As Integer = 0) As String
+        If e.Count = 1 Then Return ColType(e(0))
+        If e.Count <> 3 OrElse Not TokAt(e, 1).Is_(".") Then Return "?"
+        Dim src As Object = Nothing, v As String = Nothing, tbl As Dictionary(Of String, String) = Nothing, col = Name(e(2))
+        If depth < 5 AndAlso Aliases.TryGetValue(Name(e(0)), src) Then
+            If TypeOf src Is String Then Return If(Tables.TryGetValue(CStr(src), tbl) AndAlso tbl.TryGetValue(col, v), v, "?")
+            Dim g = CType(src, List(Of Object)), f = g.FindIndex(Function(o) Name(o) = "from")
+            For Each item In Args(g.GetRange(1, If(f < 0, g.Count, f) - 1))
+                Dim a = item.FindIndex(Function(o) Name(o) = "as")
+                If a < 0 AndAlso item.Count > 1 AndAlso Not TokAt(item, item.Count - 2).Is_(".") Then a = item.Count - 2
+                If Name(item.Last) = col Then Return ExprType(If(a < 0, item, item.GetRange(0, a + If(Name(item(a)) = "as", 0, 1))), depth + 1)
+                If item.Count = 3 AndAlso TokAt(item, 2).Is_("*") Then
+                    Dim r = ExprType(New List(Of Object) From {item(0), item(1), e(2)}, depth + 1)
+                    If r <> "?" Then Return r
+                End If
+            Next
+        End If
+        Return ColType(e(2))
+    End Function
+
     ' Rewrites one group (recursively) from T-SQL into SQLite.
     Sub Fix(g As List(Of Object), strVars As HashSet(Of String))
         For Each o In g
@@ -254,8 +291,7 @@ Public Module Rewrite
                     Case "ISNULL"
                         Dim a = Args(grp)
                         If a.Count = 2 AndAlso a(1).Count = 1 AndAlso TypeOf a(1)(0) Is Tok Then
-                            Dim kind = If(a(0).Count >= 1, ColType(a(0)(a(0).Count - 1)), "?"), b = CType(a(1)(0), Tok), dv As Double
-                            If a(0).Count > 1 AndAlso Not TokAt(a(0), a(0).Count - 2).Is_(".") Then kind = "?"
+                            Dim kind = ExprType(a(0)), b = CType(a(1)(0), Tok), dv As Double
                             If kind = "text" AndAlso b.Kind = "N"c Then
                                 a(1)(0) = New Tok("S"c, b.Text)
                             ElseIf kind <> "text" AndAlso kind <> "datetime" AndAlso b.Kind = "S"c AndAlso (b.Text = "" OrElse Double.TryParse(b.Text, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, dv)) Then
@@ -263,10 +299,8 @@ Public Module Rewrite
                             End If
                         End If
                         t.Text = "coalesce" : g(i + 1) = Join(a)
-                    Case "DATEADD", "DATEDIFF", "DATEPART", "DATENAME"
+                    Case "DATEADD", "DATEDIFF", "DATEPART"
                         If grp.Count > 0 AndAlso TypeOf grp(0) Is Tok AndAlso CType(grp(0), Tok).Kind = "I"c Then grp(0) = New Tok("S"c, CType(grp(0), Tok).Up.ToLowerInvariant())
-                    Case "LEN" : t.Text = "length"
-                    Case "SUBSTRING" : t.Text = "substr"
                     Case "NOW", "GETDATE", "SYSDATETIME"
                         If grp.Count = 0 Then g(i) = New Tok("R"c, NowSql) : g.RemoveAt(i + 1)
                     Case "SCOPE_IDENTITY"
@@ -310,12 +344,10 @@ Public Module Rewrite
                 i += 1 : Continue While
             ElseIf t.Up = "COLLATE" Then
                 i += 2 : Continue While
-            ElseIf (t.Up = "INFORMATION_SCHEMA" OrElse t.Up = "SYS") AndAlso nx.Is_(".") Then
+            ElseIf (t.Up = "INFORMATION_SCHEMA" OrElse t.Up = "SYS") AndAlso nx.Is_(".") Then ' INFORMATION_SCHEMA.TABLES/COLUMNS, sys.indexes
                 r.Add(New Tok("I"c, t.Up.ToLowerInvariant() & "_" & nx2.Up.ToLowerInvariant())) : i += 3 : Continue While
             ElseIf t.Up = "@@IDENTITY" Then
                 r.Add(New Tok("I"c, "@__ident"))
-            ElseIf t.Up = "@@ROWCOUNT" Then
-                r.Add(New Tok("I"c, "@__rowcount"))
             ElseIf t.Up = "CURRENT_TIMESTAMP" Then
                 r.Add(New Tok("R"c, NowSql))
             ElseIf t.Kind = "I"c AndAlso t.Text.StartsWith("@") Then
@@ -332,66 +364,43 @@ Public Module Rewrite
         Return r
     End Function
 
-    ' A column definition of CREATE TABLE / ALTER TABLE ADD.
-    Function ColumnDef(c As List(Of Object), ByRef identity As Boolean) As List(Of Object)
+    ' A column definition of CREATE TABLE / ALTER TABLE ADD; an IDENTITY(seed, 1) column gives its seed.
+    Function ColumnDef(c As List(Of Object), ByRef seed As String) As List(Of Object)
         Dim r As New List(Of Object) From {c(0)}
-        If c.Any(Function(o) TypeOf o Is Tok AndAlso CType(o, Tok).Up = "IDENTITY") Then
-            identity = True
+        Dim k = c.FindIndex(Function(o) TypeOf o Is Tok AndAlso CType(o, Tok).Up = "IDENTITY")
+        If k > 0 Then
+            seed = If(k + 1 < c.Count AndAlso TypeOf c(k + 1) Is List(Of Object), CType(c(k + 1), List(Of Object))(0).ToString(), "1")
             r.Add(New Tok("R"c, "integer PRIMARY KEY AUTOINCREMENT"))
             Return r
         End If
-        Dim k = 1
-        If k < c.Count AndAlso TypeOf c(k) Is Tok Then
-            Dim typ = TokAt(c, k).Text.Trim("["c, "]"c).ToLowerInvariant() : k += 1
-            If k < c.Count AndAlso TypeOf c(k) Is List(Of Object) Then
-                Dim a = CType(c(k), List(Of Object)) : k += 1
-                If Not a.Any(Function(o) TypeOf o Is Tok AndAlso CType(o, Tok).Up = "MAX") Then typ &= Flat(a, True)
-            End If
-            r.Add(New Tok("R"c, typ))
-            If TypeClass(typ) = "text" Then r.Add(New Tok("R"c, "COLLATE NOCASE"))
+        Dim typ = TokAt(c, 1).Text.Trim("["c, "]"c).ToLowerInvariant()
+        k = 2
+        If k < c.Count AndAlso TypeOf c(k) Is List(Of Object) Then
+            Dim a = CType(c(k), List(Of Object)) : k += 1
+            If Not a.Any(Function(o) TypeOf o Is Tok AndAlso CType(o, Tok).Up = "MAX") Then typ &= Flat(a, True)
         End If
-        For j = k To c.Count - 1
-            If Not TokAt(c, j).Is_("CLUSTERED", "NONCLUSTERED", "ROWGUIDCOL", "SPARSE") Then r.Add(c(j))
-        Next
+        r.Add(New Tok("R"c, typ))
+        If TypeClass(typ) = "text" Then r.Add(New Tok("R"c, "COLLATE NOCASE"))
+        r.AddRange(c.Skip(k))
         Return r
     End Function
 
     ' Gives the SQLite statements for one T-SQL statement (DDL may become several or none).
     Public Function ToSqlite(stmt As List(Of Tok), strVars As HashSet(Of String)) As List(Of String)
         Dim p = 0, g = Tree(Prep(stmt), p)
+        Aliases.Clear()
+        FindAliases(g)
         Fix(g, strVars)
         Dim w0 = TokAt(g, 0).Up, w1 = TokAt(g, 1).Up
         If w0 = "CREATE" AndAlso w1 = "TABLE" Then
-            Dim k = g.FindIndex(Function(o) TypeOf o Is List(Of Object))
-            Dim cols = Args(CType(g(k), List(Of Object))), identity = False, defs As New List(Of List(Of Object))
-            For Each c In cols
-                If c.Count > 0 AndAlso Not TokAt(c, 0).Is_("CONSTRAINT", "PRIMARY", "UNIQUE", "FOREIGN", "CHECK", "INDEX") Then defs.Add(ColumnDef(c, identity))
-            Next
-            For Each c In cols
-                If c.Count > 0 AndAlso TokAt(c, 0).Is_("CONSTRAINT", "PRIMARY", "UNIQUE", "FOREIGN", "CHECK") AndAlso Not (identity AndAlso c.Any(Function(o) TypeOf o Is Tok AndAlso CType(o, Tok).Up = "PRIMARY")) Then
-                    defs.Add(c.Where(Function(o) Not (TypeOf o Is Tok AndAlso CType(o, Tok).Is_("CLUSTERED", "NONCLUSTERED"))).ToList())
-                End If
-            Next
-            Return New List(Of String) From {Flat(g.GetRange(0, k)) & " " & Flat(Join(defs), True)}
+            Dim k = g.FindIndex(Function(o) TypeOf o Is List(Of Object)), seed As String = Nothing
+            Dim defs = Args(CType(g(k), List(Of Object))).Select(Function(c) ColumnDef(c, seed)).ToList()
+            Dim res As New List(Of String) From {Flat(g.GetRange(0, k)) & " " & Flat(Join(defs), True)}
+            If seed IsNot Nothing AndAlso seed <> "1" Then res.Add($"INSERT INTO sqlite_sequence (name, seq) VALUES ('{g(k - 1).ToString().Trim("["c, "]"c)}', {seed} - 1)")
+            Return res
         End If
-        If w0 = "CREATE" Then
-            Dim k = g.FindIndex(Function(o) TypeOf o Is List(Of Object))
-            Dim r = g.Where(Function(o) Not (TypeOf o Is Tok AndAlso CType(o, Tok).Is_("CLUSTERED", "NONCLUSTERED"))).ToList()
-            If w1 <> "VIEW" AndAlso k >= 0 Then r = g.GetRange(0, k + 1).Where(Function(o) Not (TypeOf o Is Tok AndAlso CType(o, Tok).Is_("CLUSTERED", "NONCLUSTERED"))).ToList()
-            Return New List(Of String) From {Flat(r)}
-        End If
-        If w0 = "ALTER" AndAlso w1 = "TABLE" Then
-            Dim op = TokAt(g, 3).Up
-            If op = "ADD" Then
-                Dim res As New List(Of String), identity = False
-                For Each c In Args(g.GetRange(4, g.Count - 4))
-                    If TokAt(c, 0).Up = "COLUMN" Then c.RemoveAt(0)
-                    If TokAt(c, 0).Is_("CONSTRAINT", "PRIMARY", "UNIQUE", "FOREIGN", "CHECK") Then Continue For
-                    res.Add("ALTER TABLE " & g(2).ToString() & " ADD COLUMN " & Flat(ColumnDef(c, identity)))
-                Next
-                Return res
-            End If
-            If op = "ALTER" OrElse op = "WITH" OrElse op = "NOCHECK" OrElse op = "CHECK" Then Return New List(Of String)
+        If w0 = "ALTER" AndAlso w1 = "TABLE" AndAlso TokAt(g, 3).Up = "ADD" Then
+            Return New List(Of String) From {"ALTER TABLE " & g(2).ToString() & " ADD COLUMN " & Flat(ColumnDef(g.GetRange(4, g.Count - 4), Nothing))}
         End If
         Return New List(Of String) From {Flat(g)}
     End Function
