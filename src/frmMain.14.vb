@@ -443,10 +443,10 @@ Partial Public Class frmMain
 
         txtDiscount.Text = orderDiscountExtra.ToString("c", New System.Globalization.CultureInfo(defaultCulture, False))
 
+        makeDouble()
         lblTotal.Text = txtTotal.Text
         lblTotal_2.Text = lblTotal.Text
 
-        makeDouble()
 
         ' This sorts by t_indexProperty, the 1-based cart position, so the grid keeps the order in
         ' which items were added.

@@ -144,7 +144,7 @@ Partial Public Class frmMain
     Public Shared appendCost As Double
 
 
-    Private Sub btnAppend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAppend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAppend.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -183,7 +183,7 @@ Partial Public Class frmMain
         End Try
 
     End Sub
-    Private Sub btn_print_half_way_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_print_half_way_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_print_half_way.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then

@@ -447,7 +447,7 @@ Partial Public Class frmMain
 #Region "Category Buttons"
 
     Private Sub btn_left_cat_1_Click(ByVal sender As System.Object, _
-                  ByVal e As System.EventArgs)
+                  ByVal e As System.EventArgs) Handles btn_left_cat_1.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -470,7 +470,7 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub btn_left_cat_2_Click(ByVal sender As System.Object, _
-                ByVal e As System.EventArgs)
+                ByVal e As System.EventArgs) Handles btn_left_cat_2.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -489,7 +489,7 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub btn_left_cat_3_Click(ByVal sender As System.Object, _
-                 ByVal e As System.EventArgs)
+                 ByVal e As System.EventArgs) Handles btn_left_cat_3.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -510,7 +510,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub btn_left_cat_4_Click(ByVal sender As System.Object, _
-                 ByVal e As System.EventArgs)
+                 ByVal e As System.EventArgs) Handles btn_left_cat_4.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()

@@ -330,7 +330,7 @@ Partial Public Class frmMain
     ''' Moves back one page. While in barcode mode paging is blocked, and the error appears only
     ''' when enterKeyPressed returns 1.
     ''' </summary>
-    Private Sub btnFirstPage_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnFirstPage_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnFirstPage.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -344,7 +344,7 @@ Partial Public Class frmMain
             Me.populateAllProducts()
         End If
     End Sub
-    Private Sub btnNextPage_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnNextPage_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnNextPage.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()

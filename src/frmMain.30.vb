@@ -373,7 +373,7 @@ Partial Public Class frmMain
 #End Region
 
 #Region "Click Events"
-    Private Sub btnSkip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSkip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSkip.Click
 
         ' While barcode entry is active, button presses are not handled as option choices. A
         ' return of 1 from enterKeyPressed shows the barcode error instead.
@@ -402,7 +402,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub btnSkipAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSkipAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSkipAll.Click
 
         ' Skip-all does nothing while the floor panel is open.
         If xPanel_Floor.Visible Then
@@ -431,7 +431,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnRestart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRestart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRestart.Click
         If barcodeFlag = 1 Then
             Dim t_var As Integer = enterKeyPressed()
             If t_var = 1 Then
@@ -463,7 +463,7 @@ Partial Public Class frmMain
             doEngine()
         End If
     End Sub
-    Private Sub btn_pro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_pro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles x_btn_pro_1.Click, x_btn_pro_2.Click, x_btn_pro_3.Click, x_btn_pro_4.Click, x_btn_pro_5.Click, x_btn_pro_6.Click, x_btn_pro_7.Click, x_btn_pro_8.Click, x_btn_pro_9.Click, x_btn_pro_10.Click, x_btn_pro_11.Click, x_btn_pro_12.Click, x_btn_pro_13.Click, x_btn_pro_14.Click, x_btn_pro_15.Click, x_btn_pro_16.Click, x_btn_pro_17.Click, x_btn_pro_18.Click, x_btn_pro_19.Click, x_btn_pro_20.Click, x_btn_pro_21.Click, x_btn_pro_22.Click, x_btn_pro_23.Click, x_btn_pro_24.Click, x_btn_pro_25.Click, x_btn_pro_26.Click, x_btn_pro_27.Click, x_btn_pro_28.Click, x_btn_pro_29.Click, x_btn_pro_30.Click, x_btn_pro_31.Click, x_btn_pro_32.Click, x_btn_pro_33.Click, x_btn_pro_34.Click, x_btn_pro_35.Click
 
         If barcodeFlag = 1 Then
             Dim t_var As Integer = enterKeyPressed()

@@ -356,7 +356,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Same toggle as btn_P1_Click, for P3_Property and btn_P3.
     ''' </summary>
-    Private Sub btn_P3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_P3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_P3.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -387,7 +387,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Same toggle as btn_P1_Click, for P4_Property and btn_P4.
     ''' </summary>
-    Private Sub btn_P4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_P4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_P4.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -418,7 +418,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Same toggle as btn_P1_Click, for P5_Property and btn_P5.
     ''' </summary>
-    Private Sub btn_P5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_P5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_P5.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -449,7 +449,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Same toggle as btn_P1_Click, for P6_Property and btn_P6.
     ''' </summary>
-    Private Sub btn_P6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_P6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_P6.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -480,7 +480,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Same toggle as btn_P1_Click, for P7_Property and btn_P7.
     ''' </summary>
-    Private Sub btn_P7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_P7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_P7.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -511,7 +511,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Same toggle as btn_P1_Click, for P8_Property and btn_P8.
     ''' </summary>
-    Private Sub btn_P8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_P8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_P8.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -542,7 +542,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Same toggle as btn_P1_Click, for P9_Property and btn_P9.
     ''' </summary>
-    Private Sub btn_P9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_P9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_P9.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -573,7 +573,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Same toggle as btn_P1_Click, for P10_Property and btn_P10.
     ''' </summary>
-    Private Sub btn_P10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_P10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_P10.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -605,7 +605,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Same toggle as btn_P1_Click, for P11_Property and btn_P11.
     ''' </summary>
-    Private Sub btn_P11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_P11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_P11.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -636,7 +636,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Same toggle as btn_P1_Click, for P12_Property and btn_P12.
     ''' </summary>
-    Private Sub btn_P12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_P12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_P12.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()

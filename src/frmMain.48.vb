@@ -285,7 +285,7 @@ Partial Public Class frmMain
 
         Else
             If theAmount_Discount <> 0 Then
-                theAmount_Discount = CLng(theAmount_Discount * 100) \ 5 / 20
+                theAmount_Discount = (CLng(theAmount_Discount * 100) \ 5) / 20
 
                 If theAmount_Discount >= orderTotal Then
                     lblInformation.Text = "Discount given is greater than the actual order total." & ControlChars.NewLine & _

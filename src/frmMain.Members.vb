@@ -456,6 +456,7 @@ Partial Public Class frmMain
     ''' store its notes, price and quantity; Cancel changes nothing.
     ''' </summary>
     Public Sub doHideCustomize()
+        Dim fromEditor As Boolean = xPanel_Customize.Location.X = 147
         xPanel_Customize.Location = New Point(5000, 5000)
         xPanel_Main.Enabled = True
         Dim i As Integer = dgCart.Rows.IndexOf(dgCart.CurrentRow)
@@ -464,10 +465,16 @@ Partial Public Class frmMain
                 cartDTO.RemoveAt(i)
                 populateDatagridBG()
             ElseIf customize_saveButtonClicked = 1 Then
-                cartDTO(i).t_productProperty = t_old_description.Text
-                cartDTO(i).t_sellingPriceProperty = customize_sellingPrice
-                cartDTO(i).t_qtyProperty = customize_qty
-                cartDTO(i).t_totalProperty = Math.Round(customize_sellingPrice * customize_qty, 2)
+                If fromEditor Then
+                    cartDTO(i).t_productProperty = t_old_description.Text
+                    cartDTO(i).t_sellingPriceProperty = customize_sellingPrice
+                    cartDTO(i).t_qtyProperty = customize_qty
+                    cartDTO(i).t_totalProperty = Math.Round(customize_sellingPrice * customize_qty, 2)
+                End If
+                Dim courses As Button() = {btn_entree, btn_main, btn_sides, btn_desssert}
+                For k As Integer = 0 To 3
+                    If courses(k).BackColor = Color.Gray Then cartDTO(i).t_itemCategoryProperty = k + 1
+                Next
                 populateDatagridBG()
             End If
         End If

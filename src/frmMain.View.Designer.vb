@@ -2,6 +2,9 @@ Partial Class frmMain
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents btn1 As System.Windows.Forms.Button
+    Friend WithEvents btnSkip As System.Windows.Forms.Button
+    Friend WithEvents btnSkipAll As System.Windows.Forms.Button
+    Friend WithEvents btnRestart As System.Windows.Forms.Button
     Friend WithEvents btn2 As System.Windows.Forms.Button
     Friend WithEvents btn3 As System.Windows.Forms.Button
     Friend WithEvents btn4 As System.Windows.Forms.Button
@@ -737,6 +740,9 @@ Partial Class frmMain
         Me.xPanel_popup = New System.Windows.Forms.Panel()
         Me.inner_Popup = New System.Windows.Forms.Panel()
         Me.btnPopupBack = New System.Windows.Forms.Button()
+        Me.btnSkip = New System.Windows.Forms.Button()
+        Me.btnSkipAll = New System.Windows.Forms.Button()
+        Me.btnRestart = New System.Windows.Forms.Button()
         Me.x_btn_pro_1 = New System.Windows.Forms.Button()
         Me.x_btn_pro_2 = New System.Windows.Forms.Button()
         Me.x_btn_pro_35 = New System.Windows.Forms.Button()
@@ -6449,6 +6455,9 @@ Partial Class frmMain
         Me.xPanel_popup.TabIndex = 24
         'inner_Popup
         Me.inner_Popup.Controls.Add(Me.btnPopupBack)
+        Me.inner_Popup.Controls.Add(Me.btnSkip)
+        Me.inner_Popup.Controls.Add(Me.btnSkipAll)
+        Me.inner_Popup.Controls.Add(Me.btnRestart)
         Me.inner_Popup.Controls.Add(Me.x_btn_pro_1)
         Me.inner_Popup.Controls.Add(Me.x_btn_pro_2)
         Me.inner_Popup.Controls.Add(Me.x_btn_pro_35)
@@ -6495,6 +6504,27 @@ Partial Class frmMain
         Me.btnPopupBack.TabIndex = 0
         Me.btnPopupBack.Text = "Popup Back"
         Me.btnPopupBack.UseVisualStyleBackColor = True
+        'btnSkip
+        Me.btnSkip.Location = New System.Drawing.Point(8, 72)
+        Me.btnSkip.Name = "btnSkip"
+        Me.btnSkip.Size = New System.Drawing.Size(114, 54)
+        Me.btnSkip.TabIndex = 0
+        Me.btnSkip.Text = "Skip"
+        Me.btnSkip.UseVisualStyleBackColor = True
+        'btnSkipAll
+        Me.btnSkipAll.Location = New System.Drawing.Point(8, 136)
+        Me.btnSkipAll.Name = "btnSkipAll"
+        Me.btnSkipAll.Size = New System.Drawing.Size(114, 54)
+        Me.btnSkipAll.TabIndex = 0
+        Me.btnSkipAll.Text = "Skip All"
+        Me.btnSkipAll.UseVisualStyleBackColor = True
+        'btnRestart
+        Me.btnRestart.Location = New System.Drawing.Point(8, 200)
+        Me.btnRestart.Name = "btnRestart"
+        Me.btnRestart.Size = New System.Drawing.Size(114, 54)
+        Me.btnRestart.TabIndex = 0
+        Me.btnRestart.Text = "Restart"
+        Me.btnRestart.UseVisualStyleBackColor = True
         'x_btn_pro_1
         Me.x_btn_pro_1.Location = New System.Drawing.Point(130, 8)
         Me.x_btn_pro_1.Name = "x_btn_pro_1"

@@ -1,0 +1,278 @@
+Imports System.Data.SqlClient
+Imports System.Globalization
+Imports System.Reflection
+Imports System.Threading
+Imports System.Windows.Forms
+Imports JALRATIX
+Imports JALRATIX.Common
+
+''' <summary>
+''' Taking an order on the order screen of a takeaway: the staff member logs in, opens takeaway 51
+''' as the floor does (selectTableTakeaway), and works the panels by their buttons.
+''' </summary>
+Public Class OrderScreenTests
+
+    Public Sub New()
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("en-AU")
+    End Sub
+
+    Private Shared Function openTakeaway() As frmMain
+        Dim main = startProgram()
+        login(main, "1234")
+        frmMain.cartDTO.Clear()
+        frmMain.orderDiscountExtra = 0
+        frmMain.TableTakeawaySelected = 51
+        main.selectTableTakeaway()
+        Application.DoEvents()
+        Return main
+    End Function
+
+    ''' <summary>The pressed button takes the focus, as under a finger (the popups look for it).</summary>
+    Private Shared Sub press(ByVal main As frmMain, ByVal ParamArray names As String())
+        For Each n As String In names
+            Dim b As Button = CType(control(main, n), Button)
+            b.Focus()
+            b.PerformClick()
+            Application.DoEvents()
+        Next
+    End Sub
+
+    ''' <summary>Once the named dialog shows, presses its button.</summary>
+    Private Shared Sub answer(ByVal formName As String, ByVal button As String)
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If f.Name = formName AndAlso f.Visible Then
+                                       t.Stop()
+                                       CType(f.Controls.Find(button, True)(0), Button).PerformClick()
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
+    Private Shared Function sql(ByVal theSQL As String) As Object
+        Using conn As New SqlConnection(Constants.dbConnectionString)
+            conn.Open()
+            Return New SqlCommand(theSQL, conn).ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>A product of its own for one test (barcode "B" + name); returns its ID.</summary>
+    Private Shared Function newProduct(ByVal name As String, ByVal price As Double, Optional ByVal columns As String = "", Optional ByVal values As String = "") As Integer
+        Return CInt(sql("insert into products (t_product, t_product_long, t_barcode, t_line1, t_category, t_stock, t_notify, t_Tax_s, t_IncTax_s, t_IncTax_c, t_ignoreStock, t_show, t_sentToPrinter, t_popupID, t_half, isPizza, t_scale" & columns & ") values (N'" & name & "', N'" & name & " long', N'B" & name & "', N'', N'Mains', 99, 0, 10, " & price & ", 1, 1, 1, 1, 0, 99, 0, 0" & values & "); select max(t_productID) from products"))
+    End Function
+
+    ''' <summary>Finds a product on the barcode search panel by code or name and adds it.</summary>
+    Private Shared Sub search(ByVal main As frmMain, ByVal text As String)
+        click(main, "btnBarcodeSearch")
+        control(main, "t_barcode_BarcodeSearch").Text = ""
+        control(main, "t_barcode_BarcodeSearch").Text = text
+        CType(control(main, "dg_BarcodeSearch"), DataGridView).Rows(0).Selected = True
+        click(main, "btnSkip_BarcodeSearch")
+    End Sub
+
+    ''' <summary>Keys from a keyboard-wedge scanner: "~", the code, Enter.</summary>
+    Private Shared Sub scan(ByVal main As frmMain, ByVal code As String)
+        For Each c As Char In "~" & code & vbCr
+            main.GetType().GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, New Object() {New KeyPressEventArgs(c)})
+        Next
+        Application.DoEvents()
+    End Sub
+
+    ' The text of a label on one of the program's forms (its default instance, as the code uses it).
+    Private Shared Function shown(ByVal formName As String, ByVal label As String) As String
+        Dim forms As Object = GetType(frmMain).Assembly.GetType("JALRATIX.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Nothing)
+        Return control(forms.GetType().GetProperty(formName).GetValue(forms), label).Text
+    End Function
+
+    Private Shared Function lines() As String()
+        Return frmMain.cartDTO.Select(Function(c) CStr(c.t_productProperty)).ToArray()
+    End Function
+
+    Private Shared Function uniq() As String
+        Return Guid.NewGuid().ToString("N").Substring(0, 8)
+    End Function
+
+    <Fact>
+    Public Sub BrowsesPagesAndAddsProductsWithTotals()
+        Dim main = openTakeaway()
+        click(main, "btn_left_cat_1")
+        Assert.Equal("Drinks", control(main, "btn_cat_1").Text)
+        Assert.Equal("Coffee", control(main, "btn_pro_1").Text)
+        Assert.False(control(main, "btnNextPage").Visible)
+        press(main, "btn_pro_1", "btn_pro_2", "btn_cat_2")
+        Assert.Equal("Burger", control(main, "btn_pro_1").Text)
+        press(main, "btn_pro_1")
+        Assert.Equal({"Coffee", "Tea", "Burger"}, lines())
+        Assert.Equal("$23.50", control(main, "lblTotal").Text)
+        Assert.Equal(3, CType(control(main, "dgCart"), DataGridView).Rows.Count)
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub PopupOptionsWithBackSkipRestartAndSkipAll()
+        Dim u = uniq()
+        Dim id = newProduct("Latte" & u, 5, ", t_popupID", ", 0")
+        sql("update products set t_line1 = N'Options', t_popupID = " & id & " where t_productID = " & id & "; insert into popups (t_popupCategory, t_name, t_extra, t_color, t_loop) values (N'" & id & "', N'Milk" & u & "', 0, 0, 0), (N'" & id & "', N'Size" & u & "', 0, 0, 0), (N'Milk" & u & "', N'Soy', 0.5, 1, 0), (N'Milk" & u & "', N'Oat', 0.7, 2, 0), (N'Size" & u & "', N'Large', 1, 3, 0); select 1")
+        Dim main = openTakeaway()
+        search(main, "B" & "Latte" & u)
+        Assert.Equal(New Drawing.Point(147, 68), control(main, "xPanel_popup").Location)
+        Assert.Equal("Soy", control(main, "x_btn_pro_1").Text)
+        press(main, "x_btn_pro_1")
+        Assert.Equal("Large", control(main, "x_btn_pro_1").Text)
+        press(main, "btnPopupBack", "x_btn_pro_2", "btnSkip")
+        Assert.Equal("Latte" & u & vbNewLine & " • Oat", lines()(0))
+        Assert.Equal(5.7, frmMain.cartDTO(0).t_sellingPriceProperty, 2)
+        search(main, "B" & "Latte" & u)
+        Assert.Equal(New Drawing.Point(147, 68), control(main, "xPanel_popup").Location)
+        press(main, "x_btn_pro_1", "btnRestart")
+        Assert.Equal("Soy", control(main, "x_btn_pro_1").Text)
+        press(main, "btnSkipAll")
+        Assert.Equal("Latte" & u & " (Options)", lines()(1))
+        Assert.Equal("$10.70", control(main, "lblTotal").Text)
+        Assert.Equal(New Drawing.Point(5000, 5000), control(main, "xPanel_popup").Location)
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub BarcodeSearchAndScanWithStockWarnings()
+        Dim u = uniq()
+        Dim id = newProduct("Cola" & u, 3)
+        sql("update products set t_stock = 1, t_notify = 0, t_ignoreStock = 0 where t_productID = " & id & "; select 1")
+        Dim main = openTakeaway()
+        Constants.optionsDTO.outOfStockReminderProperty = 1
+        Constants.optionsDTO.stockReminderProperty = 1
+        search(main, "B" & "Cola" & u)
+        Assert.Equal({"Cola" & u}, lines())
+        Assert.StartsWith("REMINDER: You are running out of stock", control(main, "lblInformation").Text)
+        click(main, "btnOkInformation")
+        answer("frmError", "btnCancel")
+        scan(main, "B" & "Cola" & u)
+        Assert.Contains("We only have 1 in Stock!", shown("frmError", "lblError"))
+        Assert.Single(lines())
+        scan(main, "NOSUCH" & u)
+        Assert.Single(lines())
+        Constants.optionsDTO.outOfStockReminderProperty = 0
+        Constants.optionsDTO.stockReminderProperty = 0
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub AppendsExtrasToALine()
+        Dim u = uniq()
+        sql("update appendItems set t_item = N'Cheese" & u & "', t_cost = 1.5, t_show = 1, t_color = 1 where ID = 1; select 1")
+        Dim main = openTakeaway()
+        click(main, "btnAppend")
+        Assert.StartsWith("Please make sure that you have added at least 1 item", control(main, "lblInformation").Text)
+        click(main, "btnOkInformation")
+        click(main, "btn_left_cat_1")
+        press(main, "btn_cat_2")
+        press(main, "btn_pro_1", "btnAppend")
+        Assert.Equal("Cheese" & u, control(main, "btn_append_pro_1").Text)
+        press(main, "btnExtraAppend", "btn_append_pro_1", "btnCancelAppend")
+        Assert.Equal("Burger" & vbNewLine & "EX: Cheese" & u, lines()(0).Trim())
+        Assert.Equal("$16.50", control(main, "lblTotal").Text)
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub EditsALineWithPriceQuantityNotesCourseFlagsAndDelete()
+        Dim main = openTakeaway()
+        click(main, "btn_left_cat_1")
+        press(main, "btn_cat_2")
+        press(main, "btn_pro_1", "btn_pro_2")
+        Dim grid As DataGridView = CType(control(main, "dgCart"), DataGridView)
+        Dim openLine = Sub(row As Integer)
+                           grid.CurrentCell = grid.Rows(row).Cells(1)
+                           main.GetType().GetMethod("dgCart_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, New Object() {grid, New DataGridViewCellEventArgs(1, row)})
+                       End Sub
+        openLine(0)
+        Assert.Equal(New Drawing.Point(147, 68), control(main, "xPanel_Customize").Location)
+        press(main, "customize_btn_3")
+        Assert.Equal(3.0, CDbl(frmMain.cartDTO(0).t_qtyProperty))
+        openLine(0)
+        control(main, "customize_t_product").Text = "NO ONION"
+        control(main, "customize_t_sellingPrice").Text = "12"
+        press(main, "customize_btnOK")
+        Assert.Equal("Burger" & vbNewLine & " •• NO ONION", lines()(0))
+        Assert.Equal("$42.00", control(main, "lblTotal").Text)
+        grid.CurrentCell = grid.Rows(1).Cells(1)
+        press(main, "btn_main")
+        Assert.Equal(2, CInt(frmMain.cartDTO(1).t_itemCategoryProperty))
+        press(main, "btnEnablePositionPanel", "btn_P1")
+        Assert.Equal(1, CInt(frmMain.cartDTO(1).P1_Property))
+        openLine(1)
+        press(main, "customize_btnDelete")
+        Assert.Single(lines())
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub OrderDiscountAndSurcharge()
+        Dim main = openTakeaway()
+        click(main, "btn_left_cat_1")
+        press(main, "btn_cat_2")
+        press(main, "btn_pro_1", "btn_pro_2", "btnAddDiscount", "btn10_Discount", "btnOK_Discount")
+        Assert.Equal("$18.90", control(main, "lblTotal").Text)
+        press(main, "btnAddDiscount", "btnPlus_Discount", "btn_2_Discount", "btnOK_Discount")
+        Assert.Equal("$20.90", control(main, "lblTotal").Text)
+        press(main, "btnAddDiscount", "btn_5_Discount", "btn_0_Discount", "btnOK_Discount")
+        Assert.StartsWith("Discount given is greater", control(main, "lblInformation").Text)
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub SendsAPartialOrderToTheKitchen()
+        Dim main = openTakeaway()
+        click(main, "btn_print_half_way")
+        Assert.Equal("Your cart is empty!", control(main, "lblInformation").Text)
+        click(main, "btnOkInformation")
+        Constants.optionsDTO.T_printerNameProperty = "Kitchen"
+        Dim before = IO.Directory.GetFiles(Environment.GetEnvironmentVariable("JALRATIX_SPOOL") & "", "Kitchen_*").Length
+        click(main, "btn_left_cat_1")
+        press(main, "btn_cat_2")
+        press(main, "btn_pro_1", "btn_pro_2", "btn_print_half_way")
+        Dim jobs = IO.Directory.GetFiles(Environment.GetEnvironmentVariable("JALRATIX_SPOOL") & "", "Kitchen_*").OrderBy(Function(f) IO.File.GetLastWriteTime(f)).ToArray()
+        Constants.optionsDTO.T_printerNameProperty = ""
+        Assert.Equal(before + 1, jobs.Length)
+        Dim text = IO.File.ReadAllText(jobs.Last())
+        Assert.Contains("PARTIAL ORDER", text)
+        Assert.Contains("Fries", text)
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub WeighedProductWithoutAScaleGoesInAtItsPrice()
+        Dim u = uniq()
+        Dim id = newProduct("Prawns" & u, 30)
+        sql("update products set t_line1 = N'per/Kg.', t_popupID = " & id & ", t_scale = 1 where t_productID = " & id & "; insert into popups (t_popupCategory, t_name, t_extra, t_color, t_loop) values (N'" & id & "', N'Cut" & u & "', 0, 0, 0), (N'Cut" & u & "', N'Peeled', 0, 0, 0); select 1")
+        Dim main = openTakeaway()
+        main.isScaleEnabled = 1
+        search(main, "B" & "Prawns" & u)
+        Assert.Equal(New Drawing.Point(147, 68), control(main, "xPanel_popup").Location)
+        press(main, "btnSkipAll")
+        Assert.Equal({"Prawns" & u & " (per/Kg.)"}, lines())
+        Assert.Equal("$30.00", control(main, "lblTotal").Text)
+        Assert.True(main.Visible)
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub CustomerDisplayShowsTheCart()
+        Dim main = openTakeaway()
+        Dim name = Constants.invoiceDTO.t_businessNameProperty
+        Constants.optionsDTO.customerDisplayProperty = 1
+        Constants.invoiceDTO.t_businessNameProperty = "GARNEREL"
+        click(main, "btn_left_cat_1")
+        press(main, "btn_cat_2")
+        press(main, "btn_pro_1", "btn_pro_2")
+        Constants.optionsDTO.customerDisplayProperty = 0
+        Constants.invoiceDTO.t_businessNameProperty = name
+        Assert.Equal("$21.00", shown("frmCustomerDisplayTest", "lblTotal"))
+        Assert.Contains("-Fries", shown("frmCustomerDisplayTest", "lblProduct"))
+        main.Dispose()
+    End Sub
+
+End Class
