@@ -4198,18 +4198,18 @@ Partial Class frmMain
         Me.inner_Pizza.Controls.Add(Me.Panel1_CustomPizza)
         Me.inner_Pizza.Controls.Add(Me.Panel2_CustomPizza)
         Me.inner_Pizza.Controls.Add(Me.rd5_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd4_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd1_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd2_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd3_CustomPizza)
+        Me.Panel1_CustomPizza.Controls.Add(Me.rd4_CustomPizza)
+        Me.Panel1_CustomPizza.Controls.Add(Me.rd1_CustomPizza)
+        Me.Panel1_CustomPizza.Controls.Add(Me.rd2_CustomPizza)
+        Me.Panel1_CustomPizza.Controls.Add(Me.rd3_CustomPizza)
         Me.inner_Pizza.Controls.Add(Me.btnCancel_CustomPizza)
         Me.inner_Pizza.Controls.Add(Me.btnOK_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd9_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd10_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd8_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd7_CustomPizza)
+        Me.Panel2_CustomPizza.Controls.Add(Me.rd9_CustomPizza)
+        Me.Panel2_CustomPizza.Controls.Add(Me.rd10_CustomPizza)
+        Me.Panel2_CustomPizza.Controls.Add(Me.rd8_CustomPizza)
+        Me.Panel2_CustomPizza.Controls.Add(Me.rd7_CustomPizza)
         Me.inner_Pizza.Controls.Add(Me.TabControl1_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd6_CustomPizza)
+        Me.Panel2_CustomPizza.Controls.Add(Me.rd6_CustomPizza)
         Me.inner_Pizza.Controls.Add(Me.cboQty_CustomPizza)
         Me.inner_Pizza.Controls.Add(Me.btnDelete_CustomPizza)
         Me.inner_Pizza.Location = New System.Drawing.Point(0, 0)
@@ -4261,14 +4261,14 @@ Partial Class frmMain
         Me.lblExtraCharges_CustomPizza.Size = New System.Drawing.Size(120, 24)
         Me.lblExtraCharges_CustomPizza.TabIndex = 7
         'Panel1_CustomPizza
-        Me.Panel1_CustomPizza.Location = New System.Drawing.Point(116, 198)
+        Me.Panel1_CustomPizza.Location = New System.Drawing.Point(8, 100)
         Me.Panel1_CustomPizza.Name = "Panel1_CustomPizza"
-        Me.Panel1_CustomPizza.Size = New System.Drawing.Size(200, 30)
+        Me.Panel1_CustomPizza.Size = New System.Drawing.Size(500, 30)
         Me.Panel1_CustomPizza.TabIndex = 8
         'Panel2_CustomPizza
-        Me.Panel2_CustomPizza.Location = New System.Drawing.Point(324, 198)
+        Me.Panel2_CustomPizza.Location = New System.Drawing.Point(8, 164)
         Me.Panel2_CustomPizza.Name = "Panel2_CustomPizza"
-        Me.Panel2_CustomPizza.Size = New System.Drawing.Size(200, 30)
+        Me.Panel2_CustomPizza.Size = New System.Drawing.Size(620, 30)
         Me.Panel2_CustomPizza.TabIndex = 9
         'rd5_CustomPizza
         Me.rd5_CustomPizza.Location = New System.Drawing.Point(8, 134)
@@ -4277,25 +4277,30 @@ Partial Class frmMain
         Me.rd5_CustomPizza.TabIndex = 10
         Me.rd5_CustomPizza.UseVisualStyleBackColor = True
         'rd4_CustomPizza
-        Me.rd4_CustomPizza.Location = New System.Drawing.Point(380, 104)
+        Me.rd4_CustomPizza.Location = New System.Drawing.Point(372, 0)
+        Me.rd4_CustomPizza.Visible = False
         Me.rd4_CustomPizza.Name = "rd4_CustomPizza"
         Me.rd4_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd4_CustomPizza.TabIndex = 11
         Me.rd4_CustomPizza.UseVisualStyleBackColor = True
         'rd1_CustomPizza
-        Me.rd1_CustomPizza.Location = New System.Drawing.Point(8, 104)
+        Me.rd1_CustomPizza.Location = New System.Drawing.Point(0, 0)
+        Me.rd1_CustomPizza.Visible = False
+        Me.rd1_CustomPizza.Checked = True
         Me.rd1_CustomPizza.Name = "rd1_CustomPizza"
         Me.rd1_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd1_CustomPizza.TabIndex = 12
         Me.rd1_CustomPizza.UseVisualStyleBackColor = True
         'rd2_CustomPizza
-        Me.rd2_CustomPizza.Location = New System.Drawing.Point(132, 104)
+        Me.rd2_CustomPizza.Location = New System.Drawing.Point(124, 0)
+        Me.rd2_CustomPizza.Visible = False
         Me.rd2_CustomPizza.Name = "rd2_CustomPizza"
         Me.rd2_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd2_CustomPizza.TabIndex = 13
         Me.rd2_CustomPizza.UseVisualStyleBackColor = True
         'rd3_CustomPizza
-        Me.rd3_CustomPizza.Location = New System.Drawing.Point(256, 104)
+        Me.rd3_CustomPizza.Location = New System.Drawing.Point(248, 0)
+        Me.rd3_CustomPizza.Visible = False
         Me.rd3_CustomPizza.Name = "rd3_CustomPizza"
         Me.rd3_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd3_CustomPizza.TabIndex = 14
@@ -4315,25 +4320,29 @@ Partial Class frmMain
         Me.btnOK_CustomPizza.Text = "OK"
         Me.btnOK_CustomPizza.UseVisualStyleBackColor = True
         'rd9_CustomPizza
-        Me.rd9_CustomPizza.Location = New System.Drawing.Point(8, 164)
+        Me.rd9_CustomPizza.Location = New System.Drawing.Point(372, 0)
+        Me.rd9_CustomPizza.Visible = False
         Me.rd9_CustomPizza.Name = "rd9_CustomPizza"
         Me.rd9_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd9_CustomPizza.TabIndex = 17
         Me.rd9_CustomPizza.UseVisualStyleBackColor = True
         'rd10_CustomPizza
-        Me.rd10_CustomPizza.Location = New System.Drawing.Point(132, 164)
+        Me.rd10_CustomPizza.Location = New System.Drawing.Point(496, 0)
+        Me.rd10_CustomPizza.Visible = False
         Me.rd10_CustomPizza.Name = "rd10_CustomPizza"
         Me.rd10_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd10_CustomPizza.TabIndex = 18
         Me.rd10_CustomPizza.UseVisualStyleBackColor = True
         'rd8_CustomPizza
-        Me.rd8_CustomPizza.Location = New System.Drawing.Point(380, 134)
+        Me.rd8_CustomPizza.Location = New System.Drawing.Point(248, 0)
+        Me.rd8_CustomPizza.Visible = False
         Me.rd8_CustomPizza.Name = "rd8_CustomPizza"
         Me.rd8_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd8_CustomPizza.TabIndex = 19
         Me.rd8_CustomPizza.UseVisualStyleBackColor = True
         'rd7_CustomPizza
-        Me.rd7_CustomPizza.Location = New System.Drawing.Point(256, 134)
+        Me.rd7_CustomPizza.Location = New System.Drawing.Point(124, 0)
+        Me.rd7_CustomPizza.Visible = False
         Me.rd7_CustomPizza.Name = "rd7_CustomPizza"
         Me.rd7_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd7_CustomPizza.TabIndex = 20
@@ -4379,150 +4388,200 @@ Partial Class frmMain
         'chk_topping_CustomPizza_25
         Me.chk_topping_CustomPizza_25.Location = New System.Drawing.Point(624, 128)
         Me.chk_topping_CustomPizza_25.Name = "chk_topping_CustomPizza_25"
+        Me.chk_topping_CustomPizza_25.Visible = False
+        Me.chk_topping_CustomPizza_25.Checked = True
         Me.chk_topping_CustomPizza_25.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_25.TabIndex = 0
         Me.chk_topping_CustomPizza_25.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_24
         Me.chk_topping_CustomPizza_24.Location = New System.Drawing.Point(470, 128)
         Me.chk_topping_CustomPizza_24.Name = "chk_topping_CustomPizza_24"
+        Me.chk_topping_CustomPizza_24.Visible = False
+        Me.chk_topping_CustomPizza_24.Checked = True
         Me.chk_topping_CustomPizza_24.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_24.TabIndex = 1
         Me.chk_topping_CustomPizza_24.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_23
         Me.chk_topping_CustomPizza_23.Location = New System.Drawing.Point(316, 128)
         Me.chk_topping_CustomPizza_23.Name = "chk_topping_CustomPizza_23"
+        Me.chk_topping_CustomPizza_23.Visible = False
+        Me.chk_topping_CustomPizza_23.Checked = True
         Me.chk_topping_CustomPizza_23.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_23.TabIndex = 2
         Me.chk_topping_CustomPizza_23.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_22
         Me.chk_topping_CustomPizza_22.Location = New System.Drawing.Point(162, 128)
         Me.chk_topping_CustomPizza_22.Name = "chk_topping_CustomPizza_22"
+        Me.chk_topping_CustomPizza_22.Visible = False
+        Me.chk_topping_CustomPizza_22.Checked = True
         Me.chk_topping_CustomPizza_22.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_22.TabIndex = 3
         Me.chk_topping_CustomPizza_22.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_21
         Me.chk_topping_CustomPizza_21.Location = New System.Drawing.Point(8, 128)
         Me.chk_topping_CustomPizza_21.Name = "chk_topping_CustomPizza_21"
+        Me.chk_topping_CustomPizza_21.Visible = False
+        Me.chk_topping_CustomPizza_21.Checked = True
         Me.chk_topping_CustomPizza_21.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_21.TabIndex = 4
         Me.chk_topping_CustomPizza_21.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_20
         Me.chk_topping_CustomPizza_20.Location = New System.Drawing.Point(624, 98)
         Me.chk_topping_CustomPizza_20.Name = "chk_topping_CustomPizza_20"
+        Me.chk_topping_CustomPizza_20.Visible = False
+        Me.chk_topping_CustomPizza_20.Checked = True
         Me.chk_topping_CustomPizza_20.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_20.TabIndex = 5
         Me.chk_topping_CustomPizza_20.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_19
         Me.chk_topping_CustomPizza_19.Location = New System.Drawing.Point(470, 98)
         Me.chk_topping_CustomPizza_19.Name = "chk_topping_CustomPizza_19"
+        Me.chk_topping_CustomPizza_19.Visible = False
+        Me.chk_topping_CustomPizza_19.Checked = True
         Me.chk_topping_CustomPizza_19.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_19.TabIndex = 6
         Me.chk_topping_CustomPizza_19.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_18
         Me.chk_topping_CustomPizza_18.Location = New System.Drawing.Point(316, 98)
         Me.chk_topping_CustomPizza_18.Name = "chk_topping_CustomPizza_18"
+        Me.chk_topping_CustomPizza_18.Visible = False
+        Me.chk_topping_CustomPizza_18.Checked = True
         Me.chk_topping_CustomPizza_18.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_18.TabIndex = 7
         Me.chk_topping_CustomPizza_18.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_17
         Me.chk_topping_CustomPizza_17.Location = New System.Drawing.Point(162, 98)
         Me.chk_topping_CustomPizza_17.Name = "chk_topping_CustomPizza_17"
+        Me.chk_topping_CustomPizza_17.Visible = False
+        Me.chk_topping_CustomPizza_17.Checked = True
         Me.chk_topping_CustomPizza_17.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_17.TabIndex = 8
         Me.chk_topping_CustomPizza_17.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_16
         Me.chk_topping_CustomPizza_16.Location = New System.Drawing.Point(8, 98)
         Me.chk_topping_CustomPizza_16.Name = "chk_topping_CustomPizza_16"
+        Me.chk_topping_CustomPizza_16.Visible = False
+        Me.chk_topping_CustomPizza_16.Checked = True
         Me.chk_topping_CustomPizza_16.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_16.TabIndex = 9
         Me.chk_topping_CustomPizza_16.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_15
         Me.chk_topping_CustomPizza_15.Location = New System.Drawing.Point(624, 68)
         Me.chk_topping_CustomPizza_15.Name = "chk_topping_CustomPizza_15"
+        Me.chk_topping_CustomPizza_15.Visible = False
+        Me.chk_topping_CustomPizza_15.Checked = True
         Me.chk_topping_CustomPizza_15.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_15.TabIndex = 10
         Me.chk_topping_CustomPizza_15.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_14
         Me.chk_topping_CustomPizza_14.Location = New System.Drawing.Point(470, 68)
         Me.chk_topping_CustomPizza_14.Name = "chk_topping_CustomPizza_14"
+        Me.chk_topping_CustomPizza_14.Visible = False
+        Me.chk_topping_CustomPizza_14.Checked = True
         Me.chk_topping_CustomPizza_14.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_14.TabIndex = 11
         Me.chk_topping_CustomPizza_14.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_13
         Me.chk_topping_CustomPizza_13.Location = New System.Drawing.Point(316, 68)
         Me.chk_topping_CustomPizza_13.Name = "chk_topping_CustomPizza_13"
+        Me.chk_topping_CustomPizza_13.Visible = False
+        Me.chk_topping_CustomPizza_13.Checked = True
         Me.chk_topping_CustomPizza_13.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_13.TabIndex = 12
         Me.chk_topping_CustomPizza_13.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_12
         Me.chk_topping_CustomPizza_12.Location = New System.Drawing.Point(162, 68)
         Me.chk_topping_CustomPizza_12.Name = "chk_topping_CustomPizza_12"
+        Me.chk_topping_CustomPizza_12.Visible = False
+        Me.chk_topping_CustomPizza_12.Checked = True
         Me.chk_topping_CustomPizza_12.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_12.TabIndex = 13
         Me.chk_topping_CustomPizza_12.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_11
         Me.chk_topping_CustomPizza_11.Location = New System.Drawing.Point(8, 68)
         Me.chk_topping_CustomPizza_11.Name = "chk_topping_CustomPizza_11"
+        Me.chk_topping_CustomPizza_11.Visible = False
+        Me.chk_topping_CustomPizza_11.Checked = True
         Me.chk_topping_CustomPizza_11.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_11.TabIndex = 14
         Me.chk_topping_CustomPizza_11.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_10
         Me.chk_topping_CustomPizza_10.Location = New System.Drawing.Point(624, 38)
         Me.chk_topping_CustomPizza_10.Name = "chk_topping_CustomPizza_10"
+        Me.chk_topping_CustomPizza_10.Visible = False
+        Me.chk_topping_CustomPizza_10.Checked = True
         Me.chk_topping_CustomPizza_10.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_10.TabIndex = 15
         Me.chk_topping_CustomPizza_10.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_9
         Me.chk_topping_CustomPizza_9.Location = New System.Drawing.Point(470, 38)
         Me.chk_topping_CustomPizza_9.Name = "chk_topping_CustomPizza_9"
+        Me.chk_topping_CustomPizza_9.Visible = False
+        Me.chk_topping_CustomPizza_9.Checked = True
         Me.chk_topping_CustomPizza_9.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_9.TabIndex = 16
         Me.chk_topping_CustomPizza_9.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_8
         Me.chk_topping_CustomPizza_8.Location = New System.Drawing.Point(316, 38)
         Me.chk_topping_CustomPizza_8.Name = "chk_topping_CustomPizza_8"
+        Me.chk_topping_CustomPizza_8.Visible = False
+        Me.chk_topping_CustomPizza_8.Checked = True
         Me.chk_topping_CustomPizza_8.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_8.TabIndex = 17
         Me.chk_topping_CustomPizza_8.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_7
         Me.chk_topping_CustomPizza_7.Location = New System.Drawing.Point(162, 38)
         Me.chk_topping_CustomPizza_7.Name = "chk_topping_CustomPizza_7"
+        Me.chk_topping_CustomPizza_7.Visible = False
+        Me.chk_topping_CustomPizza_7.Checked = True
         Me.chk_topping_CustomPizza_7.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_7.TabIndex = 18
         Me.chk_topping_CustomPizza_7.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_6
         Me.chk_topping_CustomPizza_6.Location = New System.Drawing.Point(8, 38)
         Me.chk_topping_CustomPizza_6.Name = "chk_topping_CustomPizza_6"
+        Me.chk_topping_CustomPizza_6.Visible = False
+        Me.chk_topping_CustomPizza_6.Checked = True
         Me.chk_topping_CustomPizza_6.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_6.TabIndex = 19
         Me.chk_topping_CustomPizza_6.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_5
         Me.chk_topping_CustomPizza_5.Location = New System.Drawing.Point(624, 8)
         Me.chk_topping_CustomPizza_5.Name = "chk_topping_CustomPizza_5"
+        Me.chk_topping_CustomPizza_5.Visible = False
+        Me.chk_topping_CustomPizza_5.Checked = True
         Me.chk_topping_CustomPizza_5.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_5.TabIndex = 20
         Me.chk_topping_CustomPizza_5.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_4
         Me.chk_topping_CustomPizza_4.Location = New System.Drawing.Point(470, 8)
         Me.chk_topping_CustomPizza_4.Name = "chk_topping_CustomPizza_4"
+        Me.chk_topping_CustomPizza_4.Visible = False
+        Me.chk_topping_CustomPizza_4.Checked = True
         Me.chk_topping_CustomPizza_4.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_4.TabIndex = 21
         Me.chk_topping_CustomPizza_4.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_3
         Me.chk_topping_CustomPizza_3.Location = New System.Drawing.Point(316, 8)
         Me.chk_topping_CustomPizza_3.Name = "chk_topping_CustomPizza_3"
+        Me.chk_topping_CustomPizza_3.Visible = False
+        Me.chk_topping_CustomPizza_3.Checked = True
         Me.chk_topping_CustomPizza_3.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_3.TabIndex = 22
         Me.chk_topping_CustomPizza_3.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_2
         Me.chk_topping_CustomPizza_2.Location = New System.Drawing.Point(162, 8)
         Me.chk_topping_CustomPizza_2.Name = "chk_topping_CustomPizza_2"
+        Me.chk_topping_CustomPizza_2.Visible = False
+        Me.chk_topping_CustomPizza_2.Checked = True
         Me.chk_topping_CustomPizza_2.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_2.TabIndex = 23
         Me.chk_topping_CustomPizza_2.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_1
         Me.chk_topping_CustomPizza_1.Location = New System.Drawing.Point(8, 8)
         Me.chk_topping_CustomPizza_1.Name = "chk_topping_CustomPizza_1"
+        Me.chk_topping_CustomPizza_1.Visible = False
+        Me.chk_topping_CustomPizza_1.Checked = True
         Me.chk_topping_CustomPizza_1.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_1.TabIndex = 24
         Me.chk_topping_CustomPizza_1.UseVisualStyleBackColor = True
@@ -4559,150 +4618,175 @@ Partial Class frmMain
         'chk_additional_CustomPizza_25
         Me.chk_additional_CustomPizza_25.Location = New System.Drawing.Point(624, 128)
         Me.chk_additional_CustomPizza_25.Name = "chk_additional_CustomPizza_25"
+        Me.chk_additional_CustomPizza_25.Visible = False
         Me.chk_additional_CustomPizza_25.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_25.TabIndex = 0
         Me.chk_additional_CustomPizza_25.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_24
         Me.chk_additional_CustomPizza_24.Location = New System.Drawing.Point(470, 128)
         Me.chk_additional_CustomPizza_24.Name = "chk_additional_CustomPizza_24"
+        Me.chk_additional_CustomPizza_24.Visible = False
         Me.chk_additional_CustomPizza_24.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_24.TabIndex = 1
         Me.chk_additional_CustomPizza_24.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_23
         Me.chk_additional_CustomPizza_23.Location = New System.Drawing.Point(316, 128)
         Me.chk_additional_CustomPizza_23.Name = "chk_additional_CustomPizza_23"
+        Me.chk_additional_CustomPizza_23.Visible = False
         Me.chk_additional_CustomPizza_23.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_23.TabIndex = 2
         Me.chk_additional_CustomPizza_23.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_22
         Me.chk_additional_CustomPizza_22.Location = New System.Drawing.Point(162, 128)
         Me.chk_additional_CustomPizza_22.Name = "chk_additional_CustomPizza_22"
+        Me.chk_additional_CustomPizza_22.Visible = False
         Me.chk_additional_CustomPizza_22.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_22.TabIndex = 3
         Me.chk_additional_CustomPizza_22.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_21
         Me.chk_additional_CustomPizza_21.Location = New System.Drawing.Point(8, 128)
         Me.chk_additional_CustomPizza_21.Name = "chk_additional_CustomPizza_21"
+        Me.chk_additional_CustomPizza_21.Visible = False
         Me.chk_additional_CustomPizza_21.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_21.TabIndex = 4
         Me.chk_additional_CustomPizza_21.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_20
         Me.chk_additional_CustomPizza_20.Location = New System.Drawing.Point(624, 98)
         Me.chk_additional_CustomPizza_20.Name = "chk_additional_CustomPizza_20"
+        Me.chk_additional_CustomPizza_20.Visible = False
         Me.chk_additional_CustomPizza_20.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_20.TabIndex = 5
         Me.chk_additional_CustomPizza_20.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_19
         Me.chk_additional_CustomPizza_19.Location = New System.Drawing.Point(470, 98)
         Me.chk_additional_CustomPizza_19.Name = "chk_additional_CustomPizza_19"
+        Me.chk_additional_CustomPizza_19.Visible = False
         Me.chk_additional_CustomPizza_19.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_19.TabIndex = 6
         Me.chk_additional_CustomPizza_19.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_18
         Me.chk_additional_CustomPizza_18.Location = New System.Drawing.Point(316, 98)
         Me.chk_additional_CustomPizza_18.Name = "chk_additional_CustomPizza_18"
+        Me.chk_additional_CustomPizza_18.Visible = False
         Me.chk_additional_CustomPizza_18.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_18.TabIndex = 7
         Me.chk_additional_CustomPizza_18.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_17
         Me.chk_additional_CustomPizza_17.Location = New System.Drawing.Point(162, 98)
         Me.chk_additional_CustomPizza_17.Name = "chk_additional_CustomPizza_17"
+        Me.chk_additional_CustomPizza_17.Visible = False
         Me.chk_additional_CustomPizza_17.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_17.TabIndex = 8
         Me.chk_additional_CustomPizza_17.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_16
         Me.chk_additional_CustomPizza_16.Location = New System.Drawing.Point(8, 98)
         Me.chk_additional_CustomPizza_16.Name = "chk_additional_CustomPizza_16"
+        Me.chk_additional_CustomPizza_16.Visible = False
         Me.chk_additional_CustomPizza_16.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_16.TabIndex = 9
         Me.chk_additional_CustomPizza_16.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_15
         Me.chk_additional_CustomPizza_15.Location = New System.Drawing.Point(624, 68)
         Me.chk_additional_CustomPizza_15.Name = "chk_additional_CustomPizza_15"
+        Me.chk_additional_CustomPizza_15.Visible = False
         Me.chk_additional_CustomPizza_15.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_15.TabIndex = 10
         Me.chk_additional_CustomPizza_15.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_14
         Me.chk_additional_CustomPizza_14.Location = New System.Drawing.Point(470, 68)
         Me.chk_additional_CustomPizza_14.Name = "chk_additional_CustomPizza_14"
+        Me.chk_additional_CustomPizza_14.Visible = False
         Me.chk_additional_CustomPizza_14.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_14.TabIndex = 11
         Me.chk_additional_CustomPizza_14.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_13
         Me.chk_additional_CustomPizza_13.Location = New System.Drawing.Point(316, 68)
         Me.chk_additional_CustomPizza_13.Name = "chk_additional_CustomPizza_13"
+        Me.chk_additional_CustomPizza_13.Visible = False
         Me.chk_additional_CustomPizza_13.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_13.TabIndex = 12
         Me.chk_additional_CustomPizza_13.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_12
         Me.chk_additional_CustomPizza_12.Location = New System.Drawing.Point(162, 68)
         Me.chk_additional_CustomPizza_12.Name = "chk_additional_CustomPizza_12"
+        Me.chk_additional_CustomPizza_12.Visible = False
         Me.chk_additional_CustomPizza_12.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_12.TabIndex = 13
         Me.chk_additional_CustomPizza_12.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_11
         Me.chk_additional_CustomPizza_11.Location = New System.Drawing.Point(8, 68)
         Me.chk_additional_CustomPizza_11.Name = "chk_additional_CustomPizza_11"
+        Me.chk_additional_CustomPizza_11.Visible = False
         Me.chk_additional_CustomPizza_11.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_11.TabIndex = 14
         Me.chk_additional_CustomPizza_11.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_10
         Me.chk_additional_CustomPizza_10.Location = New System.Drawing.Point(624, 38)
         Me.chk_additional_CustomPizza_10.Name = "chk_additional_CustomPizza_10"
+        Me.chk_additional_CustomPizza_10.Visible = False
         Me.chk_additional_CustomPizza_10.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_10.TabIndex = 15
         Me.chk_additional_CustomPizza_10.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_9
         Me.chk_additional_CustomPizza_9.Location = New System.Drawing.Point(470, 38)
         Me.chk_additional_CustomPizza_9.Name = "chk_additional_CustomPizza_9"
+        Me.chk_additional_CustomPizza_9.Visible = False
         Me.chk_additional_CustomPizza_9.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_9.TabIndex = 16
         Me.chk_additional_CustomPizza_9.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_8
         Me.chk_additional_CustomPizza_8.Location = New System.Drawing.Point(316, 38)
         Me.chk_additional_CustomPizza_8.Name = "chk_additional_CustomPizza_8"
+        Me.chk_additional_CustomPizza_8.Visible = False
         Me.chk_additional_CustomPizza_8.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_8.TabIndex = 17
         Me.chk_additional_CustomPizza_8.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_7
         Me.chk_additional_CustomPizza_7.Location = New System.Drawing.Point(162, 38)
         Me.chk_additional_CustomPizza_7.Name = "chk_additional_CustomPizza_7"
+        Me.chk_additional_CustomPizza_7.Visible = False
         Me.chk_additional_CustomPizza_7.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_7.TabIndex = 18
         Me.chk_additional_CustomPizza_7.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_6
         Me.chk_additional_CustomPizza_6.Location = New System.Drawing.Point(8, 38)
         Me.chk_additional_CustomPizza_6.Name = "chk_additional_CustomPizza_6"
+        Me.chk_additional_CustomPizza_6.Visible = False
         Me.chk_additional_CustomPizza_6.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_6.TabIndex = 19
         Me.chk_additional_CustomPizza_6.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_5
         Me.chk_additional_CustomPizza_5.Location = New System.Drawing.Point(624, 8)
         Me.chk_additional_CustomPizza_5.Name = "chk_additional_CustomPizza_5"
+        Me.chk_additional_CustomPizza_5.Visible = False
         Me.chk_additional_CustomPizza_5.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_5.TabIndex = 20
         Me.chk_additional_CustomPizza_5.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_4
         Me.chk_additional_CustomPizza_4.Location = New System.Drawing.Point(470, 8)
         Me.chk_additional_CustomPizza_4.Name = "chk_additional_CustomPizza_4"
+        Me.chk_additional_CustomPizza_4.Visible = False
         Me.chk_additional_CustomPizza_4.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_4.TabIndex = 21
         Me.chk_additional_CustomPizza_4.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_3
         Me.chk_additional_CustomPizza_3.Location = New System.Drawing.Point(316, 8)
         Me.chk_additional_CustomPizza_3.Name = "chk_additional_CustomPizza_3"
+        Me.chk_additional_CustomPizza_3.Visible = False
         Me.chk_additional_CustomPizza_3.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_3.TabIndex = 22
         Me.chk_additional_CustomPizza_3.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_2
         Me.chk_additional_CustomPizza_2.Location = New System.Drawing.Point(162, 8)
         Me.chk_additional_CustomPizza_2.Name = "chk_additional_CustomPizza_2"
+        Me.chk_additional_CustomPizza_2.Visible = False
         Me.chk_additional_CustomPizza_2.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_2.TabIndex = 23
         Me.chk_additional_CustomPizza_2.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_1
         Me.chk_additional_CustomPizza_1.Location = New System.Drawing.Point(8, 8)
         Me.chk_additional_CustomPizza_1.Name = "chk_additional_CustomPizza_1"
+        Me.chk_additional_CustomPizza_1.Visible = False
         Me.chk_additional_CustomPizza_1.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_1.TabIndex = 24
         Me.chk_additional_CustomPizza_1.UseVisualStyleBackColor = True
@@ -4739,155 +4823,182 @@ Partial Class frmMain
         'chk_condiments_CustomPizza_25
         Me.chk_condiments_CustomPizza_25.Location = New System.Drawing.Point(624, 128)
         Me.chk_condiments_CustomPizza_25.Name = "chk_condiments_CustomPizza_25"
+        Me.chk_condiments_CustomPizza_25.Visible = False
         Me.chk_condiments_CustomPizza_25.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_25.TabIndex = 0
         Me.chk_condiments_CustomPizza_25.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_24
         Me.chk_condiments_CustomPizza_24.Location = New System.Drawing.Point(470, 128)
         Me.chk_condiments_CustomPizza_24.Name = "chk_condiments_CustomPizza_24"
+        Me.chk_condiments_CustomPizza_24.Visible = False
         Me.chk_condiments_CustomPizza_24.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_24.TabIndex = 1
         Me.chk_condiments_CustomPizza_24.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_23
         Me.chk_condiments_CustomPizza_23.Location = New System.Drawing.Point(316, 128)
         Me.chk_condiments_CustomPizza_23.Name = "chk_condiments_CustomPizza_23"
+        Me.chk_condiments_CustomPizza_23.Visible = False
         Me.chk_condiments_CustomPizza_23.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_23.TabIndex = 2
         Me.chk_condiments_CustomPizza_23.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_22
         Me.chk_condiments_CustomPizza_22.Location = New System.Drawing.Point(162, 128)
         Me.chk_condiments_CustomPizza_22.Name = "chk_condiments_CustomPizza_22"
+        Me.chk_condiments_CustomPizza_22.Visible = False
         Me.chk_condiments_CustomPizza_22.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_22.TabIndex = 3
         Me.chk_condiments_CustomPizza_22.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_21
         Me.chk_condiments_CustomPizza_21.Location = New System.Drawing.Point(8, 128)
         Me.chk_condiments_CustomPizza_21.Name = "chk_condiments_CustomPizza_21"
+        Me.chk_condiments_CustomPizza_21.Visible = False
         Me.chk_condiments_CustomPizza_21.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_21.TabIndex = 4
         Me.chk_condiments_CustomPizza_21.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_20
         Me.chk_condiments_CustomPizza_20.Location = New System.Drawing.Point(624, 98)
         Me.chk_condiments_CustomPizza_20.Name = "chk_condiments_CustomPizza_20"
+        Me.chk_condiments_CustomPizza_20.Visible = False
         Me.chk_condiments_CustomPizza_20.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_20.TabIndex = 5
         Me.chk_condiments_CustomPizza_20.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_19
         Me.chk_condiments_CustomPizza_19.Location = New System.Drawing.Point(470, 98)
         Me.chk_condiments_CustomPizza_19.Name = "chk_condiments_CustomPizza_19"
+        Me.chk_condiments_CustomPizza_19.Visible = False
         Me.chk_condiments_CustomPizza_19.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_19.TabIndex = 6
         Me.chk_condiments_CustomPizza_19.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_18
         Me.chk_condiments_CustomPizza_18.Location = New System.Drawing.Point(316, 98)
         Me.chk_condiments_CustomPizza_18.Name = "chk_condiments_CustomPizza_18"
+        Me.chk_condiments_CustomPizza_18.Visible = False
         Me.chk_condiments_CustomPizza_18.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_18.TabIndex = 7
         Me.chk_condiments_CustomPizza_18.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_17
         Me.chk_condiments_CustomPizza_17.Location = New System.Drawing.Point(162, 98)
         Me.chk_condiments_CustomPizza_17.Name = "chk_condiments_CustomPizza_17"
+        Me.chk_condiments_CustomPizza_17.Visible = False
         Me.chk_condiments_CustomPizza_17.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_17.TabIndex = 8
         Me.chk_condiments_CustomPizza_17.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_16
         Me.chk_condiments_CustomPizza_16.Location = New System.Drawing.Point(8, 98)
         Me.chk_condiments_CustomPizza_16.Name = "chk_condiments_CustomPizza_16"
+        Me.chk_condiments_CustomPizza_16.Visible = False
         Me.chk_condiments_CustomPizza_16.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_16.TabIndex = 9
         Me.chk_condiments_CustomPizza_16.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_15
         Me.chk_condiments_CustomPizza_15.Location = New System.Drawing.Point(624, 68)
         Me.chk_condiments_CustomPizza_15.Name = "chk_condiments_CustomPizza_15"
+        Me.chk_condiments_CustomPizza_15.Visible = False
         Me.chk_condiments_CustomPizza_15.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_15.TabIndex = 10
         Me.chk_condiments_CustomPizza_15.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_14
         Me.chk_condiments_CustomPizza_14.Location = New System.Drawing.Point(470, 68)
         Me.chk_condiments_CustomPizza_14.Name = "chk_condiments_CustomPizza_14"
+        Me.chk_condiments_CustomPizza_14.Visible = False
         Me.chk_condiments_CustomPizza_14.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_14.TabIndex = 11
         Me.chk_condiments_CustomPizza_14.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_13
         Me.chk_condiments_CustomPizza_13.Location = New System.Drawing.Point(316, 68)
         Me.chk_condiments_CustomPizza_13.Name = "chk_condiments_CustomPizza_13"
+        Me.chk_condiments_CustomPizza_13.Visible = False
         Me.chk_condiments_CustomPizza_13.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_13.TabIndex = 12
         Me.chk_condiments_CustomPizza_13.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_12
         Me.chk_condiments_CustomPizza_12.Location = New System.Drawing.Point(162, 68)
         Me.chk_condiments_CustomPizza_12.Name = "chk_condiments_CustomPizza_12"
+        Me.chk_condiments_CustomPizza_12.Visible = False
         Me.chk_condiments_CustomPizza_12.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_12.TabIndex = 13
         Me.chk_condiments_CustomPizza_12.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_11
         Me.chk_condiments_CustomPizza_11.Location = New System.Drawing.Point(8, 68)
         Me.chk_condiments_CustomPizza_11.Name = "chk_condiments_CustomPizza_11"
+        Me.chk_condiments_CustomPizza_11.Visible = False
         Me.chk_condiments_CustomPizza_11.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_11.TabIndex = 14
         Me.chk_condiments_CustomPizza_11.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_10
         Me.chk_condiments_CustomPizza_10.Location = New System.Drawing.Point(624, 38)
         Me.chk_condiments_CustomPizza_10.Name = "chk_condiments_CustomPizza_10"
+        Me.chk_condiments_CustomPizza_10.Visible = False
         Me.chk_condiments_CustomPizza_10.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_10.TabIndex = 15
         Me.chk_condiments_CustomPizza_10.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_9
         Me.chk_condiments_CustomPizza_9.Location = New System.Drawing.Point(470, 38)
         Me.chk_condiments_CustomPizza_9.Name = "chk_condiments_CustomPizza_9"
+        Me.chk_condiments_CustomPizza_9.Visible = False
         Me.chk_condiments_CustomPizza_9.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_9.TabIndex = 16
         Me.chk_condiments_CustomPizza_9.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_8
         Me.chk_condiments_CustomPizza_8.Location = New System.Drawing.Point(316, 38)
         Me.chk_condiments_CustomPizza_8.Name = "chk_condiments_CustomPizza_8"
+        Me.chk_condiments_CustomPizza_8.Visible = False
         Me.chk_condiments_CustomPizza_8.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_8.TabIndex = 17
         Me.chk_condiments_CustomPizza_8.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_7
         Me.chk_condiments_CustomPizza_7.Location = New System.Drawing.Point(162, 38)
         Me.chk_condiments_CustomPizza_7.Name = "chk_condiments_CustomPizza_7"
+        Me.chk_condiments_CustomPizza_7.Visible = False
         Me.chk_condiments_CustomPizza_7.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_7.TabIndex = 18
         Me.chk_condiments_CustomPizza_7.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_6
         Me.chk_condiments_CustomPizza_6.Location = New System.Drawing.Point(8, 38)
         Me.chk_condiments_CustomPizza_6.Name = "chk_condiments_CustomPizza_6"
+        Me.chk_condiments_CustomPizza_6.Visible = False
         Me.chk_condiments_CustomPizza_6.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_6.TabIndex = 19
         Me.chk_condiments_CustomPizza_6.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_5
         Me.chk_condiments_CustomPizza_5.Location = New System.Drawing.Point(624, 8)
         Me.chk_condiments_CustomPizza_5.Name = "chk_condiments_CustomPizza_5"
+        Me.chk_condiments_CustomPizza_5.Visible = False
         Me.chk_condiments_CustomPizza_5.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_5.TabIndex = 20
         Me.chk_condiments_CustomPizza_5.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_4
         Me.chk_condiments_CustomPizza_4.Location = New System.Drawing.Point(470, 8)
         Me.chk_condiments_CustomPizza_4.Name = "chk_condiments_CustomPizza_4"
+        Me.chk_condiments_CustomPizza_4.Visible = False
         Me.chk_condiments_CustomPizza_4.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_4.TabIndex = 21
         Me.chk_condiments_CustomPizza_4.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_3
         Me.chk_condiments_CustomPizza_3.Location = New System.Drawing.Point(316, 8)
         Me.chk_condiments_CustomPizza_3.Name = "chk_condiments_CustomPizza_3"
+        Me.chk_condiments_CustomPizza_3.Visible = False
         Me.chk_condiments_CustomPizza_3.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_3.TabIndex = 22
         Me.chk_condiments_CustomPizza_3.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_2
         Me.chk_condiments_CustomPizza_2.Location = New System.Drawing.Point(162, 8)
         Me.chk_condiments_CustomPizza_2.Name = "chk_condiments_CustomPizza_2"
+        Me.chk_condiments_CustomPizza_2.Visible = False
         Me.chk_condiments_CustomPizza_2.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_2.TabIndex = 23
         Me.chk_condiments_CustomPizza_2.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_1
         Me.chk_condiments_CustomPizza_1.Location = New System.Drawing.Point(8, 8)
         Me.chk_condiments_CustomPizza_1.Name = "chk_condiments_CustomPizza_1"
+        Me.chk_condiments_CustomPizza_1.Visible = False
         Me.chk_condiments_CustomPizza_1.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_1.TabIndex = 24
         Me.chk_condiments_CustomPizza_1.UseVisualStyleBackColor = True
         'rd6_CustomPizza
-        Me.rd6_CustomPizza.Location = New System.Drawing.Point(132, 134)
+        Me.rd6_CustomPizza.Location = New System.Drawing.Point(0, 0)
+        Me.rd6_CustomPizza.Visible = False
+        Me.rd6_CustomPizza.Checked = True
         Me.rd6_CustomPizza.Name = "rd6_CustomPizza"
         Me.rd6_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd6_CustomPizza.TabIndex = 22

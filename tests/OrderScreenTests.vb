@@ -14,6 +14,7 @@ Public Class OrderScreenTests
 
     Public Sub New()
         Thread.CurrentThread.CurrentCulture = New CultureInfo("en-AU")
+        If Constants.dbConnectionString = "" Then UseProgramDatabase()
     End Sub
 
     Private Shared Function openTakeaway() As frmMain
@@ -256,6 +257,33 @@ Public Class OrderScreenTests
         Assert.Equal({"Prawns" & u & " (per/Kg.)"}, lines())
         Assert.Equal("$30.00", control(main, "lblTotal").Text)
         Assert.True(main.Visible)
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub PizzaSizeBaseToppingsAndExtras()
+        Dim u = uniq()
+        Dim id = newProduct("Pizza" & u, 14)
+        sql("update products set isPizza = 1, t_half = 2 where t_productID = " & id & "; insert into pizzaSize (productID, t_item, t_itemCost) values (" & id & ", N'Regular', 0), (" & id & ", N'Large', 4); insert into pizzaBase (productID, t_item, t_itemCost) values (" & id & ", N'Standard', 0), (" & id & ", N'Thin', 0); insert into pizzaToppings (productID, t_item, t_itemCost) values (" & id & ", N'Olives', 0), (" & id & ", N'Ham', 0); insert into pizzaAdditional (productID, t_item, t_itemCost) values (" & id & ", N'Bacon', 2); select 1")
+        Dim main = openTakeaway()
+        click(main, "btn_left_cat_1")
+        press(main, "btn_cat_2", "btn_pro_2")
+        search(main, "B" & "Pizza" & u)
+        Dim grid As DataGridView = CType(control(main, "dgCart"), DataGridView)
+        grid.CurrentCell = grid.Rows(1).Cells(1)
+        main.GetType().GetMethod("dgCart_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, New Object() {grid, New DataGridViewCellEventArgs(1, 1)})
+        Assert.Equal(New Drawing.Point(147, 68), control(main, "xPanel_Pizza").Location)
+        Assert.Equal("Olives", control(main, "chk_topping_CustomPizza_1").Text)
+        CType(control(main, "rd2_CustomPizza"), RadioButton).Checked = True
+        CType(control(main, "rd7_CustomPizza"), RadioButton).Checked = True
+        CType(control(main, "chk_topping_CustomPizza_1"), CheckBox).Checked = False
+        Dim bacon As CheckBox = CType(control(main, "chk_additional_CustomPizza_1"), CheckBox)
+        CType(control(main, "TabControl1_CustomPizza"), TabControl).SelectedTab = CType(bacon.Parent, TabPage)
+        bacon.Focus()
+        bacon.Checked = True
+        click(main, "btnOK_CustomPizza")
+        Assert.Equal("Pizza" & u & vbCrLf & "** Large  | Thin " & vbCrLf & "(-) Olives" & vbCrLf & "(+) Bacon", lines()(1))
+        Assert.Equal("$26.00", control(main, "lblTotal").Text)
         main.Dispose()
     End Sub
 

@@ -94,7 +94,7 @@ Namespace DAO.Cache
                         Dim c As New customProducts
                         c.productIDProperty = CStr(productID)
                         c.t_itemProperty = r("t_item")
-                        c.t_itemCostProperty = CStr(r("t_itemCost"))
+                        c.t_itemCostProperty = CDbl(r("t_itemCost"))
                         theList.Add(c)
                     End While
                     pizzaLists(key) = theList

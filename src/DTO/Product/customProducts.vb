@@ -3,7 +3,7 @@ Public Class customProducts
 
 #Region "Fields"
     Private productID As String
-    Private t_itemCost As String
+    Private t_itemCost As Double
     Private t_item As String
 #End Region
 
@@ -16,11 +16,11 @@ Public Class customProducts
             productID = Value
         End Set
     End Property
-    Public Property t_itemCostProperty() As String
+    Public Property t_itemCostProperty() As Double
         Get
             Return t_itemCost
         End Get
-        Set(ByVal Value As String)
+        Set(ByVal Value As Double)
             t_itemCost = Value
         End Set
     End Property
