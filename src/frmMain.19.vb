@@ -87,7 +87,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub btnDelivery_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDelivery_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelivery.Click
 
 
         If barcodeFlag = 1 Then
