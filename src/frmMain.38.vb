@@ -148,7 +148,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnFree_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFree_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFree.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -163,7 +163,7 @@ Partial Public Class frmMain
         customize_btnOK_Click(sender, e)
     End Sub
 
-    Private Sub lnkLong_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub lnkLong_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkLong.LinkClicked
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then

@@ -44,6 +44,39 @@ Partial Public Class frmMain
         xPanel_Main.Enabled = False
         xPanel_Customize.Location = New Point(147, 68)
     End Sub
+
+    Private Sub btnSeparators_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSeparators.Click
+        If barcodeFlag = 1 Then
+            If enterKeyPressed() = 1 Then showBarcodeError()
+            Exit Sub
+        End If
+        xPanel_Main.Enabled = False
+        xPanel_Separators.Location = New Point(147, 68)
+    End Sub
+
+    Private Sub btnExit_Separators_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit_Separators.Click
+        xPanel_Separators.Location = New Point(5000, 5000)
+        xPanel_Main.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' A separator or Hurry puts its marker line in the cart (no product, no price): the kitchen
+    ''' dockets and the order know these lines by their text.
+    ''' </summary>
+    Private Sub separator_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_Sep_1.Click, btn_Sep_2.Click, btn_Sep_3.Click, btn_Sep_4.Click, btn_Sep_5.Click, btn_Sep_6.Click, btnHurry.Click
+        If barcodeFlag = 1 Then
+            If enterKeyPressed() = 1 Then showBarcodeError()
+            Exit Sub
+        End If
+        Dim markers As String() = {"****** Hurry Please ******", "***************", "****** ENTREE ******", "******* MAIN *******", "****** DESSERTS ******", "********* SHARE ********", "********* TA ********"}
+        Dim line As New DTO.Product.cartDTO
+        line.t_productProperty = markers(Array.IndexOf(New Button() {btnHurry, btn_Sep_1, btn_Sep_2, btn_Sep_3, btn_Sep_4, btn_Sep_5, btn_Sep_6}, sender))
+        line.t_qtyProperty = 1
+        line.t_taxProperty = "0"
+        cartDTO.Add(line)
+        btnExit_Separators_Click(sender, e)
+        populateDatagridBG()
+    End Sub
 #End Region
 
 End Class

@@ -5,6 +5,8 @@ Partial Class frmMain
     Friend WithEvents btnSkip As System.Windows.Forms.Button
     Friend WithEvents btnSkipAll As System.Windows.Forms.Button
     Friend WithEvents btnRestart As System.Windows.Forms.Button
+    Friend WithEvents btnFree As System.Windows.Forms.Button
+    Friend WithEvents lnkLong As System.Windows.Forms.LinkLabel
     Friend WithEvents btn2 As System.Windows.Forms.Button
     Friend WithEvents btn3 As System.Windows.Forms.Button
     Friend WithEvents btn4 As System.Windows.Forms.Button
@@ -743,6 +745,8 @@ Partial Class frmMain
         Me.btnSkip = New System.Windows.Forms.Button()
         Me.btnSkipAll = New System.Windows.Forms.Button()
         Me.btnRestart = New System.Windows.Forms.Button()
+        Me.btnFree = New System.Windows.Forms.Button()
+        Me.lnkLong = New System.Windows.Forms.LinkLabel()
         Me.x_btn_pro_1 = New System.Windows.Forms.Button()
         Me.x_btn_pro_2 = New System.Windows.Forms.Button()
         Me.x_btn_pro_35 = New System.Windows.Forms.Button()
@@ -5678,42 +5682,42 @@ Partial Class frmMain
         Me.btn_Sep_6.Name = "btn_Sep_6"
         Me.btn_Sep_6.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_6.TabIndex = 1
-        Me.btn_Sep_6.Text = "6"
+        Me.btn_Sep_6.Text = "TA"
         Me.btn_Sep_6.UseVisualStyleBackColor = True
         'btn_Sep_1
         Me.btn_Sep_1.Location = New System.Drawing.Point(116, 8)
         Me.btn_Sep_1.Name = "btn_Sep_1"
         Me.btn_Sep_1.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_1.TabIndex = 2
-        Me.btn_Sep_1.Text = "1"
+        Me.btn_Sep_1.Text = "-----"
         Me.btn_Sep_1.UseVisualStyleBackColor = True
         'btn_Sep_5
         Me.btn_Sep_5.Location = New System.Drawing.Point(572, 8)
         Me.btn_Sep_5.Name = "btn_Sep_5"
         Me.btn_Sep_5.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_5.TabIndex = 3
-        Me.btn_Sep_5.Text = "5"
+        Me.btn_Sep_5.Text = "SHARE"
         Me.btn_Sep_5.UseVisualStyleBackColor = True
         'btn_Sep_4
         Me.btn_Sep_4.Location = New System.Drawing.Point(458, 8)
         Me.btn_Sep_4.Name = "btn_Sep_4"
         Me.btn_Sep_4.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_4.TabIndex = 4
-        Me.btn_Sep_4.Text = "4"
+        Me.btn_Sep_4.Text = "DESSERTS"
         Me.btn_Sep_4.UseVisualStyleBackColor = True
         'btn_Sep_3
         Me.btn_Sep_3.Location = New System.Drawing.Point(344, 8)
         Me.btn_Sep_3.Name = "btn_Sep_3"
         Me.btn_Sep_3.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_3.TabIndex = 5
-        Me.btn_Sep_3.Text = "3"
+        Me.btn_Sep_3.Text = "MAIN"
         Me.btn_Sep_3.UseVisualStyleBackColor = True
         'btn_Sep_2
         Me.btn_Sep_2.Location = New System.Drawing.Point(230, 8)
         Me.btn_Sep_2.Name = "btn_Sep_2"
         Me.btn_Sep_2.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_2.TabIndex = 6
-        Me.btn_Sep_2.Text = "2"
+        Me.btn_Sep_2.Text = "ENTREE"
         Me.btn_Sep_2.UseVisualStyleBackColor = True
         'xPanel_PayiTakeOut
         Me.xPanel_PayiTakeOut.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
@@ -6934,6 +6938,8 @@ Partial Class frmMain
         Me.inner_Customize.Controls.Add(Me.btn_P15)
         Me.inner_Customize.Controls.Add(Me.btn_P14)
         Me.inner_Customize.Controls.Add(Me.btn_P13)
+        Me.inner_Customize.Controls.Add(Me.btnFree)
+        Me.inner_Customize.Controls.Add(Me.lnkLong)
         Me.inner_Customize.Location = New System.Drawing.Point(0, 0)
         Me.inner_Customize.Name = "inner_Customize"
         Me.inner_Customize.Size = New System.Drawing.Size(830, 660)
@@ -7054,6 +7060,17 @@ Partial Class frmMain
         Me.customize_btnCancel.Text = "Cancel"
         Me.customize_btnCancel.UseVisualStyleBackColor = True
         'customize_btnOK
+        'btnFree
+        Me.btnFree.Location = New System.Drawing.Point(336, 580)
+        Me.btnFree.Name = "btnFree"
+        Me.btnFree.Size = New System.Drawing.Size(160, 60)
+        Me.btnFree.Text = "Free"
+        Me.btnFree.UseVisualStyleBackColor = True
+        'lnkLong
+        Me.lnkLong.Location = New System.Drawing.Point(684, 12)
+        Me.lnkLong.Name = "lnkLong"
+        Me.lnkLong.Size = New System.Drawing.Size(140, 20)
+        Me.lnkLong.Text = "Long description"
         Me.customize_btnOK.Location = New System.Drawing.Point(172, 580)
         Me.customize_btnOK.Name = "customize_btnOK"
         Me.customize_btnOK.Size = New System.Drawing.Size(160, 60)
@@ -11809,6 +11826,8 @@ Partial Class frmMain
         Me.xPanel_Main.Controls.Add(Me.btnAddNewCustomer)
         Me.xPanel_Main.Controls.Add(Me.lnkCustomerStatement)
         Me.xPanel_Main.Controls.Add(Me.btnInviteSMS)
+        Me.xPanel_Main.Controls.Add(Me.btnSeparators)
+        Me.xPanel_Main.Controls.Add(Me.btnHurry)
         Me.xPanel_Main.Controls.Add(Me.btnMyCustomer)
         Me.xPanel_Main.Controls.Add(Me.btnDelivery)
         Me.xPanel_Main.Controls.Add(Me.panelEmailTop)
@@ -11955,6 +11974,7 @@ Partial Class frmMain
         'btn_main
         Me.btn_main.Location = New System.Drawing.Point(424, 574)
         Me.btn_main.Name = "btn_main"
+        Me.btn_main.Text = "Main"
         Me.btn_main.Size = New System.Drawing.Size(101, 40)
         Me.btn_main.TabIndex = 10
         Me.btn_main.UseVisualStyleBackColor = True
@@ -12681,7 +12701,10 @@ Partial Class frmMain
         Me.TextBox22.Name = "TextBox22"
         Me.Panel21.Name = "Panel21"
         Me.TextBox23.Name = "TextBox23"
+        Me.btnSeparators.Location = New System.Drawing.Point(424, 662)
         Me.btnSeparators.Name = "btnSeparators"
+        Me.btnSeparators.Size = New System.Drawing.Size(101, 40)
+        Me.btnSeparators.Text = "Separators"
         Me.Label156.Name = "Label156"
         Me.TextBox24.Name = "TextBox24"
         Me.Label160.Name = "Label160"
@@ -12747,7 +12770,10 @@ Partial Class frmMain
         Me.Label194.Name = "Label194"
         Me.Label195.Name = "Label195"
         Me.Label196.Name = "Label196"
+        Me.btnHurry.Location = New System.Drawing.Point(529, 662)
         Me.btnHurry.Name = "btnHurry"
+        Me.btnHurry.Size = New System.Drawing.Size(101, 40)
+        Me.btnHurry.Text = "Hurry"
         Me.btnUnion.Name = "btnUnion"
         Me.Panel31.Name = "Panel31"
         Me.Panel32.Name = "Panel32"

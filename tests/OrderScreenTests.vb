@@ -205,6 +205,13 @@ Public Class OrderScreenTests
         press(main, "btnEnablePositionPanel", "btn_P1")
         Assert.Equal(1, CInt(frmMain.cartDTO(1).P1_Property))
         openLine(1)
+        answer("frmInformation", "btnPrintReport")
+        Dim link As LinkLabel = CType(control(main, "lnkLong"), LinkLabel)
+        link.GetType().GetMethod("OnLinkClicked", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(link, New Object() {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+        Assert.Equal("Fries", shown("frmInformation", "lblInformation"))
+        press(main, "btnFree")
+        Assert.Equal("$36.00", control(main, "lblTotal").Text)
+        openLine(1)
         press(main, "customize_btnDelete")
         Assert.Single(lines())
         main.Dispose()
@@ -284,6 +291,33 @@ Public Class OrderScreenTests
         click(main, "btnOK_CustomPizza")
         Assert.Equal("Pizza" & u & vbCrLf & "** Large  | Thin " & vbCrLf & "(-) Olives" & vbCrLf & "(+) Bacon", lines()(1))
         Assert.Equal("$26.00", control(main, "lblTotal").Text)
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub SeparatorsAndHurryGoInTheCart()
+        Dim main = openTakeaway()
+        click(main, "btn_left_cat_1")
+        press(main, "btn_cat_2", "btn_pro_1", "btnSeparators", "btn_Sep_3", "btn_pro_2", "btnHurry")
+        Assert.Equal({"Burger", "******* MAIN *******", "Fries", "****** Hurry Please ******"}, lines())
+        Assert.Equal("$21.00", control(main, "lblTotal").Text)
+        Assert.Equal(New Drawing.Point(5000, 5000), control(main, "xPanel_Separators").Location)
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub WasteRecordsTheCartAsAnOrder()
+        Dim main = openTakeaway()
+        Dim name = Constants.invoiceDTO.t_businessNameProperty
+        Constants.invoiceDTO.t_businessNameProperty = "SPROUT GROCER"
+        Dim before = CInt(sql("select count(*) from orders where t_orderNotes = 'WASTE'"))
+        click(main, "btn_print_half_way")
+        Assert.StartsWith("Please make sure that you have added at least" & vbNewLine & " 1 item", control(main, "lblInformation").Text)
+        click(main, "btnOkInformation", "btn_left_cat_1")
+        press(main, "btn_cat_2", "btn_pro_1", "btn_pro_2", "btn_print_half_way")
+        Constants.invoiceDTO.t_businessNameProperty = name
+        Assert.Equal(before + 1, CInt(sql("select count(*) from orders where t_orderNotes = 'WASTE'")))
+        Assert.Empty(lines())
         main.Dispose()
     End Sub
 
