@@ -39,12 +39,13 @@ Public Class OrderScreenTests
     End Sub
 
     ''' <summary>Once the named dialog shows, presses its button.</summary>
-    Private Shared Sub answer(ByVal formName As String, ByVal button As String)
+    Private Shared Sub answer(ByVal formName As String, ByVal button As String, Optional ByVal typed As String = Nothing, Optional ByVal box As String = "txtInput")
         Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
                                    If f.Name = formName AndAlso f.Visible Then
                                        t.Stop()
+                                       If typed IsNot Nothing Then f.Controls.Find(box, True)(0).Text = typed
                                        CType(f.Controls.Find(button, True)(0), Button).PerformClick()
                                        Exit For
                                    End If
@@ -145,7 +146,11 @@ Public Class OrderScreenTests
         Dim main = openTakeaway()
         Constants.optionsDTO.outOfStockReminderProperty = 1
         Constants.optionsDTO.stockReminderProperty = 1
-        search(main, "B" & "Cola" & u)
+        click(main, "btnBarcodeSearch")
+        answer("frmKeyboard", "btnOk", "Cola" & u)
+        CType(control(main, "cboProduct_BarcodeSearch"), CheckBox).Checked = True
+        CType(control(main, "dg_BarcodeSearch"), DataGridView).Rows(0).Selected = True
+        click(main, "btnSkip_BarcodeSearch")
         Assert.Equal({"Cola" & u}, lines())
         Assert.StartsWith("REMINDER: You are running out of stock", control(main, "lblInformation").Text)
         click(main, "btnOkInformation")
@@ -163,7 +168,7 @@ Public Class OrderScreenTests
     <Fact>
     Public Sub AppendsExtrasToALine()
         Dim u = uniq()
-        sql("update appendItems set t_item = N'Cheese" & u & "', t_cost = 1.5, t_show = 1, t_color = 1 where ID = 1; select 1")
+        sql("update appendItems set t_item = N'Cheese" & u & "', t_cost = 1.5, t_show = 1, t_color = 1 where ID = 1; update appendItems set t_item = N'Onion" & u & "', t_cost = 0, t_show = 1, t_color = 2 where ID = 62; select 1")
         Dim main = openTakeaway()
         click(main, "btnAppend")
         Assert.StartsWith("Please make sure that you have added at least 1 item", control(main, "lblInformation").Text)
@@ -172,8 +177,8 @@ Public Class OrderScreenTests
         press(main, "btn_cat_2")
         press(main, "btn_pro_1", "btnAppend")
         Assert.Equal("Cheese" & u, control(main, "btn_append_pro_1").Text)
-        press(main, "btnExtraAppend", "btn_append_pro_1", "btnCancelAppend")
-        Assert.Equal("Burger" & vbNewLine & "EX: Cheese" & u, lines()(0).Trim())
+        press(main, "btnExtraAppend", "btn_append_pro_1", "btn2Append", "btnTakeOutAppend", "btn_append_pro_1", "btnCancelAppend")
+        Assert.Equal("Burger" & vbNewLine & "EX: Cheese" & u & vbNewLine & "NO: Onion" & u, lines()(0).Trim())
         Assert.Equal("$16.50", control(main, "lblTotal").Text)
         main.Dispose()
     End Sub
@@ -211,6 +216,10 @@ Public Class OrderScreenTests
         Assert.Equal("Fries", shown("frmInformation", "lblInformation"))
         press(main, "btnFree")
         Assert.Equal("$36.00", control(main, "lblTotal").Text)
+        openLine(0)
+        answer("frmNumpadDecimal", "btnOk", "1.5", "txtQty")
+        press(main, "customize_btn_decimal")
+        Assert.Equal("$18.00", control(main, "lblTotal").Text)
         openLine(1)
         press(main, "customize_btnDelete")
         Assert.Single(lines())
