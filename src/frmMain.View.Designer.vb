@@ -18,6 +18,11 @@ Partial Class frmMain
     Friend WithEvents lblClocksPasscodeCaption As System.Windows.Forms.Label
     Friend WithEvents lblClocksBranchCaption As System.Windows.Forms.Label
     Friend WithEvents btn1 As System.Windows.Forms.Button
+    Friend WithEvents btnSkip As System.Windows.Forms.Button
+    Friend WithEvents btnSkipAll As System.Windows.Forms.Button
+    Friend WithEvents btnRestart As System.Windows.Forms.Button
+    Friend WithEvents btnFree As System.Windows.Forms.Button
+    Friend WithEvents lnkLong As System.Windows.Forms.LinkLabel
     Friend WithEvents btn2 As System.Windows.Forms.Button
     Friend WithEvents btn3 As System.Windows.Forms.Button
     Friend WithEvents btn4 As System.Windows.Forms.Button
@@ -753,6 +758,11 @@ Partial Class frmMain
         Me.xPanel_popup = New System.Windows.Forms.Panel()
         Me.inner_Popup = New System.Windows.Forms.Panel()
         Me.btnPopupBack = New System.Windows.Forms.Button()
+        Me.btnSkip = New System.Windows.Forms.Button()
+        Me.btnSkipAll = New System.Windows.Forms.Button()
+        Me.btnRestart = New System.Windows.Forms.Button()
+        Me.btnFree = New System.Windows.Forms.Button()
+        Me.lnkLong = New System.Windows.Forms.LinkLabel()
         Me.x_btn_pro_1 = New System.Windows.Forms.Button()
         Me.x_btn_pro_2 = New System.Windows.Forms.Button()
         Me.x_btn_pro_35 = New System.Windows.Forms.Button()
@@ -4225,18 +4235,18 @@ Partial Class frmMain
         Me.inner_Pizza.Controls.Add(Me.Panel1_CustomPizza)
         Me.inner_Pizza.Controls.Add(Me.Panel2_CustomPizza)
         Me.inner_Pizza.Controls.Add(Me.rd5_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd4_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd1_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd2_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd3_CustomPizza)
+        Me.Panel1_CustomPizza.Controls.Add(Me.rd4_CustomPizza)
+        Me.Panel1_CustomPizza.Controls.Add(Me.rd1_CustomPizza)
+        Me.Panel1_CustomPizza.Controls.Add(Me.rd2_CustomPizza)
+        Me.Panel1_CustomPizza.Controls.Add(Me.rd3_CustomPizza)
         Me.inner_Pizza.Controls.Add(Me.btnCancel_CustomPizza)
         Me.inner_Pizza.Controls.Add(Me.btnOK_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd9_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd10_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd8_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd7_CustomPizza)
+        Me.Panel2_CustomPizza.Controls.Add(Me.rd9_CustomPizza)
+        Me.Panel2_CustomPizza.Controls.Add(Me.rd10_CustomPizza)
+        Me.Panel2_CustomPizza.Controls.Add(Me.rd8_CustomPizza)
+        Me.Panel2_CustomPizza.Controls.Add(Me.rd7_CustomPizza)
         Me.inner_Pizza.Controls.Add(Me.TabControl1_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd6_CustomPizza)
+        Me.Panel2_CustomPizza.Controls.Add(Me.rd6_CustomPizza)
         Me.inner_Pizza.Controls.Add(Me.cboQty_CustomPizza)
         Me.inner_Pizza.Controls.Add(Me.btnDelete_CustomPizza)
         Me.inner_Pizza.Location = New System.Drawing.Point(0, 0)
@@ -4288,14 +4298,14 @@ Partial Class frmMain
         Me.lblExtraCharges_CustomPizza.Size = New System.Drawing.Size(120, 24)
         Me.lblExtraCharges_CustomPizza.TabIndex = 7
         'Panel1_CustomPizza
-        Me.Panel1_CustomPizza.Location = New System.Drawing.Point(116, 198)
+        Me.Panel1_CustomPizza.Location = New System.Drawing.Point(8, 100)
         Me.Panel1_CustomPizza.Name = "Panel1_CustomPizza"
-        Me.Panel1_CustomPizza.Size = New System.Drawing.Size(200, 30)
+        Me.Panel1_CustomPizza.Size = New System.Drawing.Size(500, 30)
         Me.Panel1_CustomPizza.TabIndex = 8
         'Panel2_CustomPizza
-        Me.Panel2_CustomPizza.Location = New System.Drawing.Point(324, 198)
+        Me.Panel2_CustomPizza.Location = New System.Drawing.Point(8, 164)
         Me.Panel2_CustomPizza.Name = "Panel2_CustomPizza"
-        Me.Panel2_CustomPizza.Size = New System.Drawing.Size(200, 30)
+        Me.Panel2_CustomPizza.Size = New System.Drawing.Size(620, 30)
         Me.Panel2_CustomPizza.TabIndex = 9
         'rd5_CustomPizza
         Me.rd5_CustomPizza.Location = New System.Drawing.Point(8, 134)
@@ -4304,25 +4314,30 @@ Partial Class frmMain
         Me.rd5_CustomPizza.TabIndex = 10
         Me.rd5_CustomPizza.UseVisualStyleBackColor = True
         'rd4_CustomPizza
-        Me.rd4_CustomPizza.Location = New System.Drawing.Point(380, 104)
+        Me.rd4_CustomPizza.Location = New System.Drawing.Point(372, 0)
+        Me.rd4_CustomPizza.Visible = False
         Me.rd4_CustomPizza.Name = "rd4_CustomPizza"
         Me.rd4_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd4_CustomPizza.TabIndex = 11
         Me.rd4_CustomPizza.UseVisualStyleBackColor = True
         'rd1_CustomPizza
-        Me.rd1_CustomPizza.Location = New System.Drawing.Point(8, 104)
+        Me.rd1_CustomPizza.Location = New System.Drawing.Point(0, 0)
+        Me.rd1_CustomPizza.Visible = False
+        Me.rd1_CustomPizza.Checked = True
         Me.rd1_CustomPizza.Name = "rd1_CustomPizza"
         Me.rd1_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd1_CustomPizza.TabIndex = 12
         Me.rd1_CustomPizza.UseVisualStyleBackColor = True
         'rd2_CustomPizza
-        Me.rd2_CustomPizza.Location = New System.Drawing.Point(132, 104)
+        Me.rd2_CustomPizza.Location = New System.Drawing.Point(124, 0)
+        Me.rd2_CustomPizza.Visible = False
         Me.rd2_CustomPizza.Name = "rd2_CustomPizza"
         Me.rd2_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd2_CustomPizza.TabIndex = 13
         Me.rd2_CustomPizza.UseVisualStyleBackColor = True
         'rd3_CustomPizza
-        Me.rd3_CustomPizza.Location = New System.Drawing.Point(256, 104)
+        Me.rd3_CustomPizza.Location = New System.Drawing.Point(248, 0)
+        Me.rd3_CustomPizza.Visible = False
         Me.rd3_CustomPizza.Name = "rd3_CustomPizza"
         Me.rd3_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd3_CustomPizza.TabIndex = 14
@@ -4342,25 +4357,29 @@ Partial Class frmMain
         Me.btnOK_CustomPizza.Text = "OK"
         Me.btnOK_CustomPizza.UseVisualStyleBackColor = True
         'rd9_CustomPizza
-        Me.rd9_CustomPizza.Location = New System.Drawing.Point(8, 164)
+        Me.rd9_CustomPizza.Location = New System.Drawing.Point(372, 0)
+        Me.rd9_CustomPizza.Visible = False
         Me.rd9_CustomPizza.Name = "rd9_CustomPizza"
         Me.rd9_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd9_CustomPizza.TabIndex = 17
         Me.rd9_CustomPizza.UseVisualStyleBackColor = True
         'rd10_CustomPizza
-        Me.rd10_CustomPizza.Location = New System.Drawing.Point(132, 164)
+        Me.rd10_CustomPizza.Location = New System.Drawing.Point(496, 0)
+        Me.rd10_CustomPizza.Visible = False
         Me.rd10_CustomPizza.Name = "rd10_CustomPizza"
         Me.rd10_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd10_CustomPizza.TabIndex = 18
         Me.rd10_CustomPizza.UseVisualStyleBackColor = True
         'rd8_CustomPizza
-        Me.rd8_CustomPizza.Location = New System.Drawing.Point(380, 134)
+        Me.rd8_CustomPizza.Location = New System.Drawing.Point(248, 0)
+        Me.rd8_CustomPizza.Visible = False
         Me.rd8_CustomPizza.Name = "rd8_CustomPizza"
         Me.rd8_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd8_CustomPizza.TabIndex = 19
         Me.rd8_CustomPizza.UseVisualStyleBackColor = True
         'rd7_CustomPizza
-        Me.rd7_CustomPizza.Location = New System.Drawing.Point(256, 134)
+        Me.rd7_CustomPizza.Location = New System.Drawing.Point(124, 0)
+        Me.rd7_CustomPizza.Visible = False
         Me.rd7_CustomPizza.Name = "rd7_CustomPizza"
         Me.rd7_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd7_CustomPizza.TabIndex = 20
@@ -4406,150 +4425,200 @@ Partial Class frmMain
         'chk_topping_CustomPizza_25
         Me.chk_topping_CustomPizza_25.Location = New System.Drawing.Point(624, 128)
         Me.chk_topping_CustomPizza_25.Name = "chk_topping_CustomPizza_25"
+        Me.chk_topping_CustomPizza_25.Visible = False
+        Me.chk_topping_CustomPizza_25.Checked = True
         Me.chk_topping_CustomPizza_25.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_25.TabIndex = 0
         Me.chk_topping_CustomPizza_25.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_24
         Me.chk_topping_CustomPizza_24.Location = New System.Drawing.Point(470, 128)
         Me.chk_topping_CustomPizza_24.Name = "chk_topping_CustomPizza_24"
+        Me.chk_topping_CustomPizza_24.Visible = False
+        Me.chk_topping_CustomPizza_24.Checked = True
         Me.chk_topping_CustomPizza_24.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_24.TabIndex = 1
         Me.chk_topping_CustomPizza_24.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_23
         Me.chk_topping_CustomPizza_23.Location = New System.Drawing.Point(316, 128)
         Me.chk_topping_CustomPizza_23.Name = "chk_topping_CustomPizza_23"
+        Me.chk_topping_CustomPizza_23.Visible = False
+        Me.chk_topping_CustomPizza_23.Checked = True
         Me.chk_topping_CustomPizza_23.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_23.TabIndex = 2
         Me.chk_topping_CustomPizza_23.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_22
         Me.chk_topping_CustomPizza_22.Location = New System.Drawing.Point(162, 128)
         Me.chk_topping_CustomPizza_22.Name = "chk_topping_CustomPizza_22"
+        Me.chk_topping_CustomPizza_22.Visible = False
+        Me.chk_topping_CustomPizza_22.Checked = True
         Me.chk_topping_CustomPizza_22.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_22.TabIndex = 3
         Me.chk_topping_CustomPizza_22.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_21
         Me.chk_topping_CustomPizza_21.Location = New System.Drawing.Point(8, 128)
         Me.chk_topping_CustomPizza_21.Name = "chk_topping_CustomPizza_21"
+        Me.chk_topping_CustomPizza_21.Visible = False
+        Me.chk_topping_CustomPizza_21.Checked = True
         Me.chk_topping_CustomPizza_21.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_21.TabIndex = 4
         Me.chk_topping_CustomPizza_21.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_20
         Me.chk_topping_CustomPizza_20.Location = New System.Drawing.Point(624, 98)
         Me.chk_topping_CustomPizza_20.Name = "chk_topping_CustomPizza_20"
+        Me.chk_topping_CustomPizza_20.Visible = False
+        Me.chk_topping_CustomPizza_20.Checked = True
         Me.chk_topping_CustomPizza_20.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_20.TabIndex = 5
         Me.chk_topping_CustomPizza_20.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_19
         Me.chk_topping_CustomPizza_19.Location = New System.Drawing.Point(470, 98)
         Me.chk_topping_CustomPizza_19.Name = "chk_topping_CustomPizza_19"
+        Me.chk_topping_CustomPizza_19.Visible = False
+        Me.chk_topping_CustomPizza_19.Checked = True
         Me.chk_topping_CustomPizza_19.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_19.TabIndex = 6
         Me.chk_topping_CustomPizza_19.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_18
         Me.chk_topping_CustomPizza_18.Location = New System.Drawing.Point(316, 98)
         Me.chk_topping_CustomPizza_18.Name = "chk_topping_CustomPizza_18"
+        Me.chk_topping_CustomPizza_18.Visible = False
+        Me.chk_topping_CustomPizza_18.Checked = True
         Me.chk_topping_CustomPizza_18.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_18.TabIndex = 7
         Me.chk_topping_CustomPizza_18.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_17
         Me.chk_topping_CustomPizza_17.Location = New System.Drawing.Point(162, 98)
         Me.chk_topping_CustomPizza_17.Name = "chk_topping_CustomPizza_17"
+        Me.chk_topping_CustomPizza_17.Visible = False
+        Me.chk_topping_CustomPizza_17.Checked = True
         Me.chk_topping_CustomPizza_17.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_17.TabIndex = 8
         Me.chk_topping_CustomPizza_17.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_16
         Me.chk_topping_CustomPizza_16.Location = New System.Drawing.Point(8, 98)
         Me.chk_topping_CustomPizza_16.Name = "chk_topping_CustomPizza_16"
+        Me.chk_topping_CustomPizza_16.Visible = False
+        Me.chk_topping_CustomPizza_16.Checked = True
         Me.chk_topping_CustomPizza_16.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_16.TabIndex = 9
         Me.chk_topping_CustomPizza_16.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_15
         Me.chk_topping_CustomPizza_15.Location = New System.Drawing.Point(624, 68)
         Me.chk_topping_CustomPizza_15.Name = "chk_topping_CustomPizza_15"
+        Me.chk_topping_CustomPizza_15.Visible = False
+        Me.chk_topping_CustomPizza_15.Checked = True
         Me.chk_topping_CustomPizza_15.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_15.TabIndex = 10
         Me.chk_topping_CustomPizza_15.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_14
         Me.chk_topping_CustomPizza_14.Location = New System.Drawing.Point(470, 68)
         Me.chk_topping_CustomPizza_14.Name = "chk_topping_CustomPizza_14"
+        Me.chk_topping_CustomPizza_14.Visible = False
+        Me.chk_topping_CustomPizza_14.Checked = True
         Me.chk_topping_CustomPizza_14.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_14.TabIndex = 11
         Me.chk_topping_CustomPizza_14.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_13
         Me.chk_topping_CustomPizza_13.Location = New System.Drawing.Point(316, 68)
         Me.chk_topping_CustomPizza_13.Name = "chk_topping_CustomPizza_13"
+        Me.chk_topping_CustomPizza_13.Visible = False
+        Me.chk_topping_CustomPizza_13.Checked = True
         Me.chk_topping_CustomPizza_13.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_13.TabIndex = 12
         Me.chk_topping_CustomPizza_13.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_12
         Me.chk_topping_CustomPizza_12.Location = New System.Drawing.Point(162, 68)
         Me.chk_topping_CustomPizza_12.Name = "chk_topping_CustomPizza_12"
+        Me.chk_topping_CustomPizza_12.Visible = False
+        Me.chk_topping_CustomPizza_12.Checked = True
         Me.chk_topping_CustomPizza_12.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_12.TabIndex = 13
         Me.chk_topping_CustomPizza_12.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_11
         Me.chk_topping_CustomPizza_11.Location = New System.Drawing.Point(8, 68)
         Me.chk_topping_CustomPizza_11.Name = "chk_topping_CustomPizza_11"
+        Me.chk_topping_CustomPizza_11.Visible = False
+        Me.chk_topping_CustomPizza_11.Checked = True
         Me.chk_topping_CustomPizza_11.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_11.TabIndex = 14
         Me.chk_topping_CustomPizza_11.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_10
         Me.chk_topping_CustomPizza_10.Location = New System.Drawing.Point(624, 38)
         Me.chk_topping_CustomPizza_10.Name = "chk_topping_CustomPizza_10"
+        Me.chk_topping_CustomPizza_10.Visible = False
+        Me.chk_topping_CustomPizza_10.Checked = True
         Me.chk_topping_CustomPizza_10.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_10.TabIndex = 15
         Me.chk_topping_CustomPizza_10.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_9
         Me.chk_topping_CustomPizza_9.Location = New System.Drawing.Point(470, 38)
         Me.chk_topping_CustomPizza_9.Name = "chk_topping_CustomPizza_9"
+        Me.chk_topping_CustomPizza_9.Visible = False
+        Me.chk_topping_CustomPizza_9.Checked = True
         Me.chk_topping_CustomPizza_9.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_9.TabIndex = 16
         Me.chk_topping_CustomPizza_9.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_8
         Me.chk_topping_CustomPizza_8.Location = New System.Drawing.Point(316, 38)
         Me.chk_topping_CustomPizza_8.Name = "chk_topping_CustomPizza_8"
+        Me.chk_topping_CustomPizza_8.Visible = False
+        Me.chk_topping_CustomPizza_8.Checked = True
         Me.chk_topping_CustomPizza_8.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_8.TabIndex = 17
         Me.chk_topping_CustomPizza_8.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_7
         Me.chk_topping_CustomPizza_7.Location = New System.Drawing.Point(162, 38)
         Me.chk_topping_CustomPizza_7.Name = "chk_topping_CustomPizza_7"
+        Me.chk_topping_CustomPizza_7.Visible = False
+        Me.chk_topping_CustomPizza_7.Checked = True
         Me.chk_topping_CustomPizza_7.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_7.TabIndex = 18
         Me.chk_topping_CustomPizza_7.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_6
         Me.chk_topping_CustomPizza_6.Location = New System.Drawing.Point(8, 38)
         Me.chk_topping_CustomPizza_6.Name = "chk_topping_CustomPizza_6"
+        Me.chk_topping_CustomPizza_6.Visible = False
+        Me.chk_topping_CustomPizza_6.Checked = True
         Me.chk_topping_CustomPizza_6.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_6.TabIndex = 19
         Me.chk_topping_CustomPizza_6.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_5
         Me.chk_topping_CustomPizza_5.Location = New System.Drawing.Point(624, 8)
         Me.chk_topping_CustomPizza_5.Name = "chk_topping_CustomPizza_5"
+        Me.chk_topping_CustomPizza_5.Visible = False
+        Me.chk_topping_CustomPizza_5.Checked = True
         Me.chk_topping_CustomPizza_5.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_5.TabIndex = 20
         Me.chk_topping_CustomPizza_5.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_4
         Me.chk_topping_CustomPizza_4.Location = New System.Drawing.Point(470, 8)
         Me.chk_topping_CustomPizza_4.Name = "chk_topping_CustomPizza_4"
+        Me.chk_topping_CustomPizza_4.Visible = False
+        Me.chk_topping_CustomPizza_4.Checked = True
         Me.chk_topping_CustomPizza_4.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_4.TabIndex = 21
         Me.chk_topping_CustomPizza_4.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_3
         Me.chk_topping_CustomPizza_3.Location = New System.Drawing.Point(316, 8)
         Me.chk_topping_CustomPizza_3.Name = "chk_topping_CustomPizza_3"
+        Me.chk_topping_CustomPizza_3.Visible = False
+        Me.chk_topping_CustomPizza_3.Checked = True
         Me.chk_topping_CustomPizza_3.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_3.TabIndex = 22
         Me.chk_topping_CustomPizza_3.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_2
         Me.chk_topping_CustomPizza_2.Location = New System.Drawing.Point(162, 8)
         Me.chk_topping_CustomPizza_2.Name = "chk_topping_CustomPizza_2"
+        Me.chk_topping_CustomPizza_2.Visible = False
+        Me.chk_topping_CustomPizza_2.Checked = True
         Me.chk_topping_CustomPizza_2.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_2.TabIndex = 23
         Me.chk_topping_CustomPizza_2.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_1
         Me.chk_topping_CustomPizza_1.Location = New System.Drawing.Point(8, 8)
         Me.chk_topping_CustomPizza_1.Name = "chk_topping_CustomPizza_1"
+        Me.chk_topping_CustomPizza_1.Visible = False
+        Me.chk_topping_CustomPizza_1.Checked = True
         Me.chk_topping_CustomPizza_1.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_1.TabIndex = 24
         Me.chk_topping_CustomPizza_1.UseVisualStyleBackColor = True
@@ -4586,150 +4655,175 @@ Partial Class frmMain
         'chk_additional_CustomPizza_25
         Me.chk_additional_CustomPizza_25.Location = New System.Drawing.Point(624, 128)
         Me.chk_additional_CustomPizza_25.Name = "chk_additional_CustomPizza_25"
+        Me.chk_additional_CustomPizza_25.Visible = False
         Me.chk_additional_CustomPizza_25.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_25.TabIndex = 0
         Me.chk_additional_CustomPizza_25.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_24
         Me.chk_additional_CustomPizza_24.Location = New System.Drawing.Point(470, 128)
         Me.chk_additional_CustomPizza_24.Name = "chk_additional_CustomPizza_24"
+        Me.chk_additional_CustomPizza_24.Visible = False
         Me.chk_additional_CustomPizza_24.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_24.TabIndex = 1
         Me.chk_additional_CustomPizza_24.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_23
         Me.chk_additional_CustomPizza_23.Location = New System.Drawing.Point(316, 128)
         Me.chk_additional_CustomPizza_23.Name = "chk_additional_CustomPizza_23"
+        Me.chk_additional_CustomPizza_23.Visible = False
         Me.chk_additional_CustomPizza_23.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_23.TabIndex = 2
         Me.chk_additional_CustomPizza_23.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_22
         Me.chk_additional_CustomPizza_22.Location = New System.Drawing.Point(162, 128)
         Me.chk_additional_CustomPizza_22.Name = "chk_additional_CustomPizza_22"
+        Me.chk_additional_CustomPizza_22.Visible = False
         Me.chk_additional_CustomPizza_22.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_22.TabIndex = 3
         Me.chk_additional_CustomPizza_22.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_21
         Me.chk_additional_CustomPizza_21.Location = New System.Drawing.Point(8, 128)
         Me.chk_additional_CustomPizza_21.Name = "chk_additional_CustomPizza_21"
+        Me.chk_additional_CustomPizza_21.Visible = False
         Me.chk_additional_CustomPizza_21.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_21.TabIndex = 4
         Me.chk_additional_CustomPizza_21.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_20
         Me.chk_additional_CustomPizza_20.Location = New System.Drawing.Point(624, 98)
         Me.chk_additional_CustomPizza_20.Name = "chk_additional_CustomPizza_20"
+        Me.chk_additional_CustomPizza_20.Visible = False
         Me.chk_additional_CustomPizza_20.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_20.TabIndex = 5
         Me.chk_additional_CustomPizza_20.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_19
         Me.chk_additional_CustomPizza_19.Location = New System.Drawing.Point(470, 98)
         Me.chk_additional_CustomPizza_19.Name = "chk_additional_CustomPizza_19"
+        Me.chk_additional_CustomPizza_19.Visible = False
         Me.chk_additional_CustomPizza_19.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_19.TabIndex = 6
         Me.chk_additional_CustomPizza_19.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_18
         Me.chk_additional_CustomPizza_18.Location = New System.Drawing.Point(316, 98)
         Me.chk_additional_CustomPizza_18.Name = "chk_additional_CustomPizza_18"
+        Me.chk_additional_CustomPizza_18.Visible = False
         Me.chk_additional_CustomPizza_18.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_18.TabIndex = 7
         Me.chk_additional_CustomPizza_18.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_17
         Me.chk_additional_CustomPizza_17.Location = New System.Drawing.Point(162, 98)
         Me.chk_additional_CustomPizza_17.Name = "chk_additional_CustomPizza_17"
+        Me.chk_additional_CustomPizza_17.Visible = False
         Me.chk_additional_CustomPizza_17.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_17.TabIndex = 8
         Me.chk_additional_CustomPizza_17.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_16
         Me.chk_additional_CustomPizza_16.Location = New System.Drawing.Point(8, 98)
         Me.chk_additional_CustomPizza_16.Name = "chk_additional_CustomPizza_16"
+        Me.chk_additional_CustomPizza_16.Visible = False
         Me.chk_additional_CustomPizza_16.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_16.TabIndex = 9
         Me.chk_additional_CustomPizza_16.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_15
         Me.chk_additional_CustomPizza_15.Location = New System.Drawing.Point(624, 68)
         Me.chk_additional_CustomPizza_15.Name = "chk_additional_CustomPizza_15"
+        Me.chk_additional_CustomPizza_15.Visible = False
         Me.chk_additional_CustomPizza_15.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_15.TabIndex = 10
         Me.chk_additional_CustomPizza_15.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_14
         Me.chk_additional_CustomPizza_14.Location = New System.Drawing.Point(470, 68)
         Me.chk_additional_CustomPizza_14.Name = "chk_additional_CustomPizza_14"
+        Me.chk_additional_CustomPizza_14.Visible = False
         Me.chk_additional_CustomPizza_14.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_14.TabIndex = 11
         Me.chk_additional_CustomPizza_14.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_13
         Me.chk_additional_CustomPizza_13.Location = New System.Drawing.Point(316, 68)
         Me.chk_additional_CustomPizza_13.Name = "chk_additional_CustomPizza_13"
+        Me.chk_additional_CustomPizza_13.Visible = False
         Me.chk_additional_CustomPizza_13.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_13.TabIndex = 12
         Me.chk_additional_CustomPizza_13.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_12
         Me.chk_additional_CustomPizza_12.Location = New System.Drawing.Point(162, 68)
         Me.chk_additional_CustomPizza_12.Name = "chk_additional_CustomPizza_12"
+        Me.chk_additional_CustomPizza_12.Visible = False
         Me.chk_additional_CustomPizza_12.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_12.TabIndex = 13
         Me.chk_additional_CustomPizza_12.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_11
         Me.chk_additional_CustomPizza_11.Location = New System.Drawing.Point(8, 68)
         Me.chk_additional_CustomPizza_11.Name = "chk_additional_CustomPizza_11"
+        Me.chk_additional_CustomPizza_11.Visible = False
         Me.chk_additional_CustomPizza_11.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_11.TabIndex = 14
         Me.chk_additional_CustomPizza_11.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_10
         Me.chk_additional_CustomPizza_10.Location = New System.Drawing.Point(624, 38)
         Me.chk_additional_CustomPizza_10.Name = "chk_additional_CustomPizza_10"
+        Me.chk_additional_CustomPizza_10.Visible = False
         Me.chk_additional_CustomPizza_10.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_10.TabIndex = 15
         Me.chk_additional_CustomPizza_10.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_9
         Me.chk_additional_CustomPizza_9.Location = New System.Drawing.Point(470, 38)
         Me.chk_additional_CustomPizza_9.Name = "chk_additional_CustomPizza_9"
+        Me.chk_additional_CustomPizza_9.Visible = False
         Me.chk_additional_CustomPizza_9.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_9.TabIndex = 16
         Me.chk_additional_CustomPizza_9.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_8
         Me.chk_additional_CustomPizza_8.Location = New System.Drawing.Point(316, 38)
         Me.chk_additional_CustomPizza_8.Name = "chk_additional_CustomPizza_8"
+        Me.chk_additional_CustomPizza_8.Visible = False
         Me.chk_additional_CustomPizza_8.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_8.TabIndex = 17
         Me.chk_additional_CustomPizza_8.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_7
         Me.chk_additional_CustomPizza_7.Location = New System.Drawing.Point(162, 38)
         Me.chk_additional_CustomPizza_7.Name = "chk_additional_CustomPizza_7"
+        Me.chk_additional_CustomPizza_7.Visible = False
         Me.chk_additional_CustomPizza_7.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_7.TabIndex = 18
         Me.chk_additional_CustomPizza_7.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_6
         Me.chk_additional_CustomPizza_6.Location = New System.Drawing.Point(8, 38)
         Me.chk_additional_CustomPizza_6.Name = "chk_additional_CustomPizza_6"
+        Me.chk_additional_CustomPizza_6.Visible = False
         Me.chk_additional_CustomPizza_6.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_6.TabIndex = 19
         Me.chk_additional_CustomPizza_6.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_5
         Me.chk_additional_CustomPizza_5.Location = New System.Drawing.Point(624, 8)
         Me.chk_additional_CustomPizza_5.Name = "chk_additional_CustomPizza_5"
+        Me.chk_additional_CustomPizza_5.Visible = False
         Me.chk_additional_CustomPizza_5.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_5.TabIndex = 20
         Me.chk_additional_CustomPizza_5.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_4
         Me.chk_additional_CustomPizza_4.Location = New System.Drawing.Point(470, 8)
         Me.chk_additional_CustomPizza_4.Name = "chk_additional_CustomPizza_4"
+        Me.chk_additional_CustomPizza_4.Visible = False
         Me.chk_additional_CustomPizza_4.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_4.TabIndex = 21
         Me.chk_additional_CustomPizza_4.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_3
         Me.chk_additional_CustomPizza_3.Location = New System.Drawing.Point(316, 8)
         Me.chk_additional_CustomPizza_3.Name = "chk_additional_CustomPizza_3"
+        Me.chk_additional_CustomPizza_3.Visible = False
         Me.chk_additional_CustomPizza_3.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_3.TabIndex = 22
         Me.chk_additional_CustomPizza_3.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_2
         Me.chk_additional_CustomPizza_2.Location = New System.Drawing.Point(162, 8)
         Me.chk_additional_CustomPizza_2.Name = "chk_additional_CustomPizza_2"
+        Me.chk_additional_CustomPizza_2.Visible = False
         Me.chk_additional_CustomPizza_2.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_2.TabIndex = 23
         Me.chk_additional_CustomPizza_2.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_1
         Me.chk_additional_CustomPizza_1.Location = New System.Drawing.Point(8, 8)
         Me.chk_additional_CustomPizza_1.Name = "chk_additional_CustomPizza_1"
+        Me.chk_additional_CustomPizza_1.Visible = False
         Me.chk_additional_CustomPizza_1.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_1.TabIndex = 24
         Me.chk_additional_CustomPizza_1.UseVisualStyleBackColor = True
@@ -4766,155 +4860,182 @@ Partial Class frmMain
         'chk_condiments_CustomPizza_25
         Me.chk_condiments_CustomPizza_25.Location = New System.Drawing.Point(624, 128)
         Me.chk_condiments_CustomPizza_25.Name = "chk_condiments_CustomPizza_25"
+        Me.chk_condiments_CustomPizza_25.Visible = False
         Me.chk_condiments_CustomPizza_25.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_25.TabIndex = 0
         Me.chk_condiments_CustomPizza_25.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_24
         Me.chk_condiments_CustomPizza_24.Location = New System.Drawing.Point(470, 128)
         Me.chk_condiments_CustomPizza_24.Name = "chk_condiments_CustomPizza_24"
+        Me.chk_condiments_CustomPizza_24.Visible = False
         Me.chk_condiments_CustomPizza_24.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_24.TabIndex = 1
         Me.chk_condiments_CustomPizza_24.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_23
         Me.chk_condiments_CustomPizza_23.Location = New System.Drawing.Point(316, 128)
         Me.chk_condiments_CustomPizza_23.Name = "chk_condiments_CustomPizza_23"
+        Me.chk_condiments_CustomPizza_23.Visible = False
         Me.chk_condiments_CustomPizza_23.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_23.TabIndex = 2
         Me.chk_condiments_CustomPizza_23.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_22
         Me.chk_condiments_CustomPizza_22.Location = New System.Drawing.Point(162, 128)
         Me.chk_condiments_CustomPizza_22.Name = "chk_condiments_CustomPizza_22"
+        Me.chk_condiments_CustomPizza_22.Visible = False
         Me.chk_condiments_CustomPizza_22.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_22.TabIndex = 3
         Me.chk_condiments_CustomPizza_22.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_21
         Me.chk_condiments_CustomPizza_21.Location = New System.Drawing.Point(8, 128)
         Me.chk_condiments_CustomPizza_21.Name = "chk_condiments_CustomPizza_21"
+        Me.chk_condiments_CustomPizza_21.Visible = False
         Me.chk_condiments_CustomPizza_21.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_21.TabIndex = 4
         Me.chk_condiments_CustomPizza_21.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_20
         Me.chk_condiments_CustomPizza_20.Location = New System.Drawing.Point(624, 98)
         Me.chk_condiments_CustomPizza_20.Name = "chk_condiments_CustomPizza_20"
+        Me.chk_condiments_CustomPizza_20.Visible = False
         Me.chk_condiments_CustomPizza_20.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_20.TabIndex = 5
         Me.chk_condiments_CustomPizza_20.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_19
         Me.chk_condiments_CustomPizza_19.Location = New System.Drawing.Point(470, 98)
         Me.chk_condiments_CustomPizza_19.Name = "chk_condiments_CustomPizza_19"
+        Me.chk_condiments_CustomPizza_19.Visible = False
         Me.chk_condiments_CustomPizza_19.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_19.TabIndex = 6
         Me.chk_condiments_CustomPizza_19.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_18
         Me.chk_condiments_CustomPizza_18.Location = New System.Drawing.Point(316, 98)
         Me.chk_condiments_CustomPizza_18.Name = "chk_condiments_CustomPizza_18"
+        Me.chk_condiments_CustomPizza_18.Visible = False
         Me.chk_condiments_CustomPizza_18.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_18.TabIndex = 7
         Me.chk_condiments_CustomPizza_18.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_17
         Me.chk_condiments_CustomPizza_17.Location = New System.Drawing.Point(162, 98)
         Me.chk_condiments_CustomPizza_17.Name = "chk_condiments_CustomPizza_17"
+        Me.chk_condiments_CustomPizza_17.Visible = False
         Me.chk_condiments_CustomPizza_17.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_17.TabIndex = 8
         Me.chk_condiments_CustomPizza_17.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_16
         Me.chk_condiments_CustomPizza_16.Location = New System.Drawing.Point(8, 98)
         Me.chk_condiments_CustomPizza_16.Name = "chk_condiments_CustomPizza_16"
+        Me.chk_condiments_CustomPizza_16.Visible = False
         Me.chk_condiments_CustomPizza_16.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_16.TabIndex = 9
         Me.chk_condiments_CustomPizza_16.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_15
         Me.chk_condiments_CustomPizza_15.Location = New System.Drawing.Point(624, 68)
         Me.chk_condiments_CustomPizza_15.Name = "chk_condiments_CustomPizza_15"
+        Me.chk_condiments_CustomPizza_15.Visible = False
         Me.chk_condiments_CustomPizza_15.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_15.TabIndex = 10
         Me.chk_condiments_CustomPizza_15.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_14
         Me.chk_condiments_CustomPizza_14.Location = New System.Drawing.Point(470, 68)
         Me.chk_condiments_CustomPizza_14.Name = "chk_condiments_CustomPizza_14"
+        Me.chk_condiments_CustomPizza_14.Visible = False
         Me.chk_condiments_CustomPizza_14.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_14.TabIndex = 11
         Me.chk_condiments_CustomPizza_14.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_13
         Me.chk_condiments_CustomPizza_13.Location = New System.Drawing.Point(316, 68)
         Me.chk_condiments_CustomPizza_13.Name = "chk_condiments_CustomPizza_13"
+        Me.chk_condiments_CustomPizza_13.Visible = False
         Me.chk_condiments_CustomPizza_13.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_13.TabIndex = 12
         Me.chk_condiments_CustomPizza_13.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_12
         Me.chk_condiments_CustomPizza_12.Location = New System.Drawing.Point(162, 68)
         Me.chk_condiments_CustomPizza_12.Name = "chk_condiments_CustomPizza_12"
+        Me.chk_condiments_CustomPizza_12.Visible = False
         Me.chk_condiments_CustomPizza_12.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_12.TabIndex = 13
         Me.chk_condiments_CustomPizza_12.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_11
         Me.chk_condiments_CustomPizza_11.Location = New System.Drawing.Point(8, 68)
         Me.chk_condiments_CustomPizza_11.Name = "chk_condiments_CustomPizza_11"
+        Me.chk_condiments_CustomPizza_11.Visible = False
         Me.chk_condiments_CustomPizza_11.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_11.TabIndex = 14
         Me.chk_condiments_CustomPizza_11.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_10
         Me.chk_condiments_CustomPizza_10.Location = New System.Drawing.Point(624, 38)
         Me.chk_condiments_CustomPizza_10.Name = "chk_condiments_CustomPizza_10"
+        Me.chk_condiments_CustomPizza_10.Visible = False
         Me.chk_condiments_CustomPizza_10.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_10.TabIndex = 15
         Me.chk_condiments_CustomPizza_10.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_9
         Me.chk_condiments_CustomPizza_9.Location = New System.Drawing.Point(470, 38)
         Me.chk_condiments_CustomPizza_9.Name = "chk_condiments_CustomPizza_9"
+        Me.chk_condiments_CustomPizza_9.Visible = False
         Me.chk_condiments_CustomPizza_9.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_9.TabIndex = 16
         Me.chk_condiments_CustomPizza_9.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_8
         Me.chk_condiments_CustomPizza_8.Location = New System.Drawing.Point(316, 38)
         Me.chk_condiments_CustomPizza_8.Name = "chk_condiments_CustomPizza_8"
+        Me.chk_condiments_CustomPizza_8.Visible = False
         Me.chk_condiments_CustomPizza_8.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_8.TabIndex = 17
         Me.chk_condiments_CustomPizza_8.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_7
         Me.chk_condiments_CustomPizza_7.Location = New System.Drawing.Point(162, 38)
         Me.chk_condiments_CustomPizza_7.Name = "chk_condiments_CustomPizza_7"
+        Me.chk_condiments_CustomPizza_7.Visible = False
         Me.chk_condiments_CustomPizza_7.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_7.TabIndex = 18
         Me.chk_condiments_CustomPizza_7.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_6
         Me.chk_condiments_CustomPizza_6.Location = New System.Drawing.Point(8, 38)
         Me.chk_condiments_CustomPizza_6.Name = "chk_condiments_CustomPizza_6"
+        Me.chk_condiments_CustomPizza_6.Visible = False
         Me.chk_condiments_CustomPizza_6.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_6.TabIndex = 19
         Me.chk_condiments_CustomPizza_6.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_5
         Me.chk_condiments_CustomPizza_5.Location = New System.Drawing.Point(624, 8)
         Me.chk_condiments_CustomPizza_5.Name = "chk_condiments_CustomPizza_5"
+        Me.chk_condiments_CustomPizza_5.Visible = False
         Me.chk_condiments_CustomPizza_5.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_5.TabIndex = 20
         Me.chk_condiments_CustomPizza_5.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_4
         Me.chk_condiments_CustomPizza_4.Location = New System.Drawing.Point(470, 8)
         Me.chk_condiments_CustomPizza_4.Name = "chk_condiments_CustomPizza_4"
+        Me.chk_condiments_CustomPizza_4.Visible = False
         Me.chk_condiments_CustomPizza_4.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_4.TabIndex = 21
         Me.chk_condiments_CustomPizza_4.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_3
         Me.chk_condiments_CustomPizza_3.Location = New System.Drawing.Point(316, 8)
         Me.chk_condiments_CustomPizza_3.Name = "chk_condiments_CustomPizza_3"
+        Me.chk_condiments_CustomPizza_3.Visible = False
         Me.chk_condiments_CustomPizza_3.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_3.TabIndex = 22
         Me.chk_condiments_CustomPizza_3.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_2
         Me.chk_condiments_CustomPizza_2.Location = New System.Drawing.Point(162, 8)
         Me.chk_condiments_CustomPizza_2.Name = "chk_condiments_CustomPizza_2"
+        Me.chk_condiments_CustomPizza_2.Visible = False
         Me.chk_condiments_CustomPizza_2.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_2.TabIndex = 23
         Me.chk_condiments_CustomPizza_2.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_1
         Me.chk_condiments_CustomPizza_1.Location = New System.Drawing.Point(8, 8)
         Me.chk_condiments_CustomPizza_1.Name = "chk_condiments_CustomPizza_1"
+        Me.chk_condiments_CustomPizza_1.Visible = False
         Me.chk_condiments_CustomPizza_1.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_1.TabIndex = 24
         Me.chk_condiments_CustomPizza_1.UseVisualStyleBackColor = True
         'rd6_CustomPizza
-        Me.rd6_CustomPizza.Location = New System.Drawing.Point(132, 134)
+        Me.rd6_CustomPizza.Location = New System.Drawing.Point(0, 0)
+        Me.rd6_CustomPizza.Visible = False
+        Me.rd6_CustomPizza.Checked = True
         Me.rd6_CustomPizza.Name = "rd6_CustomPizza"
         Me.rd6_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd6_CustomPizza.TabIndex = 22
@@ -5593,42 +5714,42 @@ Partial Class frmMain
         Me.btn_Sep_6.Name = "btn_Sep_6"
         Me.btn_Sep_6.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_6.TabIndex = 1
-        Me.btn_Sep_6.Text = "6"
+        Me.btn_Sep_6.Text = "TA"
         Me.btn_Sep_6.UseVisualStyleBackColor = True
         'btn_Sep_1
         Me.btn_Sep_1.Location = New System.Drawing.Point(116, 8)
         Me.btn_Sep_1.Name = "btn_Sep_1"
         Me.btn_Sep_1.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_1.TabIndex = 2
-        Me.btn_Sep_1.Text = "1"
+        Me.btn_Sep_1.Text = "-----"
         Me.btn_Sep_1.UseVisualStyleBackColor = True
         'btn_Sep_5
         Me.btn_Sep_5.Location = New System.Drawing.Point(572, 8)
         Me.btn_Sep_5.Name = "btn_Sep_5"
         Me.btn_Sep_5.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_5.TabIndex = 3
-        Me.btn_Sep_5.Text = "5"
+        Me.btn_Sep_5.Text = "SHARE"
         Me.btn_Sep_5.UseVisualStyleBackColor = True
         'btn_Sep_4
         Me.btn_Sep_4.Location = New System.Drawing.Point(458, 8)
         Me.btn_Sep_4.Name = "btn_Sep_4"
         Me.btn_Sep_4.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_4.TabIndex = 4
-        Me.btn_Sep_4.Text = "4"
+        Me.btn_Sep_4.Text = "DESSERTS"
         Me.btn_Sep_4.UseVisualStyleBackColor = True
         'btn_Sep_3
         Me.btn_Sep_3.Location = New System.Drawing.Point(344, 8)
         Me.btn_Sep_3.Name = "btn_Sep_3"
         Me.btn_Sep_3.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_3.TabIndex = 5
-        Me.btn_Sep_3.Text = "3"
+        Me.btn_Sep_3.Text = "MAIN"
         Me.btn_Sep_3.UseVisualStyleBackColor = True
         'btn_Sep_2
         Me.btn_Sep_2.Location = New System.Drawing.Point(230, 8)
         Me.btn_Sep_2.Name = "btn_Sep_2"
         Me.btn_Sep_2.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_2.TabIndex = 6
-        Me.btn_Sep_2.Text = "2"
+        Me.btn_Sep_2.Text = "ENTREE"
         Me.btn_Sep_2.UseVisualStyleBackColor = True
         'xPanel_PayiTakeOut
         Me.xPanel_PayiTakeOut.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
@@ -6482,6 +6603,9 @@ Partial Class frmMain
         Me.xPanel_popup.TabIndex = 24
         'inner_Popup
         Me.inner_Popup.Controls.Add(Me.btnPopupBack)
+        Me.inner_Popup.Controls.Add(Me.btnSkip)
+        Me.inner_Popup.Controls.Add(Me.btnSkipAll)
+        Me.inner_Popup.Controls.Add(Me.btnRestart)
         Me.inner_Popup.Controls.Add(Me.x_btn_pro_1)
         Me.inner_Popup.Controls.Add(Me.x_btn_pro_2)
         Me.inner_Popup.Controls.Add(Me.x_btn_pro_35)
@@ -6528,6 +6652,27 @@ Partial Class frmMain
         Me.btnPopupBack.TabIndex = 0
         Me.btnPopupBack.Text = "Popup Back"
         Me.btnPopupBack.UseVisualStyleBackColor = True
+        'btnSkip
+        Me.btnSkip.Location = New System.Drawing.Point(8, 72)
+        Me.btnSkip.Name = "btnSkip"
+        Me.btnSkip.Size = New System.Drawing.Size(114, 54)
+        Me.btnSkip.TabIndex = 0
+        Me.btnSkip.Text = "Skip"
+        Me.btnSkip.UseVisualStyleBackColor = True
+        'btnSkipAll
+        Me.btnSkipAll.Location = New System.Drawing.Point(8, 136)
+        Me.btnSkipAll.Name = "btnSkipAll"
+        Me.btnSkipAll.Size = New System.Drawing.Size(114, 54)
+        Me.btnSkipAll.TabIndex = 0
+        Me.btnSkipAll.Text = "Skip All"
+        Me.btnSkipAll.UseVisualStyleBackColor = True
+        'btnRestart
+        Me.btnRestart.Location = New System.Drawing.Point(8, 200)
+        Me.btnRestart.Name = "btnRestart"
+        Me.btnRestart.Size = New System.Drawing.Size(114, 54)
+        Me.btnRestart.TabIndex = 0
+        Me.btnRestart.Text = "Restart"
+        Me.btnRestart.UseVisualStyleBackColor = True
         'x_btn_pro_1
         Me.x_btn_pro_1.Location = New System.Drawing.Point(130, 8)
         Me.x_btn_pro_1.Name = "x_btn_pro_1"
@@ -6825,6 +6970,8 @@ Partial Class frmMain
         Me.inner_Customize.Controls.Add(Me.btn_P15)
         Me.inner_Customize.Controls.Add(Me.btn_P14)
         Me.inner_Customize.Controls.Add(Me.btn_P13)
+        Me.inner_Customize.Controls.Add(Me.btnFree)
+        Me.inner_Customize.Controls.Add(Me.lnkLong)
         Me.inner_Customize.Location = New System.Drawing.Point(0, 0)
         Me.inner_Customize.Name = "inner_Customize"
         Me.inner_Customize.Size = New System.Drawing.Size(830, 660)
@@ -6945,6 +7092,17 @@ Partial Class frmMain
         Me.customize_btnCancel.Text = "Cancel"
         Me.customize_btnCancel.UseVisualStyleBackColor = True
         'customize_btnOK
+        'btnFree
+        Me.btnFree.Location = New System.Drawing.Point(336, 580)
+        Me.btnFree.Name = "btnFree"
+        Me.btnFree.Size = New System.Drawing.Size(160, 60)
+        Me.btnFree.Text = "Free"
+        Me.btnFree.UseVisualStyleBackColor = True
+        'lnkLong
+        Me.lnkLong.Location = New System.Drawing.Point(684, 12)
+        Me.lnkLong.Name = "lnkLong"
+        Me.lnkLong.Size = New System.Drawing.Size(140, 20)
+        Me.lnkLong.Text = "Long description"
         Me.customize_btnOK.Location = New System.Drawing.Point(172, 580)
         Me.customize_btnOK.Name = "customize_btnOK"
         Me.customize_btnOK.Size = New System.Drawing.Size(160, 60)
@@ -11835,6 +11993,8 @@ Partial Class frmMain
         Me.xPanel_Main.Controls.Add(Me.btnAddNewCustomer)
         Me.xPanel_Main.Controls.Add(Me.lnkCustomerStatement)
         Me.xPanel_Main.Controls.Add(Me.btnInviteSMS)
+        Me.xPanel_Main.Controls.Add(Me.btnSeparators)
+        Me.xPanel_Main.Controls.Add(Me.btnHurry)
         Me.xPanel_Main.Controls.Add(Me.btnMyCustomer)
         Me.xPanel_Main.Controls.Add(Me.btnDelivery)
         Me.xPanel_Main.Controls.Add(Me.panelEmailTop)
@@ -11987,6 +12147,7 @@ Partial Class frmMain
         'btn_main
         Me.btn_main.Location = New System.Drawing.Point(424, 574)
         Me.btn_main.Name = "btn_main"
+        Me.btn_main.Text = "Main"
         Me.btn_main.Size = New System.Drawing.Size(101, 40)
         Me.btn_main.TabIndex = 11
         Me.btn_main.UseVisualStyleBackColor = True
@@ -12714,7 +12875,10 @@ Partial Class frmMain
         Me.TextBox22.Name = "TextBox22"
         Me.Panel21.Name = "Panel21"
         Me.TextBox23.Name = "TextBox23"
+        Me.btnSeparators.Location = New System.Drawing.Point(424, 662)
         Me.btnSeparators.Name = "btnSeparators"
+        Me.btnSeparators.Size = New System.Drawing.Size(101, 40)
+        Me.btnSeparators.Text = "Separators"
         Me.Label156.Name = "Label156"
         Me.TextBox24.Name = "TextBox24"
         Me.Label160.Name = "Label160"
@@ -12789,7 +12953,10 @@ Partial Class frmMain
         Me.Label194.Name = "Label194"
         Me.Label195.Name = "Label195"
         Me.Label196.Name = "Label196"
+        Me.btnHurry.Location = New System.Drawing.Point(529, 662)
         Me.btnHurry.Name = "btnHurry"
+        Me.btnHurry.Size = New System.Drawing.Size(101, 40)
+        Me.btnHurry.Text = "Hurry"
         Me.btnUnion.Name = "btnUnion"
         Me.Panel31.Name = "Panel31"
         Me.Panel32.Name = "Panel32"
