@@ -286,7 +286,7 @@ Partial Public Class frmMain
 
 #Region "Numbers"
     Private Sub btn_Dot_Click(ByVal sender As System.Object, _
-             ByVal e As System.EventArgs)
+             ByVal e As System.EventArgs) Handles btn_Dot.Click
         ' While barcode mode is on (barcodeFlag = 1), keypad presses go to enterKeyPressed and
         ' never change the amount.
         If barcodeFlag = 1 Then
@@ -309,7 +309,7 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub btn_0_Click(ByVal sender As System.Object, _
-                           ByVal e As System.EventArgs)
+                           ByVal e As System.EventArgs) Handles btn_0.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -323,7 +323,7 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub btnClearLast_Click(ByVal sender As System.Object, _
-                         ByVal e As System.EventArgs)
+                         ByVal e As System.EventArgs) Handles btnClearLast.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -335,7 +335,7 @@ Partial Public Class frmMain
 
     End Sub
     Private Sub btn_1_Click(ByVal sender As System.Object, _
-                            ByVal e As System.EventArgs)
+                            ByVal e As System.EventArgs) Handles btn_1.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -344,10 +344,11 @@ Partial Public Class frmMain
             theLabel += "1"
             AmountEntered = theLabel
             makeDouble()
+            makeDouble()
         End If
     End Sub
     Private Sub btn_2_Click(ByVal sender As System.Object, _
-                        ByVal e As System.EventArgs)
+                        ByVal e As System.EventArgs) Handles btn_2.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -359,7 +360,7 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub btn_3_Click(ByVal sender As System.Object, _
-                       ByVal e As System.EventArgs)
+                       ByVal e As System.EventArgs) Handles btn_3.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -371,7 +372,7 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub btn_4_Click(ByVal sender As System.Object, _
-                   ByVal e As System.EventArgs)
+                   ByVal e As System.EventArgs) Handles btn_4.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -383,7 +384,7 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub btn_5_Click(ByVal sender As System.Object, _
-                  ByVal e As System.EventArgs)
+                  ByVal e As System.EventArgs) Handles btn_5.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -395,7 +396,7 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub btn_6_Click(ByVal sender As System.Object, _
-                   ByVal e As System.EventArgs)
+                   ByVal e As System.EventArgs) Handles btn_6.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -407,7 +408,7 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub btn_7_Click(ByVal sender As System.Object, _
-                 ByVal e As System.EventArgs)
+                 ByVal e As System.EventArgs) Handles btn_7.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -419,7 +420,7 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub btn_8_Click(ByVal sender As System.Object, _
-                   ByVal e As System.EventArgs)
+                   ByVal e As System.EventArgs) Handles btn_8.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -431,7 +432,7 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub btn_9_Click(ByVal sender As System.Object, _
-                   ByVal e As System.EventArgs)
+                   ByVal e As System.EventArgs) Handles btn_9.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()

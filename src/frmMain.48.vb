@@ -372,7 +372,7 @@ Partial Public Class frmMain
         t_till_reason.BackColor = Color.FromArgb(135, 135, 135)
     End Sub
 
-    Private Sub btnNoSale_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnNoSale_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNoSale.Click
         If barcodeFlag = 1 Then
 
             If enterKeyPressed() = 1 Then

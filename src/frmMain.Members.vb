@@ -495,6 +495,7 @@ Partial Public Class frmMain
             key.Close()
         Catch ex As Exception
         End Try
+        showTillReport(1)
     End Sub
 
     Public Sub doHideTillReport()

@@ -87,6 +87,20 @@ Partial Class frmMain
     Friend WithEvents btnMastercard As System.Windows.Forms.Button
     Friend WithEvents btnAmex As System.Windows.Forms.Button
     Friend WithEvents btnCash As System.Windows.Forms.Button
+    Friend WithEvents btn_7 As System.Windows.Forms.Button
+    Friend WithEvents btn_8 As System.Windows.Forms.Button
+    Friend WithEvents btn_9 As System.Windows.Forms.Button
+    Friend WithEvents btn_4 As System.Windows.Forms.Button
+    Friend WithEvents btn_5 As System.Windows.Forms.Button
+    Friend WithEvents btn_6 As System.Windows.Forms.Button
+    Friend WithEvents btn_1 As System.Windows.Forms.Button
+    Friend WithEvents btn_2 As System.Windows.Forms.Button
+    Friend WithEvents btn_3 As System.Windows.Forms.Button
+    Friend WithEvents btn_Dot As System.Windows.Forms.Button
+    Friend WithEvents btn_0 As System.Windows.Forms.Button
+    Friend WithEvents btnClearLast As System.Windows.Forms.Button
+    Friend WithEvents btnOpenTill_Main As System.Windows.Forms.Button
+    Friend WithEvents btnTillFloat_Main As System.Windows.Forms.Button
     Friend WithEvents btnAccount As System.Windows.Forms.Button
     Friend WithEvents btnPayTableOrder As System.Windows.Forms.Button
     Friend WithEvents btnNoSale As System.Windows.Forms.Button
@@ -410,6 +424,20 @@ Partial Class frmMain
         Me.btnMastercard = New System.Windows.Forms.Button()
         Me.btnAmex = New System.Windows.Forms.Button()
         Me.btnCash = New System.Windows.Forms.Button()
+        Me.btn_7 = New System.Windows.Forms.Button()
+        Me.btn_8 = New System.Windows.Forms.Button()
+        Me.btn_9 = New System.Windows.Forms.Button()
+        Me.btn_4 = New System.Windows.Forms.Button()
+        Me.btn_5 = New System.Windows.Forms.Button()
+        Me.btn_6 = New System.Windows.Forms.Button()
+        Me.btn_1 = New System.Windows.Forms.Button()
+        Me.btn_2 = New System.Windows.Forms.Button()
+        Me.btn_3 = New System.Windows.Forms.Button()
+        Me.btn_Dot = New System.Windows.Forms.Button()
+        Me.btn_0 = New System.Windows.Forms.Button()
+        Me.btnClearLast = New System.Windows.Forms.Button()
+        Me.btnOpenTill_Main = New System.Windows.Forms.Button()
+        Me.btnTillFloat_Main = New System.Windows.Forms.Button()
         Me.btnAccount = New System.Windows.Forms.Button()
         Me.xPanel_Information = New System.Windows.Forms.Panel()
         Me.inner_Information = New System.Windows.Forms.Panel()
@@ -3943,6 +3971,18 @@ Partial Class frmMain
         Me.xPanel_PayTakeaway.Size = New System.Drawing.Size(830, 660)
         Me.xPanel_PayTakeaway.TabIndex = 11
         'inner_PayTakeaway
+        Me.inner_PayTakeaway.Controls.Add(Me.btnClearLast)
+        Me.inner_PayTakeaway.Controls.Add(Me.btn_0)
+        Me.inner_PayTakeaway.Controls.Add(Me.btn_Dot)
+        Me.inner_PayTakeaway.Controls.Add(Me.btn_3)
+        Me.inner_PayTakeaway.Controls.Add(Me.btn_2)
+        Me.inner_PayTakeaway.Controls.Add(Me.btn_1)
+        Me.inner_PayTakeaway.Controls.Add(Me.btn_6)
+        Me.inner_PayTakeaway.Controls.Add(Me.btn_5)
+        Me.inner_PayTakeaway.Controls.Add(Me.btn_4)
+        Me.inner_PayTakeaway.Controls.Add(Me.btn_9)
+        Me.inner_PayTakeaway.Controls.Add(Me.btn_8)
+        Me.inner_PayTakeaway.Controls.Add(Me.btn_7)
         Me.inner_PayTakeaway.Controls.Add(Me.btnCancelPayTakeaway)
         Me.inner_PayTakeaway.Controls.Add(Me.btn5Cents)
         Me.inner_PayTakeaway.Controls.Add(Me.btn10Cents)
@@ -4132,6 +4172,90 @@ Partial Class frmMain
         Me.btnCash.TabIndex = 23
         Me.btnCash.Text = "Cash"
         Me.btnCash.UseVisualStyleBackColor = True
+        'btn_7
+        Me.btn_7.Location = New System.Drawing.Point(500, 290)
+        Me.btn_7.Name = "btn_7"
+        Me.btn_7.Size = New System.Drawing.Size(90, 70)
+        Me.btn_7.Text = "7"
+        Me.btn_7.UseVisualStyleBackColor = True
+        'btn_8
+        Me.btn_8.Location = New System.Drawing.Point(594, 290)
+        Me.btn_8.Name = "btn_8"
+        Me.btn_8.Size = New System.Drawing.Size(90, 70)
+        Me.btn_8.Text = "8"
+        Me.btn_8.UseVisualStyleBackColor = True
+        'btn_9
+        Me.btn_9.Location = New System.Drawing.Point(688, 290)
+        Me.btn_9.Name = "btn_9"
+        Me.btn_9.Size = New System.Drawing.Size(90, 70)
+        Me.btn_9.Text = "9"
+        Me.btn_9.UseVisualStyleBackColor = True
+        'btn_4
+        Me.btn_4.Location = New System.Drawing.Point(500, 364)
+        Me.btn_4.Name = "btn_4"
+        Me.btn_4.Size = New System.Drawing.Size(90, 70)
+        Me.btn_4.Text = "4"
+        Me.btn_4.UseVisualStyleBackColor = True
+        'btn_5
+        Me.btn_5.Location = New System.Drawing.Point(594, 364)
+        Me.btn_5.Name = "btn_5"
+        Me.btn_5.Size = New System.Drawing.Size(90, 70)
+        Me.btn_5.Text = "5"
+        Me.btn_5.UseVisualStyleBackColor = True
+        'btn_6
+        Me.btn_6.Location = New System.Drawing.Point(688, 364)
+        Me.btn_6.Name = "btn_6"
+        Me.btn_6.Size = New System.Drawing.Size(90, 70)
+        Me.btn_6.Text = "6"
+        Me.btn_6.UseVisualStyleBackColor = True
+        'btn_1
+        Me.btn_1.Location = New System.Drawing.Point(500, 438)
+        Me.btn_1.Name = "btn_1"
+        Me.btn_1.Size = New System.Drawing.Size(90, 70)
+        Me.btn_1.Text = "1"
+        Me.btn_1.UseVisualStyleBackColor = True
+        'btn_2
+        Me.btn_2.Location = New System.Drawing.Point(594, 438)
+        Me.btn_2.Name = "btn_2"
+        Me.btn_2.Size = New System.Drawing.Size(90, 70)
+        Me.btn_2.Text = "2"
+        Me.btn_2.UseVisualStyleBackColor = True
+        'btn_3
+        Me.btn_3.Location = New System.Drawing.Point(688, 438)
+        Me.btn_3.Name = "btn_3"
+        Me.btn_3.Size = New System.Drawing.Size(90, 70)
+        Me.btn_3.Text = "3"
+        Me.btn_3.UseVisualStyleBackColor = True
+        'btn_Dot
+        Me.btn_Dot.Location = New System.Drawing.Point(500, 512)
+        Me.btn_Dot.Name = "btn_Dot"
+        Me.btn_Dot.Size = New System.Drawing.Size(90, 70)
+        Me.btn_Dot.Text = "."
+        Me.btn_Dot.UseVisualStyleBackColor = True
+        'btn_0
+        Me.btn_0.Location = New System.Drawing.Point(594, 512)
+        Me.btn_0.Name = "btn_0"
+        Me.btn_0.Size = New System.Drawing.Size(90, 70)
+        Me.btn_0.Text = "0"
+        Me.btn_0.UseVisualStyleBackColor = True
+        'btnClearLast
+        Me.btnClearLast.Location = New System.Drawing.Point(688, 512)
+        Me.btnClearLast.Name = "btnClearLast"
+        Me.btnClearLast.Size = New System.Drawing.Size(90, 70)
+        Me.btnClearLast.Text = "Clear"
+        Me.btnClearLast.UseVisualStyleBackColor = True
+        'btnOpenTill_Main
+        Me.btnOpenTill_Main.Location = New System.Drawing.Point(1042, 580)
+        Me.btnOpenTill_Main.Name = "btnOpenTill_Main"
+        Me.btnOpenTill_Main.Size = New System.Drawing.Size(145, 58)
+        Me.btnOpenTill_Main.Text = "Open Till"
+        Me.btnOpenTill_Main.UseVisualStyleBackColor = True
+        'btnTillFloat_Main
+        Me.btnTillFloat_Main.Location = New System.Drawing.Point(1191, 642)
+        Me.btnTillFloat_Main.Name = "btnTillFloat_Main"
+        Me.btnTillFloat_Main.Size = New System.Drawing.Size(145, 58)
+        Me.btnTillFloat_Main.Text = "Till Float"
+        Me.btnTillFloat_Main.UseVisualStyleBackColor = True
         'btnAccount
         Me.btnAccount.Location = New System.Drawing.Point(8, 290)
         Me.btnAccount.Name = "btnAccount"
@@ -8056,6 +8180,7 @@ Partial Class frmMain
         Me.xPanel_OpenTill.Size = New System.Drawing.Size(1342, 712)
         Me.xPanel_OpenTill.TabIndex = 33
         'inner_OpenTill
+        Me.inner_OpenTill.Controls.Add(Me.btnNoSale)
         Me.inner_OpenTill.Controls.Add(Me.t_till_reason)
         Me.inner_OpenTill.Controls.Add(Me.Label107)
         Me.inner_OpenTill.Controls.Add(Me.btnCancelOpenTill)
@@ -9096,7 +9221,7 @@ Partial Class frmMain
         Me.Button1_TillFloat.Name = "Button1_TillFloat"
         Me.Button1_TillFloat.Size = New System.Drawing.Size(100, 54)
         Me.Button1_TillFloat.TabIndex = 1
-        Me.Button1_TillFloat.Text = "Button 1"
+        Me.Button1_TillFloat.Text = "."
         Me.Button1_TillFloat.UseVisualStyleBackColor = True
         'lblCurrency
         Me.lblCurrency.Location = New System.Drawing.Point(8, 8)
@@ -11587,6 +11712,8 @@ Partial Class frmMain
         Me.tbl150.UseVisualStyleBackColor = True
         'xPanel_Main
         Me.xPanel_Main.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.xPanel_Main.Controls.Add(Me.btnTillFloat_Main)
+        Me.xPanel_Main.Controls.Add(Me.btnOpenTill_Main)
         Me.xPanel_Main.Controls.Add(Me.panelToHideMainForm)
         Me.xPanel_Main.Controls.Add(Me.btnPreview)
         Me.xPanel_Main.Controls.Add(Me.btnCalculator)
@@ -11684,7 +11811,6 @@ Partial Class frmMain
         Me.xPanel_Main.Controls.Add(Me.btn_cat_3)
         Me.xPanel_Main.Controls.Add(Me.btn_pro_4)
         Me.xPanel_Main.Controls.Add(Me.lblDesc)
-        Me.xPanel_Main.Controls.Add(Me.btnNoSale)
         Me.xPanel_Main.Controls.Add(Me.btn_show_options)
         Me.xPanel_Main.Controls.Add(Me.lblCustomersTable)
         Me.xPanel_Main.Location = New System.Drawing.Point(15, 20)
@@ -12328,7 +12454,7 @@ Partial Class frmMain
         Me.lblDesc.Size = New System.Drawing.Size(592, 20)
         Me.lblDesc.TabIndex = 96
         'btnNoSale
-        Me.btnNoSale.Location = New System.Drawing.Point(1042, 580)
+        Me.btnNoSale.Location = New System.Drawing.Point(560, 200)
         Me.btnNoSale.Name = "btnNoSale"
         Me.btnNoSale.Size = New System.Drawing.Size(145, 58)
         Me.btnNoSale.TabIndex = 97

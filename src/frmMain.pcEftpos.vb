@@ -11,6 +11,8 @@ Partial Public Class frmMain
             doSplitPayAfterEftpos()
         ElseIf processIndex = 9 Then
             payThisOnly()
+        ElseIf processIndex = 10 Then
+            payTakeawayApproved()
         Else
             YYEftposAddTo(YYprocessIndex)
         End If

@@ -171,7 +171,7 @@ Partial Public Class mainFunctions
                                 ' after CLng rounds it to whole cents. Example: 4.37 becomes 437,
                                 ' then 437 \ 5 = 87 and 87 / 20 = 4.35. At 10% tax, 10.00 gives
                                 ' 1100 \ 5 = 220, so 11.00.
-                                line2 = String.Format("{0:C}", CLng(cartDTO(j).t_sellingPriceProperty * (1 + CDbl(cartDTO(j).t_taxProperty) / 100) * 100) \ 5 / 20)
+                                line2 = String.Format("{0:C}", (CLng(cartDTO(j).t_sellingPriceProperty * (1 + CDbl(cartDTO(j).t_taxProperty) / 100) * 100) \ 5) / 20)
                             End If
                         Else
                             line1 = "     " & Trim(l)
@@ -192,7 +192,7 @@ Partial Public Class mainFunctions
                                     If Constants.invoiceDTO.t_businessNameProperty.ToUpper.Contains("GOLDEN SPOON") Or Constants.invoiceDTO.t_businessNameProperty.ToUpper.Contains("RIVER GATE") Or Constants.invoiceDTO.t_businessNameProperty.ToUpper.Contains("HARBOUR VIEW ") Then
                                         line2 = String.Format("{0:C}", CType(cartDTO(j).t_sellingPriceProperty * (1 + (cartDTO(j).t_taxProperty / 100)), Double))
                                     Else
-                                        line2 = String.Format("{0:C}", CLng(cartDTO(j).t_sellingPriceProperty * (1 + CDbl(cartDTO(j).t_taxProperty) / 100) * 100) \ 5 / 20)
+                                        line2 = String.Format("{0:C}", (CLng(cartDTO(j).t_sellingPriceProperty * (1 + CDbl(cartDTO(j).t_taxProperty) / 100) * 100) \ 5) / 20)
                                     End If
                                 Else
                                     line1 = "  " & Trim(l).Substring(0, 31)

@@ -1,0 +1,194 @@
+Imports Tyro.Integ
+Imports JALRATIX.Common
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+#Region "Pay takeaway"
+    Private payTakeaway_adapter As TerminalAdapter
+    Private payTakeawayMethod As String = "Eftpos"
+    Private payTakeawayAmount As Double
+
+    ''' <summary>
+    ''' The pay panel of the order screen (startNewOrder hid its tenders, setTableOrTakeaway shows
+    ''' those of the mode and currency): the amount keyed starts empty and the order total is due.
+    ''' </summary>
+    Public Sub doLoadPayTakeaway()
+        setTableOrTakeaway()
+        clearPay()
+        lblTotal_2.Text = orderTotal.ToString("c", New Globalization.CultureInfo(defaultCulture, False))
+        xPanel_Main.Enabled = False
+        xPanel_PayTakeaway.Location = New Point(147, 68)
+        xPanel_PayTakeaway.BringToFront()
+    End Sub
+
+    Private Sub btn_show_pay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_show_pay.Click
+        doLoadPayTakeaway()
+    End Sub
+
+    Private Sub btnCancelPayTakeaway_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelPayTakeaway.Click
+        clearPay()
+        doHidePayTakeaway()
+    End Sub
+
+    ''' <summary>
+    ''' A note or coin adds its value for the culture (dirham and riyal sets as setTableOrTakeaway
+    ''' shows them); once it covers the total, the order is paid in cash.
+    ''' </summary>
+    Private Sub btnDenomination_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn5Cents.Click, btn10Cents.Click, btn20Cents.Click, btn50Cents.Click, btn1Dollar.Click, btn2Dollars.Click, btn5Dollars.Click, btn10Dollars.Click, btn20Dollars.Click, btn50Dollars.Click, btn100Dollars.Click
+        If barcodeFlag = 1 Then
+            If enterKeyPressed() = 1 Then showBarcodeError()
+            Exit Sub
+        End If
+        Dim buttons() As Control = {btn5Cents, btn10Cents, btn20Cents, btn50Cents, btn1Dollar, btn2Dollars, btn5Dollars, btn10Dollars, btn20Dollars, btn50Dollars, btn100Dollars}
+        Dim values() As Double = {0.05, 0.1, 0.2, 0.5, 1, 2, 5, 10, 20, 50, 100}
+        If defaultCulture = "ar-AE" Then
+            values = New Double() {0.01, 0.05, 0.1, 0.25, 0.5, 1, 5, 10, 20, 50, 100}
+        ElseIf defaultCulture = "ar-SA" Then
+            values = New Double() {0.05, 0.1, 0.25, 0.5, 1, 2, 5, 10, 50, 100, 500}
+        End If
+        theLabel = Val(theLabel) + values(Array.IndexOf(buttons, sender))
+        AmountEntered = CDbl(theLabel)
+        makeDouble()
+        If AmountEntered >= orderTotal Then btnCash_Click(sender, e)
+    End Sub
+
+    Private Sub btnCash_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCash.Click, btnCash_2.Click
+        If barcodeFlag = 1 Then
+            If enterKeyPressed() = 1 Then showBarcodeError()
+            Exit Sub
+        End If
+        If AmountEntered = 0 Then
+            AmountEntered = orderTotal
+            makeDouble()
+        ElseIf AmountEntered < orderTotal Then
+            frmError.lblError.Text = "Use Split Bill or enter a number greater than or equal to: " & orderTotal.ToString("c", New Globalization.CultureInfo(defaultCulture, False))
+            frmError.btnCancel.Visible = False
+            hideThenShow(0)
+            clearPay()
+            Exit Sub
+        End If
+        payTakeaway("Cash", AmountEntered)
+    End Sub
+
+    ''' <summary>
+    ''' Card tenders charge the order total through PC-EFTPOS or Tyro when the options say so, else
+    ''' straight; the payment is made when the terminal approves (eftposSuccess).
+    ''' </summary>
+    Private Sub btnCard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEftpos.Click, btnVisa.Click, btnMastercard.Click, btnAmex.Click, btnEftpos_2.Click
+        If barcodeFlag = 1 Then
+            If enterKeyPressed() = 1 Then showBarcodeError()
+            Exit Sub
+        End If
+        If AmountEntered <> 0 And AmountEntered <> orderTotal Then
+            frmInformation.lblInformation.Text = "Please enter a number equal to: " & orderTotal.ToString("c", New Globalization.CultureInfo(defaultCulture, False)) & vbNewLine & "Tip: click Eftpos to process full amount."
+            hideThenShow(1)
+            clearPay()
+            Exit Sub
+        End If
+        AmountEntered = orderTotal
+        makeDouble()
+        payTakeawayMethod = "Eftpos"
+        If sender Is btnVisa Then payTakeawayMethod = "Visa"
+        If sender Is btnMastercard Then payTakeawayMethod = "MasterCard"
+        If sender Is btnAmex Then payTakeawayMethod = "Amex"
+        payTakeawayAmount = orderTotal
+        processIndex = 10
+        If optionsDTO.isPCEftposProperty = 1 Then
+            Try
+                pcEftpos.whereFrom = 1
+                pcEftpos.AxCsdEft1.CutReceipt = False
+                pcEftpos.AxCsdEft1.ReceiptAutoPrint = False
+                pcEftpos.AxCsdEft1.TxnRef = RandomNumber(100000000, 1000)
+                pcEftpos.AxCsdEft1.TxnType = "P"
+                pcEftpos.AxCsdEft1.AmtPurchase = Decimal.Parse(orderTotal)
+                pcEftpos.AxCsdEft1.AmtCash = Decimal.Parse(0)
+                pcEftpos.AxCsdEft1.DoTransaction()
+            Catch ex As Exception
+                frmError.lblError.Text = "PC EFTPOS is not installed on this machine!" & vbNewLine & "Disable this option in 'POS OPTIONS', then try again."
+                hideThenShow(0)
+            End Try
+        ElseIf optionsDTO.isTyroProperty = 1 Then
+            payTakeawayAdapter.Purchase(Convert.ToInt32(orderTotal * 100), 0)
+        Else
+            payTakeaway(payTakeawayMethod, orderTotal)
+        End If
+    End Sub
+
+    Private Sub btnAccount_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAccount.Click
+        AmountEntered = orderTotal
+        makeDouble()
+        payTakeaway("Account", orderTotal)
+    End Sub
+
+    Private Sub btnLoyalty_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoyalty.Click
+        AmountEntered = orderTotal
+        makeDouble()
+        payTakeaway("Loyalty", orderTotal)
+    End Sub
+
+    Private Sub btnOnlinePayment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOnlinePayment.Click
+        AmountEntered = orderTotal
+        makeDouble()
+        payTakeaway("Online Payment", orderTotal)
+    End Sub
+
+    Private Sub btnWastage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWastage.Click
+        doHidePayTakeaway()
+        doWaste()
+    End Sub
+
+    ''' <summary>
+    ''' Card approved by the terminal (processIndex 10): the order is paid with that tender.
+    ''' </summary>
+    Public Sub payTakeawayApproved()
+        payTakeaway(payTakeawayMethod, payTakeawayAmount)
+    End Sub
+
+    ''' <summary>
+    ''' The tender goes into the payments of the order, which is then saved (createOrder).
+    ''' </summary>
+    Private Sub payTakeaway(ByVal method As String, ByVal amount As Double)
+        Dim payment As New DTO.SimplyTouchTill.eftposDTO
+        payment.paymentTypeProperty = method
+        payment.paymentTotalProperty = amount
+        payment.isProcessedProperty = 1
+        eftposDTO.Add(payment)
+        doHidePayTakeaway()
+        beforeCreatingOrderCheckDiscount()
+    End Sub
+
+    Private ReadOnly Property payTakeawayAdapter() As TerminalAdapter
+        Get
+            If payTakeaway_adapter Is Nothing Then
+                payTakeaway_adapter = New TerminalAdapter(New Domain.POSInformation("ELRODEX POS", "ELRODEX POS", "12.0.0", ""))
+                AddHandler payTakeaway_adapter.ReceiptReturned, AddressOf YYReceiptReturned
+                AddHandler payTakeaway_adapter.ErrorOccured, AddressOf YYErrorOccured
+                AddHandler payTakeaway_adapter.TransactionCompleted, AddressOf payTakeawayTransactionCompleted
+            End If
+            Return payTakeaway_adapter
+        End Get
+    End Property
+
+    Private Sub payTakeawayTransactionCompleted(ByVal transaction As Domain.Transaction)
+        Dim tyroDTO As New DTO.Order.tyroDTO
+        tyroDTO.t_amountProperty = payTakeawayAmount
+        tyroDTO.t_statusProperty = transaction.Status
+        tyroDTO.t_resultProperty = transaction.Result
+        tyroDTO.t_auth_codeProperty = transaction.AuthorisationCode
+        tyroDTO.t_trans_refProperty = transaction.ReferenceNumber
+        tyroDTO.t_card_typeProperty = transaction.CardType
+        tyroDTO.t_gen_trans_idProperty = transaction.ID
+        Dim tyroDAO As New DAO.Order.orderDAOImpl
+        tyroDAO.insertTyroTransaction(tyroDTO)
+        If transaction.Result = "APPROVED" Then
+            eftposSuccess()
+        Else
+            frmError.lblError.Text = "Eftpos transaction result: " & transaction.Result & ", please try again!"
+            hideThenShow(0)
+            clearPay()
+        End If
+    End Sub
+#End Region
+
+End Class
