@@ -80,6 +80,7 @@ Public Class TakeawayPaymentTests
             Assert.Contains(jobs, Function(j) j.Contains("Burger") And j.Contains("Coffee") And j.Contains("$34.50"))
             Assert.Contains(jobs, Function(j) j = Chr(27) & "p" & ChrW(0) & Chr(25) & ChrW(250))
 
+            JALRATIX.frmMain.TableTakeawaySelected = 52
             main.updateCart(2, "", 0)
             click(main, "btn_show_pay", "btnEftpos")
             dialogs.waitFor(Function() CInt(scalar("select max(t_orderID) from orders")) > cashOrder)

@@ -343,7 +343,7 @@ Namespace DAO.simplyTouchForTakeaway
 
         Function getTillExpenses(ByVal startingDate As String, ByVal showWages As Integer) As List(Of printTillBalanceDTO)
             Dim sql As String = "select isnull(t_notes,'') as label, t_total as amount from tillExpenses where t_date > @fromDate"
-            If showWages = 0 Then sql &= " and isnull(t_wages,0) = 0"
+            If showWages = 0 Then sql &= " and isnull(t_wages,0) = 0" Else sql &= " and isnull(t_wages,0) = 1"
             Return getTillSection(sql & " order by t_date", startingDate, "S15")
         End Function
 
