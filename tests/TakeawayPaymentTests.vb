@@ -53,6 +53,7 @@ Public Class TakeawayPaymentTests
         Dim main = startProgram()
         login(main, "1234")
         Constants.optionsDTO.alwaysPrintProperty = 1
+        Constants.optionsDTO.T_printerNameProperty = "Kitchen"
         Using dialogs As New DialogCloser
             JALRATIX.frmMain.TableTakeawaySelected = 51
             main.showMainPanel()
@@ -74,10 +75,12 @@ Public Class TakeawayPaymentTests
             Assert.Equal(50.0, CDbl(scalar("select t_given from orders where t_orderID = " & cashOrder)))
             Assert.Equal("Cash 34.5", scalar("select t_paymentMethod + ' ' + cast(t_paid as nvarchar(20)) from payments where t_orderID = " & cashOrder))
             Assert.Equal(3, CInt(scalar("select sum(t_qana) from orderItems where t_orderID = " & cashOrder)))
+            Assert.Equal("BURGER 2", scalar("select upper(t_item) + ' ' + cast(cast(sum(t_qty) as int) as nvarchar(9)) from kitchenMonitor where t_monitor = 0 and t_orderID = " & cashOrder & " group by t_item"))
             Assert.Empty(JALRATIX.frmMain.cartDTO)
 
             Dim jobs As String() = Directory.GetFiles(spool).Select(Function(f) File.ReadAllText(f, Text.Encoding.GetEncoding(28591))).ToArray()
-            Assert.Contains(jobs, Function(j) j.Contains("Burger") And j.Contains("Coffee") And j.Contains("$34.50"))
+            Assert.Contains(jobs, Function(j) j.Contains("1x Coffee  $4.50") And j.Contains("TOTAL (inc GST): $34.50") And j.Contains("Change Due: $15.50"))
+            Assert.Contains(jobs, Function(j) j.Contains("2X BURGER") And j.Contains("(1 OF 1)") And Not j.Contains("COFFEE"))
             Assert.Contains(jobs, Function(j) j = Chr(27) & "p" & ChrW(0) & Chr(25) & ChrW(250))
 
             JALRATIX.frmMain.TableTakeawaySelected = 52
