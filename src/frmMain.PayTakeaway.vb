@@ -26,31 +26,20 @@ Partial Public Class frmMain
         doLoadPayTakeaway()
     End Sub
 
-    Private Sub btnCancelPayTakeaway_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelPayTakeaway.Click
-        clearPay()
-        doHidePayTakeaway()
+    Private Sub btn5Dollars_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn5Dollars.Click
+        mainMoney(5, 5, 5)
     End Sub
 
-    ''' <summary>
-    ''' A note or coin adds its value for the culture (dirham and riyal sets as setTableOrTakeaway
-    ''' shows them); once it covers the total, the order is paid in cash.
-    ''' </summary>
-    Private Sub btnDenomination_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn5Cents.Click, btn10Cents.Click, btn20Cents.Click, btn50Cents.Click, btn1Dollar.Click, btn2Dollars.Click, btn5Dollars.Click, btn10Dollars.Click, btn20Dollars.Click, btn50Dollars.Click, btn100Dollars.Click
-        If barcodeFlag = 1 Then
-            If enterKeyPressed() = 1 Then showBarcodeError()
-            Exit Sub
-        End If
-        Dim buttons() As Control = {btn5Cents, btn10Cents, btn20Cents, btn50Cents, btn1Dollar, btn2Dollars, btn5Dollars, btn10Dollars, btn20Dollars, btn50Dollars, btn100Dollars}
-        Dim values() As Double = {0.05, 0.1, 0.2, 0.5, 1, 2, 5, 10, 20, 50, 100}
-        If defaultCulture = "ar-AE" Then
-            values = New Double() {0.01, 0.05, 0.1, 0.25, 0.5, 1, 5, 10, 20, 50, 100}
-        ElseIf defaultCulture = "ar-SA" Then
-            values = New Double() {0.05, 0.1, 0.25, 0.5, 1, 2, 5, 10, 50, 100, 500}
-        End If
-        theLabel = Val(theLabel) + values(Array.IndexOf(buttons, sender))
-        AmountEntered = CDbl(theLabel)
-        makeDouble()
-        If AmountEntered >= orderTotal Then btnCash_Click(sender, e)
+    Private Sub btn10Dollars_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn10Dollars.Click
+        mainMoney(10, 10, 10)
+    End Sub
+
+    Private Sub btn20Dollars_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn20Dollars.Click
+        mainMoney(20, 50, 20)
+    End Sub
+
+    Private Sub btn50Dollars_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn50Dollars.Click
+        mainMoney(50, 100, 50)
     End Sub
 
     Private Sub btnCash_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCash.Click, btnCash_2.Click
@@ -131,11 +120,6 @@ Partial Public Class frmMain
         AmountEntered = orderTotal
         makeDouble()
         payTakeaway("Online Payment", orderTotal)
-    End Sub
-
-    Private Sub btnWastage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWastage.Click
-        doHidePayTakeaway()
-        doWaste()
     End Sub
 
     ''' <summary>

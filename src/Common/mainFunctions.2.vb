@@ -461,7 +461,7 @@ Partial Public Class mainFunctions
             End If
             ' With a pre-discount total of zero the percentage is NaN or infinite, so CLng throws
             ' and the Catch returns an empty string.
-            disAmount = CType(CLng(percentage * 100) \ 5 / 20 & "%", String)
+            disAmount = CType((CLng(percentage * 100) \ 5) / 20 & "%", String)
         Catch ex As Exception
             disAmount = ""
         End Try
