@@ -83,13 +83,15 @@ Public Class TakeawayPaymentTests
             Assert.Contains(jobs, Function(j) j.Contains("2X BURGER") And j.Contains("(1 OF 1)") And Not j.Contains("COFFEE"))
             Assert.Contains(jobs, Function(j) j = Chr(27) & "p" & ChrW(0) & Chr(25) & ChrW(250))
 
-            JALRATIX.frmMain.TableTakeawaySelected = 52
-            main.updateCart(2, "", 0)
+            Constants.optionsDTO.T_printerNameProperty = "ZEBRA Labels"
+            main.updateCart(3, "", 0)
             click(main, "btn_show_pay", "btnEftpos")
             dialogs.waitFor(Function() CInt(scalar("select max(t_orderID) from orders")) > cashOrder)
             Dim cardOrder As Integer = CInt(scalar("select max(t_orderID) from orders"))
-            Assert.Equal("Eftpos 4.0", scalar("select t_paymentMethod + ' ' + cast(t_paid as nvarchar(20)) from payments where t_orderID = " & cardOrder))
+            Assert.Contains(Directory.GetFiles(spool, "ZEBRA Labels_*"), Function(f) File.ReadAllText(f).Contains("1* Burger"))
+            Assert.Equal("Eftpos 15.0", scalar("select t_paymentMethod + ' ' + cast(t_paid as nvarchar(20)) from payments where t_orderID = " & cardOrder))
         End Using
+        Constants.optionsDTO.T_printerNameProperty = ""
         main.Dispose()
     End Sub
 
