@@ -84,14 +84,17 @@ Public Class TakeawayPaymentTests
             Assert.Contains(jobs, Function(j) j = Chr(27) & "p" & ChrW(0) & Chr(25) & ChrW(250))
 
             Constants.optionsDTO.T_printerNameProperty = "ZEBRA Labels"
+            Constants.optionsDTO.isTyroProperty = 1
             main.updateCart(3, "", 0)
             click(main, "btn_show_pay", "btnEftpos")
             dialogs.waitFor(Function() CInt(scalar("select max(t_orderID) from orders")) > cashOrder)
             Dim cardOrder As Integer = CInt(scalar("select max(t_orderID) from orders"))
             Assert.Contains(Directory.GetFiles(spool, "ZEBRA Labels_*"), Function(f) File.ReadAllText(f).Contains("1* Burger"))
+            Assert.Contains(Directory.GetFiles(spool, "Default_*"), Function(f) File.ReadAllText(f).Contains("Eftpos: $15.00") And File.ReadAllText(f).Contains("PURCHASE  AUD 15.00"))
             Assert.Equal("Eftpos 15.0", scalar("select t_paymentMethod + ' ' + cast(t_paid as nvarchar(20)) from payments where t_orderID = " & cardOrder))
         End Using
         Constants.optionsDTO.T_printerNameProperty = ""
+        Constants.optionsDTO.isTyroProperty = 0
         main.Dispose()
     End Sub
 
