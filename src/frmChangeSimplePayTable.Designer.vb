@@ -22,6 +22,7 @@ Partial Class frmChangeSimplePayTable
         Me.lblChangeText = New System.Windows.Forms.Label
         Me.lblChange = New System.Windows.Forms.Label
         Me.btnOk = New System.Windows.Forms.Button
+        Me.btnPrint = New System.Windows.Forms.Button
         Me.SuspendLayout()
         '
         'lblChangeText
@@ -49,11 +50,22 @@ Partial Class frmChangeSimplePayTable
         Me.btnOk.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btnOk.ForeColor = System.Drawing.Color.White
         Me.btnOk.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.btnOk.Location = New System.Drawing.Point(150, 160)
+        Me.btnOk.Location = New System.Drawing.Point(215, 160)
         Me.btnOk.Name = "btnOk"
         Me.btnOk.Size = New System.Drawing.Size(120, 50)
         Me.btnOk.TabIndex = 2
         Me.btnOk.Text = "&Okay!"
+        '
+        'btnPrint
+        '
+        Me.btnPrint.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnPrint.ForeColor = System.Drawing.Color.White
+        Me.btnPrint.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnPrint.Location = New System.Drawing.Point(85, 160)
+        Me.btnPrint.Name = "btnPrint"
+        Me.btnPrint.Size = New System.Drawing.Size(120, 50)
+        Me.btnPrint.TabIndex = 3
+        Me.btnPrint.Text = "&Print Receipt"
         '
         'frmChangeSimplePayTable
         '
@@ -64,6 +76,7 @@ Partial Class frmChangeSimplePayTable
         Me.Controls.Add(Me.lblChangeText)
         Me.Controls.Add(Me.lblChange)
         Me.Controls.Add(Me.btnOk)
+        Me.Controls.Add(Me.btnPrint)
         Me.KeyPreview = True
         Me.AcceptButton = Me.btnOk
         Me.Name = "frmChangeSimplePayTable"
@@ -75,5 +88,6 @@ Partial Class frmChangeSimplePayTable
     Friend WithEvents lblChangeText As System.Windows.Forms.Label
     Friend WithEvents lblChange As System.Windows.Forms.Label
     Friend WithEvents btnOk As System.Windows.Forms.Button
+    Friend WithEvents btnPrint As System.Windows.Forms.Button
 
 End Class

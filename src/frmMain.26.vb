@@ -374,7 +374,7 @@ Partial Public Class frmMain
         YYmakeDouble()
     End Sub
 
-    Private Sub YYbtnCash_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub YYbtnCash_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YYbtnCash.Click
 
         ' While a barcode scan is in progress, key presses belong to the scanner, so the button
         ' does nothing apart from showing an error when Enter was pressed.
@@ -402,7 +402,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub YYbtnEftpos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub YYbtnEftpos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEftpos_2_2.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -490,6 +490,7 @@ Partial Public Class frmMain
             ' Tyro takes whole cents, so 12.34 becomes 1234. Convert.ToInt32 rounds rather than
             ' truncates, so a product such as 1233.9999 still gives 1234. The result comes back
             ' through YYTransactionCompleted or YYErrorOccured.
+            YYEFTPOSOrderTotal = amount
             YYadapter.Purchase(Convert.ToInt32(Double.Parse(amount * 100)), 0)
 
         Else
@@ -557,7 +558,7 @@ Partial Public Class frmMain
             doPay()
         End If
     End Sub
-    Private Sub YYbtnVisa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub YYbtnVisa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YYbtnVisa.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -640,6 +641,7 @@ Partial Public Class frmMain
             YYprocessIndex = 1
 
 
+            YYEFTPOSOrderTotal = amount
             YYadapter.Purchase(Convert.ToInt32(Double.Parse(amount * 100)), 0)
 
         Else
@@ -649,7 +651,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub YYbtnMastercard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub YYbtnMastercard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YYbtnMastercard.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -732,6 +734,7 @@ Partial Public Class frmMain
             YYprocessIndex = 2
 
 
+            YYEFTPOSOrderTotal = amount
             YYadapter.Purchase(Convert.ToInt32(Double.Parse(amount * 100)), 0)
 
         Else

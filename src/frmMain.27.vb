@@ -100,6 +100,7 @@ Partial Public Class frmMain
                     ' Tyro takes whole cents, so 19.99 becomes 1999. CStr turns the product into a
                     ' 15-digit string, and Convert.ToInt32 rounds to the nearest integer. Amounts
                     ' above 21,474,836.47 do not fit in Int32 and throw.
+                    YYEFTPOSOrderTotal = amount
                     YYadapter.Purchase(Convert.ToInt32(Double.Parse(CStr(amount * 100))), 0)
                 Else
                     YYEftposAddTo(6)
@@ -177,6 +178,7 @@ Partial Public Class frmMain
             Else
                 If optionsDTO.isTyroProperty = 1 Then
                     YYprocessIndex = 5
+                    YYEFTPOSOrderTotal = amount
                     YYadapter.Purchase(Convert.ToInt32(Double.Parse(CStr(amount * 100))), 0)
                 Else
                     YYEftposAddTo(5)
@@ -254,6 +256,7 @@ Partial Public Class frmMain
             Else
                 If optionsDTO.isTyroProperty = 1 Then
                     YYprocessIndex = 4
+                    YYEFTPOSOrderTotal = amount
                     YYadapter.Purchase(Convert.ToInt32(Double.Parse(CStr(amount * 100))), 0)
                 Else
                     YYEftposAddTo(4)
@@ -266,7 +269,7 @@ Partial Public Class frmMain
     ''' Amex card payment, index 3. The flow is the same as the JCB handler, except processIndex is
     ''' set to 7.
     ''' </summary>
-    Private Sub YYbtnAmex_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub YYbtnAmex_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YYbtnAmex.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then showBarcodeError()
         Else
@@ -332,6 +335,7 @@ Partial Public Class frmMain
             Else
                 If optionsDTO.isTyroProperty = 1 Then
                     YYprocessIndex = 3
+                    YYEFTPOSOrderTotal = amount
                     YYadapter.Purchase(Convert.ToInt32(Double.Parse(CStr(amount * 100))), 0)
                 Else
                     YYEftposAddTo(3)
@@ -385,7 +389,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnPayPal_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPayPal_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPayPal_2.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then showBarcodeError()
         Else
@@ -399,7 +403,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnCharity_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCharity_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCharity_2.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then showBarcodeError()
         Else
@@ -523,7 +527,7 @@ Partial Public Class frmMain
     ''' back and lowering the remaining total. Unlike the pay buttons, it never calls doPay, even
     ''' when the remainder reaches 0.
     ''' </summary>
-    Private Sub btnClearLast_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClearLast_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearLast_2.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then showBarcodeError()
         Else
@@ -601,7 +605,7 @@ Partial Public Class frmMain
     ''' Clears the table payment state, reselects the table or takeaway, and swaps the panels back
     ''' by moving them.
     ''' </summary>
-    Private Sub btnCancelTablePay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCancelTablePay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelTablePay.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then showBarcodeError()
         Else

@@ -83,7 +83,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub YYbtn_Dot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub YYbtn_Dot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YYbtn_Dot.Click
 
         ' While barcodeFlag is 1, keypad input is blocked. The error only shows when
         ' enterKeyPressed() returns 1; otherwise the tap is dropped without a message.
@@ -542,7 +542,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub YYbtn_0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub YYbtn_0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YYbtn_0.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -560,7 +560,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub YYbtn_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub YYbtn_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YYbtn_1.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -575,7 +575,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub YYbtn_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub YYbtn_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YYbtn_2.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -590,7 +590,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub YYbtn_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub YYbtn_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YYbtn_3.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -605,7 +605,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub YYbtn_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub YYbtn_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YYbtn_4.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -620,7 +620,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub YYbtn_5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub YYbtn_5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YYbtn_5.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -634,7 +634,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub YYbtn_6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub YYbtn_6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YYbtn_6.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -649,7 +649,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub YYbtn_7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub YYbtn_7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YYbtn_7.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -663,7 +663,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub YYbtn_8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub YYbtn_8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YYbtn_8.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -678,7 +678,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub YYbtn_9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub YYbtn_9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YYbtn_9.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then

@@ -209,7 +209,7 @@ Partial Public Class frmMain
 
         If theMainDG.Count > 0 Then
             check1 = 1
-            dgSplitMain.DataSource = theMainDG
+            dgSplitMain.DataSource = theMainDG.ToList()
 
         End If
 
@@ -313,7 +313,7 @@ Partial Public Class frmMain
 
         If theMain.Count > 0 Then
             check1 = 1
-            dgSplitSmall.DataSource = theMain
+            dgSplitSmall.DataSource = theMain.ToList()
 
         End If
 

@@ -80,6 +80,25 @@ Partial Class frmMain
     Friend WithEvents btn20Dollars As System.Windows.Forms.Button
     Friend WithEvents btn50Dollars As System.Windows.Forms.Button
     Friend WithEvents btn5Dollars_2 As System.Windows.Forms.Button
+    Friend WithEvents YYbtn_7 As System.Windows.Forms.Button
+    Friend WithEvents YYbtn_8 As System.Windows.Forms.Button
+    Friend WithEvents YYbtn_9 As System.Windows.Forms.Button
+    Friend WithEvents YYbtn_4 As System.Windows.Forms.Button
+    Friend WithEvents YYbtn_5 As System.Windows.Forms.Button
+    Friend WithEvents YYbtn_6 As System.Windows.Forms.Button
+    Friend WithEvents YYbtn_1 As System.Windows.Forms.Button
+    Friend WithEvents YYbtn_2 As System.Windows.Forms.Button
+    Friend WithEvents YYbtn_3 As System.Windows.Forms.Button
+    Friend WithEvents YYbtn_Dot As System.Windows.Forms.Button
+    Friend WithEvents YYbtn_0 As System.Windows.Forms.Button
+    Friend WithEvents btnClearLast_2 As System.Windows.Forms.Button
+    Friend WithEvents YYbtnCash As System.Windows.Forms.Button
+    Friend WithEvents YYbtnVisa As System.Windows.Forms.Button
+    Friend WithEvents YYbtnMastercard As System.Windows.Forms.Button
+    Friend WithEvents YYbtnAmex As System.Windows.Forms.Button
+    Friend WithEvents btnPayPal_2 As System.Windows.Forms.Button
+    Friend WithEvents btnCharity_2 As System.Windows.Forms.Button
+    Friend WithEvents btnCancelTablePay As System.Windows.Forms.Button
     Friend WithEvents btn10Dollars_2 As System.Windows.Forms.Button
     Friend WithEvents btn20Dollars_2 As System.Windows.Forms.Button
     Friend WithEvents btn50Dollars_2 As System.Windows.Forms.Button
@@ -1162,6 +1181,25 @@ Partial Class frmMain
         Me.btnSplit = New System.Windows.Forms.Button()
         Me.btnSearchCustomersTable = New System.Windows.Forms.Button()
         Me.btn5Dollars_2 = New System.Windows.Forms.Button()
+        Me.YYbtn_7 = New System.Windows.Forms.Button()
+        Me.YYbtn_8 = New System.Windows.Forms.Button()
+        Me.YYbtn_9 = New System.Windows.Forms.Button()
+        Me.YYbtn_4 = New System.Windows.Forms.Button()
+        Me.YYbtn_5 = New System.Windows.Forms.Button()
+        Me.YYbtn_6 = New System.Windows.Forms.Button()
+        Me.YYbtn_1 = New System.Windows.Forms.Button()
+        Me.YYbtn_2 = New System.Windows.Forms.Button()
+        Me.YYbtn_3 = New System.Windows.Forms.Button()
+        Me.YYbtn_Dot = New System.Windows.Forms.Button()
+        Me.YYbtn_0 = New System.Windows.Forms.Button()
+        Me.btnClearLast_2 = New System.Windows.Forms.Button()
+        Me.YYbtnCash = New System.Windows.Forms.Button()
+        Me.YYbtnVisa = New System.Windows.Forms.Button()
+        Me.YYbtnMastercard = New System.Windows.Forms.Button()
+        Me.YYbtnAmex = New System.Windows.Forms.Button()
+        Me.btnPayPal_2 = New System.Windows.Forms.Button()
+        Me.btnCharity_2 = New System.Windows.Forms.Button()
+        Me.btnCancelTablePay = New System.Windows.Forms.Button()
         Me.btn10Dollars_2 = New System.Windows.Forms.Button()
         Me.btn20Dollars_2 = New System.Windows.Forms.Button()
         Me.btn50Dollars_2 = New System.Windows.Forms.Button()
@@ -9434,6 +9472,25 @@ Partial Class frmMain
         Me.xPanel_PayTable.Controls.Add(Me.btn10Dollars_2)
         Me.xPanel_PayTable.Controls.Add(Me.btn20Dollars_2)
         Me.xPanel_PayTable.Controls.Add(Me.btn50Dollars_2)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtn_7)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtn_8)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtn_9)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtn_4)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtn_5)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtn_6)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtn_1)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtn_2)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtn_3)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtn_Dot)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtn_0)
+        Me.xPanel_PayTable.Controls.Add(Me.btnClearLast_2)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtnCash)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtnVisa)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtnMastercard)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtnAmex)
+        Me.xPanel_PayTable.Controls.Add(Me.btnPayPal_2)
+        Me.xPanel_PayTable.Controls.Add(Me.btnCharity_2)
+        Me.xPanel_PayTable.Controls.Add(Me.btnCancelTablePay)
         Me.xPanel_PayTable.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_PayTable.Name = "xPanel_PayTable"
         Me.xPanel_PayTable.Size = New System.Drawing.Size(1342, 712)
@@ -9592,6 +9649,120 @@ Partial Class frmMain
         Me.btnSearchCustomersTable.TabIndex = 23
         Me.btnSearchCustomersTable.Text = "Search Customers"
         Me.btnSearchCustomersTable.UseVisualStyleBackColor = True
+        'YYbtn_7
+        Me.YYbtn_7.Location = New System.Drawing.Point(340, 300)
+        Me.YYbtn_7.Name = "YYbtn_7"
+        Me.YYbtn_7.Size = New System.Drawing.Size(110, 80)
+        Me.YYbtn_7.Text = "7"
+        Me.YYbtn_7.UseVisualStyleBackColor = True
+        'YYbtn_8
+        Me.YYbtn_8.Location = New System.Drawing.Point(454, 300)
+        Me.YYbtn_8.Name = "YYbtn_8"
+        Me.YYbtn_8.Size = New System.Drawing.Size(110, 80)
+        Me.YYbtn_8.Text = "8"
+        Me.YYbtn_8.UseVisualStyleBackColor = True
+        'YYbtn_9
+        Me.YYbtn_9.Location = New System.Drawing.Point(568, 300)
+        Me.YYbtn_9.Name = "YYbtn_9"
+        Me.YYbtn_9.Size = New System.Drawing.Size(110, 80)
+        Me.YYbtn_9.Text = "9"
+        Me.YYbtn_9.UseVisualStyleBackColor = True
+        'YYbtn_4
+        Me.YYbtn_4.Location = New System.Drawing.Point(340, 384)
+        Me.YYbtn_4.Name = "YYbtn_4"
+        Me.YYbtn_4.Size = New System.Drawing.Size(110, 80)
+        Me.YYbtn_4.Text = "4"
+        Me.YYbtn_4.UseVisualStyleBackColor = True
+        'YYbtn_5
+        Me.YYbtn_5.Location = New System.Drawing.Point(454, 384)
+        Me.YYbtn_5.Name = "YYbtn_5"
+        Me.YYbtn_5.Size = New System.Drawing.Size(110, 80)
+        Me.YYbtn_5.Text = "5"
+        Me.YYbtn_5.UseVisualStyleBackColor = True
+        'YYbtn_6
+        Me.YYbtn_6.Location = New System.Drawing.Point(568, 384)
+        Me.YYbtn_6.Name = "YYbtn_6"
+        Me.YYbtn_6.Size = New System.Drawing.Size(110, 80)
+        Me.YYbtn_6.Text = "6"
+        Me.YYbtn_6.UseVisualStyleBackColor = True
+        'YYbtn_1
+        Me.YYbtn_1.Location = New System.Drawing.Point(340, 468)
+        Me.YYbtn_1.Name = "YYbtn_1"
+        Me.YYbtn_1.Size = New System.Drawing.Size(110, 80)
+        Me.YYbtn_1.Text = "1"
+        Me.YYbtn_1.UseVisualStyleBackColor = True
+        'YYbtn_2
+        Me.YYbtn_2.Location = New System.Drawing.Point(454, 468)
+        Me.YYbtn_2.Name = "YYbtn_2"
+        Me.YYbtn_2.Size = New System.Drawing.Size(110, 80)
+        Me.YYbtn_2.Text = "2"
+        Me.YYbtn_2.UseVisualStyleBackColor = True
+        'YYbtn_3
+        Me.YYbtn_3.Location = New System.Drawing.Point(568, 468)
+        Me.YYbtn_3.Name = "YYbtn_3"
+        Me.YYbtn_3.Size = New System.Drawing.Size(110, 80)
+        Me.YYbtn_3.Text = "3"
+        Me.YYbtn_3.UseVisualStyleBackColor = True
+        'YYbtn_Dot
+        Me.YYbtn_Dot.Location = New System.Drawing.Point(340, 552)
+        Me.YYbtn_Dot.Name = "YYbtn_Dot"
+        Me.YYbtn_Dot.Size = New System.Drawing.Size(110, 80)
+        Me.YYbtn_Dot.Text = "."
+        Me.YYbtn_Dot.UseVisualStyleBackColor = True
+        'YYbtn_0
+        Me.YYbtn_0.Location = New System.Drawing.Point(454, 552)
+        Me.YYbtn_0.Name = "YYbtn_0"
+        Me.YYbtn_0.Size = New System.Drawing.Size(110, 80)
+        Me.YYbtn_0.Text = "0"
+        Me.YYbtn_0.UseVisualStyleBackColor = True
+        'btnClearLast_2
+        Me.btnClearLast_2.Location = New System.Drawing.Point(568, 552)
+        Me.btnClearLast_2.Name = "btnClearLast_2"
+        Me.btnClearLast_2.Size = New System.Drawing.Size(110, 80)
+        Me.btnClearLast_2.Text = "Clear"
+        Me.btnClearLast_2.UseVisualStyleBackColor = True
+        'YYbtnCash
+        Me.YYbtnCash.Location = New System.Drawing.Point(682, 144)
+        Me.YYbtnCash.Name = "YYbtnCash"
+        Me.YYbtnCash.Size = New System.Drawing.Size(110, 64)
+        Me.YYbtnCash.Text = "Cash"
+        Me.YYbtnCash.UseVisualStyleBackColor = True
+        'YYbtnVisa
+        Me.YYbtnVisa.Location = New System.Drawing.Point(820, 144)
+        Me.YYbtnVisa.Name = "YYbtnVisa"
+        Me.YYbtnVisa.Size = New System.Drawing.Size(120, 64)
+        Me.YYbtnVisa.Text = "Visa"
+        Me.YYbtnVisa.UseVisualStyleBackColor = True
+        'YYbtnMastercard
+        Me.YYbtnMastercard.Location = New System.Drawing.Point(944, 144)
+        Me.YYbtnMastercard.Name = "YYbtnMastercard"
+        Me.YYbtnMastercard.Size = New System.Drawing.Size(120, 64)
+        Me.YYbtnMastercard.Text = "MasterCard"
+        Me.YYbtnMastercard.UseVisualStyleBackColor = True
+        'YYbtnAmex
+        Me.YYbtnAmex.Location = New System.Drawing.Point(1068, 144)
+        Me.YYbtnAmex.Name = "YYbtnAmex"
+        Me.YYbtnAmex.Size = New System.Drawing.Size(120, 64)
+        Me.YYbtnAmex.Text = "Amex"
+        Me.YYbtnAmex.UseVisualStyleBackColor = True
+        'btnPayPal_2
+        Me.btnPayPal_2.Location = New System.Drawing.Point(1192, 144)
+        Me.btnPayPal_2.Name = "btnPayPal_2"
+        Me.btnPayPal_2.Size = New System.Drawing.Size(120, 64)
+        Me.btnPayPal_2.Text = "PayPal"
+        Me.btnPayPal_2.UseVisualStyleBackColor = True
+        'btnCharity_2
+        Me.btnCharity_2.Location = New System.Drawing.Point(820, 212)
+        Me.btnCharity_2.Name = "btnCharity_2"
+        Me.btnCharity_2.Size = New System.Drawing.Size(120, 64)
+        Me.btnCharity_2.Text = "Charity"
+        Me.btnCharity_2.UseVisualStyleBackColor = True
+        'btnCancelTablePay
+        Me.btnCancelTablePay.Location = New System.Drawing.Point(1192, 636)
+        Me.btnCancelTablePay.Name = "btnCancelTablePay"
+        Me.btnCancelTablePay.Size = New System.Drawing.Size(120, 64)
+        Me.btnCancelTablePay.Text = "Cancel"
+        Me.btnCancelTablePay.UseVisualStyleBackColor = True
         'btn5Dollars_2
         Me.btn5Dollars_2.Location = New System.Drawing.Point(568, 76)
         Me.btn5Dollars_2.Name = "btn5Dollars_2"

@@ -3,7 +3,7 @@ Public Class splitPayDTO
 
 #Region "Fields"
     Private t_amount As String
-    Private t_paidBy As Integer
+    Private t_paidBy As String
 #End Region
 
 #Region "Properties"
@@ -15,11 +15,11 @@ Public Class splitPayDTO
             t_amount = Value
         End Set
     End Property
-    Public Property t_paidByProperty() As Integer
+    Public Property t_paidByProperty() As String
         Get
             Return t_paidBy
         End Get
-        Set(ByVal Value As Integer)
+        Set(ByVal Value As String)
             t_paidBy = Value
         End Set
     End Property

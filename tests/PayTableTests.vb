@@ -1,0 +1,160 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports JALRATIX.DAO.Order
+Imports JALRATIX.DTO.Order
+
+<Collection("Print spool")>
+Public Class PayTableTests
+    Implements IDisposable
+
+    Private ReadOnly spool As String = Path.Combine(Path.GetTempPath(), "JALRATIX-spool-paytable-" & Guid.NewGuid().ToString("N"))
+    Private main As JALRATIX.frmMain
+
+    Public Sub New()
+        Environment.SetEnvironmentVariable("JALRATIX_SPOOL", spool)
+        UseProgramDatabase()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If main IsNot Nothing Then main.Dispose()
+        If Directory.Exists(spool) Then Directory.Delete(spool, True)
+    End Sub
+
+    ' An order on the table, stored through the program's DAO: each item a product ID and its price with tax.
+    Private Function tableOrder(ByVal table As Integer, ByVal ParamArray items As Object()) As Integer
+        Dim orders As New orderDAOImpl
+        Dim lines As New List(Of orderItemsDTO)
+        Dim total As Double = 0
+        For k As Integer = 0 To items.Length - 1 Step 3
+            Dim amt As Double = CDbl(items(k + 2)) / 1.1
+            lines.Add(New orderItemsDTO With {.t_productIDProperty = items(k), .t_dscaProperty = items(k + 1), .t_qanaProperty = 1, .t_amtaProperty = amt, .t_coprProperty = amt, .t_taxProperty = 10})
+            total += CDbl(items(k + 2))
+        Next
+        Dim id As Integer = orders.createOrder(New orderDTO With {.t_customerProperty = "Cash Sale", .t_staffStringProperty = "Admin", .t_soldTo1Property = "", .t_soldTo2Property = "",
+            .t_soldTo3Property = "", .t_deliveredTo1Property = "", .t_deliveredTo2Property = "", .t_deliveredTo3Property = "", .t_orderNotesProperty = "TABLE: " & table, .t_orderTotalProperty = total, .t_customerIDProperty = 1000, .t_showProperty = 1})
+        For Each l In lines
+            l.t_orderIDProperty = id
+        Next
+        orders.createOrderItems(lines, lines)
+        Return id
+    End Function
+
+    ' From the floor, the table's options, then Pay.
+    Private Sub openPayTable(ByVal table As Integer)
+        main = startProgram()
+        login(main, "1234")
+        JALRATIX.frmMain.TableTakeawaySelected = table
+        main.selectTableTakeaway()
+        Application.DoEvents()
+        click(main, "btnPayTableOrder")
+        Assert.Equal(New Drawing.Point(15, 20), control(main, "xPanel_PayTable").Location)
+    End Sub
+
+    ' Answers the next dialog (frmError, frmInformation, the change dialog ...) that opens, by its button; its label text is kept.
+    Private ReadOnly answers As New Queue(Of String())
+    Private ReadOnly shown As New List(Of String)
+    Private WithEvents watch As New Timer With {.Interval = 100, .Enabled = True}
+
+    Private Sub watch_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles watch.Tick
+        If answers.Count = 0 Then Exit Sub
+        For Each f As Form In Application.OpenForms
+            If f.Visible AndAlso f.Name = answers.Peek()(0) Then
+                shown.Add(String.Join(" ", f.Controls.OfType(Of Label)().Select(Function(l) l.Text)))
+                CType(f.Controls.Find(answers.Dequeue()(1), True)(0), Button).PerformClick()
+                Exit Sub
+            End If
+        Next
+    End Sub
+
+    Private Sub answer(ByVal formName As String, ByVal button As String)
+        answers.Enqueue(New String() {formName, button})
+    End Sub
+
+    Private Function spooled() As String
+        Return String.Join(vbLf, Directory.GetFiles(spool, "*.txt").Select(Function(f) File.ReadAllText(f)))
+    End Function
+
+    Private Function scalar(ByVal sql As String) As Object
+        Using conn As New Data.SqlClient.SqlConnection(JALRATIX.Common.Constants.dbConnectionString)
+            conn.Open()
+            Return New Data.SqlClient.SqlCommand(sql, conn).ExecuteScalar()
+        End Using
+    End Function
+
+    ' Touches a line of a split grid, as a click on its row does.
+    Private Sub touchLine(ByVal grid As String, ByVal row As Integer)
+        Dim dg As DataGridView = CType(control(main, grid), DataGridView)
+        dg.CurrentCell = dg.Rows(row).Cells(1)
+        dg.Rows(row).Selected = True
+        GetType(DataGridView).GetMethod("OnCellMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(dg,
+            {New DataGridViewCellMouseEventArgs(1, row, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
+        Application.DoEvents()
+    End Sub
+
+    Private Function payments(ByVal id As Integer) As List(Of String)
+        Return New orderDAOImpl().getPayments(id).Select(Function(p) p.t_paymentMethodProperty & " " & p.paidProperty.ToString("0.00")).ToList()
+    End Function
+
+    <Fact>
+    Public Sub TableOfTwoOrdersIsSettledByCashAndCard()
+        Dim first As Integer = tableOrder(41, 1, "Coffee", 4.5, 3, "Burger", 15)
+        Dim second As Integer = tableOrder(41, 1, "Coffee", 4.5)
+        openPayTable(41)
+        Assert.Equal(String.Format("{0:C}", 24), control(main, "txtTotal_2").Text)
+        JALRATIX.Common.Constants.optionsDTO.isPCEftposProperty = 0
+        JALRATIX.Common.Constants.optionsDTO.isTyroProperty = 1
+
+        ' 10 in cash, the rest by Visa through Tyro; the change dialog prints the receipt.
+        click(main, "YYbtn_1", "YYbtn_0", "YYbtnCash")
+        Assert.Equal(String.Format("{0:C}", 14), control(main, "txtTotal_2").Text)
+        answer("frmChangeSimplePayTable", "btnPrint")
+        click(main, "YYbtnVisa")
+        Assert.Equal({"Cash 10.00", "Visa 9.50"}, payments(first))
+        Assert.Equal({"Visa 4.50"}, payments(second))
+        Assert.Contains("Inv#: " & first & ", " & second, spooled())
+        Assert.Contains("Visa", spooled())
+        Assert.Equal(14.0, CDbl(scalar("select top 1 t_amount from tyroTransactions order by ID desc")))
+        Assert.True(control(main, "xPanel_Floor").Visible)
+    End Sub
+
+    <Fact>
+    Public Sub SplitIntoTwoBillsPaidByCashAndCard()
+        Dim id As Integer = tableOrder(42, 3, "Burger", 15, 1, "Coffee", 4.5)
+        openPayTable(42)
+        JALRATIX.Common.Constants.optionsDTO.isPCEftposProperty = 0
+        JALRATIX.Common.Constants.optionsDTO.isTyroProperty = 0
+        click(main, "btnSplit")
+        Assert.True(control(main, "xPanel_Split").Location.X < 5000)
+
+        ' The burger to bill 1, the coffee to bill 2; bill 1 in cash, bill 2 by Visa.
+        touchLine("dgSplitMain", 0)
+        click(main, "btnBill_2")
+        touchLine("dgSplitMain", 0)
+        Assert.False(control(main, "btnBill_3").Visible)
+        click(main, "btnBill_1", "btnCASH_Split")
+        Assert.Equal("PAID", control(main, "btnBill_1").Text)
+        answer("frmChangeSimplePayTable", "btnPrint")
+        click(main, "btnBill_2", "btnVisa_Split")
+        Assert.Equal({"Cash 15.00", "Visa 4.50"}, payments(id))
+        Assert.Contains("Visa: ", spooled())
+        Assert.True(control(main, "xPanel_Floor").Visible)
+    End Sub
+
+    <Fact>
+    Public Sub PartPaymentOfOneLineThenTheRest()
+        Dim id As Integer = tableOrder(43, 3, "Burger", 15, 1, "Coffee", 4.5)
+        openPayTable(43)
+        click(main, "btnSplit")
+        touchLine("dgSplitMain", 1)
+        click(main, "btnPartialPay")
+        Assert.Equal(New Drawing.Point(15, 20), control(main, "xPanel_PayTable").Location)
+        Assert.Equal(String.Format("{0:C}", 15), control(main, "txtTotal_2").Text)
+        Assert.Equal(1, CInt(scalar("select count(*) from partialPay P, orderItems I where P.t_orderItemID = I.ID and I.t_orderID = " & id & " and I.t_dsca = 'Coffee'")))
+
+        ' The rest: 20 in notes, 5 change.
+        answer("frmChangeSimplePayTable", "btnPrint")
+        click(main, "btn20Dollars_2")
+        Assert.Equal({"Cash 4.50", "Cash 15.00"}, payments(id))
+        Assert.Contains("Change due", spooled())
+    End Sub
+End Class
