@@ -51,7 +51,7 @@ Public Class PayTableTests
     End Sub
 
     ' Answers the next dialog (frmError, frmInformation, the change dialog ...) that opens, by its button; its label text is kept.
-    Private ReadOnly answers As New Queue(Of String())
+    Private ReadOnly answers As New Queue(Of Object())
     Private ReadOnly shown As New List(Of String)
     Private WithEvents watch As New Timer With {.Interval = 100, .Enabled = True}
 
@@ -59,15 +59,17 @@ Public Class PayTableTests
         If answers.Count = 0 Then Exit Sub
         For Each f As Form In Application.OpenForms
             If f.Visible AndAlso f.Name = answers.Peek()(0) Then
-                shown.Add(String.Join(" ", f.Controls.OfType(Of Label)().Select(Function(l) l.Text)))
-                CType(f.Controls.Find(answers.Dequeue()(1), True)(0), Button).PerformClick()
+                Dim a As Object() = answers.Dequeue()
+                shown.Add(String.Join(" ", f.Controls.Find("lblInformation", True).Concat(f.Controls.Find("lblError", True)).Select(Function(l) l.Text)))
+                If a(2) IsNot Nothing Then CType(a(2), Action(Of Form))(f)
+                CType(f.Controls.Find(a(1), True)(0), Button).PerformClick()
                 Exit Sub
             End If
         Next
     End Sub
 
-    Private Sub answer(ByVal formName As String, ByVal button As String)
-        answers.Enqueue(New String() {formName, button})
+    Private Sub answer(ByVal formName As String, ByVal button As String, Optional ByVal first As Action(Of Form) = Nothing)
+        answers.Enqueue(New Object() {formName, button, first})
     End Sub
 
     Private Function spooled() As String
@@ -156,5 +158,43 @@ Public Class PayTableTests
         click(main, "btn20Dollars_2")
         Assert.Equal({"Cash 4.50", "Cash 15.00"}, payments(id))
         Assert.Contains("Change due", spooled())
+    End Sub
+
+    <Fact>
+    Public Sub GiftVoucherPaysTheTable()
+        Dim code As String = "GV" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Using conn As New Data.SqlClient.SqlConnection(JALRATIX.Common.Constants.dbConnectionString)
+            conn.Open()
+            Dim cmd As New Data.SqlClient.SqlCommand("insert into giftVouchers (t_voucherID, t_amount, t_used) values (@v, 50, 0)", conn)
+            cmd.Parameters.AddWithValue("@v", code)
+            cmd.ExecuteNonQuery()
+        End Using
+        Dim id As Integer = tableOrder(44, 3, "Burger", 15, 1, "Coffee", 4.5)
+        openPayTable(44)
+
+        answer("frmGiftVouchers", "btnApply", Sub(f)
+                                                   Dim dg As DataGridView = CType(f.Controls.Find("dg_Vouchers", True)(0), DataGridView)
+                                                   Dim row As DataGridViewRow = dg.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = code)
+                                                   dg.CurrentCell = row.Cells(0)
+                                                   row.Selected = True
+                                               End Sub)
+        answer("frmChangeSimplePayTable", "btnPrint")
+        click(main, "btnVoucher")
+        Assert.Equal({"Voucher 19.50"}, payments(id))
+        Assert.Equal(code, CStr(scalar("select t_voucherID from payments where t_orderID = " & id)))
+        Assert.Contains("Voucher", spooled())
+    End Sub
+
+    <Fact>
+    Public Sub CardAmountOverTheRemainingIsRefused()
+        Dim id As Integer = tableOrder(45, 3, "Burger", 15, 1, "Coffee", 4.5)
+        openPayTable(45)
+        JALRATIX.Common.Constants.optionsDTO.isPCEftposProperty = 0
+        JALRATIX.Common.Constants.optionsDTO.isTyroProperty = 0
+        answer("frmInformation", "btnPrintReport")
+        click(main, "YYbtn_5", "YYbtn_0", "YYbtnVisa")
+        Assert.Contains("less than the remaining or equal to: " & String.Format(New Globalization.CultureInfo(JALRATIX.Common.Constants.defaultCulture, False), "{0:C}", 19.5), Assert.Single(shown))
+        Assert.Equal(String.Format("{0:C}", 0), control(main, "txtAmountEntered_2").Text)
+        Assert.Empty(payments(id))
     End Sub
 End Class
