@@ -81,6 +81,7 @@ Partial Public Class frmMain
         End If
 
         If matchFound = 1 Then
+            dg_Search.Visible = True
             If isOrder = 1 Or isOrder = 3 Or isOrder = 4 Then
                 dg_Search.Columns(0).Width = "99"
                 dg_Search.Columns(1).Width = "150"

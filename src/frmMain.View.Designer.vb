@@ -8207,38 +8207,38 @@ Partial Class frmMain
         Me.Panel1_Search.Size = New System.Drawing.Size(200, 30)
         Me.Panel1_Search.TabIndex = 1
         'lbl5_customer_Search
-        Me.lbl5_customer_Search.Location = New System.Drawing.Point(8, 8)
+        Me.lbl5_customer_Search.Location = New System.Drawing.Point(657, 70)
         Me.lbl5_customer_Search.Name = "lbl5_customer_Search"
-        Me.lbl5_customer_Search.Size = New System.Drawing.Size(120, 24)
+        Me.lbl5_customer_Search.Size = New System.Drawing.Size(99, 24)
         Me.lbl5_customer_Search.TabIndex = 2
         'lbl4_customer_Search
-        Me.lbl4_customer_Search.Location = New System.Drawing.Point(136, 8)
+        Me.lbl4_customer_Search.Location = New System.Drawing.Point(427, 70)
         Me.lbl4_customer_Search.Name = "lbl4_customer_Search"
-        Me.lbl4_customer_Search.Size = New System.Drawing.Size(120, 24)
+        Me.lbl4_customer_Search.Size = New System.Drawing.Size(230, 24)
         Me.lbl4_customer_Search.TabIndex = 3
         'lbl3_customer_Search
-        Me.lbl3_customer_Search.Location = New System.Drawing.Point(264, 8)
+        Me.lbl3_customer_Search.Location = New System.Drawing.Point(257, 70)
         Me.lbl3_customer_Search.Name = "lbl3_customer_Search"
-        Me.lbl3_customer_Search.Size = New System.Drawing.Size(120, 24)
+        Me.lbl3_customer_Search.Size = New System.Drawing.Size(170, 24)
         Me.lbl3_customer_Search.TabIndex = 4
         'lbl2_customer_Search
-        Me.lbl2_customer_Search.Location = New System.Drawing.Point(392, 8)
+        Me.lbl2_customer_Search.Location = New System.Drawing.Point(107, 70)
         Me.lbl2_customer_Search.Name = "lbl2_customer_Search"
-        Me.lbl2_customer_Search.Size = New System.Drawing.Size(120, 24)
+        Me.lbl2_customer_Search.Size = New System.Drawing.Size(150, 24)
         Me.lbl2_customer_Search.TabIndex = 5
         'lbl1_customer_Search
-        Me.lbl1_customer_Search.Location = New System.Drawing.Point(520, 8)
+        Me.lbl1_customer_Search.Location = New System.Drawing.Point(8, 70)
         Me.lbl1_customer_Search.Name = "lbl1_customer_Search"
-        Me.lbl1_customer_Search.Size = New System.Drawing.Size(120, 24)
+        Me.lbl1_customer_Search.Size = New System.Drawing.Size(99, 24)
         Me.lbl1_customer_Search.TabIndex = 6
         'dg_Search
         Me.dg_Search.AllowUserToAddRows = False
         Me.dg_Search.ReadOnly = True
         Me.dg_Search.RowHeadersVisible = False
         Me.dg_Search.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.dg_Search.Location = New System.Drawing.Point(8, 70)
+        Me.dg_Search.Location = New System.Drawing.Point(8, 96)
         Me.dg_Search.Name = "dg_Search"
-        Me.dg_Search.Size = New System.Drawing.Size(560, 300)
+        Me.dg_Search.Size = New System.Drawing.Size(780, 606)
         Me.dg_Search.TabIndex = 7
         'btnSelect_Search
         Me.btnSelect_Search.Location = New System.Drawing.Point(788, 8)
