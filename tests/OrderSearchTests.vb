@@ -79,4 +79,95 @@ Public Class OrderSearchTests
         Assert.Contains(Directory.GetFiles(spool).Select(Function(f) File.ReadAllText(f)), Function(j) j.Contains("Coffee") And j.Contains(CStr(second)))
         main.Dispose()
     End Sub
+    <Fact>
+    Public Sub ReprintsATablesInvoicesTogether()
+        Dim spool As String = Path.Combine(Path.GetTempPath(), "JALRATIX-spool-search-" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("JALRATIX_SPOOL", spool)
+        Dim main = startProgram()
+        login(main, "1234")
+        Dim a As Integer = newOrder("TABLE: 9")
+        Dim b As Integer = newOrder("TABLE: 9")
+        Dim id As Integer = CInt(scalar("insert into reprintTable (t_staff, t_staffName, t_table, t_count, t_date) values (1, 'Admin', 'TABLE: 9', 2, {fn now()}); select scope_identity()"))
+        scalar("insert into reprintInvoices (tableID, t_invoice) values (" & id & ", " & a & "); insert into reprintInvoices (tableID, t_invoice) values (" & id & ", " & b & ")")
+        main.showMainPanel()
+        click(main, "btnReprintTable_Main")
+        Assert.Equal("Invoices", control(main, "lbl5_customer_Search").Text)
+        pick(main, id)
+        click(main, "btnSelect_Search")
+        Assert.Equal(New Drawing.Point(5000, 5000), control(main, "xPanel_Search").Location)
+        Assert.Contains(Directory.GetFiles(spool).Select(Function(f) File.ReadAllText(f)), Function(j) j.Contains("Inv#: " & a & ", " & b))
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub AShiftManagerDeletesAnOrderWithAReason()
+        Dim main = startProgram()
+        If CInt(scalar("select count(*) from staff where t_passcode = 4744")) = 0 Then
+            scalar("insert into staff (t_name, t_passcode, t_admin, t_show, t_defaultCat, t_defaultSubCat, t_defaultPage, t_defaultCat_2, t_defaultSubCat_2, t_from, t_from_2, t_until, t_until_2) values ('Shift', 4744, 4, 1, 1, 1, 1, 1, 1, 5, 12, 12, 3)")
+        End If
+        login(main, "4744")
+        Dim keep As Integer = newOrder("TABLE: 10")
+        Dim gone As Integer = newOrder("TABLE: 11")
+        Dim seen As New List(Of Form)
+        Using answering(Sub(f)
+                            If TypeOf f Is JALRATIX.frmDeleteReason Then
+                                CType(f.Controls.Find("presetDiscount1", True)(0), Button).PerformClick()
+                                CType(f.Controls.Find("btnApply_DiscountNote", True)(0), Button).PerformClick()
+                            Else
+                                pressOk(f)
+                            End If
+                        End Sub, seen)
+            main.showMainPanel()
+            click(main, "btnDeleteOrder_Main")
+            Assert.True(control(main, "btnDeleteOrder_Search").Visible)
+            pick(main, gone)
+            click(main, "btnDeleteOrder_Search")
+        End Using
+        Assert.Contains("delete Order ID " & gone, control(seen(0), "lblError").Text)
+        Assert.Equal(0, CInt(scalar("select t_show from orders where t_orderID = " & gone)))
+        Assert.Equal(1, CInt(scalar("select t_show from orders where t_orderID = " & keep)))
+        Assert.Equal("Staff Order", scalar("select t_notes from deletedOrders where orderID = " & gone))
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub MovesAnOrderToAnotherTable()
+        Dim main = startProgram()
+        login(main, "1234")
+        Dim moved As Integer = newOrder("TABLE: 13")
+        Dim stays As Integer = newOrder("TABLE: 13")
+        Dim seen As New List(Of Form)
+        Using answering(Sub(f)
+                            If TypeOf f Is JALRATIX.floorPlanTables Then
+                                f.Controls.Find("pnlTables", True)(0).Controls.OfType(Of Button).First(Function(t) CInt(t.Tag) = 14).PerformClick()
+                            Else
+                                f.Close()
+                            End If
+                        End Sub, seen)
+            main.showMainPanel()
+            click(main, "btnMergeOrder_Main")
+            pick(main, moved)
+            click(main, "btnSelect_Search")
+        End Using
+        Assert.Equal("TABLE: 14", scalar("select t_orderNotes from orders where t_orderID = " & moved))
+        Assert.Equal("TABLE: 13", scalar("select t_orderNotes from orders where t_orderID = " & stays))
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub RecallsAnInvoiceFromTheFirstSlots()
+        Dim main = startProgram()
+        login(main, "1234")
+        Dim held As Integer = newOrder("TABLE: 15")
+        Dim seen As New List(Of Form)
+        Using answering(AddressOf pressOk, seen)
+            main.showMainPanel()
+            click(main, "btnReCallOrder_Main")
+            Assert.Equal(CStr(held), control(main, "btn_recall_pro_1").Name)
+            click(main, "btn_recall_pro_1")
+        End Using
+        Assert.Contains("re-open Invoice#: " & held, control(seen.Single(), "lblError").Text)
+        Assert.Equal(0, CInt(scalar("select count(*) from payments where t_orderID = " & held)))
+        main.Dispose()
+    End Sub
 End Class
