@@ -8,5 +8,7 @@ fi
 export MONO_IOMAP=all
 dotnet build JALRATIX.slnx -nologo -v q
 . stubs/standins.sh
-standins_start "$(mktemp -d)"
-xvfb-run -a -s "-screen 0 1366x768x24" dotnet test JALRATIX.slnx --no-build -nologo
+data="$(mktemp -d)"
+standins_start "$data"
+export JALRATIX_SPOOL="${JALRATIX_SPOOL:-$data/spool}"
+xvfb-run -a -s "-screen 0 1366x768x24" dotnet test JALRATIX.slnx --no-build -nologo --blame-hang-timeout 3m
