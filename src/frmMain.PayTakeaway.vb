@@ -22,6 +22,21 @@ Partial Public Class frmMain
         xPanel_PayTakeaway.BringToFront()
     End Sub
 
+    ''' <summary>
+    ''' Get Takeaway on the floor: a new order for the next free takeaway number (after the staff
+    ''' login when one is asked for, which returns through goBackAfterLogin 2).
+    ''' </summary>
+    Private Sub btnGetTakeaway_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGetTakeaway.Click
+        If barcodePending() Then Exit Sub
+        If isLoggedIn = 0 Then
+            goBackAfterLogin = 2
+            showLogin()
+            Exit Sub
+        End If
+        startNewOrder()
+        selectTableTakeaway()
+    End Sub
+
     Private Sub btn_show_pay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_show_pay.Click
         doLoadPayTakeaway()
     End Sub

@@ -34,6 +34,8 @@ Partial Public Class frmMain
             Next
         Next
         dgSales_TillReport.DataSource = table
+        dgSales_TillReport.Columns(0).Width = 560
+        dgSales_TillReport.Columns(1).Width = 180
     End Sub
 #End Region
 

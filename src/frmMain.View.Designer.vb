@@ -8202,17 +8202,17 @@ Partial Class frmMain
         Me.inner_OpenTill.Size = New System.Drawing.Size(1342, 712)
         Me.inner_OpenTill.TabIndex = 0
         't_till_reason
-        Me.t_till_reason.Location = New System.Drawing.Point(136, 8)
+        Me.t_till_reason.Location = New System.Drawing.Point(8, 36)
         Me.t_till_reason.Name = "t_till_reason"
-        Me.t_till_reason.Size = New System.Drawing.Size(240, 26)
+        Me.t_till_reason.Size = New System.Drawing.Size(368, 26)
         Me.t_till_reason.TabIndex = 0
         'Label107
         Me.Label107.Location = New System.Drawing.Point(8, 8)
         Me.Label107.Name = "Label107"
-        Me.Label107.Size = New System.Drawing.Size(120, 24)
+        Me.Label107.Size = New System.Drawing.Size(540, 24)
         Me.Label107.TabIndex = 1
         'btnCancelOpenTill
-        Me.btnCancelOpenTill.Location = New System.Drawing.Point(384, 8)
+        Me.btnCancelOpenTill.Location = New System.Drawing.Point(384, 72)
         Me.btnCancelOpenTill.Name = "btnCancelOpenTill"
         Me.btnCancelOpenTill.Size = New System.Drawing.Size(168, 54)
         Me.btnCancelOpenTill.TabIndex = 2
@@ -9174,7 +9174,7 @@ Partial Class frmMain
         Me.dgSales_TillReport.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgSales_TillReport.Location = New System.Drawing.Point(8, 70)
         Me.dgSales_TillReport.Name = "dgSales_TillReport"
-        Me.dgSales_TillReport.Size = New System.Drawing.Size(560, 300)
+        Me.dgSales_TillReport.Size = New System.Drawing.Size(760, 620)
         Me.dgSales_TillReport.TabIndex = 8
         'chkAllReport_TillReport
         Me.chkAllReport_TillReport.Location = New System.Drawing.Point(372, 8)
@@ -9222,7 +9222,7 @@ Partial Class frmMain
         Me.Button1_TillFloat.Name = "Button1_TillFloat"
         Me.Button1_TillFloat.Size = New System.Drawing.Size(100, 54)
         Me.Button1_TillFloat.TabIndex = 1
-        Me.Button1_TillFloat.Text = "Button 1"
+        Me.Button1_TillFloat.Text = "Clear"
         Me.Button1_TillFloat.UseVisualStyleBackColor = True
         'lblCurrency
         Me.lblCurrency.Location = New System.Drawing.Point(8, 8)

@@ -55,8 +55,7 @@ Public Class TakeawayPaymentTests
         Constants.optionsDTO.alwaysPrintProperty = 1
         Constants.optionsDTO.T_printerNameProperty = "Kitchen"
         Using dialogs As New DialogCloser
-            JALRATIX.frmMain.TableTakeawaySelected = 51
-            main.showMainPanel()
+            click(main, "btnGetTakeaway")
             click(main, "btn_show_pay", "btnCash")
             Assert.Contains("at least", control(main, "lblInformation").Text)
 

@@ -32,17 +32,14 @@ Public Class TillTests
         Using dialogs As New DialogCloser
             click(main, "btnTillFloat_Main", "customer_Button31_TillFloat", "customer_Button39_TillFloat", "customer_Button39_TillFloat", "btnOkTillFloat")
             Assert.Equal(New Drawing.Point(5000, 5000), control(main, "xPanel_TillFloat").Location)
-            JALRATIX.frmMain.TableTakeawaySelected = 51
-            main.showMainPanel()
+            click(main, "btnGetTakeaway")
             main.updateCart(3, "", 0)
             click(main, "btn_show_pay", "btnCash")
             dialogs.waitFor(Function() JALRATIX.frmMain.cartDTO.Count = 0)
             Dim before = report(main)
-            JALRATIX.frmMain.TableTakeawaySelected = 52
             main.updateCart(2, "", 0)
             click(main, "btn_show_pay", "btnCash")
             dialogs.waitFor(Function() JALRATIX.frmMain.cartDTO.Count = 0)
-            JALRATIX.frmMain.TableTakeawaySelected = 53
             main.updateCart(1, "", 0)
             click(main, "btn_show_pay", "btnEftpos")
             dialogs.waitFor(Function() JALRATIX.frmMain.cartDTO.Count = 0)
