@@ -361,11 +361,14 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Closes the session: the till report is printed and the panel closes.
+    ''' Closes the session: the till report is printed, a new till session starts and the panel
+    ''' closes.
     ''' </summary>
     Private Sub btnCloseSession_TillReport_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCloseSession_TillReport.Click
         If barcodePending() Then Exit Sub
         printTillReportLines(1)
+        Dim tillDao As New DAO.simplyTouchForTakeaway.simplyTouchDAOImpl
+        tillDao.insertTill()
         doHideTillReport()
     End Sub
 

@@ -63,6 +63,9 @@ Public Class TillTests
             Assert.Contains(jobs, Function(j) j = Chr(27) & "p" & ChrW(0) & Chr(25) & ChrW(250))
             Assert.Contains(jobs, Function(j) j.Contains("TILL SUMMARY") And j.Contains(String.Format("{0:C}", after("Cash + Float ($200.00):"))))
             Assert.Contains(jobs, Function(j) j.Contains("GENERAL TILL INFORMATION") And j.Contains("Admin Need Change"))
+
+            click(main, "btnCloseSession_TillReport")
+            Assert.False(report(main).ContainsKey("Cash"))
         End Using
         main.Dispose()
     End Sub

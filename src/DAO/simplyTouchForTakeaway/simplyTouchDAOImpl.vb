@@ -247,6 +247,12 @@ Namespace DAO.simplyTouchForTakeaway
             Return runNonQuery(cmd, "S9")
         End Function
 
+        ' Closes the till session: the next till report starts after the last order and payment.
+        Function insertTill() As Integer
+            Dim cmd As New SqlCommand("insert into till (t_date, t_orderID, t_paymentID) values ({fn now()}, (select isnull(max(t_orderID),0) from orders), (select isnull(max(ID),0) from payments))")
+            Return runNonQuery(cmd, "S31")
+        End Function
+
         Function addTillHistory(ByVal theTill As tillHistoryDTO) As Integer
             Dim cmd As New SqlCommand("insert into tillHistory (t_staffID, t_staffName, t_reason, t_date) values (@staffID, @staffName, @reason, {fn now()})")
             cmd.Parameters.AddWithValue("@staffID", theTill.staffIDProperty)
