@@ -11,10 +11,19 @@ Imports JALRATIX.DAO.Order
 ''' default instance, the test answers it as a user would, then checks what the caller did.
 ''' </summary>
 Public Class FormsTests
-    Implements IClassFixture(Of FormsDbFixture)
+    Implements IClassFixture(Of FormsDbFixture), IDisposable
 
+    Private ReadOnly culture As CultureInfo = Thread.CurrentThread.CurrentCulture
+
+    ''' <summary>
+    ''' Amounts are typed and shown as the program's default culture writes them.
+    ''' </summary>
     Public Sub New(ByVal fixture As FormsDbFixture)
-        Thread.CurrentThread.CurrentCulture = New CultureInfo("en-AU")
+        Thread.CurrentThread.CurrentCulture = New CultureInfo(Constants.defaultCulture)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Thread.CurrentThread.CurrentCulture = culture
     End Sub
 
     ''' <summary>
@@ -38,9 +47,13 @@ Public Class FormsTests
         Return form.Controls.Find(name, True)(0)
     End Function
 
-    Private Shared Sub click(ByVal target As Object, ByVal handler As String)
-        target.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, New Object() {Nothing, EventArgs.Empty})
+    Private Shared Sub click(ByVal target As Object, ByVal handler As String, Optional ByVal e As EventArgs = Nothing)
+        target.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, New Object() {Nothing, If(e, EventArgs.Empty)})
     End Sub
+
+    Private Shared Function member(ByVal target As Object, ByVal name As String) As Object
+        Return target.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(target)
+    End Function
 
     Private Shared Function sqlNumber(ByVal theSQL As String) As Double
         Using conn As New SqlConnection(Constants.dbConnectionString)
@@ -97,6 +110,113 @@ Public Class FormsTests
         click(New frmMain, "btnSearchCustomersTable_Click")
         Assert.Equal(CInt(id), frmMain.customerID)
         Assert.Equal("Ada Quibble", frmMain.customerName)
+    End Sub
+
+    ''' <summary>
+    ''' frmMain's $ button lists the open takeaways; the one chosen opens in frmPayOrder, whose Split
+    ''' button takes the bill in two tenders (5 on Visa, the rest in cash).
+    ''' </summary>
+    <Fact>
+    Public Sub TakeawayChosenOnTheFloorPlanIsPaidInSplitTenders()
+        sqlNumber("insert into orders (t_orderID, t_orderNotes, t_orderTotal, t_discount, t_show, t_date, t_customerID, t_staff) values (12345, 'TAKEAWAY: 5', 20, 0, 1, {fn now()}, 1000, 1); select 1")
+        answer("floorPlanTakeaway", Sub(f)
+                                        answer("frmPayOrder", Sub(pay)
+                                                                  answer("frmSplitBill", Sub(split)
+                                                                                             ctl(split, "txtAmount").Text = "5"
+                                                                                             ctl(split, "btnVisa").PerformClick()
+                                                                                             ctl(split, "btnCash").PerformClick()
+                                                                                         End Sub)
+                                                                  ctl(pay, "btnSplit").PerformClick()
+                                                                  If pay.Visible Then pay.Close()
+                                                              End Sub)
+                                        CType(CType(ctl(f, "Panel2"), Control).Controls(0), Button).PerformClick()
+                                        f.Close()
+                                    End Sub)
+        click(New frmMain, "btnPayTake_Click")
+        Assert.Equal(5.0, sqlNumber("select sum(t_paid) from payments where t_orderID = 12345 and t_paymentMethod = 'Visa'"))
+        Assert.Equal(15.0, sqlNumber("select sum(t_paid) from payments where t_orderID = 12345 and t_paymentMethod = 'Cash'"))
+    End Sub
+
+    ''' <summary>
+    ''' The customer statement link tops up the customer's account in frmRechargeLoyaltyFrontend,
+    ''' then shows the new balance on the Account button.
+    ''' </summary>
+    <Fact>
+    Public Sub AccountTopUpShowsOnTheAccountButton()
+        frmMain.customerID = 1888
+        frmMain.customerName = "Ada Quibble"
+        answer("frmRechargeLoyaltyFrontend", Sub(f)
+                                                 ctl(f, "txtAmount").Text = "25"
+                                                 ctl(f, "btnCash").PerformClick()
+                                                 ctl(f, "btnClose").PerformClick()
+                                             End Sub)
+        Dim main As New frmMain
+        click(main, "lnkCustomerStatement_LinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))
+        Assert.Equal("Account" & vbCrLf & "$25.00", member(main, "btnLoyalty").Text)
+    End Sub
+
+    ''' <summary>
+    ''' On the pay-table screen ($50 left), the gift voucher chosen pays its $30 balance.
+    ''' </summary>
+    <Fact>
+    Public Sub GiftVoucherChosenPaysPartOfTheTable()
+        sqlNumber("insert into giftVouchers (t_voucherID, t_amount, t_staffID, t_date, t_used) values ('GV9', 30, 1, {fn now()}, 0); select 1")
+        Dim main As New frmMain
+        member(main, "lblTableNumber").Text = "5"
+        member(main, "txtTotal_2").Text = "$50.00"
+        main.GetType().GetField("YYremainingTotal", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(main, 50.0)
+        answer("frmGiftVouchers", Sub(f)
+                                      CType(ctl(f, "dg_Vouchers"), DataGridView).Rows(0).Selected = True
+                                      ctl(f, "btnApply").PerformClick()
+                                  End Sub)
+        click(main, "btnVoucher_Click")
+        Assert.Equal("GV9", frmMain.voucherToUse.Last().t_voucherIDProperty)
+        Assert.Equal("$20.00", member(main, "txtTotal_2").Text)
+    End Sub
+
+    ''' <summary>
+    ''' The back office opens on its login; an admin's passcode (not another) opens the dashboard, and closing the
+    ''' dashboard (frmDashboard's own FormClosing) brings the login back.
+    ''' </summary>
+    <Fact>
+    Public Sub BackOfficeLoginOpensTheDashboard()
+        Dim myForms = GetType(frmTips).Assembly.GetType("JALRATIX.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        Dim back As Form = member(myForms, "frmBack")
+        back.Show()
+        Dim login As Form = back.MdiChildren.Single()
+        ctl(login, "txtPassword").Text = "4321"
+        ctl(login, "btnLogin").PerformClick()
+        Assert.False(member(back, "MenuStrip1").Visible)
+        ctl(login, "txtPassword").Text = "1234"
+        ctl(login, "btnLogin").PerformClick()
+        Application.DoEvents()
+        Assert.Equal("frmDashboard", back.MdiChildren.Single().Name)
+        Assert.True(member(back, "MenuStrip1").Visible)
+        back.MdiChildren.Single().Close()
+        Application.DoEvents()
+        Assert.Equal("frmBackLogin", back.MdiChildren.Single().Name)
+        back.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The POS settings button edits the stored options; they are saved and in force at once.
+    ''' </summary>
+    <Fact>
+    Public Sub PosSettingsSavedAreInForce()
+        answer("frmOptions", Sub(f)
+                                 Dim options As JALRATIX.DTO.SimplyTouchForTakeaway.optionsDTO = CType(ctl(f, "pgOptions"), PropertyGrid).SelectedObject
+                                 options.T_printerNameProperty = "KITCHEN 2"
+                                 options.alwaysPrintProperty = 1
+                                 ctl(f, "btnSave").PerformClick()
+                             End Sub)
+        Dim before = Constants.optionsDTO
+        click(New frmMain, "btnPOSSettings_Click")
+        Dim inForce = Constants.optionsDTO
+        Constants.optionsDTO = before
+        Assert.Equal("KITCHEN 2", inForce.T_printerNameProperty)
+        Dim saved = New JALRATIX.DAO.simplyTouchForTakeaway.simplyTouchDAOImpl().getOptions()
+        Assert.Equal("KITCHEN 2", saved.T_printerNameProperty)
+        Assert.Equal(1, saved.alwaysPrintProperty)
     End Sub
 
 End Class
