@@ -612,7 +612,7 @@ Partial Public Class frmMain
     Private Sub btnSendThenPay_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSendThenPay.Click
         If barcodePending() Then Exit Sub
         sendOrderThenPay = 1
-        beforeCreatingOrderCheckDiscount()
+        btnAccount_Click(sender, e)
     End Sub
 #End Region
 

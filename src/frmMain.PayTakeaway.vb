@@ -119,7 +119,11 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnAccount_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAccount.Click
+    ''' <summary>
+    ''' On account: the order is stored unpaid (Send Order! for a table, Pay Later for a takeaway),
+    ''' so no receipt, drawer or change follows.
+    ''' </summary>
+    Private Sub btnAccount_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAccount.Click, btnAccount_2.Click
         AmountEntered = orderTotal
         makeDouble()
         payTakeaway("Account", orderTotal)
