@@ -22,8 +22,17 @@ Public Class FormsTests
         Thread.CurrentThread.CurrentCulture = New CultureInfo(Constants.defaultCulture)
     End Sub
 
+    ''' <summary>
+    ''' The program's default form instances (My.Forms), as the code reaches them by class name.
+    ''' </summary>
+    Private Shared ReadOnly myForms As Object = GetType(frmTips).Assembly.GetType("JALRATIX.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+
+    ''' <summary>
+    ''' A default frmMain made here (frmGiftVouchers writes to it) is let go, so the start makes its own.
+    ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         Thread.CurrentThread.CurrentCulture = culture
+        myForms.GetType().GetProperty("frmMain").SetValue(myForms, Nothing)
     End Sub
 
     ''' <summary>
@@ -68,11 +77,12 @@ Public Class FormsTests
     ''' </summary>
     Private Shared Function paymentsLeftAfterRecall(ByVal orderID As Integer, ByVal button As String) As Double
         sqlNumber("insert into payments (t_orderID, t_paid, t_datePaid, t_paymentMethod, cashDrawer, paidBy, t_voucherID) values (" & orderID & ", 10, {fn now()}, 'Cash', '', 1, ''); select 1")
-        Dim main As New frmMain
-        CType(main.GetType().GetProperty("btn_recall_pro_4", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(main), Button).Name = CStr(orderID)
-        answer("frmError", Sub(f) ctl(f, button).PerformClick())
-        click(main, "btn_recall_pro_4_Click")
-        Return sqlNumber("select count(*) from payments where t_orderID = " & orderID)
+        Using main As New frmMain
+            CType(main.GetType().GetProperty("btn_recall_pro_4", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(main), Button).Name = CStr(orderID)
+            answer("frmError", Sub(f) ctl(f, button).PerformClick())
+            click(main, "btn_recall_pro_4_Click")
+            Return sqlNumber("select count(*) from payments where t_orderID = " & orderID)
+        End Using
     End Function
 
     <Fact>
@@ -94,7 +104,9 @@ Public Class FormsTests
                               ctl(f, "btnOk").PerformClick()
                           End Sub)
         answer("frmInformation", Sub(f) ctl(f, "btnPrintReport").PerformClick())
-        click(New frmPayOrder, "btnTips_Click")
+        Using form As New frmPayOrder
+            click(form, "btnTips_Click")
+        End Using
         Assert.Equal(12.5, New orderDAOImpl().getTips(9103))
     End Sub
 
@@ -107,7 +119,9 @@ Public Class FormsTests
                                 ctl(f, "btnSearch").PerformClick()
                                 ctl(f, "btnSelect").PerformClick()
                             End Sub)
-        click(New frmMain, "btnSearchCustomersTable_Click")
+        Using form As New frmMain
+            click(form, "btnSearchCustomersTable_Click")
+        End Using
         Assert.Equal(CInt(id), frmMain.customerID)
         Assert.Equal("Ada Quibble", frmMain.customerName)
     End Sub
@@ -132,7 +146,9 @@ Public Class FormsTests
                                         CType(CType(ctl(f, "Panel2"), Control).Controls(0), Button).PerformClick()
                                         f.Close()
                                     End Sub)
-        click(New frmMain, "btnPayTake_Click")
+        Using form As New frmMain
+            click(form, "btnPayTake_Click")
+        End Using
         Assert.Equal(5.0, sqlNumber("select sum(t_paid) from payments where t_orderID = 12345 and t_paymentMethod = 'Visa'"))
         Assert.Equal(15.0, sqlNumber("select sum(t_paid) from payments where t_orderID = 12345 and t_paymentMethod = 'Cash'"))
     End Sub
@@ -150,9 +166,10 @@ Public Class FormsTests
                                                  ctl(f, "btnCash").PerformClick()
                                                  ctl(f, "btnClose").PerformClick()
                                              End Sub)
-        Dim main As New frmMain
-        click(main, "lnkCustomerStatement_LinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))
-        Assert.Equal("Account" & vbCrLf & "$25.00", member(main, "btnLoyalty").Text)
+        Using main As New frmMain
+            click(main, "lnkCustomerStatement_LinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))
+            Assert.Equal("Account" & vbCrLf & "$25.00", member(main, "btnLoyalty").Text)
+        End Using
     End Sub
 
     ''' <summary>
@@ -161,7 +178,7 @@ Public Class FormsTests
     <Fact>
     Public Sub GiftVoucherChosenPaysPartOfTheTable()
         sqlNumber("insert into giftVouchers (t_voucherID, t_amount, t_staffID, t_date, t_used) values ('GV9', 30, 1, {fn now()}, 0); select 1")
-        Dim main As New frmMain
+        Dim main As frmMain = member(myForms, "frmMain")
         member(main, "lblTableNumber").Text = "5"
         member(main, "txtTotal_2").Text = "$50.00"
         main.GetType().GetField("YYremainingTotal", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(main, 50.0)
@@ -171,6 +188,7 @@ Public Class FormsTests
                                   End Sub)
         click(main, "btnVoucher_Click")
         Assert.Equal("GV9", frmMain.voucherToUse.Last().t_voucherIDProperty)
+        Assert.Equal("5", frmMain.voucherToUse.Last().tableNameProperty)
         Assert.Equal("$20.00", member(main, "txtTotal_2").Text)
     End Sub
 
@@ -180,7 +198,6 @@ Public Class FormsTests
     ''' </summary>
     <Fact>
     Public Sub BackOfficeLoginOpensTheDashboard()
-        Dim myForms = GetType(frmTips).Assembly.GetType("JALRATIX.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
         Dim back As Form = member(myForms, "frmBack")
         back.Show()
         Dim login As Form = back.MdiChildren.Single()
@@ -210,7 +227,9 @@ Public Class FormsTests
                                  ctl(f, "btnSave").PerformClick()
                              End Sub)
         Dim before = Constants.optionsDTO
-        click(New frmMain, "btnPOSSettings_Click")
+        Using form As New frmMain
+            click(form, "btnPOSSettings_Click")
+        End Using
         Dim inForce = Constants.optionsDTO
         Constants.optionsDTO = before
         Assert.Equal("KITCHEN 2", inForce.T_printerNameProperty)
