@@ -238,4 +238,22 @@ Public Class FormsTests
         Assert.Equal(1, saved.alwaysPrintProperty)
     End Sub
 
+    ''' <summary>
+    ''' A double click on a table of the floor-map editor sets its level and shape in frmTableLevel.
+    ''' </summary>
+    <Fact>
+    Public Sub TableLevelAndShapeChosenAreStoredForTheTable()
+        answer("frmTableLevel", Sub(f)
+                                    CType(ctl(f, "nudLevel"), NumericUpDown).Value = 2
+                                    CType(ctl(f, "cboShape"), ComboBox).SelectedIndex = 1
+                                    ctl(f, "btnSave").PerformClick()
+                                End Sub)
+        Using floor As New frmFloorMap
+            floor.GetType().GetMethod("tbl1_MouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(floor, New Object() {Nothing, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)})
+        End Using
+        Dim table1 = New JALRATIX.DAO.simplyTouchForTakeaway.simplyTouchDAOImpl().getFloorMap()(0)
+        Assert.Equal(2, table1.t_levelProperty)
+        Assert.Equal(1, table1.t_styleProperty)
+    End Sub
+
 End Class
