@@ -373,7 +373,7 @@ Partial Public Class frmMain
 #End Region
 
 #Region "Click Events"
-    Private Sub btnSkip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSkip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSkip.Click
 
         ' While barcode entry is active, button presses are not handled as option choices. A
         ' return of 1 from enterKeyPressed shows the barcode error instead.
@@ -402,7 +402,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub btnSkipAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSkipAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSkipAll.Click
 
         ' Skip-all does nothing while the floor panel is open.
         If xPanel_Floor.Visible Then
@@ -431,7 +431,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnRestart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRestart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRestart.Click
         If barcodeFlag = 1 Then
             Dim t_var As Integer = enterKeyPressed()
             If t_var = 1 Then

@@ -381,13 +381,9 @@ Partial Public Class frmMain
     End Function
 
     Private Sub printTillReportLines(ByVal partOneOrTwo As Integer)
-        Dim lines As List(Of String) = Common.mainFunctions.printTillReport(If(chkAdvanced_TillReport.Checked, 1, 0), tillFloat(), partOneOrTwo)
-        Common.doPrint.receiptToPrintTill = New List(Of DTO.Printing.printTillReportDTO)
-        Dim dto As New DTO.Printing.printTillReportDTO
-        dto.t_line7Property = String.Join("\r\n", lines.ToArray())
-        dto.t_line8Property = ""
-        Common.doPrint.receiptToPrintTill.Add(dto)
-        Common.doPrint.printTillReport()
+        printController.receiptToPrintTill = Common.mainFunctions.printTillReport(If(chkAdvanced_TillReport.Checked, 1, 0), tillFloat(), partOneOrTwo)
+        printController.formNumber = If(partOneOrTwo = 1, 8, 88)
+        printController.ShowDialog()
     End Sub
 #End Region
 
