@@ -361,11 +361,14 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Closes the session: the till report is printed and the panel closes.
+    ''' Closes the session: the till report is printed, a new till session starts and the panel
+    ''' closes.
     ''' </summary>
     Private Sub btnCloseSession_TillReport_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCloseSession_TillReport.Click
         If barcodePending() Then Exit Sub
         printTillReportLines(1)
+        Dim tillDao As New DAO.simplyTouchForTakeaway.simplyTouchDAOImpl
+        tillDao.insertTill()
         doHideTillReport()
     End Sub
 
@@ -381,13 +384,9 @@ Partial Public Class frmMain
     End Function
 
     Private Sub printTillReportLines(ByVal partOneOrTwo As Integer)
-        Dim lines As List(Of String) = Common.mainFunctions.printTillReport(If(chkAdvanced_TillReport.Checked, 1, 0), tillFloat(), partOneOrTwo)
-        Common.doPrint.receiptToPrintTill = New List(Of DTO.Printing.printTillReportDTO)
-        Dim dto As New DTO.Printing.printTillReportDTO
-        dto.t_line7Property = String.Join("\r\n", lines.ToArray())
-        dto.t_line8Property = ""
-        Common.doPrint.receiptToPrintTill.Add(dto)
-        Common.doPrint.printTillReport()
+        printController.receiptToPrintTill = Common.mainFunctions.printTillReport(If(chkAdvanced_TillReport.Checked, 1, 0), tillFloat(), partOneOrTwo)
+        printController.formNumber = If(partOneOrTwo = 1, 8, 88)
+        printController.ShowDialog()
     End Sub
 #End Region
 
@@ -613,7 +612,7 @@ Partial Public Class frmMain
     Private Sub btnSendThenPay_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSendThenPay.Click
         If barcodePending() Then Exit Sub
         sendOrderThenPay = 1
-        beforeCreatingOrderCheckDiscount()
+        btnAccount_Click(sender, e)
     End Sub
 #End Region
 

@@ -18,6 +18,11 @@ Partial Class frmMain
     Friend WithEvents lblClocksPasscodeCaption As System.Windows.Forms.Label
     Friend WithEvents lblClocksBranchCaption As System.Windows.Forms.Label
     Friend WithEvents btn1 As System.Windows.Forms.Button
+    Friend WithEvents btnSkip As System.Windows.Forms.Button
+    Friend WithEvents btnSkipAll As System.Windows.Forms.Button
+    Friend WithEvents btnRestart As System.Windows.Forms.Button
+    Friend WithEvents btnFree As System.Windows.Forms.Button
+    Friend WithEvents lnkLong As System.Windows.Forms.LinkLabel
     Friend WithEvents btn2 As System.Windows.Forms.Button
     Friend WithEvents btn3 As System.Windows.Forms.Button
     Friend WithEvents btn4 As System.Windows.Forms.Button
@@ -96,6 +101,25 @@ Partial Class frmMain
     Friend WithEvents btn20Dollars As System.Windows.Forms.Button
     Friend WithEvents btn50Dollars As System.Windows.Forms.Button
     Friend WithEvents btn5Dollars_2 As System.Windows.Forms.Button
+    Friend WithEvents YYbtn_7 As System.Windows.Forms.Button
+    Friend WithEvents YYbtn_8 As System.Windows.Forms.Button
+    Friend WithEvents YYbtn_9 As System.Windows.Forms.Button
+    Friend WithEvents YYbtn_4 As System.Windows.Forms.Button
+    Friend WithEvents YYbtn_5 As System.Windows.Forms.Button
+    Friend WithEvents YYbtn_6 As System.Windows.Forms.Button
+    Friend WithEvents YYbtn_1 As System.Windows.Forms.Button
+    Friend WithEvents YYbtn_2 As System.Windows.Forms.Button
+    Friend WithEvents YYbtn_3 As System.Windows.Forms.Button
+    Friend WithEvents YYbtn_Dot As System.Windows.Forms.Button
+    Friend WithEvents YYbtn_0 As System.Windows.Forms.Button
+    Friend WithEvents btnClearLast_2 As System.Windows.Forms.Button
+    Friend WithEvents YYbtnCash As System.Windows.Forms.Button
+    Friend WithEvents YYbtnVisa As System.Windows.Forms.Button
+    Friend WithEvents YYbtnMastercard As System.Windows.Forms.Button
+    Friend WithEvents YYbtnAmex As System.Windows.Forms.Button
+    Friend WithEvents btnPayPal_2 As System.Windows.Forms.Button
+    Friend WithEvents btnCharity_2 As System.Windows.Forms.Button
+    Friend WithEvents btnCancelTablePay As System.Windows.Forms.Button
     Friend WithEvents btn10Dollars_2 As System.Windows.Forms.Button
     Friend WithEvents btn20Dollars_2 As System.Windows.Forms.Button
     Friend WithEvents btn50Dollars_2 As System.Windows.Forms.Button
@@ -103,6 +127,20 @@ Partial Class frmMain
     Friend WithEvents btnMastercard As System.Windows.Forms.Button
     Friend WithEvents btnAmex As System.Windows.Forms.Button
     Friend WithEvents btnCash As System.Windows.Forms.Button
+    Friend WithEvents btn_7 As System.Windows.Forms.Button
+    Friend WithEvents btn_8 As System.Windows.Forms.Button
+    Friend WithEvents btn_9 As System.Windows.Forms.Button
+    Friend WithEvents btn_4 As System.Windows.Forms.Button
+    Friend WithEvents btn_5 As System.Windows.Forms.Button
+    Friend WithEvents btn_6 As System.Windows.Forms.Button
+    Friend WithEvents btn_1 As System.Windows.Forms.Button
+    Friend WithEvents btn_2 As System.Windows.Forms.Button
+    Friend WithEvents btn_3 As System.Windows.Forms.Button
+    Friend WithEvents btn_Dot As System.Windows.Forms.Button
+    Friend WithEvents btn_0 As System.Windows.Forms.Button
+    Friend WithEvents btnClearLast As System.Windows.Forms.Button
+    Friend WithEvents btnOpenTill_Main As System.Windows.Forms.Button
+    Friend WithEvents btnTillFloat_Main As System.Windows.Forms.Button
     Friend WithEvents btnAccount As System.Windows.Forms.Button
     Friend WithEvents btnPayTableOrder As System.Windows.Forms.Button
     Friend WithEvents btnNoSale As System.Windows.Forms.Button
@@ -426,6 +464,20 @@ Partial Class frmMain
         Me.btnMastercard = New System.Windows.Forms.Button()
         Me.btnAmex = New System.Windows.Forms.Button()
         Me.btnCash = New System.Windows.Forms.Button()
+        Me.btn_7 = New System.Windows.Forms.Button()
+        Me.btn_8 = New System.Windows.Forms.Button()
+        Me.btn_9 = New System.Windows.Forms.Button()
+        Me.btn_4 = New System.Windows.Forms.Button()
+        Me.btn_5 = New System.Windows.Forms.Button()
+        Me.btn_6 = New System.Windows.Forms.Button()
+        Me.btn_1 = New System.Windows.Forms.Button()
+        Me.btn_2 = New System.Windows.Forms.Button()
+        Me.btn_3 = New System.Windows.Forms.Button()
+        Me.btn_Dot = New System.Windows.Forms.Button()
+        Me.btn_0 = New System.Windows.Forms.Button()
+        Me.btnClearLast = New System.Windows.Forms.Button()
+        Me.btnOpenTill_Main = New System.Windows.Forms.Button()
+        Me.btnTillFloat_Main = New System.Windows.Forms.Button()
         Me.btnAccount = New System.Windows.Forms.Button()
         Me.xPanel_Information = New System.Windows.Forms.Panel()
         Me.inner_Information = New System.Windows.Forms.Panel()
@@ -753,6 +805,11 @@ Partial Class frmMain
         Me.xPanel_popup = New System.Windows.Forms.Panel()
         Me.inner_Popup = New System.Windows.Forms.Panel()
         Me.btnPopupBack = New System.Windows.Forms.Button()
+        Me.btnSkip = New System.Windows.Forms.Button()
+        Me.btnSkipAll = New System.Windows.Forms.Button()
+        Me.btnRestart = New System.Windows.Forms.Button()
+        Me.btnFree = New System.Windows.Forms.Button()
+        Me.lnkLong = New System.Windows.Forms.LinkLabel()
         Me.x_btn_pro_1 = New System.Windows.Forms.Button()
         Me.x_btn_pro_2 = New System.Windows.Forms.Button()
         Me.x_btn_pro_35 = New System.Windows.Forms.Button()
@@ -1194,6 +1251,25 @@ Partial Class frmMain
         Me.btnSplit = New System.Windows.Forms.Button()
         Me.btnSearchCustomersTable = New System.Windows.Forms.Button()
         Me.btn5Dollars_2 = New System.Windows.Forms.Button()
+        Me.YYbtn_7 = New System.Windows.Forms.Button()
+        Me.YYbtn_8 = New System.Windows.Forms.Button()
+        Me.YYbtn_9 = New System.Windows.Forms.Button()
+        Me.YYbtn_4 = New System.Windows.Forms.Button()
+        Me.YYbtn_5 = New System.Windows.Forms.Button()
+        Me.YYbtn_6 = New System.Windows.Forms.Button()
+        Me.YYbtn_1 = New System.Windows.Forms.Button()
+        Me.YYbtn_2 = New System.Windows.Forms.Button()
+        Me.YYbtn_3 = New System.Windows.Forms.Button()
+        Me.YYbtn_Dot = New System.Windows.Forms.Button()
+        Me.YYbtn_0 = New System.Windows.Forms.Button()
+        Me.btnClearLast_2 = New System.Windows.Forms.Button()
+        Me.YYbtnCash = New System.Windows.Forms.Button()
+        Me.YYbtnVisa = New System.Windows.Forms.Button()
+        Me.YYbtnMastercard = New System.Windows.Forms.Button()
+        Me.YYbtnAmex = New System.Windows.Forms.Button()
+        Me.btnPayPal_2 = New System.Windows.Forms.Button()
+        Me.btnCharity_2 = New System.Windows.Forms.Button()
+        Me.btnCancelTablePay = New System.Windows.Forms.Button()
         Me.btn10Dollars_2 = New System.Windows.Forms.Button()
         Me.btn20Dollars_2 = New System.Windows.Forms.Button()
         Me.btn50Dollars_2 = New System.Windows.Forms.Button()
@@ -3976,6 +4052,18 @@ Partial Class frmMain
         Me.xPanel_PayTakeaway.Size = New System.Drawing.Size(830, 660)
         Me.xPanel_PayTakeaway.TabIndex = 11
         'inner_PayTakeaway
+        Me.inner_PayTakeaway.Controls.Add(Me.btnClearLast)
+        Me.inner_PayTakeaway.Controls.Add(Me.btn_0)
+        Me.inner_PayTakeaway.Controls.Add(Me.btn_Dot)
+        Me.inner_PayTakeaway.Controls.Add(Me.btn_3)
+        Me.inner_PayTakeaway.Controls.Add(Me.btn_2)
+        Me.inner_PayTakeaway.Controls.Add(Me.btn_1)
+        Me.inner_PayTakeaway.Controls.Add(Me.btn_6)
+        Me.inner_PayTakeaway.Controls.Add(Me.btn_5)
+        Me.inner_PayTakeaway.Controls.Add(Me.btn_4)
+        Me.inner_PayTakeaway.Controls.Add(Me.btn_9)
+        Me.inner_PayTakeaway.Controls.Add(Me.btn_8)
+        Me.inner_PayTakeaway.Controls.Add(Me.btn_7)
         Me.inner_PayTakeaway.Controls.Add(Me.btnCancelPayTakeaway)
         Me.inner_PayTakeaway.Controls.Add(Me.btn5Cents)
         Me.inner_PayTakeaway.Controls.Add(Me.btn10Cents)
@@ -4165,6 +4253,90 @@ Partial Class frmMain
         Me.btnCash.TabIndex = 23
         Me.btnCash.Text = "Cash"
         Me.btnCash.UseVisualStyleBackColor = True
+        'btn_7
+        Me.btn_7.Location = New System.Drawing.Point(500, 290)
+        Me.btn_7.Name = "btn_7"
+        Me.btn_7.Size = New System.Drawing.Size(90, 70)
+        Me.btn_7.Text = "7"
+        Me.btn_7.UseVisualStyleBackColor = True
+        'btn_8
+        Me.btn_8.Location = New System.Drawing.Point(594, 290)
+        Me.btn_8.Name = "btn_8"
+        Me.btn_8.Size = New System.Drawing.Size(90, 70)
+        Me.btn_8.Text = "8"
+        Me.btn_8.UseVisualStyleBackColor = True
+        'btn_9
+        Me.btn_9.Location = New System.Drawing.Point(688, 290)
+        Me.btn_9.Name = "btn_9"
+        Me.btn_9.Size = New System.Drawing.Size(90, 70)
+        Me.btn_9.Text = "9"
+        Me.btn_9.UseVisualStyleBackColor = True
+        'btn_4
+        Me.btn_4.Location = New System.Drawing.Point(500, 364)
+        Me.btn_4.Name = "btn_4"
+        Me.btn_4.Size = New System.Drawing.Size(90, 70)
+        Me.btn_4.Text = "4"
+        Me.btn_4.UseVisualStyleBackColor = True
+        'btn_5
+        Me.btn_5.Location = New System.Drawing.Point(594, 364)
+        Me.btn_5.Name = "btn_5"
+        Me.btn_5.Size = New System.Drawing.Size(90, 70)
+        Me.btn_5.Text = "5"
+        Me.btn_5.UseVisualStyleBackColor = True
+        'btn_6
+        Me.btn_6.Location = New System.Drawing.Point(688, 364)
+        Me.btn_6.Name = "btn_6"
+        Me.btn_6.Size = New System.Drawing.Size(90, 70)
+        Me.btn_6.Text = "6"
+        Me.btn_6.UseVisualStyleBackColor = True
+        'btn_1
+        Me.btn_1.Location = New System.Drawing.Point(500, 438)
+        Me.btn_1.Name = "btn_1"
+        Me.btn_1.Size = New System.Drawing.Size(90, 70)
+        Me.btn_1.Text = "1"
+        Me.btn_1.UseVisualStyleBackColor = True
+        'btn_2
+        Me.btn_2.Location = New System.Drawing.Point(594, 438)
+        Me.btn_2.Name = "btn_2"
+        Me.btn_2.Size = New System.Drawing.Size(90, 70)
+        Me.btn_2.Text = "2"
+        Me.btn_2.UseVisualStyleBackColor = True
+        'btn_3
+        Me.btn_3.Location = New System.Drawing.Point(688, 438)
+        Me.btn_3.Name = "btn_3"
+        Me.btn_3.Size = New System.Drawing.Size(90, 70)
+        Me.btn_3.Text = "3"
+        Me.btn_3.UseVisualStyleBackColor = True
+        'btn_Dot
+        Me.btn_Dot.Location = New System.Drawing.Point(500, 512)
+        Me.btn_Dot.Name = "btn_Dot"
+        Me.btn_Dot.Size = New System.Drawing.Size(90, 70)
+        Me.btn_Dot.Text = "."
+        Me.btn_Dot.UseVisualStyleBackColor = True
+        'btn_0
+        Me.btn_0.Location = New System.Drawing.Point(594, 512)
+        Me.btn_0.Name = "btn_0"
+        Me.btn_0.Size = New System.Drawing.Size(90, 70)
+        Me.btn_0.Text = "0"
+        Me.btn_0.UseVisualStyleBackColor = True
+        'btnClearLast
+        Me.btnClearLast.Location = New System.Drawing.Point(688, 512)
+        Me.btnClearLast.Name = "btnClearLast"
+        Me.btnClearLast.Size = New System.Drawing.Size(90, 70)
+        Me.btnClearLast.Text = "Clear"
+        Me.btnClearLast.UseVisualStyleBackColor = True
+        'btnOpenTill_Main
+        Me.btnOpenTill_Main.Location = New System.Drawing.Point(1042, 580)
+        Me.btnOpenTill_Main.Name = "btnOpenTill_Main"
+        Me.btnOpenTill_Main.Size = New System.Drawing.Size(145, 58)
+        Me.btnOpenTill_Main.Text = "Open Till"
+        Me.btnOpenTill_Main.UseVisualStyleBackColor = True
+        'btnTillFloat_Main
+        Me.btnTillFloat_Main.Location = New System.Drawing.Point(1191, 642)
+        Me.btnTillFloat_Main.Name = "btnTillFloat_Main"
+        Me.btnTillFloat_Main.Size = New System.Drawing.Size(145, 58)
+        Me.btnTillFloat_Main.Text = "Till Float"
+        Me.btnTillFloat_Main.UseVisualStyleBackColor = True
         'btnAccount
         Me.btnAccount.Location = New System.Drawing.Point(8, 290)
         Me.btnAccount.Name = "btnAccount"
@@ -4225,18 +4397,18 @@ Partial Class frmMain
         Me.inner_Pizza.Controls.Add(Me.Panel1_CustomPizza)
         Me.inner_Pizza.Controls.Add(Me.Panel2_CustomPizza)
         Me.inner_Pizza.Controls.Add(Me.rd5_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd4_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd1_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd2_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd3_CustomPizza)
+        Me.Panel1_CustomPizza.Controls.Add(Me.rd4_CustomPizza)
+        Me.Panel1_CustomPizza.Controls.Add(Me.rd1_CustomPizza)
+        Me.Panel1_CustomPizza.Controls.Add(Me.rd2_CustomPizza)
+        Me.Panel1_CustomPizza.Controls.Add(Me.rd3_CustomPizza)
         Me.inner_Pizza.Controls.Add(Me.btnCancel_CustomPizza)
         Me.inner_Pizza.Controls.Add(Me.btnOK_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd9_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd10_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd8_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd7_CustomPizza)
+        Me.Panel2_CustomPizza.Controls.Add(Me.rd9_CustomPizza)
+        Me.Panel2_CustomPizza.Controls.Add(Me.rd10_CustomPizza)
+        Me.Panel2_CustomPizza.Controls.Add(Me.rd8_CustomPizza)
+        Me.Panel2_CustomPizza.Controls.Add(Me.rd7_CustomPizza)
         Me.inner_Pizza.Controls.Add(Me.TabControl1_CustomPizza)
-        Me.inner_Pizza.Controls.Add(Me.rd6_CustomPizza)
+        Me.Panel2_CustomPizza.Controls.Add(Me.rd6_CustomPizza)
         Me.inner_Pizza.Controls.Add(Me.cboQty_CustomPizza)
         Me.inner_Pizza.Controls.Add(Me.btnDelete_CustomPizza)
         Me.inner_Pizza.Location = New System.Drawing.Point(0, 0)
@@ -4288,14 +4460,14 @@ Partial Class frmMain
         Me.lblExtraCharges_CustomPizza.Size = New System.Drawing.Size(120, 24)
         Me.lblExtraCharges_CustomPizza.TabIndex = 7
         'Panel1_CustomPizza
-        Me.Panel1_CustomPizza.Location = New System.Drawing.Point(116, 198)
+        Me.Panel1_CustomPizza.Location = New System.Drawing.Point(8, 100)
         Me.Panel1_CustomPizza.Name = "Panel1_CustomPizza"
-        Me.Panel1_CustomPizza.Size = New System.Drawing.Size(200, 30)
+        Me.Panel1_CustomPizza.Size = New System.Drawing.Size(500, 30)
         Me.Panel1_CustomPizza.TabIndex = 8
         'Panel2_CustomPizza
-        Me.Panel2_CustomPizza.Location = New System.Drawing.Point(324, 198)
+        Me.Panel2_CustomPizza.Location = New System.Drawing.Point(8, 164)
         Me.Panel2_CustomPizza.Name = "Panel2_CustomPizza"
-        Me.Panel2_CustomPizza.Size = New System.Drawing.Size(200, 30)
+        Me.Panel2_CustomPizza.Size = New System.Drawing.Size(620, 30)
         Me.Panel2_CustomPizza.TabIndex = 9
         'rd5_CustomPizza
         Me.rd5_CustomPizza.Location = New System.Drawing.Point(8, 134)
@@ -4304,25 +4476,30 @@ Partial Class frmMain
         Me.rd5_CustomPizza.TabIndex = 10
         Me.rd5_CustomPizza.UseVisualStyleBackColor = True
         'rd4_CustomPizza
-        Me.rd4_CustomPizza.Location = New System.Drawing.Point(380, 104)
+        Me.rd4_CustomPizza.Location = New System.Drawing.Point(372, 0)
+        Me.rd4_CustomPizza.Visible = False
         Me.rd4_CustomPizza.Name = "rd4_CustomPizza"
         Me.rd4_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd4_CustomPizza.TabIndex = 11
         Me.rd4_CustomPizza.UseVisualStyleBackColor = True
         'rd1_CustomPizza
-        Me.rd1_CustomPizza.Location = New System.Drawing.Point(8, 104)
+        Me.rd1_CustomPizza.Location = New System.Drawing.Point(0, 0)
+        Me.rd1_CustomPizza.Visible = False
+        Me.rd1_CustomPizza.Checked = True
         Me.rd1_CustomPizza.Name = "rd1_CustomPizza"
         Me.rd1_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd1_CustomPizza.TabIndex = 12
         Me.rd1_CustomPizza.UseVisualStyleBackColor = True
         'rd2_CustomPizza
-        Me.rd2_CustomPizza.Location = New System.Drawing.Point(132, 104)
+        Me.rd2_CustomPizza.Location = New System.Drawing.Point(124, 0)
+        Me.rd2_CustomPizza.Visible = False
         Me.rd2_CustomPizza.Name = "rd2_CustomPizza"
         Me.rd2_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd2_CustomPizza.TabIndex = 13
         Me.rd2_CustomPizza.UseVisualStyleBackColor = True
         'rd3_CustomPizza
-        Me.rd3_CustomPizza.Location = New System.Drawing.Point(256, 104)
+        Me.rd3_CustomPizza.Location = New System.Drawing.Point(248, 0)
+        Me.rd3_CustomPizza.Visible = False
         Me.rd3_CustomPizza.Name = "rd3_CustomPizza"
         Me.rd3_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd3_CustomPizza.TabIndex = 14
@@ -4342,25 +4519,29 @@ Partial Class frmMain
         Me.btnOK_CustomPizza.Text = "OK"
         Me.btnOK_CustomPizza.UseVisualStyleBackColor = True
         'rd9_CustomPizza
-        Me.rd9_CustomPizza.Location = New System.Drawing.Point(8, 164)
+        Me.rd9_CustomPizza.Location = New System.Drawing.Point(372, 0)
+        Me.rd9_CustomPizza.Visible = False
         Me.rd9_CustomPizza.Name = "rd9_CustomPizza"
         Me.rd9_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd9_CustomPizza.TabIndex = 17
         Me.rd9_CustomPizza.UseVisualStyleBackColor = True
         'rd10_CustomPizza
-        Me.rd10_CustomPizza.Location = New System.Drawing.Point(132, 164)
+        Me.rd10_CustomPizza.Location = New System.Drawing.Point(496, 0)
+        Me.rd10_CustomPizza.Visible = False
         Me.rd10_CustomPizza.Name = "rd10_CustomPizza"
         Me.rd10_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd10_CustomPizza.TabIndex = 18
         Me.rd10_CustomPizza.UseVisualStyleBackColor = True
         'rd8_CustomPizza
-        Me.rd8_CustomPizza.Location = New System.Drawing.Point(380, 134)
+        Me.rd8_CustomPizza.Location = New System.Drawing.Point(248, 0)
+        Me.rd8_CustomPizza.Visible = False
         Me.rd8_CustomPizza.Name = "rd8_CustomPizza"
         Me.rd8_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd8_CustomPizza.TabIndex = 19
         Me.rd8_CustomPizza.UseVisualStyleBackColor = True
         'rd7_CustomPizza
-        Me.rd7_CustomPizza.Location = New System.Drawing.Point(256, 134)
+        Me.rd7_CustomPizza.Location = New System.Drawing.Point(124, 0)
+        Me.rd7_CustomPizza.Visible = False
         Me.rd7_CustomPizza.Name = "rd7_CustomPizza"
         Me.rd7_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd7_CustomPizza.TabIndex = 20
@@ -4406,150 +4587,200 @@ Partial Class frmMain
         'chk_topping_CustomPizza_25
         Me.chk_topping_CustomPizza_25.Location = New System.Drawing.Point(624, 128)
         Me.chk_topping_CustomPizza_25.Name = "chk_topping_CustomPizza_25"
+        Me.chk_topping_CustomPizza_25.Visible = False
+        Me.chk_topping_CustomPizza_25.Checked = True
         Me.chk_topping_CustomPizza_25.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_25.TabIndex = 0
         Me.chk_topping_CustomPizza_25.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_24
         Me.chk_topping_CustomPizza_24.Location = New System.Drawing.Point(470, 128)
         Me.chk_topping_CustomPizza_24.Name = "chk_topping_CustomPizza_24"
+        Me.chk_topping_CustomPizza_24.Visible = False
+        Me.chk_topping_CustomPizza_24.Checked = True
         Me.chk_topping_CustomPizza_24.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_24.TabIndex = 1
         Me.chk_topping_CustomPizza_24.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_23
         Me.chk_topping_CustomPizza_23.Location = New System.Drawing.Point(316, 128)
         Me.chk_topping_CustomPizza_23.Name = "chk_topping_CustomPizza_23"
+        Me.chk_topping_CustomPizza_23.Visible = False
+        Me.chk_topping_CustomPizza_23.Checked = True
         Me.chk_topping_CustomPizza_23.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_23.TabIndex = 2
         Me.chk_topping_CustomPizza_23.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_22
         Me.chk_topping_CustomPizza_22.Location = New System.Drawing.Point(162, 128)
         Me.chk_topping_CustomPizza_22.Name = "chk_topping_CustomPizza_22"
+        Me.chk_topping_CustomPizza_22.Visible = False
+        Me.chk_topping_CustomPizza_22.Checked = True
         Me.chk_topping_CustomPizza_22.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_22.TabIndex = 3
         Me.chk_topping_CustomPizza_22.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_21
         Me.chk_topping_CustomPizza_21.Location = New System.Drawing.Point(8, 128)
         Me.chk_topping_CustomPizza_21.Name = "chk_topping_CustomPizza_21"
+        Me.chk_topping_CustomPizza_21.Visible = False
+        Me.chk_topping_CustomPizza_21.Checked = True
         Me.chk_topping_CustomPizza_21.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_21.TabIndex = 4
         Me.chk_topping_CustomPizza_21.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_20
         Me.chk_topping_CustomPizza_20.Location = New System.Drawing.Point(624, 98)
         Me.chk_topping_CustomPizza_20.Name = "chk_topping_CustomPizza_20"
+        Me.chk_topping_CustomPizza_20.Visible = False
+        Me.chk_topping_CustomPizza_20.Checked = True
         Me.chk_topping_CustomPizza_20.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_20.TabIndex = 5
         Me.chk_topping_CustomPizza_20.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_19
         Me.chk_topping_CustomPizza_19.Location = New System.Drawing.Point(470, 98)
         Me.chk_topping_CustomPizza_19.Name = "chk_topping_CustomPizza_19"
+        Me.chk_topping_CustomPizza_19.Visible = False
+        Me.chk_topping_CustomPizza_19.Checked = True
         Me.chk_topping_CustomPizza_19.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_19.TabIndex = 6
         Me.chk_topping_CustomPizza_19.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_18
         Me.chk_topping_CustomPizza_18.Location = New System.Drawing.Point(316, 98)
         Me.chk_topping_CustomPizza_18.Name = "chk_topping_CustomPizza_18"
+        Me.chk_topping_CustomPizza_18.Visible = False
+        Me.chk_topping_CustomPizza_18.Checked = True
         Me.chk_topping_CustomPizza_18.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_18.TabIndex = 7
         Me.chk_topping_CustomPizza_18.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_17
         Me.chk_topping_CustomPizza_17.Location = New System.Drawing.Point(162, 98)
         Me.chk_topping_CustomPizza_17.Name = "chk_topping_CustomPizza_17"
+        Me.chk_topping_CustomPizza_17.Visible = False
+        Me.chk_topping_CustomPizza_17.Checked = True
         Me.chk_topping_CustomPizza_17.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_17.TabIndex = 8
         Me.chk_topping_CustomPizza_17.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_16
         Me.chk_topping_CustomPizza_16.Location = New System.Drawing.Point(8, 98)
         Me.chk_topping_CustomPizza_16.Name = "chk_topping_CustomPizza_16"
+        Me.chk_topping_CustomPizza_16.Visible = False
+        Me.chk_topping_CustomPizza_16.Checked = True
         Me.chk_topping_CustomPizza_16.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_16.TabIndex = 9
         Me.chk_topping_CustomPizza_16.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_15
         Me.chk_topping_CustomPizza_15.Location = New System.Drawing.Point(624, 68)
         Me.chk_topping_CustomPizza_15.Name = "chk_topping_CustomPizza_15"
+        Me.chk_topping_CustomPizza_15.Visible = False
+        Me.chk_topping_CustomPizza_15.Checked = True
         Me.chk_topping_CustomPizza_15.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_15.TabIndex = 10
         Me.chk_topping_CustomPizza_15.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_14
         Me.chk_topping_CustomPizza_14.Location = New System.Drawing.Point(470, 68)
         Me.chk_topping_CustomPizza_14.Name = "chk_topping_CustomPizza_14"
+        Me.chk_topping_CustomPizza_14.Visible = False
+        Me.chk_topping_CustomPizza_14.Checked = True
         Me.chk_topping_CustomPizza_14.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_14.TabIndex = 11
         Me.chk_topping_CustomPizza_14.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_13
         Me.chk_topping_CustomPizza_13.Location = New System.Drawing.Point(316, 68)
         Me.chk_topping_CustomPizza_13.Name = "chk_topping_CustomPizza_13"
+        Me.chk_topping_CustomPizza_13.Visible = False
+        Me.chk_topping_CustomPizza_13.Checked = True
         Me.chk_topping_CustomPizza_13.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_13.TabIndex = 12
         Me.chk_topping_CustomPizza_13.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_12
         Me.chk_topping_CustomPizza_12.Location = New System.Drawing.Point(162, 68)
         Me.chk_topping_CustomPizza_12.Name = "chk_topping_CustomPizza_12"
+        Me.chk_topping_CustomPizza_12.Visible = False
+        Me.chk_topping_CustomPizza_12.Checked = True
         Me.chk_topping_CustomPizza_12.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_12.TabIndex = 13
         Me.chk_topping_CustomPizza_12.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_11
         Me.chk_topping_CustomPizza_11.Location = New System.Drawing.Point(8, 68)
         Me.chk_topping_CustomPizza_11.Name = "chk_topping_CustomPizza_11"
+        Me.chk_topping_CustomPizza_11.Visible = False
+        Me.chk_topping_CustomPizza_11.Checked = True
         Me.chk_topping_CustomPizza_11.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_11.TabIndex = 14
         Me.chk_topping_CustomPizza_11.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_10
         Me.chk_topping_CustomPizza_10.Location = New System.Drawing.Point(624, 38)
         Me.chk_topping_CustomPizza_10.Name = "chk_topping_CustomPizza_10"
+        Me.chk_topping_CustomPizza_10.Visible = False
+        Me.chk_topping_CustomPizza_10.Checked = True
         Me.chk_topping_CustomPizza_10.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_10.TabIndex = 15
         Me.chk_topping_CustomPizza_10.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_9
         Me.chk_topping_CustomPizza_9.Location = New System.Drawing.Point(470, 38)
         Me.chk_topping_CustomPizza_9.Name = "chk_topping_CustomPizza_9"
+        Me.chk_topping_CustomPizza_9.Visible = False
+        Me.chk_topping_CustomPizza_9.Checked = True
         Me.chk_topping_CustomPizza_9.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_9.TabIndex = 16
         Me.chk_topping_CustomPizza_9.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_8
         Me.chk_topping_CustomPizza_8.Location = New System.Drawing.Point(316, 38)
         Me.chk_topping_CustomPizza_8.Name = "chk_topping_CustomPizza_8"
+        Me.chk_topping_CustomPizza_8.Visible = False
+        Me.chk_topping_CustomPizza_8.Checked = True
         Me.chk_topping_CustomPizza_8.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_8.TabIndex = 17
         Me.chk_topping_CustomPizza_8.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_7
         Me.chk_topping_CustomPizza_7.Location = New System.Drawing.Point(162, 38)
         Me.chk_topping_CustomPizza_7.Name = "chk_topping_CustomPizza_7"
+        Me.chk_topping_CustomPizza_7.Visible = False
+        Me.chk_topping_CustomPizza_7.Checked = True
         Me.chk_topping_CustomPizza_7.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_7.TabIndex = 18
         Me.chk_topping_CustomPizza_7.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_6
         Me.chk_topping_CustomPizza_6.Location = New System.Drawing.Point(8, 38)
         Me.chk_topping_CustomPizza_6.Name = "chk_topping_CustomPizza_6"
+        Me.chk_topping_CustomPizza_6.Visible = False
+        Me.chk_topping_CustomPizza_6.Checked = True
         Me.chk_topping_CustomPizza_6.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_6.TabIndex = 19
         Me.chk_topping_CustomPizza_6.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_5
         Me.chk_topping_CustomPizza_5.Location = New System.Drawing.Point(624, 8)
         Me.chk_topping_CustomPizza_5.Name = "chk_topping_CustomPizza_5"
+        Me.chk_topping_CustomPizza_5.Visible = False
+        Me.chk_topping_CustomPizza_5.Checked = True
         Me.chk_topping_CustomPizza_5.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_5.TabIndex = 20
         Me.chk_topping_CustomPizza_5.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_4
         Me.chk_topping_CustomPizza_4.Location = New System.Drawing.Point(470, 8)
         Me.chk_topping_CustomPizza_4.Name = "chk_topping_CustomPizza_4"
+        Me.chk_topping_CustomPizza_4.Visible = False
+        Me.chk_topping_CustomPizza_4.Checked = True
         Me.chk_topping_CustomPizza_4.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_4.TabIndex = 21
         Me.chk_topping_CustomPizza_4.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_3
         Me.chk_topping_CustomPizza_3.Location = New System.Drawing.Point(316, 8)
         Me.chk_topping_CustomPizza_3.Name = "chk_topping_CustomPizza_3"
+        Me.chk_topping_CustomPizza_3.Visible = False
+        Me.chk_topping_CustomPizza_3.Checked = True
         Me.chk_topping_CustomPizza_3.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_3.TabIndex = 22
         Me.chk_topping_CustomPizza_3.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_2
         Me.chk_topping_CustomPizza_2.Location = New System.Drawing.Point(162, 8)
         Me.chk_topping_CustomPizza_2.Name = "chk_topping_CustomPizza_2"
+        Me.chk_topping_CustomPizza_2.Visible = False
+        Me.chk_topping_CustomPizza_2.Checked = True
         Me.chk_topping_CustomPizza_2.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_2.TabIndex = 23
         Me.chk_topping_CustomPizza_2.UseVisualStyleBackColor = True
         'chk_topping_CustomPizza_1
         Me.chk_topping_CustomPizza_1.Location = New System.Drawing.Point(8, 8)
         Me.chk_topping_CustomPizza_1.Name = "chk_topping_CustomPizza_1"
+        Me.chk_topping_CustomPizza_1.Visible = False
+        Me.chk_topping_CustomPizza_1.Checked = True
         Me.chk_topping_CustomPizza_1.Size = New System.Drawing.Size(150, 26)
         Me.chk_topping_CustomPizza_1.TabIndex = 24
         Me.chk_topping_CustomPizza_1.UseVisualStyleBackColor = True
@@ -4586,150 +4817,175 @@ Partial Class frmMain
         'chk_additional_CustomPizza_25
         Me.chk_additional_CustomPizza_25.Location = New System.Drawing.Point(624, 128)
         Me.chk_additional_CustomPizza_25.Name = "chk_additional_CustomPizza_25"
+        Me.chk_additional_CustomPizza_25.Visible = False
         Me.chk_additional_CustomPizza_25.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_25.TabIndex = 0
         Me.chk_additional_CustomPizza_25.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_24
         Me.chk_additional_CustomPizza_24.Location = New System.Drawing.Point(470, 128)
         Me.chk_additional_CustomPizza_24.Name = "chk_additional_CustomPizza_24"
+        Me.chk_additional_CustomPizza_24.Visible = False
         Me.chk_additional_CustomPizza_24.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_24.TabIndex = 1
         Me.chk_additional_CustomPizza_24.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_23
         Me.chk_additional_CustomPizza_23.Location = New System.Drawing.Point(316, 128)
         Me.chk_additional_CustomPizza_23.Name = "chk_additional_CustomPizza_23"
+        Me.chk_additional_CustomPizza_23.Visible = False
         Me.chk_additional_CustomPizza_23.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_23.TabIndex = 2
         Me.chk_additional_CustomPizza_23.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_22
         Me.chk_additional_CustomPizza_22.Location = New System.Drawing.Point(162, 128)
         Me.chk_additional_CustomPizza_22.Name = "chk_additional_CustomPizza_22"
+        Me.chk_additional_CustomPizza_22.Visible = False
         Me.chk_additional_CustomPizza_22.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_22.TabIndex = 3
         Me.chk_additional_CustomPizza_22.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_21
         Me.chk_additional_CustomPizza_21.Location = New System.Drawing.Point(8, 128)
         Me.chk_additional_CustomPizza_21.Name = "chk_additional_CustomPizza_21"
+        Me.chk_additional_CustomPizza_21.Visible = False
         Me.chk_additional_CustomPizza_21.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_21.TabIndex = 4
         Me.chk_additional_CustomPizza_21.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_20
         Me.chk_additional_CustomPizza_20.Location = New System.Drawing.Point(624, 98)
         Me.chk_additional_CustomPizza_20.Name = "chk_additional_CustomPizza_20"
+        Me.chk_additional_CustomPizza_20.Visible = False
         Me.chk_additional_CustomPizza_20.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_20.TabIndex = 5
         Me.chk_additional_CustomPizza_20.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_19
         Me.chk_additional_CustomPizza_19.Location = New System.Drawing.Point(470, 98)
         Me.chk_additional_CustomPizza_19.Name = "chk_additional_CustomPizza_19"
+        Me.chk_additional_CustomPizza_19.Visible = False
         Me.chk_additional_CustomPizza_19.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_19.TabIndex = 6
         Me.chk_additional_CustomPizza_19.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_18
         Me.chk_additional_CustomPizza_18.Location = New System.Drawing.Point(316, 98)
         Me.chk_additional_CustomPizza_18.Name = "chk_additional_CustomPizza_18"
+        Me.chk_additional_CustomPizza_18.Visible = False
         Me.chk_additional_CustomPizza_18.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_18.TabIndex = 7
         Me.chk_additional_CustomPizza_18.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_17
         Me.chk_additional_CustomPizza_17.Location = New System.Drawing.Point(162, 98)
         Me.chk_additional_CustomPizza_17.Name = "chk_additional_CustomPizza_17"
+        Me.chk_additional_CustomPizza_17.Visible = False
         Me.chk_additional_CustomPizza_17.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_17.TabIndex = 8
         Me.chk_additional_CustomPizza_17.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_16
         Me.chk_additional_CustomPizza_16.Location = New System.Drawing.Point(8, 98)
         Me.chk_additional_CustomPizza_16.Name = "chk_additional_CustomPizza_16"
+        Me.chk_additional_CustomPizza_16.Visible = False
         Me.chk_additional_CustomPizza_16.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_16.TabIndex = 9
         Me.chk_additional_CustomPizza_16.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_15
         Me.chk_additional_CustomPizza_15.Location = New System.Drawing.Point(624, 68)
         Me.chk_additional_CustomPizza_15.Name = "chk_additional_CustomPizza_15"
+        Me.chk_additional_CustomPizza_15.Visible = False
         Me.chk_additional_CustomPizza_15.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_15.TabIndex = 10
         Me.chk_additional_CustomPizza_15.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_14
         Me.chk_additional_CustomPizza_14.Location = New System.Drawing.Point(470, 68)
         Me.chk_additional_CustomPizza_14.Name = "chk_additional_CustomPizza_14"
+        Me.chk_additional_CustomPizza_14.Visible = False
         Me.chk_additional_CustomPizza_14.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_14.TabIndex = 11
         Me.chk_additional_CustomPizza_14.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_13
         Me.chk_additional_CustomPizza_13.Location = New System.Drawing.Point(316, 68)
         Me.chk_additional_CustomPizza_13.Name = "chk_additional_CustomPizza_13"
+        Me.chk_additional_CustomPizza_13.Visible = False
         Me.chk_additional_CustomPizza_13.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_13.TabIndex = 12
         Me.chk_additional_CustomPizza_13.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_12
         Me.chk_additional_CustomPizza_12.Location = New System.Drawing.Point(162, 68)
         Me.chk_additional_CustomPizza_12.Name = "chk_additional_CustomPizza_12"
+        Me.chk_additional_CustomPizza_12.Visible = False
         Me.chk_additional_CustomPizza_12.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_12.TabIndex = 13
         Me.chk_additional_CustomPizza_12.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_11
         Me.chk_additional_CustomPizza_11.Location = New System.Drawing.Point(8, 68)
         Me.chk_additional_CustomPizza_11.Name = "chk_additional_CustomPizza_11"
+        Me.chk_additional_CustomPizza_11.Visible = False
         Me.chk_additional_CustomPizza_11.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_11.TabIndex = 14
         Me.chk_additional_CustomPizza_11.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_10
         Me.chk_additional_CustomPizza_10.Location = New System.Drawing.Point(624, 38)
         Me.chk_additional_CustomPizza_10.Name = "chk_additional_CustomPizza_10"
+        Me.chk_additional_CustomPizza_10.Visible = False
         Me.chk_additional_CustomPizza_10.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_10.TabIndex = 15
         Me.chk_additional_CustomPizza_10.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_9
         Me.chk_additional_CustomPizza_9.Location = New System.Drawing.Point(470, 38)
         Me.chk_additional_CustomPizza_9.Name = "chk_additional_CustomPizza_9"
+        Me.chk_additional_CustomPizza_9.Visible = False
         Me.chk_additional_CustomPizza_9.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_9.TabIndex = 16
         Me.chk_additional_CustomPizza_9.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_8
         Me.chk_additional_CustomPizza_8.Location = New System.Drawing.Point(316, 38)
         Me.chk_additional_CustomPizza_8.Name = "chk_additional_CustomPizza_8"
+        Me.chk_additional_CustomPizza_8.Visible = False
         Me.chk_additional_CustomPizza_8.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_8.TabIndex = 17
         Me.chk_additional_CustomPizza_8.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_7
         Me.chk_additional_CustomPizza_7.Location = New System.Drawing.Point(162, 38)
         Me.chk_additional_CustomPizza_7.Name = "chk_additional_CustomPizza_7"
+        Me.chk_additional_CustomPizza_7.Visible = False
         Me.chk_additional_CustomPizza_7.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_7.TabIndex = 18
         Me.chk_additional_CustomPizza_7.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_6
         Me.chk_additional_CustomPizza_6.Location = New System.Drawing.Point(8, 38)
         Me.chk_additional_CustomPizza_6.Name = "chk_additional_CustomPizza_6"
+        Me.chk_additional_CustomPizza_6.Visible = False
         Me.chk_additional_CustomPizza_6.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_6.TabIndex = 19
         Me.chk_additional_CustomPizza_6.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_5
         Me.chk_additional_CustomPizza_5.Location = New System.Drawing.Point(624, 8)
         Me.chk_additional_CustomPizza_5.Name = "chk_additional_CustomPizza_5"
+        Me.chk_additional_CustomPizza_5.Visible = False
         Me.chk_additional_CustomPizza_5.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_5.TabIndex = 20
         Me.chk_additional_CustomPizza_5.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_4
         Me.chk_additional_CustomPizza_4.Location = New System.Drawing.Point(470, 8)
         Me.chk_additional_CustomPizza_4.Name = "chk_additional_CustomPizza_4"
+        Me.chk_additional_CustomPizza_4.Visible = False
         Me.chk_additional_CustomPizza_4.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_4.TabIndex = 21
         Me.chk_additional_CustomPizza_4.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_3
         Me.chk_additional_CustomPizza_3.Location = New System.Drawing.Point(316, 8)
         Me.chk_additional_CustomPizza_3.Name = "chk_additional_CustomPizza_3"
+        Me.chk_additional_CustomPizza_3.Visible = False
         Me.chk_additional_CustomPizza_3.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_3.TabIndex = 22
         Me.chk_additional_CustomPizza_3.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_2
         Me.chk_additional_CustomPizza_2.Location = New System.Drawing.Point(162, 8)
         Me.chk_additional_CustomPizza_2.Name = "chk_additional_CustomPizza_2"
+        Me.chk_additional_CustomPizza_2.Visible = False
         Me.chk_additional_CustomPizza_2.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_2.TabIndex = 23
         Me.chk_additional_CustomPizza_2.UseVisualStyleBackColor = True
         'chk_additional_CustomPizza_1
         Me.chk_additional_CustomPizza_1.Location = New System.Drawing.Point(8, 8)
         Me.chk_additional_CustomPizza_1.Name = "chk_additional_CustomPizza_1"
+        Me.chk_additional_CustomPizza_1.Visible = False
         Me.chk_additional_CustomPizza_1.Size = New System.Drawing.Size(150, 26)
         Me.chk_additional_CustomPizza_1.TabIndex = 24
         Me.chk_additional_CustomPizza_1.UseVisualStyleBackColor = True
@@ -4766,155 +5022,182 @@ Partial Class frmMain
         'chk_condiments_CustomPizza_25
         Me.chk_condiments_CustomPizza_25.Location = New System.Drawing.Point(624, 128)
         Me.chk_condiments_CustomPizza_25.Name = "chk_condiments_CustomPizza_25"
+        Me.chk_condiments_CustomPizza_25.Visible = False
         Me.chk_condiments_CustomPizza_25.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_25.TabIndex = 0
         Me.chk_condiments_CustomPizza_25.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_24
         Me.chk_condiments_CustomPizza_24.Location = New System.Drawing.Point(470, 128)
         Me.chk_condiments_CustomPizza_24.Name = "chk_condiments_CustomPizza_24"
+        Me.chk_condiments_CustomPizza_24.Visible = False
         Me.chk_condiments_CustomPizza_24.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_24.TabIndex = 1
         Me.chk_condiments_CustomPizza_24.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_23
         Me.chk_condiments_CustomPizza_23.Location = New System.Drawing.Point(316, 128)
         Me.chk_condiments_CustomPizza_23.Name = "chk_condiments_CustomPizza_23"
+        Me.chk_condiments_CustomPizza_23.Visible = False
         Me.chk_condiments_CustomPizza_23.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_23.TabIndex = 2
         Me.chk_condiments_CustomPizza_23.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_22
         Me.chk_condiments_CustomPizza_22.Location = New System.Drawing.Point(162, 128)
         Me.chk_condiments_CustomPizza_22.Name = "chk_condiments_CustomPizza_22"
+        Me.chk_condiments_CustomPizza_22.Visible = False
         Me.chk_condiments_CustomPizza_22.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_22.TabIndex = 3
         Me.chk_condiments_CustomPizza_22.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_21
         Me.chk_condiments_CustomPizza_21.Location = New System.Drawing.Point(8, 128)
         Me.chk_condiments_CustomPizza_21.Name = "chk_condiments_CustomPizza_21"
+        Me.chk_condiments_CustomPizza_21.Visible = False
         Me.chk_condiments_CustomPizza_21.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_21.TabIndex = 4
         Me.chk_condiments_CustomPizza_21.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_20
         Me.chk_condiments_CustomPizza_20.Location = New System.Drawing.Point(624, 98)
         Me.chk_condiments_CustomPizza_20.Name = "chk_condiments_CustomPizza_20"
+        Me.chk_condiments_CustomPizza_20.Visible = False
         Me.chk_condiments_CustomPizza_20.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_20.TabIndex = 5
         Me.chk_condiments_CustomPizza_20.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_19
         Me.chk_condiments_CustomPizza_19.Location = New System.Drawing.Point(470, 98)
         Me.chk_condiments_CustomPizza_19.Name = "chk_condiments_CustomPizza_19"
+        Me.chk_condiments_CustomPizza_19.Visible = False
         Me.chk_condiments_CustomPizza_19.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_19.TabIndex = 6
         Me.chk_condiments_CustomPizza_19.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_18
         Me.chk_condiments_CustomPizza_18.Location = New System.Drawing.Point(316, 98)
         Me.chk_condiments_CustomPizza_18.Name = "chk_condiments_CustomPizza_18"
+        Me.chk_condiments_CustomPizza_18.Visible = False
         Me.chk_condiments_CustomPizza_18.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_18.TabIndex = 7
         Me.chk_condiments_CustomPizza_18.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_17
         Me.chk_condiments_CustomPizza_17.Location = New System.Drawing.Point(162, 98)
         Me.chk_condiments_CustomPizza_17.Name = "chk_condiments_CustomPizza_17"
+        Me.chk_condiments_CustomPizza_17.Visible = False
         Me.chk_condiments_CustomPizza_17.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_17.TabIndex = 8
         Me.chk_condiments_CustomPizza_17.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_16
         Me.chk_condiments_CustomPizza_16.Location = New System.Drawing.Point(8, 98)
         Me.chk_condiments_CustomPizza_16.Name = "chk_condiments_CustomPizza_16"
+        Me.chk_condiments_CustomPizza_16.Visible = False
         Me.chk_condiments_CustomPizza_16.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_16.TabIndex = 9
         Me.chk_condiments_CustomPizza_16.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_15
         Me.chk_condiments_CustomPizza_15.Location = New System.Drawing.Point(624, 68)
         Me.chk_condiments_CustomPizza_15.Name = "chk_condiments_CustomPizza_15"
+        Me.chk_condiments_CustomPizza_15.Visible = False
         Me.chk_condiments_CustomPizza_15.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_15.TabIndex = 10
         Me.chk_condiments_CustomPizza_15.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_14
         Me.chk_condiments_CustomPizza_14.Location = New System.Drawing.Point(470, 68)
         Me.chk_condiments_CustomPizza_14.Name = "chk_condiments_CustomPizza_14"
+        Me.chk_condiments_CustomPizza_14.Visible = False
         Me.chk_condiments_CustomPizza_14.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_14.TabIndex = 11
         Me.chk_condiments_CustomPizza_14.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_13
         Me.chk_condiments_CustomPizza_13.Location = New System.Drawing.Point(316, 68)
         Me.chk_condiments_CustomPizza_13.Name = "chk_condiments_CustomPizza_13"
+        Me.chk_condiments_CustomPizza_13.Visible = False
         Me.chk_condiments_CustomPizza_13.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_13.TabIndex = 12
         Me.chk_condiments_CustomPizza_13.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_12
         Me.chk_condiments_CustomPizza_12.Location = New System.Drawing.Point(162, 68)
         Me.chk_condiments_CustomPizza_12.Name = "chk_condiments_CustomPizza_12"
+        Me.chk_condiments_CustomPizza_12.Visible = False
         Me.chk_condiments_CustomPizza_12.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_12.TabIndex = 13
         Me.chk_condiments_CustomPizza_12.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_11
         Me.chk_condiments_CustomPizza_11.Location = New System.Drawing.Point(8, 68)
         Me.chk_condiments_CustomPizza_11.Name = "chk_condiments_CustomPizza_11"
+        Me.chk_condiments_CustomPizza_11.Visible = False
         Me.chk_condiments_CustomPizza_11.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_11.TabIndex = 14
         Me.chk_condiments_CustomPizza_11.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_10
         Me.chk_condiments_CustomPizza_10.Location = New System.Drawing.Point(624, 38)
         Me.chk_condiments_CustomPizza_10.Name = "chk_condiments_CustomPizza_10"
+        Me.chk_condiments_CustomPizza_10.Visible = False
         Me.chk_condiments_CustomPizza_10.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_10.TabIndex = 15
         Me.chk_condiments_CustomPizza_10.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_9
         Me.chk_condiments_CustomPizza_9.Location = New System.Drawing.Point(470, 38)
         Me.chk_condiments_CustomPizza_9.Name = "chk_condiments_CustomPizza_9"
+        Me.chk_condiments_CustomPizza_9.Visible = False
         Me.chk_condiments_CustomPizza_9.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_9.TabIndex = 16
         Me.chk_condiments_CustomPizza_9.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_8
         Me.chk_condiments_CustomPizza_8.Location = New System.Drawing.Point(316, 38)
         Me.chk_condiments_CustomPizza_8.Name = "chk_condiments_CustomPizza_8"
+        Me.chk_condiments_CustomPizza_8.Visible = False
         Me.chk_condiments_CustomPizza_8.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_8.TabIndex = 17
         Me.chk_condiments_CustomPizza_8.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_7
         Me.chk_condiments_CustomPizza_7.Location = New System.Drawing.Point(162, 38)
         Me.chk_condiments_CustomPizza_7.Name = "chk_condiments_CustomPizza_7"
+        Me.chk_condiments_CustomPizza_7.Visible = False
         Me.chk_condiments_CustomPizza_7.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_7.TabIndex = 18
         Me.chk_condiments_CustomPizza_7.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_6
         Me.chk_condiments_CustomPizza_6.Location = New System.Drawing.Point(8, 38)
         Me.chk_condiments_CustomPizza_6.Name = "chk_condiments_CustomPizza_6"
+        Me.chk_condiments_CustomPizza_6.Visible = False
         Me.chk_condiments_CustomPizza_6.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_6.TabIndex = 19
         Me.chk_condiments_CustomPizza_6.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_5
         Me.chk_condiments_CustomPizza_5.Location = New System.Drawing.Point(624, 8)
         Me.chk_condiments_CustomPizza_5.Name = "chk_condiments_CustomPizza_5"
+        Me.chk_condiments_CustomPizza_5.Visible = False
         Me.chk_condiments_CustomPizza_5.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_5.TabIndex = 20
         Me.chk_condiments_CustomPizza_5.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_4
         Me.chk_condiments_CustomPizza_4.Location = New System.Drawing.Point(470, 8)
         Me.chk_condiments_CustomPizza_4.Name = "chk_condiments_CustomPizza_4"
+        Me.chk_condiments_CustomPizza_4.Visible = False
         Me.chk_condiments_CustomPizza_4.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_4.TabIndex = 21
         Me.chk_condiments_CustomPizza_4.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_3
         Me.chk_condiments_CustomPizza_3.Location = New System.Drawing.Point(316, 8)
         Me.chk_condiments_CustomPizza_3.Name = "chk_condiments_CustomPizza_3"
+        Me.chk_condiments_CustomPizza_3.Visible = False
         Me.chk_condiments_CustomPizza_3.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_3.TabIndex = 22
         Me.chk_condiments_CustomPizza_3.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_2
         Me.chk_condiments_CustomPizza_2.Location = New System.Drawing.Point(162, 8)
         Me.chk_condiments_CustomPizza_2.Name = "chk_condiments_CustomPizza_2"
+        Me.chk_condiments_CustomPizza_2.Visible = False
         Me.chk_condiments_CustomPizza_2.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_2.TabIndex = 23
         Me.chk_condiments_CustomPizza_2.UseVisualStyleBackColor = True
         'chk_condiments_CustomPizza_1
         Me.chk_condiments_CustomPizza_1.Location = New System.Drawing.Point(8, 8)
         Me.chk_condiments_CustomPizza_1.Name = "chk_condiments_CustomPizza_1"
+        Me.chk_condiments_CustomPizza_1.Visible = False
         Me.chk_condiments_CustomPizza_1.Size = New System.Drawing.Size(150, 26)
         Me.chk_condiments_CustomPizza_1.TabIndex = 24
         Me.chk_condiments_CustomPizza_1.UseVisualStyleBackColor = True
         'rd6_CustomPizza
-        Me.rd6_CustomPizza.Location = New System.Drawing.Point(132, 134)
+        Me.rd6_CustomPizza.Location = New System.Drawing.Point(0, 0)
+        Me.rd6_CustomPizza.Visible = False
+        Me.rd6_CustomPizza.Checked = True
         Me.rd6_CustomPizza.Name = "rd6_CustomPizza"
         Me.rd6_CustomPizza.Size = New System.Drawing.Size(120, 26)
         Me.rd6_CustomPizza.TabIndex = 22
@@ -5593,42 +5876,42 @@ Partial Class frmMain
         Me.btn_Sep_6.Name = "btn_Sep_6"
         Me.btn_Sep_6.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_6.TabIndex = 1
-        Me.btn_Sep_6.Text = "6"
+        Me.btn_Sep_6.Text = "TA"
         Me.btn_Sep_6.UseVisualStyleBackColor = True
         'btn_Sep_1
         Me.btn_Sep_1.Location = New System.Drawing.Point(116, 8)
         Me.btn_Sep_1.Name = "btn_Sep_1"
         Me.btn_Sep_1.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_1.TabIndex = 2
-        Me.btn_Sep_1.Text = "1"
+        Me.btn_Sep_1.Text = "-----"
         Me.btn_Sep_1.UseVisualStyleBackColor = True
         'btn_Sep_5
         Me.btn_Sep_5.Location = New System.Drawing.Point(572, 8)
         Me.btn_Sep_5.Name = "btn_Sep_5"
         Me.btn_Sep_5.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_5.TabIndex = 3
-        Me.btn_Sep_5.Text = "5"
+        Me.btn_Sep_5.Text = "SHARE"
         Me.btn_Sep_5.UseVisualStyleBackColor = True
         'btn_Sep_4
         Me.btn_Sep_4.Location = New System.Drawing.Point(458, 8)
         Me.btn_Sep_4.Name = "btn_Sep_4"
         Me.btn_Sep_4.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_4.TabIndex = 4
-        Me.btn_Sep_4.Text = "4"
+        Me.btn_Sep_4.Text = "DESSERTS"
         Me.btn_Sep_4.UseVisualStyleBackColor = True
         'btn_Sep_3
         Me.btn_Sep_3.Location = New System.Drawing.Point(344, 8)
         Me.btn_Sep_3.Name = "btn_Sep_3"
         Me.btn_Sep_3.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_3.TabIndex = 5
-        Me.btn_Sep_3.Text = "3"
+        Me.btn_Sep_3.Text = "MAIN"
         Me.btn_Sep_3.UseVisualStyleBackColor = True
         'btn_Sep_2
         Me.btn_Sep_2.Location = New System.Drawing.Point(230, 8)
         Me.btn_Sep_2.Name = "btn_Sep_2"
         Me.btn_Sep_2.Size = New System.Drawing.Size(110, 60)
         Me.btn_Sep_2.TabIndex = 6
-        Me.btn_Sep_2.Text = "2"
+        Me.btn_Sep_2.Text = "ENTREE"
         Me.btn_Sep_2.UseVisualStyleBackColor = True
         'xPanel_PayiTakeOut
         Me.xPanel_PayiTakeOut.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
@@ -6482,6 +6765,9 @@ Partial Class frmMain
         Me.xPanel_popup.TabIndex = 24
         'inner_Popup
         Me.inner_Popup.Controls.Add(Me.btnPopupBack)
+        Me.inner_Popup.Controls.Add(Me.btnSkip)
+        Me.inner_Popup.Controls.Add(Me.btnSkipAll)
+        Me.inner_Popup.Controls.Add(Me.btnRestart)
         Me.inner_Popup.Controls.Add(Me.x_btn_pro_1)
         Me.inner_Popup.Controls.Add(Me.x_btn_pro_2)
         Me.inner_Popup.Controls.Add(Me.x_btn_pro_35)
@@ -6528,6 +6814,27 @@ Partial Class frmMain
         Me.btnPopupBack.TabIndex = 0
         Me.btnPopupBack.Text = "Popup Back"
         Me.btnPopupBack.UseVisualStyleBackColor = True
+        'btnSkip
+        Me.btnSkip.Location = New System.Drawing.Point(8, 72)
+        Me.btnSkip.Name = "btnSkip"
+        Me.btnSkip.Size = New System.Drawing.Size(114, 54)
+        Me.btnSkip.TabIndex = 0
+        Me.btnSkip.Text = "Skip"
+        Me.btnSkip.UseVisualStyleBackColor = True
+        'btnSkipAll
+        Me.btnSkipAll.Location = New System.Drawing.Point(8, 136)
+        Me.btnSkipAll.Name = "btnSkipAll"
+        Me.btnSkipAll.Size = New System.Drawing.Size(114, 54)
+        Me.btnSkipAll.TabIndex = 0
+        Me.btnSkipAll.Text = "Skip All"
+        Me.btnSkipAll.UseVisualStyleBackColor = True
+        'btnRestart
+        Me.btnRestart.Location = New System.Drawing.Point(8, 200)
+        Me.btnRestart.Name = "btnRestart"
+        Me.btnRestart.Size = New System.Drawing.Size(114, 54)
+        Me.btnRestart.TabIndex = 0
+        Me.btnRestart.Text = "Restart"
+        Me.btnRestart.UseVisualStyleBackColor = True
         'x_btn_pro_1
         Me.x_btn_pro_1.Location = New System.Drawing.Point(130, 8)
         Me.x_btn_pro_1.Name = "x_btn_pro_1"
@@ -6825,6 +7132,8 @@ Partial Class frmMain
         Me.inner_Customize.Controls.Add(Me.btn_P15)
         Me.inner_Customize.Controls.Add(Me.btn_P14)
         Me.inner_Customize.Controls.Add(Me.btn_P13)
+        Me.inner_Customize.Controls.Add(Me.btnFree)
+        Me.inner_Customize.Controls.Add(Me.lnkLong)
         Me.inner_Customize.Location = New System.Drawing.Point(0, 0)
         Me.inner_Customize.Name = "inner_Customize"
         Me.inner_Customize.Size = New System.Drawing.Size(830, 660)
@@ -6945,6 +7254,17 @@ Partial Class frmMain
         Me.customize_btnCancel.Text = "Cancel"
         Me.customize_btnCancel.UseVisualStyleBackColor = True
         'customize_btnOK
+        'btnFree
+        Me.btnFree.Location = New System.Drawing.Point(336, 580)
+        Me.btnFree.Name = "btnFree"
+        Me.btnFree.Size = New System.Drawing.Size(160, 60)
+        Me.btnFree.Text = "Free"
+        Me.btnFree.UseVisualStyleBackColor = True
+        'lnkLong
+        Me.lnkLong.Location = New System.Drawing.Point(684, 12)
+        Me.lnkLong.Name = "lnkLong"
+        Me.lnkLong.Size = New System.Drawing.Size(140, 20)
+        Me.lnkLong.Text = "Long description"
         Me.customize_btnOK.Location = New System.Drawing.Point(172, 580)
         Me.customize_btnOK.Name = "customize_btnOK"
         Me.customize_btnOK.Size = New System.Drawing.Size(160, 60)
@@ -8193,6 +8513,7 @@ Partial Class frmMain
         Me.xPanel_OpenTill.Size = New System.Drawing.Size(1342, 712)
         Me.xPanel_OpenTill.TabIndex = 33
         'inner_OpenTill
+        Me.inner_OpenTill.Controls.Add(Me.btnNoSale)
         Me.inner_OpenTill.Controls.Add(Me.t_till_reason)
         Me.inner_OpenTill.Controls.Add(Me.Label107)
         Me.inner_OpenTill.Controls.Add(Me.btnCancelOpenTill)
@@ -8213,17 +8534,17 @@ Partial Class frmMain
         Me.inner_OpenTill.Size = New System.Drawing.Size(1342, 712)
         Me.inner_OpenTill.TabIndex = 0
         't_till_reason
-        Me.t_till_reason.Location = New System.Drawing.Point(136, 8)
+        Me.t_till_reason.Location = New System.Drawing.Point(8, 36)
         Me.t_till_reason.Name = "t_till_reason"
-        Me.t_till_reason.Size = New System.Drawing.Size(240, 26)
+        Me.t_till_reason.Size = New System.Drawing.Size(368, 26)
         Me.t_till_reason.TabIndex = 0
         'Label107
         Me.Label107.Location = New System.Drawing.Point(8, 8)
         Me.Label107.Name = "Label107"
-        Me.Label107.Size = New System.Drawing.Size(120, 24)
+        Me.Label107.Size = New System.Drawing.Size(540, 24)
         Me.Label107.TabIndex = 1
         'btnCancelOpenTill
-        Me.btnCancelOpenTill.Location = New System.Drawing.Point(384, 8)
+        Me.btnCancelOpenTill.Location = New System.Drawing.Point(384, 72)
         Me.btnCancelOpenTill.Name = "btnCancelOpenTill"
         Me.btnCancelOpenTill.Size = New System.Drawing.Size(168, 54)
         Me.btnCancelOpenTill.TabIndex = 2
@@ -8343,38 +8664,38 @@ Partial Class frmMain
         Me.Panel1_Search.Size = New System.Drawing.Size(200, 30)
         Me.Panel1_Search.TabIndex = 1
         'lbl5_customer_Search
-        Me.lbl5_customer_Search.Location = New System.Drawing.Point(8, 8)
+        Me.lbl5_customer_Search.Location = New System.Drawing.Point(657, 70)
         Me.lbl5_customer_Search.Name = "lbl5_customer_Search"
-        Me.lbl5_customer_Search.Size = New System.Drawing.Size(120, 24)
+        Me.lbl5_customer_Search.Size = New System.Drawing.Size(99, 24)
         Me.lbl5_customer_Search.TabIndex = 2
         'lbl4_customer_Search
-        Me.lbl4_customer_Search.Location = New System.Drawing.Point(136, 8)
+        Me.lbl4_customer_Search.Location = New System.Drawing.Point(427, 70)
         Me.lbl4_customer_Search.Name = "lbl4_customer_Search"
-        Me.lbl4_customer_Search.Size = New System.Drawing.Size(120, 24)
+        Me.lbl4_customer_Search.Size = New System.Drawing.Size(230, 24)
         Me.lbl4_customer_Search.TabIndex = 3
         'lbl3_customer_Search
-        Me.lbl3_customer_Search.Location = New System.Drawing.Point(264, 8)
+        Me.lbl3_customer_Search.Location = New System.Drawing.Point(257, 70)
         Me.lbl3_customer_Search.Name = "lbl3_customer_Search"
-        Me.lbl3_customer_Search.Size = New System.Drawing.Size(120, 24)
+        Me.lbl3_customer_Search.Size = New System.Drawing.Size(170, 24)
         Me.lbl3_customer_Search.TabIndex = 4
         'lbl2_customer_Search
-        Me.lbl2_customer_Search.Location = New System.Drawing.Point(392, 8)
+        Me.lbl2_customer_Search.Location = New System.Drawing.Point(107, 70)
         Me.lbl2_customer_Search.Name = "lbl2_customer_Search"
-        Me.lbl2_customer_Search.Size = New System.Drawing.Size(120, 24)
+        Me.lbl2_customer_Search.Size = New System.Drawing.Size(150, 24)
         Me.lbl2_customer_Search.TabIndex = 5
         'lbl1_customer_Search
-        Me.lbl1_customer_Search.Location = New System.Drawing.Point(520, 8)
+        Me.lbl1_customer_Search.Location = New System.Drawing.Point(8, 70)
         Me.lbl1_customer_Search.Name = "lbl1_customer_Search"
-        Me.lbl1_customer_Search.Size = New System.Drawing.Size(120, 24)
+        Me.lbl1_customer_Search.Size = New System.Drawing.Size(99, 24)
         Me.lbl1_customer_Search.TabIndex = 6
         'dg_Search
         Me.dg_Search.AllowUserToAddRows = False
         Me.dg_Search.ReadOnly = True
         Me.dg_Search.RowHeadersVisible = False
         Me.dg_Search.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.dg_Search.Location = New System.Drawing.Point(8, 70)
+        Me.dg_Search.Location = New System.Drawing.Point(8, 96)
         Me.dg_Search.Name = "dg_Search"
-        Me.dg_Search.Size = New System.Drawing.Size(560, 300)
+        Me.dg_Search.Size = New System.Drawing.Size(780, 606)
         Me.dg_Search.TabIndex = 7
         'btnSelect_Search
         Me.btnSelect_Search.Location = New System.Drawing.Point(788, 8)
@@ -9185,7 +9506,7 @@ Partial Class frmMain
         Me.dgSales_TillReport.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgSales_TillReport.Location = New System.Drawing.Point(8, 70)
         Me.dgSales_TillReport.Name = "dgSales_TillReport"
-        Me.dgSales_TillReport.Size = New System.Drawing.Size(560, 300)
+        Me.dgSales_TillReport.Size = New System.Drawing.Size(760, 620)
         Me.dgSales_TillReport.TabIndex = 8
         'chkAllReport_TillReport
         Me.chkAllReport_TillReport.Location = New System.Drawing.Point(372, 8)
@@ -9233,7 +9554,7 @@ Partial Class frmMain
         Me.Button1_TillFloat.Name = "Button1_TillFloat"
         Me.Button1_TillFloat.Size = New System.Drawing.Size(100, 54)
         Me.Button1_TillFloat.TabIndex = 1
-        Me.Button1_TillFloat.Text = "Button 1"
+        Me.Button1_TillFloat.Text = "Clear"
         Me.Button1_TillFloat.UseVisualStyleBackColor = True
         'lblCurrency
         Me.lblCurrency.Location = New System.Drawing.Point(8, 8)
@@ -9588,6 +9909,25 @@ Partial Class frmMain
         Me.xPanel_PayTable.Controls.Add(Me.btn10Dollars_2)
         Me.xPanel_PayTable.Controls.Add(Me.btn20Dollars_2)
         Me.xPanel_PayTable.Controls.Add(Me.btn50Dollars_2)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtn_7)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtn_8)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtn_9)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtn_4)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtn_5)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtn_6)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtn_1)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtn_2)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtn_3)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtn_Dot)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtn_0)
+        Me.xPanel_PayTable.Controls.Add(Me.btnClearLast_2)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtnCash)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtnVisa)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtnMastercard)
+        Me.xPanel_PayTable.Controls.Add(Me.YYbtnAmex)
+        Me.xPanel_PayTable.Controls.Add(Me.btnPayPal_2)
+        Me.xPanel_PayTable.Controls.Add(Me.btnCharity_2)
+        Me.xPanel_PayTable.Controls.Add(Me.btnCancelTablePay)
         Me.xPanel_PayTable.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_PayTable.Name = "xPanel_PayTable"
         Me.xPanel_PayTable.Size = New System.Drawing.Size(1342, 712)
@@ -9746,6 +10086,120 @@ Partial Class frmMain
         Me.btnSearchCustomersTable.TabIndex = 23
         Me.btnSearchCustomersTable.Text = "Search Customers"
         Me.btnSearchCustomersTable.UseVisualStyleBackColor = True
+        'YYbtn_7
+        Me.YYbtn_7.Location = New System.Drawing.Point(340, 300)
+        Me.YYbtn_7.Name = "YYbtn_7"
+        Me.YYbtn_7.Size = New System.Drawing.Size(110, 80)
+        Me.YYbtn_7.Text = "7"
+        Me.YYbtn_7.UseVisualStyleBackColor = True
+        'YYbtn_8
+        Me.YYbtn_8.Location = New System.Drawing.Point(454, 300)
+        Me.YYbtn_8.Name = "YYbtn_8"
+        Me.YYbtn_8.Size = New System.Drawing.Size(110, 80)
+        Me.YYbtn_8.Text = "8"
+        Me.YYbtn_8.UseVisualStyleBackColor = True
+        'YYbtn_9
+        Me.YYbtn_9.Location = New System.Drawing.Point(568, 300)
+        Me.YYbtn_9.Name = "YYbtn_9"
+        Me.YYbtn_9.Size = New System.Drawing.Size(110, 80)
+        Me.YYbtn_9.Text = "9"
+        Me.YYbtn_9.UseVisualStyleBackColor = True
+        'YYbtn_4
+        Me.YYbtn_4.Location = New System.Drawing.Point(340, 384)
+        Me.YYbtn_4.Name = "YYbtn_4"
+        Me.YYbtn_4.Size = New System.Drawing.Size(110, 80)
+        Me.YYbtn_4.Text = "4"
+        Me.YYbtn_4.UseVisualStyleBackColor = True
+        'YYbtn_5
+        Me.YYbtn_5.Location = New System.Drawing.Point(454, 384)
+        Me.YYbtn_5.Name = "YYbtn_5"
+        Me.YYbtn_5.Size = New System.Drawing.Size(110, 80)
+        Me.YYbtn_5.Text = "5"
+        Me.YYbtn_5.UseVisualStyleBackColor = True
+        'YYbtn_6
+        Me.YYbtn_6.Location = New System.Drawing.Point(568, 384)
+        Me.YYbtn_6.Name = "YYbtn_6"
+        Me.YYbtn_6.Size = New System.Drawing.Size(110, 80)
+        Me.YYbtn_6.Text = "6"
+        Me.YYbtn_6.UseVisualStyleBackColor = True
+        'YYbtn_1
+        Me.YYbtn_1.Location = New System.Drawing.Point(340, 468)
+        Me.YYbtn_1.Name = "YYbtn_1"
+        Me.YYbtn_1.Size = New System.Drawing.Size(110, 80)
+        Me.YYbtn_1.Text = "1"
+        Me.YYbtn_1.UseVisualStyleBackColor = True
+        'YYbtn_2
+        Me.YYbtn_2.Location = New System.Drawing.Point(454, 468)
+        Me.YYbtn_2.Name = "YYbtn_2"
+        Me.YYbtn_2.Size = New System.Drawing.Size(110, 80)
+        Me.YYbtn_2.Text = "2"
+        Me.YYbtn_2.UseVisualStyleBackColor = True
+        'YYbtn_3
+        Me.YYbtn_3.Location = New System.Drawing.Point(568, 468)
+        Me.YYbtn_3.Name = "YYbtn_3"
+        Me.YYbtn_3.Size = New System.Drawing.Size(110, 80)
+        Me.YYbtn_3.Text = "3"
+        Me.YYbtn_3.UseVisualStyleBackColor = True
+        'YYbtn_Dot
+        Me.YYbtn_Dot.Location = New System.Drawing.Point(340, 552)
+        Me.YYbtn_Dot.Name = "YYbtn_Dot"
+        Me.YYbtn_Dot.Size = New System.Drawing.Size(110, 80)
+        Me.YYbtn_Dot.Text = "."
+        Me.YYbtn_Dot.UseVisualStyleBackColor = True
+        'YYbtn_0
+        Me.YYbtn_0.Location = New System.Drawing.Point(454, 552)
+        Me.YYbtn_0.Name = "YYbtn_0"
+        Me.YYbtn_0.Size = New System.Drawing.Size(110, 80)
+        Me.YYbtn_0.Text = "0"
+        Me.YYbtn_0.UseVisualStyleBackColor = True
+        'btnClearLast_2
+        Me.btnClearLast_2.Location = New System.Drawing.Point(568, 552)
+        Me.btnClearLast_2.Name = "btnClearLast_2"
+        Me.btnClearLast_2.Size = New System.Drawing.Size(110, 80)
+        Me.btnClearLast_2.Text = "Clear"
+        Me.btnClearLast_2.UseVisualStyleBackColor = True
+        'YYbtnCash
+        Me.YYbtnCash.Location = New System.Drawing.Point(682, 144)
+        Me.YYbtnCash.Name = "YYbtnCash"
+        Me.YYbtnCash.Size = New System.Drawing.Size(110, 64)
+        Me.YYbtnCash.Text = "Cash"
+        Me.YYbtnCash.UseVisualStyleBackColor = True
+        'YYbtnVisa
+        Me.YYbtnVisa.Location = New System.Drawing.Point(820, 144)
+        Me.YYbtnVisa.Name = "YYbtnVisa"
+        Me.YYbtnVisa.Size = New System.Drawing.Size(120, 64)
+        Me.YYbtnVisa.Text = "Visa"
+        Me.YYbtnVisa.UseVisualStyleBackColor = True
+        'YYbtnMastercard
+        Me.YYbtnMastercard.Location = New System.Drawing.Point(944, 144)
+        Me.YYbtnMastercard.Name = "YYbtnMastercard"
+        Me.YYbtnMastercard.Size = New System.Drawing.Size(120, 64)
+        Me.YYbtnMastercard.Text = "MasterCard"
+        Me.YYbtnMastercard.UseVisualStyleBackColor = True
+        'YYbtnAmex
+        Me.YYbtnAmex.Location = New System.Drawing.Point(1068, 144)
+        Me.YYbtnAmex.Name = "YYbtnAmex"
+        Me.YYbtnAmex.Size = New System.Drawing.Size(120, 64)
+        Me.YYbtnAmex.Text = "Amex"
+        Me.YYbtnAmex.UseVisualStyleBackColor = True
+        'btnPayPal_2
+        Me.btnPayPal_2.Location = New System.Drawing.Point(1192, 144)
+        Me.btnPayPal_2.Name = "btnPayPal_2"
+        Me.btnPayPal_2.Size = New System.Drawing.Size(120, 64)
+        Me.btnPayPal_2.Text = "PayPal"
+        Me.btnPayPal_2.UseVisualStyleBackColor = True
+        'btnCharity_2
+        Me.btnCharity_2.Location = New System.Drawing.Point(820, 212)
+        Me.btnCharity_2.Name = "btnCharity_2"
+        Me.btnCharity_2.Size = New System.Drawing.Size(120, 64)
+        Me.btnCharity_2.Text = "Charity"
+        Me.btnCharity_2.UseVisualStyleBackColor = True
+        'btnCancelTablePay
+        Me.btnCancelTablePay.Location = New System.Drawing.Point(1192, 636)
+        Me.btnCancelTablePay.Name = "btnCancelTablePay"
+        Me.btnCancelTablePay.Size = New System.Drawing.Size(120, 64)
+        Me.btnCancelTablePay.Text = "Cancel"
+        Me.btnCancelTablePay.UseVisualStyleBackColor = True
         'btn5Dollars_2
         Me.btn5Dollars_2.Location = New System.Drawing.Point(568, 76)
         Me.btn5Dollars_2.Name = "btn5Dollars_2"
@@ -11804,6 +12258,8 @@ Partial Class frmMain
         Me.tbl150.UseVisualStyleBackColor = True
         'xPanel_Main
         Me.xPanel_Main.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.xPanel_Main.Controls.Add(Me.btnTillFloat_Main)
+        Me.xPanel_Main.Controls.Add(Me.btnOpenTill_Main)
         Me.xPanel_Main.Controls.Add(Me.panelToHideMainForm)
         Me.xPanel_Main.Controls.Add(Me.btnPreview)
         Me.xPanel_Main.Controls.Add(Me.btnCalculator)
@@ -11835,6 +12291,8 @@ Partial Class frmMain
         Me.xPanel_Main.Controls.Add(Me.btnAddNewCustomer)
         Me.xPanel_Main.Controls.Add(Me.lnkCustomerStatement)
         Me.xPanel_Main.Controls.Add(Me.btnInviteSMS)
+        Me.xPanel_Main.Controls.Add(Me.btnSeparators)
+        Me.xPanel_Main.Controls.Add(Me.btnHurry)
         Me.xPanel_Main.Controls.Add(Me.btnMyCustomer)
         Me.xPanel_Main.Controls.Add(Me.btnDelivery)
         Me.xPanel_Main.Controls.Add(Me.panelEmailTop)
@@ -11902,7 +12360,6 @@ Partial Class frmMain
         Me.xPanel_Main.Controls.Add(Me.btn_cat_3)
         Me.xPanel_Main.Controls.Add(Me.btn_pro_4)
         Me.xPanel_Main.Controls.Add(Me.lblDesc)
-        Me.xPanel_Main.Controls.Add(Me.btnNoSale)
         Me.xPanel_Main.Controls.Add(Me.btn_show_options)
         Me.xPanel_Main.Controls.Add(Me.lblCustomersTable)
         Me.xPanel_Main.Location = New System.Drawing.Point(5000, 5000)
@@ -11987,6 +12444,7 @@ Partial Class frmMain
         'btn_main
         Me.btn_main.Location = New System.Drawing.Point(424, 574)
         Me.btn_main.Name = "btn_main"
+        Me.btn_main.Text = "Main"
         Me.btn_main.Size = New System.Drawing.Size(101, 40)
         Me.btn_main.TabIndex = 11
         Me.btn_main.UseVisualStyleBackColor = True
@@ -12552,7 +13010,7 @@ Partial Class frmMain
         Me.lblDesc.Size = New System.Drawing.Size(592, 20)
         Me.lblDesc.TabIndex = 97
         'btnNoSale
-        Me.btnNoSale.Location = New System.Drawing.Point(1042, 580)
+        Me.btnNoSale.Location = New System.Drawing.Point(560, 200)
         Me.btnNoSale.Name = "btnNoSale"
         Me.btnNoSale.Size = New System.Drawing.Size(145, 58)
         Me.btnNoSale.TabIndex = 98
@@ -12714,7 +13172,10 @@ Partial Class frmMain
         Me.TextBox22.Name = "TextBox22"
         Me.Panel21.Name = "Panel21"
         Me.TextBox23.Name = "TextBox23"
+        Me.btnSeparators.Location = New System.Drawing.Point(424, 662)
         Me.btnSeparators.Name = "btnSeparators"
+        Me.btnSeparators.Size = New System.Drawing.Size(101, 40)
+        Me.btnSeparators.Text = "Separators"
         Me.Label156.Name = "Label156"
         Me.TextBox24.Name = "TextBox24"
         Me.Label160.Name = "Label160"
@@ -12789,7 +13250,10 @@ Partial Class frmMain
         Me.Label194.Name = "Label194"
         Me.Label195.Name = "Label195"
         Me.Label196.Name = "Label196"
+        Me.btnHurry.Location = New System.Drawing.Point(529, 662)
         Me.btnHurry.Name = "btnHurry"
+        Me.btnHurry.Size = New System.Drawing.Size(101, 40)
+        Me.btnHurry.Text = "Hurry"
         Me.btnUnion.Name = "btnUnion"
         Me.Panel31.Name = "Panel31"
         Me.Panel32.Name = "Panel32"
