@@ -29,7 +29,9 @@ Partial Public Class frmMain
         tbl170.Click, tbl169.Click, tbl168.Click, tbl167.Click, tbl166.Click, tbl165.Click, tbl164.Click, tbl163.Click, tbl162.Click, tbl161.Click,
         tbl180.Click, tbl179.Click, tbl178.Click, tbl177.Click, tbl176.Click, tbl175.Click, tbl174.Click, tbl173.Click, tbl172.Click, tbl171.Click,
         tbl190.Click, tbl189.Click, tbl188.Click, tbl187.Click, tbl186.Click, tbl185.Click, tbl184.Click, tbl183.Click, tbl182.Click, tbl181.Click,
-        tbl200.Click, tbl199.Click, tbl198.Click, tbl197.Click, tbl196.Click, tbl195.Click, tbl194.Click, tbl193.Click, tbl192.Click, tbl191.Click
+        tbl200.Click, tbl199.Click, tbl198.Click, tbl197.Click, tbl196.Click, tbl195.Click, tbl194.Click, tbl193.Click, tbl192.Click, tbl191.Click,
+        tbl1.Click, tbl2.Click, tbl3.Click, tbl4.Click, tbl5.Click, tbl6.Click, tbl7.Click, tbl8.Click, tbl9.Click, tbl10.Click, tbl11.Click, tbl12.Click, tbl13.Click, tbl14.Click, tbl15.Click, tbl16.Click, tbl17.Click, tbl18.Click, tbl19.Click, tbl20.Click, tbl21.Click, tbl22.Click, tbl23.Click, tbl24.Click, tbl25.Click,
+        tbl26.Click, tbl27.Click, tbl28.Click, tbl29.Click, tbl30.Click, tbl31.Click, tbl32.Click, tbl33.Click, tbl34.Click, tbl35.Click, tbl36.Click, tbl37.Click, tbl38.Click, tbl39.Click, tbl40.Click, tbl41.Click, tbl42.Click, tbl43.Click, tbl44.Click, tbl45.Click, tbl46.Click, tbl47.Click, tbl48.Click, tbl49.Click, tbl50.Click
         ' While barcodeFlag is 1 a click never selects a table. It shows the barcode error only
         ' when enterKeyPressed returns 1.
         If (barcodeFlag = 1) Then
@@ -42,6 +44,8 @@ Partial Public Class frmMain
             ' gives a number outside 1 to 100, theBox stays the focused button.
             Dim theBox As Button = New Button
             Dim boxNumber As Integer = 0
+            ' Mono moves focus on a click only while the form already holds it.
+            CType(sender, Button).Focus()
 
             ' The touched table is found by keyboard focus, not by sender. The first focused
             ' button in this order wins. The Handles list names tbl151 to tbl200, so the tbl1 to

@@ -413,7 +413,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnSearchCustomersTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSearchCustomersTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearchCustomersTable.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then showBarcodeError()
         Else
@@ -545,7 +545,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnTableAddTips_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnTableAddTips_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTableAddTips.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then showBarcodeError()
         Else

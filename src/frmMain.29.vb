@@ -265,7 +265,7 @@ Partial Public Class frmMain
 #End Region
 
 #Region "btnCancelTableOptions_Click"
-    Private Sub btnCancelTableOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCancelTableOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelTableOptions.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -306,7 +306,7 @@ Partial Public Class frmMain
 #End Region
 
 #Region "btnPayTableOrder_Click"
-    Private Sub btnPayTableOrder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPayTableOrder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPayTableOrder.Click
 
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then

@@ -80,7 +80,7 @@ Partial Public Class frmMain
         xPanel_covers.Location = New Point(5000, 5000)
     End Sub
 
-    Private Sub btnCancel_covers_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnCancel_covers_Click(sender As System.Object, e As System.EventArgs) Handles btnCancel_covers.Click
         ' While barcodeFlag is 1 the click changes nothing and at most shows the barcode error.
         ' numberOfPeople and the panel stay as they were. The same guard opens every covers
         ' handler and both Enter handlers.
@@ -95,7 +95,7 @@ Partial Public Class frmMain
         showCovers_Hide()
     End Sub
 
-    Private Sub btn_1_covers_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_1_covers_Click(sender As System.Object, e As System.EventArgs) Handles btn_1_covers.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -108,7 +108,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub btn_2_covers_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_2_covers_Click(sender As System.Object, e As System.EventArgs) Handles btn_2_covers.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -120,7 +120,7 @@ Partial Public Class frmMain
         showCovers_Hide()
     End Sub
 
-    Private Sub btn_3_covers_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_3_covers_Click(sender As System.Object, e As System.EventArgs) Handles btn_3_covers.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -132,7 +132,7 @@ Partial Public Class frmMain
         showCovers_Hide()
     End Sub
 
-    Private Sub btn_4_covers_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_4_covers_Click(sender As System.Object, e As System.EventArgs) Handles btn_4_covers.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -144,7 +144,7 @@ Partial Public Class frmMain
         showCovers_Hide()
     End Sub
 
-    Private Sub btn_5_covers_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_5_covers_Click(sender As System.Object, e As System.EventArgs) Handles btn_5_covers.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -156,7 +156,7 @@ Partial Public Class frmMain
         showCovers_Hide()
     End Sub
 
-    Private Sub btn_6_covers_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_6_covers_Click(sender As System.Object, e As System.EventArgs) Handles btn_6_covers.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -168,7 +168,7 @@ Partial Public Class frmMain
         showCovers_Hide()
     End Sub
 
-    Private Sub btn_7_covers_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_7_covers_Click(sender As System.Object, e As System.EventArgs) Handles btn_7_covers.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -180,7 +180,7 @@ Partial Public Class frmMain
         showCovers_Hide()
     End Sub
 
-    Private Sub btn_8_covers_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_8_covers_Click(sender As System.Object, e As System.EventArgs) Handles btn_8_covers.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -192,7 +192,7 @@ Partial Public Class frmMain
         showCovers_Hide()
     End Sub
 
-    Private Sub btn_9_covers_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_9_covers_Click(sender As System.Object, e As System.EventArgs) Handles btn_9_covers.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -204,7 +204,7 @@ Partial Public Class frmMain
         showCovers_Hide()
     End Sub
 
-    Private Sub btn_10_covers_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_10_covers_Click(sender As System.Object, e As System.EventArgs) Handles btn_10_covers.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -216,7 +216,7 @@ Partial Public Class frmMain
         showCovers_Hide()
     End Sub
 
-    Private Sub btn_11_covers_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_11_covers_Click(sender As System.Object, e As System.EventArgs) Handles btn_11_covers.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -228,7 +228,7 @@ Partial Public Class frmMain
         showCovers_Hide()
     End Sub
 
-    Private Sub btn_12_covers_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_12_covers_Click(sender As System.Object, e As System.EventArgs) Handles btn_12_covers.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -240,7 +240,7 @@ Partial Public Class frmMain
         showCovers_Hide()
     End Sub
 
-    Private Sub btn_13_covers_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_13_covers_Click(sender As System.Object, e As System.EventArgs) Handles btn_13_covers.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -252,7 +252,7 @@ Partial Public Class frmMain
         showCovers_Hide()
     End Sub
 
-    Private Sub btn_14_covers_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_14_covers_Click(sender As System.Object, e As System.EventArgs) Handles btn_14_covers.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
@@ -336,7 +336,7 @@ Partial Public Class frmMain
         showCovers_Hide()
     End Sub
 
-    Private Sub btn_Other_covers_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_Other_covers_Click(sender As System.Object, e As System.EventArgs) Handles btn_Other_covers.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()

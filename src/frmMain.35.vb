@@ -324,7 +324,8 @@ Partial Public Class frmMain
                           tbl120.Click, tbl121.Click, tbl122.Click, tbl123.Click, _
                           tbl131.Click, tbl132.Click, tbl133.Click, tbl134.Click, tbl135.Click, _
                           tbl136.Click, tbl137.Click, tbl142.Click, tbl143.Click, tbl144.Click, _
-                          tbl145.Click, tbl146.Click, tbl147.Click, tbl148.Click, tbl149.Click
+                          tbl145.Click, tbl146.Click, tbl147.Click, tbl148.Click, tbl149.Click, _
+                          tbl101.Click, tbl102.Click, tbl103.Click, tbl104.Click, tbl112.Click, tbl113.Click, tbl114.Click, tbl115.Click, tbl124.Click, tbl125.Click, tbl126.Click, tbl127.Click, tbl128.Click, tbl129.Click, tbl130.Click, tbl138.Click, tbl139.Click, tbl140.Click, tbl141.Click, tbl150.Click
         ' While barcodeFlag is 1, a table tap never opens or selects a table. At most it reports a
         ' barcode error, and only when enterKeyPressed() returns 1.
         If barcodeFlag = 1 Then
@@ -334,6 +335,8 @@ Partial Public Class frmMain
         Else
             Dim currentTable As Integer = 0
             Dim selectedTable As New Button
+            ' Mono moves focus on a click only while the form already holds it.
+            CType(sender, Button).Focus()
 
             ' The first focused button from 101 upward wins. If no table button has focus,
             ' currentTable stays 0 and the error branch below stops the handler.

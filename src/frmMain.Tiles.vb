@@ -4,7 +4,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Used to enter numbers and letters onto the Name or Number textboxes
     ''' </summary>
-    Private Sub KeyboardClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub KeyboardClick(ByVal sender As Object, ByVal e As EventArgs) Handles btnKey_A.Click, btnKey_B.Click, btnKey_C.Click, btnKey_D.Click, btnKey_E.Click
         ' While barcodeFlag is 1 this handler always exits. enterKeyPressed() only decides whether
         ' showBarcodeError() is shown before exiting. This same guard is copied into btnGo_Click
         ' and all twelve cover handlers, so any change has to be made in each of them.

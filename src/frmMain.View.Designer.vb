@@ -2,6 +2,13 @@ Partial Class frmMain
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents btn1 As System.Windows.Forms.Button
+    Friend WithEvents btnKey_A As System.Windows.Forms.Button
+    Friend WithEvents btnKey_B As System.Windows.Forms.Button
+    Friend WithEvents btnKey_C As System.Windows.Forms.Button
+    Friend WithEvents btnKey_D As System.Windows.Forms.Button
+    Friend WithEvents btnKey_E As System.Windows.Forms.Button
+    Friend WithEvents btn_Other_covers As System.Windows.Forms.Button
+    Friend WithEvents btnCancel_covers As System.Windows.Forms.Button
     Friend WithEvents btn2 As System.Windows.Forms.Button
     Friend WithEvents btn3 As System.Windows.Forms.Button
     Friend WithEvents btn4 As System.Windows.Forms.Button
@@ -89,6 +96,8 @@ Partial Class frmMain
     Friend WithEvents btnCash As System.Windows.Forms.Button
     Friend WithEvents btnAccount As System.Windows.Forms.Button
     Friend WithEvents btnPayTableOrder As System.Windows.Forms.Button
+    Friend WithEvents btnTableAddTips As System.Windows.Forms.Button
+    Friend WithEvents btnCancelTableOptions As System.Windows.Forms.Button
     Friend WithEvents btnNoSale As System.Windows.Forms.Button
     Friend WithEvents btn_show_options As System.Windows.Forms.Button
     Friend WithEvents btnVisa_Split As System.Windows.Forms.Button
@@ -869,6 +878,11 @@ Partial Class frmMain
         Me.t_number = New System.Windows.Forms.TextBox()
         Me.t_name = New System.Windows.Forms.TextBox()
         Me.btnGo = New System.Windows.Forms.Button()
+        Me.btnKey_A = New System.Windows.Forms.Button()
+        Me.btnKey_B = New System.Windows.Forms.Button()
+        Me.btnKey_C = New System.Windows.Forms.Button()
+        Me.btnKey_D = New System.Windows.Forms.Button()
+        Me.btnKey_E = New System.Windows.Forms.Button()
         Me.xPanel_Trial = New System.Windows.Forms.Panel()
         Me.lnkBuyNow = New System.Windows.Forms.LinkLabel()
         Me.panel_trial_2 = New System.Windows.Forms.TextBox()
@@ -1177,6 +1191,8 @@ Partial Class frmMain
         Me.btnCovers = New System.Windows.Forms.Button()
         Me.lblTapNumber = New System.Windows.Forms.Label()
         Me.btnPayTableOrder = New System.Windows.Forms.Button()
+        Me.btnTableAddTips = New System.Windows.Forms.Button()
+        Me.btnCancelTableOptions = New System.Windows.Forms.Button()
         Me.Panel1_Login_New = New System.Windows.Forms.Panel()
         Me.lblLogin_Login_New = New System.Windows.Forms.Label()
         Me.btnClear_Login_New = New System.Windows.Forms.Button()
@@ -1204,6 +1220,8 @@ Partial Class frmMain
         Me.xPanel_covers = New System.Windows.Forms.Panel()
         Me.btn_15_covers = New System.Windows.Forms.Button()
         Me.btn_20_covers = New System.Windows.Forms.Button()
+        Me.btn_Other_covers = New System.Windows.Forms.Button()
+        Me.btnCancel_covers = New System.Windows.Forms.Button()
         Me.btn_19_covers = New System.Windows.Forms.Button()
         Me.btn_18_covers = New System.Windows.Forms.Button()
         Me.btn_17_covers = New System.Windows.Forms.Button()
@@ -7358,6 +7376,11 @@ Partial Class frmMain
         Me.xPanel_Tap.Controls.Add(Me.t_number)
         Me.xPanel_Tap.Controls.Add(Me.t_name)
         Me.xPanel_Tap.Controls.Add(Me.btnGo)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_A)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_B)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_C)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_D)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_E)
         Me.xPanel_Tap.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_Tap.Name = "xPanel_Tap"
         Me.xPanel_Tap.Size = New System.Drawing.Size(816, 640)
@@ -7456,6 +7479,41 @@ Partial Class frmMain
         Me.t_name.Name = "t_name"
         Me.t_name.Size = New System.Drawing.Size(360, 30)
         Me.t_name.TabIndex = 13
+        'btnKey_A
+        Me.btnKey_A.Location = New System.Drawing.Point(20, 345)
+        Me.btnKey_A.Name = "btnKey_A"
+        Me.btnKey_A.Size = New System.Drawing.Size(80, 60)
+        Me.btnKey_A.TabIndex = 20
+        Me.btnKey_A.Text = "A"
+        Me.btnKey_A.UseVisualStyleBackColor = True
+        'btnKey_B
+        Me.btnKey_B.Location = New System.Drawing.Point(106, 345)
+        Me.btnKey_B.Name = "btnKey_B"
+        Me.btnKey_B.Size = New System.Drawing.Size(80, 60)
+        Me.btnKey_B.TabIndex = 21
+        Me.btnKey_B.Text = "B"
+        Me.btnKey_B.UseVisualStyleBackColor = True
+        'btnKey_C
+        Me.btnKey_C.Location = New System.Drawing.Point(192, 345)
+        Me.btnKey_C.Name = "btnKey_C"
+        Me.btnKey_C.Size = New System.Drawing.Size(80, 60)
+        Me.btnKey_C.TabIndex = 22
+        Me.btnKey_C.Text = "C"
+        Me.btnKey_C.UseVisualStyleBackColor = True
+        'btnKey_D
+        Me.btnKey_D.Location = New System.Drawing.Point(278, 345)
+        Me.btnKey_D.Name = "btnKey_D"
+        Me.btnKey_D.Size = New System.Drawing.Size(80, 60)
+        Me.btnKey_D.TabIndex = 23
+        Me.btnKey_D.Text = "D"
+        Me.btnKey_D.UseVisualStyleBackColor = True
+        'btnKey_E
+        Me.btnKey_E.Location = New System.Drawing.Point(364, 345)
+        Me.btnKey_E.Name = "btnKey_E"
+        Me.btnKey_E.Size = New System.Drawing.Size(80, 60)
+        Me.btnKey_E.TabIndex = 24
+        Me.btnKey_E.Text = "E"
+        Me.btnKey_E.UseVisualStyleBackColor = True
         'btnGo
         Me.btnGo.Location = New System.Drawing.Point(20, 250)
         Me.btnGo.Name = "btnGo"
@@ -9632,6 +9690,8 @@ Partial Class frmMain
         Me.xPanel_TableOptions.Controls.Add(Me.btnCovers)
         Me.xPanel_TableOptions.Controls.Add(Me.lblTapNumber)
         Me.xPanel_TableOptions.Controls.Add(Me.btnPayTableOrder)
+        Me.xPanel_TableOptions.Controls.Add(Me.btnTableAddTips)
+        Me.xPanel_TableOptions.Controls.Add(Me.btnCancelTableOptions)
         Me.xPanel_TableOptions.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_TableOptions.Name = "xPanel_TableOptions"
         Me.xPanel_TableOptions.Size = New System.Drawing.Size(1342, 712)
@@ -9697,6 +9757,20 @@ Partial Class frmMain
         Me.lblTapNumber.Name = "lblTapNumber"
         Me.lblTapNumber.Size = New System.Drawing.Size(200, 28)
         Me.lblTapNumber.TabIndex = 9
+        'btnTableAddTips
+        Me.btnTableAddTips.Location = New System.Drawing.Point(704, 614)
+        Me.btnTableAddTips.Name = "btnTableAddTips"
+        Me.btnTableAddTips.Size = New System.Drawing.Size(170, 70)
+        Me.btnTableAddTips.TabIndex = 12
+        Me.btnTableAddTips.Text = "Add Tip"
+        Me.btnTableAddTips.UseVisualStyleBackColor = True
+        'btnCancelTableOptions
+        Me.btnCancelTableOptions.Location = New System.Drawing.Point(1160, 614)
+        Me.btnCancelTableOptions.Name = "btnCancelTableOptions"
+        Me.btnCancelTableOptions.Size = New System.Drawing.Size(170, 70)
+        Me.btnCancelTableOptions.TabIndex = 13
+        Me.btnCancelTableOptions.Text = "Floor Map"
+        Me.btnCancelTableOptions.UseVisualStyleBackColor = True
         'btnPayTableOrder
         Me.btnPayTableOrder.Location = New System.Drawing.Point(8, 614)
         Me.btnPayTableOrder.Name = "btnPayTableOrder"
@@ -10061,6 +10135,8 @@ Partial Class frmMain
         Me.xPanel_covers.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.xPanel_covers.Controls.Add(Me.btn_15_covers)
         Me.xPanel_covers.Controls.Add(Me.btn_20_covers)
+        Me.xPanel_covers.Controls.Add(Me.btn_Other_covers)
+        Me.xPanel_covers.Controls.Add(Me.btnCancel_covers)
         Me.xPanel_covers.Controls.Add(Me.btn_19_covers)
         Me.xPanel_covers.Controls.Add(Me.btn_18_covers)
         Me.xPanel_covers.Controls.Add(Me.btn_17_covers)
@@ -10091,6 +10167,20 @@ Partial Class frmMain
         Me.btn_15_covers.TabIndex = 0
         Me.btn_15_covers.Text = "15"
         Me.btn_15_covers.UseVisualStyleBackColor = True
+        'btn_Other_covers
+        Me.btn_Other_covers.Location = New System.Drawing.Point(8, 545)
+        Me.btn_Other_covers.Name = "btn_Other_covers"
+        Me.btn_Other_covers.Size = New System.Drawing.Size(116, 67)
+        Me.btn_Other_covers.TabIndex = 30
+        Me.btn_Other_covers.Text = "Other"
+        Me.btn_Other_covers.UseVisualStyleBackColor = True
+        'btnCancel_covers
+        Me.btnCancel_covers.Location = New System.Drawing.Point(128, 545)
+        Me.btnCancel_covers.Name = "btnCancel_covers"
+        Me.btnCancel_covers.Size = New System.Drawing.Size(116, 67)
+        Me.btnCancel_covers.TabIndex = 31
+        Me.btnCancel_covers.Text = "Cancel"
+        Me.btnCancel_covers.UseVisualStyleBackColor = True
         'btn_20_covers
         Me.btn_20_covers.Location = New System.Drawing.Point(88, 466)
         Me.btn_20_covers.Name = "btn_20_covers"
@@ -10240,210 +10330,270 @@ Partial Class frmMain
         Me.tbl116.Size = New System.Drawing.Size(60, 42)
         Me.tbl116.TabIndex = 2
         Me.tbl116.Text = "116"
-        Me.tbl116.UseVisualStyleBackColor = True
+        Me.tbl116.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl116.ForeColor = System.Drawing.Color.White
+        Me.tbl116.UseVisualStyleBackColor = False
         'tbl149
         Me.tbl149.Location = New System.Drawing.Point(268, 554)
         Me.tbl149.Name = "tbl149"
         Me.tbl149.Size = New System.Drawing.Size(60, 42)
         Me.tbl149.TabIndex = 3
         Me.tbl149.Text = "149"
-        Me.tbl149.UseVisualStyleBackColor = True
+        Me.tbl149.BackColor = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.tbl149.ForeColor = System.Drawing.Color.White
+        Me.tbl149.UseVisualStyleBackColor = False
         'tbl142
         Me.tbl142.Location = New System.Drawing.Point(862, 506)
         Me.tbl142.Name = "tbl142"
         Me.tbl142.Size = New System.Drawing.Size(60, 42)
         Me.tbl142.TabIndex = 4
         Me.tbl142.Text = "142"
-        Me.tbl142.UseVisualStyleBackColor = True
+        Me.tbl142.BackColor = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.tbl142.ForeColor = System.Drawing.Color.White
+        Me.tbl142.UseVisualStyleBackColor = False
         'tbl123
         Me.tbl123.Location = New System.Drawing.Point(664, 458)
         Me.tbl123.Name = "tbl123"
         Me.tbl123.Size = New System.Drawing.Size(60, 42)
         Me.tbl123.TabIndex = 5
         Me.tbl123.Text = "123"
-        Me.tbl123.UseVisualStyleBackColor = True
+        Me.tbl123.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl123.ForeColor = System.Drawing.Color.White
+        Me.tbl123.UseVisualStyleBackColor = False
         'tbl137
         Me.tbl137.Location = New System.Drawing.Point(532, 506)
         Me.tbl137.Name = "tbl137"
         Me.tbl137.Size = New System.Drawing.Size(60, 42)
         Me.tbl137.TabIndex = 6
         Me.tbl137.Text = "137"
-        Me.tbl137.UseVisualStyleBackColor = True
+        Me.tbl137.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl137.ForeColor = System.Drawing.Color.White
+        Me.tbl137.UseVisualStyleBackColor = False
         'tbl105
         Me.tbl105.Location = New System.Drawing.Point(532, 410)
         Me.tbl105.Name = "tbl105"
         Me.tbl105.Size = New System.Drawing.Size(60, 42)
         Me.tbl105.TabIndex = 7
         Me.tbl105.Text = "105"
-        Me.tbl105.UseVisualStyleBackColor = True
+        Me.tbl105.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl105.ForeColor = System.Drawing.Color.White
+        Me.tbl105.UseVisualStyleBackColor = False
         'tbl111
         Me.tbl111.Location = New System.Drawing.Point(928, 410)
         Me.tbl111.Name = "tbl111"
         Me.tbl111.Size = New System.Drawing.Size(60, 42)
         Me.tbl111.TabIndex = 8
         Me.tbl111.Text = "111"
-        Me.tbl111.UseVisualStyleBackColor = True
+        Me.tbl111.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl111.ForeColor = System.Drawing.Color.White
+        Me.tbl111.UseVisualStyleBackColor = False
         'tbl131
         Me.tbl131.Location = New System.Drawing.Point(136, 506)
         Me.tbl131.Name = "tbl131"
         Me.tbl131.Size = New System.Drawing.Size(60, 42)
         Me.tbl131.TabIndex = 9
         Me.tbl131.Text = "131"
-        Me.tbl131.UseVisualStyleBackColor = True
+        Me.tbl131.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl131.ForeColor = System.Drawing.Color.White
+        Me.tbl131.UseVisualStyleBackColor = False
         'tbl117
         Me.tbl117.Location = New System.Drawing.Point(268, 458)
         Me.tbl117.Name = "tbl117"
         Me.tbl117.Size = New System.Drawing.Size(60, 42)
         Me.tbl117.TabIndex = 10
         Me.tbl117.Text = "117"
-        Me.tbl117.UseVisualStyleBackColor = True
+        Me.tbl117.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl117.ForeColor = System.Drawing.Color.White
+        Me.tbl117.UseVisualStyleBackColor = False
         'tbl148
         Me.tbl148.Location = New System.Drawing.Point(202, 554)
         Me.tbl148.Name = "tbl148"
         Me.tbl148.Size = New System.Drawing.Size(60, 42)
         Me.tbl148.TabIndex = 11
         Me.tbl148.Text = "148"
-        Me.tbl148.UseVisualStyleBackColor = True
+        Me.tbl148.BackColor = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.tbl148.ForeColor = System.Drawing.Color.White
+        Me.tbl148.UseVisualStyleBackColor = False
         'tbl143
         Me.tbl143.Location = New System.Drawing.Point(928, 506)
         Me.tbl143.Name = "tbl143"
         Me.tbl143.Size = New System.Drawing.Size(60, 42)
         Me.tbl143.TabIndex = 12
         Me.tbl143.Text = "143"
-        Me.tbl143.UseVisualStyleBackColor = True
+        Me.tbl143.BackColor = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.tbl143.ForeColor = System.Drawing.Color.White
+        Me.tbl143.UseVisualStyleBackColor = False
         'tbl122
         Me.tbl122.Location = New System.Drawing.Point(598, 458)
         Me.tbl122.Name = "tbl122"
         Me.tbl122.Size = New System.Drawing.Size(60, 42)
         Me.tbl122.TabIndex = 13
         Me.tbl122.Text = "122"
-        Me.tbl122.UseVisualStyleBackColor = True
+        Me.tbl122.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl122.ForeColor = System.Drawing.Color.White
+        Me.tbl122.UseVisualStyleBackColor = False
         'tbl136
         Me.tbl136.Location = New System.Drawing.Point(466, 506)
         Me.tbl136.Name = "tbl136"
         Me.tbl136.Size = New System.Drawing.Size(60, 42)
         Me.tbl136.TabIndex = 14
         Me.tbl136.Text = "136"
-        Me.tbl136.UseVisualStyleBackColor = True
+        Me.tbl136.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl136.ForeColor = System.Drawing.Color.White
+        Me.tbl136.UseVisualStyleBackColor = False
         'tbl106
         Me.tbl106.Location = New System.Drawing.Point(598, 410)
         Me.tbl106.Name = "tbl106"
         Me.tbl106.Size = New System.Drawing.Size(60, 42)
         Me.tbl106.TabIndex = 15
         Me.tbl106.Text = "106"
-        Me.tbl106.UseVisualStyleBackColor = True
+        Me.tbl106.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl106.ForeColor = System.Drawing.Color.White
+        Me.tbl106.UseVisualStyleBackColor = False
         'tbl110
         Me.tbl110.Location = New System.Drawing.Point(862, 410)
         Me.tbl110.Name = "tbl110"
         Me.tbl110.Size = New System.Drawing.Size(60, 42)
         Me.tbl110.TabIndex = 16
         Me.tbl110.Text = "110"
-        Me.tbl110.UseVisualStyleBackColor = True
+        Me.tbl110.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl110.ForeColor = System.Drawing.Color.White
+        Me.tbl110.UseVisualStyleBackColor = False
         'tbl132
         Me.tbl132.Location = New System.Drawing.Point(202, 506)
         Me.tbl132.Name = "tbl132"
         Me.tbl132.Size = New System.Drawing.Size(60, 42)
         Me.tbl132.TabIndex = 17
         Me.tbl132.Text = "132"
-        Me.tbl132.UseVisualStyleBackColor = True
+        Me.tbl132.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl132.ForeColor = System.Drawing.Color.White
+        Me.tbl132.UseVisualStyleBackColor = False
         'tbl118
         Me.tbl118.Location = New System.Drawing.Point(334, 458)
         Me.tbl118.Name = "tbl118"
         Me.tbl118.Size = New System.Drawing.Size(60, 42)
         Me.tbl118.TabIndex = 18
         Me.tbl118.Text = "118"
-        Me.tbl118.UseVisualStyleBackColor = True
+        Me.tbl118.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl118.ForeColor = System.Drawing.Color.White
+        Me.tbl118.UseVisualStyleBackColor = False
         'tbl147
         Me.tbl147.Location = New System.Drawing.Point(136, 554)
         Me.tbl147.Name = "tbl147"
         Me.tbl147.Size = New System.Drawing.Size(60, 42)
         Me.tbl147.TabIndex = 19
         Me.tbl147.Text = "147"
-        Me.tbl147.UseVisualStyleBackColor = True
+        Me.tbl147.BackColor = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.tbl147.ForeColor = System.Drawing.Color.White
+        Me.tbl147.UseVisualStyleBackColor = False
         'tbl144
         Me.tbl144.Location = New System.Drawing.Point(994, 506)
         Me.tbl144.Name = "tbl144"
         Me.tbl144.Size = New System.Drawing.Size(60, 42)
         Me.tbl144.TabIndex = 20
         Me.tbl144.Text = "144"
-        Me.tbl144.UseVisualStyleBackColor = True
+        Me.tbl144.BackColor = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.tbl144.ForeColor = System.Drawing.Color.White
+        Me.tbl144.UseVisualStyleBackColor = False
         'tbl121
         Me.tbl121.Location = New System.Drawing.Point(532, 458)
         Me.tbl121.Name = "tbl121"
         Me.tbl121.Size = New System.Drawing.Size(60, 42)
         Me.tbl121.TabIndex = 21
         Me.tbl121.Text = "121"
-        Me.tbl121.UseVisualStyleBackColor = True
+        Me.tbl121.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl121.ForeColor = System.Drawing.Color.White
+        Me.tbl121.UseVisualStyleBackColor = False
         'tbl135
         Me.tbl135.Location = New System.Drawing.Point(400, 506)
         Me.tbl135.Name = "tbl135"
         Me.tbl135.Size = New System.Drawing.Size(60, 42)
         Me.tbl135.TabIndex = 22
         Me.tbl135.Text = "135"
-        Me.tbl135.UseVisualStyleBackColor = True
+        Me.tbl135.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl135.ForeColor = System.Drawing.Color.White
+        Me.tbl135.UseVisualStyleBackColor = False
         'tbl107
         Me.tbl107.Location = New System.Drawing.Point(664, 410)
         Me.tbl107.Name = "tbl107"
         Me.tbl107.Size = New System.Drawing.Size(60, 42)
         Me.tbl107.TabIndex = 23
         Me.tbl107.Text = "107"
-        Me.tbl107.UseVisualStyleBackColor = True
+        Me.tbl107.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl107.ForeColor = System.Drawing.Color.White
+        Me.tbl107.UseVisualStyleBackColor = False
         'tbl109
         Me.tbl109.Location = New System.Drawing.Point(796, 410)
         Me.tbl109.Name = "tbl109"
         Me.tbl109.Size = New System.Drawing.Size(60, 42)
         Me.tbl109.TabIndex = 24
         Me.tbl109.Text = "109"
-        Me.tbl109.UseVisualStyleBackColor = True
+        Me.tbl109.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl109.ForeColor = System.Drawing.Color.White
+        Me.tbl109.UseVisualStyleBackColor = False
         'tbl133
         Me.tbl133.Location = New System.Drawing.Point(268, 506)
         Me.tbl133.Name = "tbl133"
         Me.tbl133.Size = New System.Drawing.Size(60, 42)
         Me.tbl133.TabIndex = 25
         Me.tbl133.Text = "133"
-        Me.tbl133.UseVisualStyleBackColor = True
+        Me.tbl133.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl133.ForeColor = System.Drawing.Color.White
+        Me.tbl133.UseVisualStyleBackColor = False
         'tbl119
         Me.tbl119.Location = New System.Drawing.Point(400, 458)
         Me.tbl119.Name = "tbl119"
         Me.tbl119.Size = New System.Drawing.Size(60, 42)
         Me.tbl119.TabIndex = 26
         Me.tbl119.Text = "119"
-        Me.tbl119.UseVisualStyleBackColor = True
+        Me.tbl119.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl119.ForeColor = System.Drawing.Color.White
+        Me.tbl119.UseVisualStyleBackColor = False
         'tbl146
         Me.tbl146.Location = New System.Drawing.Point(70, 554)
         Me.tbl146.Name = "tbl146"
         Me.tbl146.Size = New System.Drawing.Size(60, 42)
         Me.tbl146.TabIndex = 27
         Me.tbl146.Text = "146"
-        Me.tbl146.UseVisualStyleBackColor = True
+        Me.tbl146.BackColor = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.tbl146.ForeColor = System.Drawing.Color.White
+        Me.tbl146.UseVisualStyleBackColor = False
         'tbl145
         Me.tbl145.Location = New System.Drawing.Point(4, 554)
         Me.tbl145.Name = "tbl145"
         Me.tbl145.Size = New System.Drawing.Size(60, 42)
         Me.tbl145.TabIndex = 28
         Me.tbl145.Text = "145"
-        Me.tbl145.UseVisualStyleBackColor = True
+        Me.tbl145.BackColor = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.tbl145.ForeColor = System.Drawing.Color.White
+        Me.tbl145.UseVisualStyleBackColor = False
         'tbl120
         Me.tbl120.Location = New System.Drawing.Point(466, 458)
         Me.tbl120.Name = "tbl120"
         Me.tbl120.Size = New System.Drawing.Size(60, 42)
         Me.tbl120.TabIndex = 29
         Me.tbl120.Text = "120"
-        Me.tbl120.UseVisualStyleBackColor = True
+        Me.tbl120.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl120.ForeColor = System.Drawing.Color.White
+        Me.tbl120.UseVisualStyleBackColor = False
         'tbl134
         Me.tbl134.Location = New System.Drawing.Point(334, 506)
         Me.tbl134.Name = "tbl134"
         Me.tbl134.Size = New System.Drawing.Size(60, 42)
         Me.tbl134.TabIndex = 30
         Me.tbl134.Text = "134"
-        Me.tbl134.UseVisualStyleBackColor = True
+        Me.tbl134.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl134.ForeColor = System.Drawing.Color.White
+        Me.tbl134.UseVisualStyleBackColor = False
         'tbl108
         Me.tbl108.Location = New System.Drawing.Point(730, 410)
         Me.tbl108.Name = "tbl108"
         Me.tbl108.Size = New System.Drawing.Size(60, 42)
         Me.tbl108.TabIndex = 31
         Me.tbl108.Text = "108"
-        Me.tbl108.UseVisualStyleBackColor = True
+        Me.tbl108.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl108.ForeColor = System.Drawing.Color.White
+        Me.tbl108.UseVisualStyleBackColor = False
         'btn5
         Me.btn5.Location = New System.Drawing.Point(640, 57)
         Me.btn5.Name = "btn5"
@@ -10525,6 +10675,7 @@ Partial Class frmMain
         Me.tbl151.TabIndex = 44
         Me.tbl151.Text = "151"
         Me.tbl151.UseVisualStyleBackColor = True
+        Me.tbl151.Visible = False
         'btn6
         Me.btn6.Location = New System.Drawing.Point(404, 57)
         Me.btn6.Name = "btn6"
@@ -10539,6 +10690,7 @@ Partial Class frmMain
         Me.tbl152.TabIndex = 46
         Me.tbl152.Text = "152"
         Me.tbl152.UseVisualStyleBackColor = True
+        Me.tbl152.Visible = False
         'tbl160
         Me.tbl160.Location = New System.Drawing.Point(730, 266)
         Me.tbl160.Name = "tbl160"
@@ -10546,6 +10698,7 @@ Partial Class frmMain
         Me.tbl160.TabIndex = 47
         Me.tbl160.Text = "160"
         Me.tbl160.UseVisualStyleBackColor = True
+        Me.tbl160.Visible = False
         'tbl159
         Me.tbl159.Location = New System.Drawing.Point(664, 266)
         Me.tbl159.Name = "tbl159"
@@ -10553,6 +10706,7 @@ Partial Class frmMain
         Me.tbl159.TabIndex = 48
         Me.tbl159.Text = "159"
         Me.tbl159.UseVisualStyleBackColor = True
+        Me.tbl159.Visible = False
         'tbl158
         Me.tbl158.Location = New System.Drawing.Point(598, 266)
         Me.tbl158.Name = "tbl158"
@@ -10560,6 +10714,7 @@ Partial Class frmMain
         Me.tbl158.TabIndex = 49
         Me.tbl158.Text = "158"
         Me.tbl158.UseVisualStyleBackColor = True
+        Me.tbl158.Visible = False
         'tbl157
         Me.tbl157.Location = New System.Drawing.Point(532, 266)
         Me.tbl157.Name = "tbl157"
@@ -10567,6 +10722,7 @@ Partial Class frmMain
         Me.tbl157.TabIndex = 50
         Me.tbl157.Text = "157"
         Me.tbl157.UseVisualStyleBackColor = True
+        Me.tbl157.Visible = False
         'tbl156
         Me.tbl156.Location = New System.Drawing.Point(466, 266)
         Me.tbl156.Name = "tbl156"
@@ -10574,6 +10730,7 @@ Partial Class frmMain
         Me.tbl156.TabIndex = 51
         Me.tbl156.Text = "156"
         Me.tbl156.UseVisualStyleBackColor = True
+        Me.tbl156.Visible = False
         'tbl155
         Me.tbl155.Location = New System.Drawing.Point(400, 266)
         Me.tbl155.Name = "tbl155"
@@ -10581,6 +10738,7 @@ Partial Class frmMain
         Me.tbl155.TabIndex = 52
         Me.tbl155.Text = "155"
         Me.tbl155.UseVisualStyleBackColor = True
+        Me.tbl155.Visible = False
         'tbl154
         Me.tbl154.Location = New System.Drawing.Point(334, 266)
         Me.tbl154.Name = "tbl154"
@@ -10588,6 +10746,7 @@ Partial Class frmMain
         Me.tbl154.TabIndex = 53
         Me.tbl154.Text = "154"
         Me.tbl154.UseVisualStyleBackColor = True
+        Me.tbl154.Visible = False
         'tbl153
         Me.tbl153.Location = New System.Drawing.Point(268, 266)
         Me.tbl153.Name = "tbl153"
@@ -10595,6 +10754,7 @@ Partial Class frmMain
         Me.tbl153.TabIndex = 54
         Me.tbl153.Text = "153"
         Me.tbl153.UseVisualStyleBackColor = True
+        Me.tbl153.Visible = False
         'tbl170
         Me.tbl170.Location = New System.Drawing.Point(334, 314)
         Me.tbl170.Name = "tbl170"
@@ -10602,6 +10762,7 @@ Partial Class frmMain
         Me.tbl170.TabIndex = 55
         Me.tbl170.Text = "170"
         Me.tbl170.UseVisualStyleBackColor = True
+        Me.tbl170.Visible = False
         'tbl169
         Me.tbl169.Location = New System.Drawing.Point(268, 314)
         Me.tbl169.Name = "tbl169"
@@ -10609,6 +10770,7 @@ Partial Class frmMain
         Me.tbl169.TabIndex = 56
         Me.tbl169.Text = "169"
         Me.tbl169.UseVisualStyleBackColor = True
+        Me.tbl169.Visible = False
         'tbl168
         Me.tbl168.Location = New System.Drawing.Point(202, 314)
         Me.tbl168.Name = "tbl168"
@@ -10616,6 +10778,7 @@ Partial Class frmMain
         Me.tbl168.TabIndex = 57
         Me.tbl168.Text = "168"
         Me.tbl168.UseVisualStyleBackColor = True
+        Me.tbl168.Visible = False
         'tbl167
         Me.tbl167.Location = New System.Drawing.Point(136, 314)
         Me.tbl167.Name = "tbl167"
@@ -10623,6 +10786,7 @@ Partial Class frmMain
         Me.tbl167.TabIndex = 58
         Me.tbl167.Text = "167"
         Me.tbl167.UseVisualStyleBackColor = True
+        Me.tbl167.Visible = False
         'tbl166
         Me.tbl166.Location = New System.Drawing.Point(70, 314)
         Me.tbl166.Name = "tbl166"
@@ -10630,6 +10794,7 @@ Partial Class frmMain
         Me.tbl166.TabIndex = 59
         Me.tbl166.Text = "166"
         Me.tbl166.UseVisualStyleBackColor = True
+        Me.tbl166.Visible = False
         'tbl165
         Me.tbl165.Location = New System.Drawing.Point(4, 314)
         Me.tbl165.Name = "tbl165"
@@ -10637,6 +10802,7 @@ Partial Class frmMain
         Me.tbl165.TabIndex = 60
         Me.tbl165.Text = "165"
         Me.tbl165.UseVisualStyleBackColor = True
+        Me.tbl165.Visible = False
         'tbl164
         Me.tbl164.Location = New System.Drawing.Point(994, 266)
         Me.tbl164.Name = "tbl164"
@@ -10644,6 +10810,7 @@ Partial Class frmMain
         Me.tbl164.TabIndex = 61
         Me.tbl164.Text = "164"
         Me.tbl164.UseVisualStyleBackColor = True
+        Me.tbl164.Visible = False
         'tbl163
         Me.tbl163.Location = New System.Drawing.Point(928, 266)
         Me.tbl163.Name = "tbl163"
@@ -10651,6 +10818,7 @@ Partial Class frmMain
         Me.tbl163.TabIndex = 62
         Me.tbl163.Text = "163"
         Me.tbl163.UseVisualStyleBackColor = True
+        Me.tbl163.Visible = False
         'tbl162
         Me.tbl162.Location = New System.Drawing.Point(862, 266)
         Me.tbl162.Name = "tbl162"
@@ -10658,6 +10826,7 @@ Partial Class frmMain
         Me.tbl162.TabIndex = 63
         Me.tbl162.Text = "162"
         Me.tbl162.UseVisualStyleBackColor = True
+        Me.tbl162.Visible = False
         'tbl161
         Me.tbl161.Location = New System.Drawing.Point(796, 266)
         Me.tbl161.Name = "tbl161"
@@ -10665,6 +10834,7 @@ Partial Class frmMain
         Me.tbl161.TabIndex = 64
         Me.tbl161.Text = "161"
         Me.tbl161.UseVisualStyleBackColor = True
+        Me.tbl161.Visible = False
         'tbl180
         Me.tbl180.Location = New System.Drawing.Point(994, 314)
         Me.tbl180.Name = "tbl180"
@@ -10672,6 +10842,7 @@ Partial Class frmMain
         Me.tbl180.TabIndex = 65
         Me.tbl180.Text = "180"
         Me.tbl180.UseVisualStyleBackColor = True
+        Me.tbl180.Visible = False
         'tbl179
         Me.tbl179.Location = New System.Drawing.Point(928, 314)
         Me.tbl179.Name = "tbl179"
@@ -10679,6 +10850,7 @@ Partial Class frmMain
         Me.tbl179.TabIndex = 66
         Me.tbl179.Text = "179"
         Me.tbl179.UseVisualStyleBackColor = True
+        Me.tbl179.Visible = False
         'tbl178
         Me.tbl178.Location = New System.Drawing.Point(862, 314)
         Me.tbl178.Name = "tbl178"
@@ -10686,6 +10858,7 @@ Partial Class frmMain
         Me.tbl178.TabIndex = 67
         Me.tbl178.Text = "178"
         Me.tbl178.UseVisualStyleBackColor = True
+        Me.tbl178.Visible = False
         'tbl177
         Me.tbl177.Location = New System.Drawing.Point(796, 314)
         Me.tbl177.Name = "tbl177"
@@ -10693,6 +10866,7 @@ Partial Class frmMain
         Me.tbl177.TabIndex = 68
         Me.tbl177.Text = "177"
         Me.tbl177.UseVisualStyleBackColor = True
+        Me.tbl177.Visible = False
         'tbl176
         Me.tbl176.Location = New System.Drawing.Point(730, 314)
         Me.tbl176.Name = "tbl176"
@@ -10700,6 +10874,7 @@ Partial Class frmMain
         Me.tbl176.TabIndex = 69
         Me.tbl176.Text = "176"
         Me.tbl176.UseVisualStyleBackColor = True
+        Me.tbl176.Visible = False
         'tbl175
         Me.tbl175.Location = New System.Drawing.Point(664, 314)
         Me.tbl175.Name = "tbl175"
@@ -10707,6 +10882,7 @@ Partial Class frmMain
         Me.tbl175.TabIndex = 70
         Me.tbl175.Text = "175"
         Me.tbl175.UseVisualStyleBackColor = True
+        Me.tbl175.Visible = False
         'tbl174
         Me.tbl174.Location = New System.Drawing.Point(598, 314)
         Me.tbl174.Name = "tbl174"
@@ -10714,6 +10890,7 @@ Partial Class frmMain
         Me.tbl174.TabIndex = 71
         Me.tbl174.Text = "174"
         Me.tbl174.UseVisualStyleBackColor = True
+        Me.tbl174.Visible = False
         'tbl173
         Me.tbl173.Location = New System.Drawing.Point(532, 314)
         Me.tbl173.Name = "tbl173"
@@ -10721,6 +10898,7 @@ Partial Class frmMain
         Me.tbl173.TabIndex = 72
         Me.tbl173.Text = "173"
         Me.tbl173.UseVisualStyleBackColor = True
+        Me.tbl173.Visible = False
         'tbl172
         Me.tbl172.Location = New System.Drawing.Point(466, 314)
         Me.tbl172.Name = "tbl172"
@@ -10728,6 +10906,7 @@ Partial Class frmMain
         Me.tbl172.TabIndex = 73
         Me.tbl172.Text = "172"
         Me.tbl172.UseVisualStyleBackColor = True
+        Me.tbl172.Visible = False
         'tbl171
         Me.tbl171.Location = New System.Drawing.Point(400, 314)
         Me.tbl171.Name = "tbl171"
@@ -10735,6 +10914,7 @@ Partial Class frmMain
         Me.tbl171.TabIndex = 74
         Me.tbl171.Text = "171"
         Me.tbl171.UseVisualStyleBackColor = True
+        Me.tbl171.Visible = False
         'tbl190
         Me.tbl190.Location = New System.Drawing.Point(598, 362)
         Me.tbl190.Name = "tbl190"
@@ -10742,6 +10922,7 @@ Partial Class frmMain
         Me.tbl190.TabIndex = 75
         Me.tbl190.Text = "190"
         Me.tbl190.UseVisualStyleBackColor = True
+        Me.tbl190.Visible = False
         'tbl189
         Me.tbl189.Location = New System.Drawing.Point(532, 362)
         Me.tbl189.Name = "tbl189"
@@ -10749,6 +10930,7 @@ Partial Class frmMain
         Me.tbl189.TabIndex = 76
         Me.tbl189.Text = "189"
         Me.tbl189.UseVisualStyleBackColor = True
+        Me.tbl189.Visible = False
         'tbl188
         Me.tbl188.Location = New System.Drawing.Point(466, 362)
         Me.tbl188.Name = "tbl188"
@@ -10756,6 +10938,7 @@ Partial Class frmMain
         Me.tbl188.TabIndex = 77
         Me.tbl188.Text = "188"
         Me.tbl188.UseVisualStyleBackColor = True
+        Me.tbl188.Visible = False
         'tbl187
         Me.tbl187.Location = New System.Drawing.Point(400, 362)
         Me.tbl187.Name = "tbl187"
@@ -10763,6 +10946,7 @@ Partial Class frmMain
         Me.tbl187.TabIndex = 78
         Me.tbl187.Text = "187"
         Me.tbl187.UseVisualStyleBackColor = True
+        Me.tbl187.Visible = False
         'tbl186
         Me.tbl186.Location = New System.Drawing.Point(334, 362)
         Me.tbl186.Name = "tbl186"
@@ -10770,6 +10954,7 @@ Partial Class frmMain
         Me.tbl186.TabIndex = 79
         Me.tbl186.Text = "186"
         Me.tbl186.UseVisualStyleBackColor = True
+        Me.tbl186.Visible = False
         'tbl185
         Me.tbl185.Location = New System.Drawing.Point(268, 362)
         Me.tbl185.Name = "tbl185"
@@ -10777,6 +10962,7 @@ Partial Class frmMain
         Me.tbl185.TabIndex = 80
         Me.tbl185.Text = "185"
         Me.tbl185.UseVisualStyleBackColor = True
+        Me.tbl185.Visible = False
         'tbl184
         Me.tbl184.Location = New System.Drawing.Point(202, 362)
         Me.tbl184.Name = "tbl184"
@@ -10784,6 +10970,7 @@ Partial Class frmMain
         Me.tbl184.TabIndex = 81
         Me.tbl184.Text = "184"
         Me.tbl184.UseVisualStyleBackColor = True
+        Me.tbl184.Visible = False
         'tbl183
         Me.tbl183.Location = New System.Drawing.Point(136, 362)
         Me.tbl183.Name = "tbl183"
@@ -10791,6 +10978,7 @@ Partial Class frmMain
         Me.tbl183.TabIndex = 82
         Me.tbl183.Text = "183"
         Me.tbl183.UseVisualStyleBackColor = True
+        Me.tbl183.Visible = False
         'tbl182
         Me.tbl182.Location = New System.Drawing.Point(70, 362)
         Me.tbl182.Name = "tbl182"
@@ -10798,6 +10986,7 @@ Partial Class frmMain
         Me.tbl182.TabIndex = 83
         Me.tbl182.Text = "182"
         Me.tbl182.UseVisualStyleBackColor = True
+        Me.tbl182.Visible = False
         'tbl181
         Me.tbl181.Location = New System.Drawing.Point(4, 362)
         Me.tbl181.Name = "tbl181"
@@ -10805,6 +10994,7 @@ Partial Class frmMain
         Me.tbl181.TabIndex = 84
         Me.tbl181.Text = "181"
         Me.tbl181.UseVisualStyleBackColor = True
+        Me.tbl181.Visible = False
         'tbl200
         Me.tbl200.Location = New System.Drawing.Point(202, 410)
         Me.tbl200.Name = "tbl200"
@@ -10812,6 +11002,7 @@ Partial Class frmMain
         Me.tbl200.TabIndex = 85
         Me.tbl200.Text = "200"
         Me.tbl200.UseVisualStyleBackColor = True
+        Me.tbl200.Visible = False
         'tbl199
         Me.tbl199.Location = New System.Drawing.Point(136, 410)
         Me.tbl199.Name = "tbl199"
@@ -10819,6 +11010,7 @@ Partial Class frmMain
         Me.tbl199.TabIndex = 86
         Me.tbl199.Text = "199"
         Me.tbl199.UseVisualStyleBackColor = True
+        Me.tbl199.Visible = False
         'tbl198
         Me.tbl198.Location = New System.Drawing.Point(70, 410)
         Me.tbl198.Name = "tbl198"
@@ -10826,6 +11018,7 @@ Partial Class frmMain
         Me.tbl198.TabIndex = 87
         Me.tbl198.Text = "198"
         Me.tbl198.UseVisualStyleBackColor = True
+        Me.tbl198.Visible = False
         'tbl197
         Me.tbl197.Location = New System.Drawing.Point(4, 410)
         Me.tbl197.Name = "tbl197"
@@ -10833,6 +11026,7 @@ Partial Class frmMain
         Me.tbl197.TabIndex = 88
         Me.tbl197.Text = "197"
         Me.tbl197.UseVisualStyleBackColor = True
+        Me.tbl197.Visible = False
         'tbl196
         Me.tbl196.Location = New System.Drawing.Point(994, 362)
         Me.tbl196.Name = "tbl196"
@@ -10840,6 +11034,7 @@ Partial Class frmMain
         Me.tbl196.TabIndex = 89
         Me.tbl196.Text = "196"
         Me.tbl196.UseVisualStyleBackColor = True
+        Me.tbl196.Visible = False
         'tbl195
         Me.tbl195.Location = New System.Drawing.Point(928, 362)
         Me.tbl195.Name = "tbl195"
@@ -10847,6 +11042,7 @@ Partial Class frmMain
         Me.tbl195.TabIndex = 90
         Me.tbl195.Text = "195"
         Me.tbl195.UseVisualStyleBackColor = True
+        Me.tbl195.Visible = False
         'tbl194
         Me.tbl194.Location = New System.Drawing.Point(862, 362)
         Me.tbl194.Name = "tbl194"
@@ -10854,6 +11050,7 @@ Partial Class frmMain
         Me.tbl194.TabIndex = 91
         Me.tbl194.Text = "194"
         Me.tbl194.UseVisualStyleBackColor = True
+        Me.tbl194.Visible = False
         'tbl193
         Me.tbl193.Location = New System.Drawing.Point(796, 362)
         Me.tbl193.Name = "tbl193"
@@ -10861,6 +11058,7 @@ Partial Class frmMain
         Me.tbl193.TabIndex = 92
         Me.tbl193.Text = "193"
         Me.tbl193.UseVisualStyleBackColor = True
+        Me.tbl193.Visible = False
         'tbl192
         Me.tbl192.Location = New System.Drawing.Point(730, 362)
         Me.tbl192.Name = "tbl192"
@@ -10868,6 +11066,7 @@ Partial Class frmMain
         Me.tbl192.TabIndex = 93
         Me.tbl192.Text = "192"
         Me.tbl192.UseVisualStyleBackColor = True
+        Me.tbl192.Visible = False
         'tbl191
         Me.tbl191.Location = New System.Drawing.Point(664, 362)
         Me.tbl191.Name = "tbl191"
@@ -10875,6 +11074,7 @@ Partial Class frmMain
         Me.tbl191.TabIndex = 94
         Me.tbl191.Text = "191"
         Me.tbl191.UseVisualStyleBackColor = True
+        Me.tbl191.Visible = False
         'btnGetTakeaway
         Me.btnGetTakeaway.Location = New System.Drawing.Point(506, 57)
         Me.btnGetTakeaway.Name = "btnGetTakeaway"
@@ -11102,6 +11302,7 @@ Partial Class frmMain
         Me.tbl1.TabIndex = 103
         Me.tbl1.Text = "1"
         Me.tbl1.UseVisualStyleBackColor = True
+        Me.tbl1.Visible = False
         'tbl2
         Me.tbl2.Location = New System.Drawing.Point(70, 122)
         Me.tbl2.Name = "tbl2"
@@ -11109,6 +11310,7 @@ Partial Class frmMain
         Me.tbl2.TabIndex = 104
         Me.tbl2.Text = "2"
         Me.tbl2.UseVisualStyleBackColor = True
+        Me.tbl2.Visible = False
         'tbl3
         Me.tbl3.Location = New System.Drawing.Point(136, 122)
         Me.tbl3.Name = "tbl3"
@@ -11116,6 +11318,7 @@ Partial Class frmMain
         Me.tbl3.TabIndex = 105
         Me.tbl3.Text = "3"
         Me.tbl3.UseVisualStyleBackColor = True
+        Me.tbl3.Visible = False
         'tbl4
         Me.tbl4.Location = New System.Drawing.Point(202, 122)
         Me.tbl4.Name = "tbl4"
@@ -11123,6 +11326,7 @@ Partial Class frmMain
         Me.tbl4.TabIndex = 106
         Me.tbl4.Text = "4"
         Me.tbl4.UseVisualStyleBackColor = True
+        Me.tbl4.Visible = False
         'tbl5
         Me.tbl5.Location = New System.Drawing.Point(268, 122)
         Me.tbl5.Name = "tbl5"
@@ -11130,6 +11334,7 @@ Partial Class frmMain
         Me.tbl5.TabIndex = 107
         Me.tbl5.Text = "5"
         Me.tbl5.UseVisualStyleBackColor = True
+        Me.tbl5.Visible = False
         'tbl6
         Me.tbl6.Location = New System.Drawing.Point(334, 122)
         Me.tbl6.Name = "tbl6"
@@ -11137,6 +11342,7 @@ Partial Class frmMain
         Me.tbl6.TabIndex = 108
         Me.tbl6.Text = "6"
         Me.tbl6.UseVisualStyleBackColor = True
+        Me.tbl6.Visible = False
         'tbl7
         Me.tbl7.Location = New System.Drawing.Point(400, 122)
         Me.tbl7.Name = "tbl7"
@@ -11144,6 +11350,7 @@ Partial Class frmMain
         Me.tbl7.TabIndex = 109
         Me.tbl7.Text = "7"
         Me.tbl7.UseVisualStyleBackColor = True
+        Me.tbl7.Visible = False
         'tbl8
         Me.tbl8.Location = New System.Drawing.Point(466, 122)
         Me.tbl8.Name = "tbl8"
@@ -11151,6 +11358,7 @@ Partial Class frmMain
         Me.tbl8.TabIndex = 110
         Me.tbl8.Text = "8"
         Me.tbl8.UseVisualStyleBackColor = True
+        Me.tbl8.Visible = False
         'tbl9
         Me.tbl9.Location = New System.Drawing.Point(532, 122)
         Me.tbl9.Name = "tbl9"
@@ -11158,6 +11366,7 @@ Partial Class frmMain
         Me.tbl9.TabIndex = 111
         Me.tbl9.Text = "9"
         Me.tbl9.UseVisualStyleBackColor = True
+        Me.tbl9.Visible = False
         'tbl10
         Me.tbl10.Location = New System.Drawing.Point(598, 122)
         Me.tbl10.Name = "tbl10"
@@ -11165,6 +11374,7 @@ Partial Class frmMain
         Me.tbl10.TabIndex = 112
         Me.tbl10.Text = "10"
         Me.tbl10.UseVisualStyleBackColor = True
+        Me.tbl10.Visible = False
         'tbl11
         Me.tbl11.Location = New System.Drawing.Point(664, 122)
         Me.tbl11.Name = "tbl11"
@@ -11172,6 +11382,7 @@ Partial Class frmMain
         Me.tbl11.TabIndex = 113
         Me.tbl11.Text = "11"
         Me.tbl11.UseVisualStyleBackColor = True
+        Me.tbl11.Visible = False
         'tbl12
         Me.tbl12.Location = New System.Drawing.Point(730, 122)
         Me.tbl12.Name = "tbl12"
@@ -11179,6 +11390,7 @@ Partial Class frmMain
         Me.tbl12.TabIndex = 114
         Me.tbl12.Text = "12"
         Me.tbl12.UseVisualStyleBackColor = True
+        Me.tbl12.Visible = False
         'tbl13
         Me.tbl13.Location = New System.Drawing.Point(796, 122)
         Me.tbl13.Name = "tbl13"
@@ -11186,6 +11398,7 @@ Partial Class frmMain
         Me.tbl13.TabIndex = 115
         Me.tbl13.Text = "13"
         Me.tbl13.UseVisualStyleBackColor = True
+        Me.tbl13.Visible = False
         'tbl14
         Me.tbl14.Location = New System.Drawing.Point(862, 122)
         Me.tbl14.Name = "tbl14"
@@ -11193,6 +11406,7 @@ Partial Class frmMain
         Me.tbl14.TabIndex = 116
         Me.tbl14.Text = "14"
         Me.tbl14.UseVisualStyleBackColor = True
+        Me.tbl14.Visible = False
         'tbl15
         Me.tbl15.Location = New System.Drawing.Point(928, 122)
         Me.tbl15.Name = "tbl15"
@@ -11200,6 +11414,7 @@ Partial Class frmMain
         Me.tbl15.TabIndex = 117
         Me.tbl15.Text = "15"
         Me.tbl15.UseVisualStyleBackColor = True
+        Me.tbl15.Visible = False
         'tbl16
         Me.tbl16.Location = New System.Drawing.Point(994, 122)
         Me.tbl16.Name = "tbl16"
@@ -11207,6 +11422,7 @@ Partial Class frmMain
         Me.tbl16.TabIndex = 118
         Me.tbl16.Text = "16"
         Me.tbl16.UseVisualStyleBackColor = True
+        Me.tbl16.Visible = False
         'tbl17
         Me.tbl17.Location = New System.Drawing.Point(4, 170)
         Me.tbl17.Name = "tbl17"
@@ -11214,6 +11430,7 @@ Partial Class frmMain
         Me.tbl17.TabIndex = 119
         Me.tbl17.Text = "17"
         Me.tbl17.UseVisualStyleBackColor = True
+        Me.tbl17.Visible = False
         'tbl18
         Me.tbl18.Location = New System.Drawing.Point(70, 170)
         Me.tbl18.Name = "tbl18"
@@ -11221,6 +11438,7 @@ Partial Class frmMain
         Me.tbl18.TabIndex = 120
         Me.tbl18.Text = "18"
         Me.tbl18.UseVisualStyleBackColor = True
+        Me.tbl18.Visible = False
         'tbl19
         Me.tbl19.Location = New System.Drawing.Point(136, 170)
         Me.tbl19.Name = "tbl19"
@@ -11228,6 +11446,7 @@ Partial Class frmMain
         Me.tbl19.TabIndex = 121
         Me.tbl19.Text = "19"
         Me.tbl19.UseVisualStyleBackColor = True
+        Me.tbl19.Visible = False
         'tbl20
         Me.tbl20.Location = New System.Drawing.Point(202, 170)
         Me.tbl20.Name = "tbl20"
@@ -11235,6 +11454,7 @@ Partial Class frmMain
         Me.tbl20.TabIndex = 122
         Me.tbl20.Text = "20"
         Me.tbl20.UseVisualStyleBackColor = True
+        Me.tbl20.Visible = False
         'tbl21
         Me.tbl21.Location = New System.Drawing.Point(268, 170)
         Me.tbl21.Name = "tbl21"
@@ -11242,6 +11462,7 @@ Partial Class frmMain
         Me.tbl21.TabIndex = 123
         Me.tbl21.Text = "21"
         Me.tbl21.UseVisualStyleBackColor = True
+        Me.tbl21.Visible = False
         'tbl22
         Me.tbl22.Location = New System.Drawing.Point(334, 170)
         Me.tbl22.Name = "tbl22"
@@ -11249,6 +11470,7 @@ Partial Class frmMain
         Me.tbl22.TabIndex = 124
         Me.tbl22.Text = "22"
         Me.tbl22.UseVisualStyleBackColor = True
+        Me.tbl22.Visible = False
         'tbl23
         Me.tbl23.Location = New System.Drawing.Point(400, 170)
         Me.tbl23.Name = "tbl23"
@@ -11256,6 +11478,7 @@ Partial Class frmMain
         Me.tbl23.TabIndex = 125
         Me.tbl23.Text = "23"
         Me.tbl23.UseVisualStyleBackColor = True
+        Me.tbl23.Visible = False
         'tbl24
         Me.tbl24.Location = New System.Drawing.Point(466, 170)
         Me.tbl24.Name = "tbl24"
@@ -11263,6 +11486,7 @@ Partial Class frmMain
         Me.tbl24.TabIndex = 126
         Me.tbl24.Text = "24"
         Me.tbl24.UseVisualStyleBackColor = True
+        Me.tbl24.Visible = False
         'tbl25
         Me.tbl25.Location = New System.Drawing.Point(532, 170)
         Me.tbl25.Name = "tbl25"
@@ -11270,6 +11494,7 @@ Partial Class frmMain
         Me.tbl25.TabIndex = 127
         Me.tbl25.Text = "25"
         Me.tbl25.UseVisualStyleBackColor = True
+        Me.tbl25.Visible = False
         'tbl26
         Me.tbl26.Location = New System.Drawing.Point(598, 170)
         Me.tbl26.Name = "tbl26"
@@ -11277,6 +11502,7 @@ Partial Class frmMain
         Me.tbl26.TabIndex = 128
         Me.tbl26.Text = "26"
         Me.tbl26.UseVisualStyleBackColor = True
+        Me.tbl26.Visible = False
         'tbl27
         Me.tbl27.Location = New System.Drawing.Point(664, 170)
         Me.tbl27.Name = "tbl27"
@@ -11284,6 +11510,7 @@ Partial Class frmMain
         Me.tbl27.TabIndex = 129
         Me.tbl27.Text = "27"
         Me.tbl27.UseVisualStyleBackColor = True
+        Me.tbl27.Visible = False
         'tbl28
         Me.tbl28.Location = New System.Drawing.Point(730, 170)
         Me.tbl28.Name = "tbl28"
@@ -11291,6 +11518,7 @@ Partial Class frmMain
         Me.tbl28.TabIndex = 130
         Me.tbl28.Text = "28"
         Me.tbl28.UseVisualStyleBackColor = True
+        Me.tbl28.Visible = False
         'tbl29
         Me.tbl29.Location = New System.Drawing.Point(796, 170)
         Me.tbl29.Name = "tbl29"
@@ -11298,6 +11526,7 @@ Partial Class frmMain
         Me.tbl29.TabIndex = 131
         Me.tbl29.Text = "29"
         Me.tbl29.UseVisualStyleBackColor = True
+        Me.tbl29.Visible = False
         'tbl30
         Me.tbl30.Location = New System.Drawing.Point(862, 170)
         Me.tbl30.Name = "tbl30"
@@ -11305,6 +11534,7 @@ Partial Class frmMain
         Me.tbl30.TabIndex = 132
         Me.tbl30.Text = "30"
         Me.tbl30.UseVisualStyleBackColor = True
+        Me.tbl30.Visible = False
         'tbl31
         Me.tbl31.Location = New System.Drawing.Point(928, 170)
         Me.tbl31.Name = "tbl31"
@@ -11312,6 +11542,7 @@ Partial Class frmMain
         Me.tbl31.TabIndex = 133
         Me.tbl31.Text = "31"
         Me.tbl31.UseVisualStyleBackColor = True
+        Me.tbl31.Visible = False
         'tbl32
         Me.tbl32.Location = New System.Drawing.Point(994, 170)
         Me.tbl32.Name = "tbl32"
@@ -11319,6 +11550,7 @@ Partial Class frmMain
         Me.tbl32.TabIndex = 134
         Me.tbl32.Text = "32"
         Me.tbl32.UseVisualStyleBackColor = True
+        Me.tbl32.Visible = False
         'tbl33
         Me.tbl33.Location = New System.Drawing.Point(4, 218)
         Me.tbl33.Name = "tbl33"
@@ -11326,6 +11558,7 @@ Partial Class frmMain
         Me.tbl33.TabIndex = 135
         Me.tbl33.Text = "33"
         Me.tbl33.UseVisualStyleBackColor = True
+        Me.tbl33.Visible = False
         'tbl34
         Me.tbl34.Location = New System.Drawing.Point(70, 218)
         Me.tbl34.Name = "tbl34"
@@ -11333,6 +11566,7 @@ Partial Class frmMain
         Me.tbl34.TabIndex = 136
         Me.tbl34.Text = "34"
         Me.tbl34.UseVisualStyleBackColor = True
+        Me.tbl34.Visible = False
         'tbl35
         Me.tbl35.Location = New System.Drawing.Point(136, 218)
         Me.tbl35.Name = "tbl35"
@@ -11340,6 +11574,7 @@ Partial Class frmMain
         Me.tbl35.TabIndex = 137
         Me.tbl35.Text = "35"
         Me.tbl35.UseVisualStyleBackColor = True
+        Me.tbl35.Visible = False
         'tbl36
         Me.tbl36.Location = New System.Drawing.Point(202, 218)
         Me.tbl36.Name = "tbl36"
@@ -11347,6 +11582,7 @@ Partial Class frmMain
         Me.tbl36.TabIndex = 138
         Me.tbl36.Text = "36"
         Me.tbl36.UseVisualStyleBackColor = True
+        Me.tbl36.Visible = False
         'tbl37
         Me.tbl37.Location = New System.Drawing.Point(268, 218)
         Me.tbl37.Name = "tbl37"
@@ -11354,6 +11590,7 @@ Partial Class frmMain
         Me.tbl37.TabIndex = 139
         Me.tbl37.Text = "37"
         Me.tbl37.UseVisualStyleBackColor = True
+        Me.tbl37.Visible = False
         'tbl38
         Me.tbl38.Location = New System.Drawing.Point(334, 218)
         Me.tbl38.Name = "tbl38"
@@ -11361,6 +11598,7 @@ Partial Class frmMain
         Me.tbl38.TabIndex = 140
         Me.tbl38.Text = "38"
         Me.tbl38.UseVisualStyleBackColor = True
+        Me.tbl38.Visible = False
         'tbl39
         Me.tbl39.Location = New System.Drawing.Point(400, 218)
         Me.tbl39.Name = "tbl39"
@@ -11368,6 +11606,7 @@ Partial Class frmMain
         Me.tbl39.TabIndex = 141
         Me.tbl39.Text = "39"
         Me.tbl39.UseVisualStyleBackColor = True
+        Me.tbl39.Visible = False
         'tbl40
         Me.tbl40.Location = New System.Drawing.Point(466, 218)
         Me.tbl40.Name = "tbl40"
@@ -11375,6 +11614,7 @@ Partial Class frmMain
         Me.tbl40.TabIndex = 142
         Me.tbl40.Text = "40"
         Me.tbl40.UseVisualStyleBackColor = True
+        Me.tbl40.Visible = False
         'tbl41
         Me.tbl41.Location = New System.Drawing.Point(532, 218)
         Me.tbl41.Name = "tbl41"
@@ -11382,6 +11622,7 @@ Partial Class frmMain
         Me.tbl41.TabIndex = 143
         Me.tbl41.Text = "41"
         Me.tbl41.UseVisualStyleBackColor = True
+        Me.tbl41.Visible = False
         'tbl42
         Me.tbl42.Location = New System.Drawing.Point(598, 218)
         Me.tbl42.Name = "tbl42"
@@ -11389,6 +11630,7 @@ Partial Class frmMain
         Me.tbl42.TabIndex = 144
         Me.tbl42.Text = "42"
         Me.tbl42.UseVisualStyleBackColor = True
+        Me.tbl42.Visible = False
         'tbl43
         Me.tbl43.Location = New System.Drawing.Point(664, 218)
         Me.tbl43.Name = "tbl43"
@@ -11396,6 +11638,7 @@ Partial Class frmMain
         Me.tbl43.TabIndex = 145
         Me.tbl43.Text = "43"
         Me.tbl43.UseVisualStyleBackColor = True
+        Me.tbl43.Visible = False
         'tbl44
         Me.tbl44.Location = New System.Drawing.Point(730, 218)
         Me.tbl44.Name = "tbl44"
@@ -11403,6 +11646,7 @@ Partial Class frmMain
         Me.tbl44.TabIndex = 146
         Me.tbl44.Text = "44"
         Me.tbl44.UseVisualStyleBackColor = True
+        Me.tbl44.Visible = False
         'tbl45
         Me.tbl45.Location = New System.Drawing.Point(796, 218)
         Me.tbl45.Name = "tbl45"
@@ -11410,6 +11654,7 @@ Partial Class frmMain
         Me.tbl45.TabIndex = 147
         Me.tbl45.Text = "45"
         Me.tbl45.UseVisualStyleBackColor = True
+        Me.tbl45.Visible = False
         'tbl46
         Me.tbl46.Location = New System.Drawing.Point(862, 218)
         Me.tbl46.Name = "tbl46"
@@ -11417,6 +11662,7 @@ Partial Class frmMain
         Me.tbl46.TabIndex = 148
         Me.tbl46.Text = "46"
         Me.tbl46.UseVisualStyleBackColor = True
+        Me.tbl46.Visible = False
         'tbl47
         Me.tbl47.Location = New System.Drawing.Point(928, 218)
         Me.tbl47.Name = "tbl47"
@@ -11424,6 +11670,7 @@ Partial Class frmMain
         Me.tbl47.TabIndex = 149
         Me.tbl47.Text = "47"
         Me.tbl47.UseVisualStyleBackColor = True
+        Me.tbl47.Visible = False
         'tbl48
         Me.tbl48.Location = New System.Drawing.Point(994, 218)
         Me.tbl48.Name = "tbl48"
@@ -11431,6 +11678,7 @@ Partial Class frmMain
         Me.tbl48.TabIndex = 150
         Me.tbl48.Text = "48"
         Me.tbl48.UseVisualStyleBackColor = True
+        Me.tbl48.Visible = False
         'tbl49
         Me.tbl49.Location = New System.Drawing.Point(4, 266)
         Me.tbl49.Name = "tbl49"
@@ -11438,6 +11686,7 @@ Partial Class frmMain
         Me.tbl49.TabIndex = 151
         Me.tbl49.Text = "49"
         Me.tbl49.UseVisualStyleBackColor = True
+        Me.tbl49.Visible = False
         'tbl50
         Me.tbl50.Location = New System.Drawing.Point(70, 266)
         Me.tbl50.Name = "tbl50"
@@ -11445,146 +11694,187 @@ Partial Class frmMain
         Me.tbl50.TabIndex = 152
         Me.tbl50.Text = "50"
         Me.tbl50.UseVisualStyleBackColor = True
+        Me.tbl50.Visible = False
         'tbl101
         Me.tbl101.Location = New System.Drawing.Point(268, 410)
         Me.tbl101.Name = "tbl101"
         Me.tbl101.Size = New System.Drawing.Size(60, 42)
         Me.tbl101.TabIndex = 153
         Me.tbl101.Text = "101"
-        Me.tbl101.UseVisualStyleBackColor = True
+        Me.tbl101.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl101.ForeColor = System.Drawing.Color.White
+        Me.tbl101.UseVisualStyleBackColor = False
         'tbl102
         Me.tbl102.Location = New System.Drawing.Point(334, 410)
         Me.tbl102.Name = "tbl102"
         Me.tbl102.Size = New System.Drawing.Size(60, 42)
         Me.tbl102.TabIndex = 154
         Me.tbl102.Text = "102"
-        Me.tbl102.UseVisualStyleBackColor = True
+        Me.tbl102.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl102.ForeColor = System.Drawing.Color.White
+        Me.tbl102.UseVisualStyleBackColor = False
         'tbl103
         Me.tbl103.Location = New System.Drawing.Point(400, 410)
         Me.tbl103.Name = "tbl103"
         Me.tbl103.Size = New System.Drawing.Size(60, 42)
         Me.tbl103.TabIndex = 155
         Me.tbl103.Text = "103"
-        Me.tbl103.UseVisualStyleBackColor = True
+        Me.tbl103.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl103.ForeColor = System.Drawing.Color.White
+        Me.tbl103.UseVisualStyleBackColor = False
         'tbl104
         Me.tbl104.Location = New System.Drawing.Point(466, 410)
         Me.tbl104.Name = "tbl104"
         Me.tbl104.Size = New System.Drawing.Size(60, 42)
         Me.tbl104.TabIndex = 156
         Me.tbl104.Text = "104"
-        Me.tbl104.UseVisualStyleBackColor = True
+        Me.tbl104.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl104.ForeColor = System.Drawing.Color.White
+        Me.tbl104.UseVisualStyleBackColor = False
         'tbl112
         Me.tbl112.Location = New System.Drawing.Point(994, 410)
         Me.tbl112.Name = "tbl112"
         Me.tbl112.Size = New System.Drawing.Size(60, 42)
         Me.tbl112.TabIndex = 157
         Me.tbl112.Text = "112"
-        Me.tbl112.UseVisualStyleBackColor = True
+        Me.tbl112.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl112.ForeColor = System.Drawing.Color.White
+        Me.tbl112.UseVisualStyleBackColor = False
         'tbl113
         Me.tbl113.Location = New System.Drawing.Point(4, 458)
         Me.tbl113.Name = "tbl113"
         Me.tbl113.Size = New System.Drawing.Size(60, 42)
         Me.tbl113.TabIndex = 158
         Me.tbl113.Text = "113"
-        Me.tbl113.UseVisualStyleBackColor = True
+        Me.tbl113.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl113.ForeColor = System.Drawing.Color.White
+        Me.tbl113.UseVisualStyleBackColor = False
         'tbl114
         Me.tbl114.Location = New System.Drawing.Point(70, 458)
         Me.tbl114.Name = "tbl114"
         Me.tbl114.Size = New System.Drawing.Size(60, 42)
         Me.tbl114.TabIndex = 159
         Me.tbl114.Text = "114"
-        Me.tbl114.UseVisualStyleBackColor = True
+        Me.tbl114.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl114.ForeColor = System.Drawing.Color.White
+        Me.tbl114.UseVisualStyleBackColor = False
         'tbl115
         Me.tbl115.Location = New System.Drawing.Point(136, 458)
         Me.tbl115.Name = "tbl115"
         Me.tbl115.Size = New System.Drawing.Size(60, 42)
         Me.tbl115.TabIndex = 160
         Me.tbl115.Text = "115"
-        Me.tbl115.UseVisualStyleBackColor = True
+        Me.tbl115.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl115.ForeColor = System.Drawing.Color.White
+        Me.tbl115.UseVisualStyleBackColor = False
         'tbl124
         Me.tbl124.Location = New System.Drawing.Point(730, 458)
         Me.tbl124.Name = "tbl124"
         Me.tbl124.Size = New System.Drawing.Size(60, 42)
         Me.tbl124.TabIndex = 161
         Me.tbl124.Text = "124"
-        Me.tbl124.UseVisualStyleBackColor = True
+        Me.tbl124.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl124.ForeColor = System.Drawing.Color.White
+        Me.tbl124.UseVisualStyleBackColor = False
         'tbl125
         Me.tbl125.Location = New System.Drawing.Point(796, 458)
         Me.tbl125.Name = "tbl125"
         Me.tbl125.Size = New System.Drawing.Size(60, 42)
         Me.tbl125.TabIndex = 162
         Me.tbl125.Text = "125"
-        Me.tbl125.UseVisualStyleBackColor = True
+        Me.tbl125.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl125.ForeColor = System.Drawing.Color.White
+        Me.tbl125.UseVisualStyleBackColor = False
         'tbl126
         Me.tbl126.Location = New System.Drawing.Point(862, 458)
         Me.tbl126.Name = "tbl126"
         Me.tbl126.Size = New System.Drawing.Size(60, 42)
         Me.tbl126.TabIndex = 163
         Me.tbl126.Text = "126"
-        Me.tbl126.UseVisualStyleBackColor = True
+        Me.tbl126.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl126.ForeColor = System.Drawing.Color.White
+        Me.tbl126.UseVisualStyleBackColor = False
         'tbl127
         Me.tbl127.Location = New System.Drawing.Point(928, 458)
         Me.tbl127.Name = "tbl127"
         Me.tbl127.Size = New System.Drawing.Size(60, 42)
         Me.tbl127.TabIndex = 164
         Me.tbl127.Text = "127"
-        Me.tbl127.UseVisualStyleBackColor = True
+        Me.tbl127.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl127.ForeColor = System.Drawing.Color.White
+        Me.tbl127.UseVisualStyleBackColor = False
         'tbl128
         Me.tbl128.Location = New System.Drawing.Point(994, 458)
         Me.tbl128.Name = "tbl128"
         Me.tbl128.Size = New System.Drawing.Size(60, 42)
         Me.tbl128.TabIndex = 165
         Me.tbl128.Text = "128"
-        Me.tbl128.UseVisualStyleBackColor = True
+        Me.tbl128.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl128.ForeColor = System.Drawing.Color.White
+        Me.tbl128.UseVisualStyleBackColor = False
         'tbl129
         Me.tbl129.Location = New System.Drawing.Point(4, 506)
         Me.tbl129.Name = "tbl129"
         Me.tbl129.Size = New System.Drawing.Size(60, 42)
         Me.tbl129.TabIndex = 166
         Me.tbl129.Text = "129"
-        Me.tbl129.UseVisualStyleBackColor = True
+        Me.tbl129.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl129.ForeColor = System.Drawing.Color.White
+        Me.tbl129.UseVisualStyleBackColor = False
         'tbl130
         Me.tbl130.Location = New System.Drawing.Point(70, 506)
         Me.tbl130.Name = "tbl130"
         Me.tbl130.Size = New System.Drawing.Size(60, 42)
         Me.tbl130.TabIndex = 167
         Me.tbl130.Text = "130"
-        Me.tbl130.UseVisualStyleBackColor = True
+        Me.tbl130.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl130.ForeColor = System.Drawing.Color.White
+        Me.tbl130.UseVisualStyleBackColor = False
         'tbl138
         Me.tbl138.Location = New System.Drawing.Point(598, 506)
         Me.tbl138.Name = "tbl138"
         Me.tbl138.Size = New System.Drawing.Size(60, 42)
         Me.tbl138.TabIndex = 168
         Me.tbl138.Text = "138"
-        Me.tbl138.UseVisualStyleBackColor = True
+        Me.tbl138.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl138.ForeColor = System.Drawing.Color.White
+        Me.tbl138.UseVisualStyleBackColor = False
         'tbl139
         Me.tbl139.Location = New System.Drawing.Point(664, 506)
         Me.tbl139.Name = "tbl139"
         Me.tbl139.Size = New System.Drawing.Size(60, 42)
         Me.tbl139.TabIndex = 169
         Me.tbl139.Text = "139"
-        Me.tbl139.UseVisualStyleBackColor = True
+        Me.tbl139.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl139.ForeColor = System.Drawing.Color.White
+        Me.tbl139.UseVisualStyleBackColor = False
         'tbl140
         Me.tbl140.Location = New System.Drawing.Point(730, 506)
         Me.tbl140.Name = "tbl140"
         Me.tbl140.Size = New System.Drawing.Size(60, 42)
         Me.tbl140.TabIndex = 170
         Me.tbl140.Text = "140"
-        Me.tbl140.UseVisualStyleBackColor = True
+        Me.tbl140.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl140.ForeColor = System.Drawing.Color.White
+        Me.tbl140.UseVisualStyleBackColor = False
         'tbl141
         Me.tbl141.Location = New System.Drawing.Point(796, 506)
         Me.tbl141.Name = "tbl141"
         Me.tbl141.Size = New System.Drawing.Size(60, 42)
         Me.tbl141.TabIndex = 171
         Me.tbl141.Text = "141"
-        Me.tbl141.UseVisualStyleBackColor = True
+        Me.tbl141.BackColor = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.tbl141.ForeColor = System.Drawing.Color.White
+        Me.tbl141.UseVisualStyleBackColor = False
         'tbl150
         Me.tbl150.Location = New System.Drawing.Point(334, 554)
         Me.tbl150.Name = "tbl150"
         Me.tbl150.Size = New System.Drawing.Size(60, 42)
         Me.tbl150.TabIndex = 172
         Me.tbl150.Text = "150"
-        Me.tbl150.UseVisualStyleBackColor = True
+        Me.tbl150.BackColor = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.tbl150.ForeColor = System.Drawing.Color.White
+        Me.tbl150.UseVisualStyleBackColor = False
         'xPanel_Main
         Me.xPanel_Main.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.xPanel_Main.Controls.Add(Me.panelToHideMainForm)

@@ -1,0 +1,211 @@
+Imports System.Data.SqlClient
+Imports System.Drawing
+Imports System.Reflection
+Imports System.Windows.Forms
+
+''' <summary>
+''' The floor map, seating a table, bar tabs, the takeaway floor plan and table options, driven
+''' through frmMain. Tables 41-49 and tabs 141-149 are these tests' own; each test closes what an
+''' earlier run left open on them.
+''' </summary>
+Public Class FloorMapTests
+    Private Shared ReadOnly Grey As Color = Color.FromArgb(51, 51, 51)
+
+    Private Shared Function sql(ByVal text As String, ByVal ParamArray values As Object()) As Object
+        Using c As New SqlConnection(JALRATIX.Common.Constants.dbConnectionString)
+            c.Open()
+            Dim cmd As New SqlCommand(text, c)
+            For i As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>An open order of $20 on the table (one item, 18.18 + 10% tax), 12 minutes old.</summary>
+    Private Shared Function openOrder(ByVal table As String, ByVal people As Integer) As Integer
+        Dim id As Integer = CInt(sql("insert into orders (t_orderNotes, t_orderTotal, t_discount, t_gst, t_date, numberOfPeople, t_show, t_staff) values (@p0, 20, 0, 1.82, @p1, @p2, 1, 1); select scope_identity()", "TABLE: " & table, Now.AddMinutes(-12), people))
+        sql("insert into orderItems (t_orderID, t_productID, t_dsca, t_qana, t_amta, t_copr, t_tax) values (@p0, 1, N'Soup', 1, 18.18, 5, 10)", id)
+        Return id
+    End Function
+
+    Private Shared Sub closeTables(ByVal ParamArray tables As String())
+        For Each t As String In tables
+            sql("update orders set t_show = 0 where t_orderNotes = @p0", "TABLE: " & t)
+            sql("update reservations set t_show = 0 where tableID = @p0", CInt(t))
+        Next
+    End Sub
+
+    ''' <summary>The half-hour slot column of a time, as the program names it (t_14, t_14_half).</summary>
+    Private Shared Function slot(ByVal t As Date) As String
+        Return "t_" & t.Hour & If(t.Minute >= 30, "_half", "")
+    End Function
+
+    ''' <summary>Bookings are kept in half-hour slots from 07:00; the floor checks them until 23:29.</summary>
+    Private Shared Function bookingsChecked() As Boolean
+        Return Now.Hour >= 7 And (Now.Hour < 23 Or Now.Minute < 30)
+    End Function
+
+    Private Shared Sub reserve(ByVal table As Integer, ByVal at As Date, ByVal name As String, ByVal covers As Integer)
+        Dim id As Integer = CInt(sql("insert into reservations (t_staffID, tableID, t_year, t_month, t_day, t_duration, t_notes, t_date, isSeated, t_show) values (1, @p0, @p1, @p2, @p3, 1, N'', @p4, 0, 1); select scope_identity()", table, at.Year, at.Month, at.Day, at))
+        sql("insert into reservationContacts (reservationID, t_name, t_contact, t_covers) values (@p0, @p1, N'0400', @p2)", id, name, covers)
+        If at.Hour >= 7 Then sql("insert into reservationTimes (reservationID, tableID, t_year, t_month, t_day, " & slot(at) & ") values (@p0, @p1, @p2, @p3, @p4, 1)", id, table, at.Year, at.Month, at.Day)
+    End Sub
+
+    Private Shared Function field(ByVal main As Object, ByVal name As String) As Object
+        Return main.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(main)
+    End Function
+
+    ''' <summary>Lets the program run (its timers refresh the floor) until the condition holds.</summary>
+    Private Shared Sub waitFor(ByVal condition As Func(Of Boolean))
+        Dim until As Date = Now.AddSeconds(20)
+        While Not condition() And Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        End While
+        Assert.True(condition())
+    End Sub
+
+    ''' <summary>When a modal form of that name opens, runs the action on it (e.g. presses its button).</summary>
+    Private Shared Function onDialog(ByVal name As String, ByVal action As Action(Of Form)) As Timer
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If f.Name = name And f.Visible Then
+                                       t.Stop()
+                                       action(f)
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    Private Shared Function loggedIn() As JALRATIX.frmMain
+        Dim main = startProgram()
+        login(main, "1234")
+        Return main
+    End Function
+
+    <Fact>
+    Public Sub FloorMapShowsTablesAtTheirPlacesWithOpenOrdersAndBookings()
+        Dim main = loggedIn()
+        closeTables("43", "44", "45")
+        openOrder("43", 2)
+        openOrder("44", 5)
+        reserve(45, Now.AddMinutes(20), "Floortest", 6)
+
+        Dim tbl43 = control(main, "tbl43")
+        waitFor(Function() tbl43.BackColor = Color.FromArgb(0, 173, 238) And control(main, "tbl44").BackColor = Color.FromArgb(0, 173, 238))
+        Assert.Equal("43" & vbCrLf & "12Min.", tbl43.Text)
+        Assert.Equal(Grey, control(main, "tbl42").BackColor)
+        Assert.True(control(main, "tbl1").Visible)
+        Assert.Equal(New Point(20, 125), control(main, "tbl1").Location)
+        Assert.Equal(New Size(60, 49), control(main, "tbl1").Size)
+        Assert.False(control(main, "tbl151").Visible)
+        If bookingsChecked() Then
+            waitFor(Function() control(main, "tbl45").BackColor = Color.FromArgb(245, 152, 41))
+            Dim grid = CType(control(main, "dgReservations"), DataGridView)
+            waitFor(Function() grid.Rows.Cast(Of DataGridViewRow).Any(Function(r) r.Cells.Cast(Of DataGridViewCell).Any(Function(c) CStr(c.Value) = "Floortest")))
+        End If
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub SeatingAFreeTableAsksForCoversThenOpensTheOrderScreen()
+        Dim main = loggedIn()
+        closeTables("42")
+        Dim booked As String = ""
+        If bookingsChecked() Then reserve(42, Now, "Seattest", 2)
+        onDialog("frmTableBooked", Sub(f)
+                                       booked = f.Controls("lblInformation").Text
+                                       CType(f.Controls("btnContinue"), Button).PerformClick()
+                                   End Sub)
+        Dim tbl42 = control(main, "tbl42")
+        waitFor(Function() tbl42.BackColor = Grey Or tbl42.BackColor = Color.FromArgb(245, 152, 41))
+        click(main, "tbl42")
+        If bookingsChecked() Then Assert.Contains("Seattest", booked)
+        Assert.Equal(control(main, "Panel3").Location, control(main, "xPanel_covers").Location)
+        Assert.Equal("Table: 42", control(main, "lblTableForCovers").Text)
+
+        click(main, "btn_3_covers")
+        Assert.True(control(main, "xPanel_Main").Visible)
+        Assert.Equal("TABLE: 42", control(main, "btnSelectTable").Text)
+        Assert.Equal(3, JALRATIX.frmMain.numberOfPeople)
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub BarTabTakesNameNumberAndCoversThenOpensTheOrderScreen()
+        Dim main = loggedIn()
+        closeTables("107")
+        click(main, "tbl107")
+        Assert.Equal(New Point(CInt(Screen.PrimaryScreen.Bounds.Width / 2 - 408), 63), control(main, "xPanel_Tap").Location)
+        control(main, "t_name").Text = "ANNA"
+        control(main, "t_number").Focus()
+        click(main, "btnKey_A", "btnKey_B")
+        click(main, "btnCovers_2", "btnGo")
+        Assert.True(control(main, "xPanel_Main").Visible)
+        Assert.Equal("TABLE: 107", control(main, "btnSelectTable").Text)
+        Assert.Equal("ANNA", field(main, "tapName"))
+        Assert.Equal("AB", field(main, "tapNumber"))
+        Assert.Equal(2, JALRATIX.frmMain.numberOfPeople)
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub TakeawayFloorPlanListsOpenTakeaways()
+        Dim main = loggedIn()
+        sql("update orders set t_show = 0 where t_orderNotes = N'TAKEAWAY: 99'")
+        Dim id As Integer = CInt(sql("insert into orders (t_orderNotes, t_orderTotal, t_discount, t_gst, t_date, numberOfPeople, t_show, t_staff) values (N'TAKEAWAY: 99', 12, 0, 1.09, @p0, 0, 1, 1); select scope_identity()", Now))
+        sql("insert into orderItems (t_orderID, t_productID, t_dsca, t_qana, t_amta, t_copr, t_tax) values (@p0, 1, N'Chips', 1, 10.91, 3, 10)", id)
+        closeTables("41")
+        waitFor(Function() control(main, "tbl41").BackColor = Grey)
+        click(main, "tbl41", "btn_1_covers")
+        Dim listed As String = ""
+        onDialog("floorPlanTakeaway", Sub(f)
+                                          listed = String.Join("|", f.Controls.Find("Panel2", True)(0).Controls.Cast(Of Control).Select(Function(b) b.Text))
+                                          f.Close()
+                                      End Sub)
+        click(main, "btnPayTake")
+        Assert.Contains("TAKEAWAY: 99" & vbNewLine & "#" & If(id < 1000, CStr(id), Right(CStr(id), 3)), listed)
+        Assert.True(control(main, "xPanel_Main").Enabled)
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub TableOptionsShowTheBillTakeATipAndLeadToPaymentOrderAndFloor()
+        Dim main = loggedIn()
+        closeTables("46")
+        openOrder("46", 4)
+        openOrder("46", 4)
+        Dim tbl46 = control(main, "tbl46")
+        waitFor(Function() tbl46.BackColor = Color.FromArgb(0, 173, 238))
+        click(main, "tbl46")
+        Assert.Equal(New Point(15, 20), control(main, "xPanel_TableOptions").Location)
+        Assert.Equal("TABLE: 46", control(main, "lblTableNumber").Text)
+        Assert.Equal("Covers: 4", control(main, "btnCovers").Text)
+        Assert.Equal(40.0, Double.Parse(control(main, "lblTableTotal").Text, Globalization.NumberStyles.Currency))
+        click(main, "btnDisplayOrderItems")
+        Assert.Equal(2, CType(control(main, "dgTableCart"), DataGridView).Rows.Count)
+
+        onDialog("frmTips", Sub(f)
+                                f.Controls("txtAmount").Text = "5"
+                                CType(f.Controls("btnOk"), Button).PerformClick()
+                            End Sub)
+        click(main, "btnTableAddTips")
+        Assert.Equal(45.0, Double.Parse(control(main, "lblTableTotal").Text, Globalization.NumberStyles.Currency))
+        Assert.True(control(main, "lblTipsTotal").Visible)
+
+        click(main, "btnPayTableOrder")
+        Assert.Equal(New Point(15, 20), control(main, "xPanel_PayTable").Location)
+
+        click(main, "btnCancelTableOptions")
+        Assert.True(control(main, "xPanel_Floor").Visible)
+        click(main, "tbl46", "btnAddToTable")
+        Assert.True(control(main, "xPanel_Main").Visible)
+        Assert.Equal("TABLE: 46", control(main, "btnSelectTable").Text)
+        main.Dispose()
+    End Sub
+End Class
