@@ -285,7 +285,7 @@ Partial Public Class frmMain
 
         Else
             If theAmount_Discount <> 0 Then
-                theAmount_Discount = CLng(theAmount_Discount * 100) \ 5 / 20
+                theAmount_Discount = (CLng(theAmount_Discount * 100) \ 5) / 20
 
                 If theAmount_Discount >= orderTotal Then
                     lblInformation.Text = "Discount given is greater than the actual order total." & ControlChars.NewLine & _
@@ -372,7 +372,7 @@ Partial Public Class frmMain
         t_till_reason.BackColor = Color.FromArgb(135, 135, 135)
     End Sub
 
-    Private Sub btnNoSale_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnNoSale_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNoSale.Click
         If barcodeFlag = 1 Then
 
             If enterKeyPressed() = 1 Then

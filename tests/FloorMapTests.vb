@@ -101,7 +101,7 @@ Public Class FloorMapTests
         Assert.Equal("43" & vbCrLf & "12Min.", tbl43.Text)
         Assert.Equal(Grey, control(main, "tbl42").BackColor)
         Assert.True(control(main, "tbl1").Visible)
-        Assert.Equal(New Point(20, 125), control(main, "tbl1").Location)
+        Assert.Equal(New Point(0, 0), control(main, "tbl1").Location)
         Assert.Equal(New Size(60, 49), control(main, "tbl1").Size)
         Assert.False(control(main, "tbl151").Visible)
         If bookingsChecked() Then

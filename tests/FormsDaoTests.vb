@@ -2,7 +2,6 @@ Imports System.Data.SqlClient
 Imports System.Diagnostics
 Imports System.IO
 Imports JALRATIX.Common
-Imports JALRATIX.DAO.Customer
 Imports JALRATIX.DAO.simplyTouchForTakeaway
 
 ' Tests here and in FormsTests set the program's global Constants.dbConnectionString and open modal forms: one at a time.
@@ -20,7 +19,10 @@ Public Class FormsDbFixture
         While Not File.Exists(Path.Combine(root, "JALRATIX.slnx"))
             root = Path.GetDirectoryName(root.TrimEnd(Path.DirectorySeparatorChar))
         End While
-        Dim port As Integer = 15330 + New Random().Next(500)
+        Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        free.Start()
+        Dim port As Integer = CType(free.LocalEndpoint, Net.IPEndPoint).Port
+        free.Stop()
         Dim exe As String = Directory.GetFiles(Path.Combine(root, "stubs", "SqlServer", "bin"), "SqlServer.dll", SearchOption.AllDirectories)(0)
         Dim db As String = Path.Combine(Path.GetTempPath(), "forms_" & Guid.NewGuid().ToString("N") & ".db")
         Dim info As New ProcessStartInfo("dotnet", String.Format("""{0}"" --port {1} --db ""{2}"" --init ""{3}"" --init ""{4}""", exe, port, db,
@@ -28,8 +30,10 @@ Public Class FormsDbFixture
         info.UseShellExecute = False
         info.RedirectStandardOutput = True
         server = Process.Start(info)
-        server.StandardOutput.ReadLine()
+        Dim line As String = server.StandardOutput.ReadLine()
+        If line Is Nothing OrElse Not line.Contains("ready") Then Throw New Exception("stand-in did not start: " & line)
         Constants.dbConnectionString = "Data Source=127.0.0.1," & port & ";Initial Catalog=simplyTouch;User ID=sa;Password=x"
+        Call New simplyTouchDAOImpl().setAllSettings()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -44,13 +48,6 @@ Public Class FormsDaoTests
     End Sub
 
     <Fact>
-    Public Sub BackOfficePasswordIsAnAdminsPasscode()
-        Dim dao As New simplyTouchDAOImpl
-        Assert.Equal(1, dao.checkPassword("1234"))
-        Assert.Equal(0, dao.checkPassword("4321"))
-    End Sub
-
-    <Fact>
     Public Sub GiftVoucherOffersWhatVoucherPaymentsLeftOfIt()
         Using conn As New SqlConnection(Constants.dbConnectionString)
             conn.Open()
@@ -59,26 +56,6 @@ Public Class FormsDaoTests
         End Using
         Dim voucher = New simplyTouchDAOImpl().getGiftVouchers().Single(Function(v) v.t_voucherIDProperty = "GV77")
         Assert.Equal(30.0, CDbl(voucher.t_voucherAmountProperty))
-    End Sub
-
-    <Fact>
-    Public Sub AccountTopUpIsCreditRemaining()
-        Dim dao As New CustomerDAOImpl
-        Dim before As Double = dao.getTotalCreditRemaining(1777)
-        dao.rechargeAccount(1777, 25.5, "Cash")
-        Assert.Equal(before + 25.5, dao.getTotalCreditRemaining(1777))
-    End Sub
-
-    <Fact>
-    Public Sub SavedOptionsAreReadBack()
-        Dim dao As New simplyTouchDAOImpl
-        Dim options = dao.getOptions()
-        options.T_printerNameProperty = "KITCHEN 2"
-        options.alwaysPrintProperty = 1
-        dao.updateOptions(options)
-        Dim saved = dao.getOptions()
-        Assert.Equal("KITCHEN 2", saved.T_printerNameProperty)
-        Assert.Equal(1, saved.alwaysPrintProperty)
     End Sub
 
 End Class

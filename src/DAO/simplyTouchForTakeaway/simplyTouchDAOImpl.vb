@@ -247,6 +247,12 @@ Namespace DAO.simplyTouchForTakeaway
             Return runNonQuery(cmd, "S9")
         End Function
 
+        ' Closes the till session: the next till report starts after the last order and payment.
+        Function insertTill() As Integer
+            Dim cmd As New SqlCommand("insert into till (t_date, t_orderID, t_paymentID) values ({fn now()}, (select isnull(max(t_orderID),0) from orders), (select isnull(max(ID),0) from payments))")
+            Return runNonQuery(cmd, "S31")
+        End Function
+
         Function addTillHistory(ByVal theTill As tillHistoryDTO) As Integer
             Dim cmd As New SqlCommand("insert into tillHistory (t_staffID, t_staffName, t_reason, t_date) values (@staffID, @staffName, @reason, {fn now()})")
             cmd.Parameters.AddWithValue("@staffID", theTill.staffIDProperty)
@@ -343,7 +349,7 @@ Namespace DAO.simplyTouchForTakeaway
 
         Function getTillExpenses(ByVal startingDate As String, ByVal showWages As Integer) As List(Of printTillBalanceDTO)
             Dim sql As String = "select isnull(t_notes,'') as label, t_total as amount from tillExpenses where t_date > @fromDate"
-            If showWages = 0 Then sql &= " and isnull(t_wages,0) = 0"
+            If showWages = 0 Then sql &= " and isnull(t_wages,0) = 0" Else sql &= " and isnull(t_wages,0) = 1"
             Return getTillSection(sql & " order by t_date", startingDate, "S15")
         End Function
 
