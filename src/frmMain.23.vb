@@ -43,6 +43,8 @@ Partial Public Class frmMain
             ' gives a number outside 1 to 100, theBox stays the focused button.
             Dim theBox As Button = New Button
             Dim boxNumber As Integer = 0
+            ' Mono moves focus on a click only while the form already holds it.
+            CType(sender, Button).Focus()
 
             ' The touched table is found by keyboard focus, not by sender. The first focused
             ' button in this order wins. The Handles list names tbl151 to tbl200, so the tbl1 to

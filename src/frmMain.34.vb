@@ -80,7 +80,7 @@ Partial Public Class frmMain
         xPanel_covers.Location = New Point(5000, 5000)
     End Sub
 
-    Private Sub btnCancel_covers_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnCancel_covers_Click(sender As System.Object, e As System.EventArgs) Handles btnCancel_covers.Click
         ' While barcodeFlag is 1 the click changes nothing and at most shows the barcode error.
         ' numberOfPeople and the panel stay as they were. The same guard opens every covers
         ' handler and both Enter handlers.
@@ -336,7 +336,7 @@ Partial Public Class frmMain
         showCovers_Hide()
     End Sub
 
-    Private Sub btn_Other_covers_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_Other_covers_Click(sender As System.Object, e As System.EventArgs) Handles btn_Other_covers.Click
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
