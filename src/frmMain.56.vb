@@ -147,11 +147,10 @@ Partial Public Class frmMain
         End If
 
         Dim myOrder As New JALRATIX.DAO.Order.orderDAOImpl()
-        ' The note is stored under theNewOrderID as it stands, before doHideDiscountNote calls
-        ' createOrder.
-        myOrder.addDiscountNotesToOrder(theNewOrderID, discountNote)
-
+        ' The note is stored under theNewOrderID, which createOrder (through doHideDiscountNote)
+        ' has just set.
         doHideDiscountNote()
+        myOrder.addDiscountNotesToOrder(theNewOrderID, discountNote)
     End Sub
     Private Sub btnCancelDiscountForTA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelDiscountForTA.Click
         If barcodeFlag = 1 Then

@@ -39,7 +39,7 @@ Public Class OrderScreenTests
     End Sub
 
     ''' <summary>Once the named dialog shows, presses its button.</summary>
-    Private Shared Sub answer(ByVal formName As String, ByVal button As String, Optional ByVal typed As String = Nothing, Optional ByVal box As String = "txtInput")
+    Private Shared Function answer(ByVal formName As String, ByVal button As String, Optional ByVal typed As String = Nothing, Optional ByVal box As String = "txtInput") As System.Windows.Forms.Timer
         Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
@@ -52,7 +52,8 @@ Public Class OrderScreenTests
                                Next
                            End Sub
         t.Start()
-    End Sub
+        Return t
+    End Function
 
     Private Shared Function sql(ByVal theSQL As String) As Object
         Using conn As New SqlConnection(Constants.dbConnectionString)
@@ -327,6 +328,42 @@ Public Class OrderScreenTests
         Constants.invoiceDTO.t_businessNameProperty = name
         Assert.Equal(before + 1, CInt(sql("select count(*) from orders where t_orderNotes = 'WASTE'")))
         Assert.Empty(lines())
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub IncompleteHalfAndHalfAndADiscountReasonBeforeTheOrderIsSent()
+        Dim u = uniq()
+        Dim id = newProduct("Half" & u, 10)
+        sql("update products set isPizza = 1, t_half = 2 where t_productID = " & id & "; insert into pizzaSize (productID, t_item, t_itemCost) values (" & id & ", N'Regular', 0); insert into pizzaBase (productID, t_item, t_itemCost) values (" & id & ", N'Standard', 0); select 1")
+        Dim main = startProgram()
+        login(main, "1234")
+        frmMain.cartDTO.Clear()
+        frmMain.orderDiscountExtra = 0
+        frmMain.TableTakeawaySelected = 7
+        main.selectTableTakeaway()
+        If control(main, "xPanel_TableOptions").Location.X = 15 Then click(main, "btnAddToTable")
+        search(main, "B" & "Half" & u)
+        Dim grid As DataGridView = CType(control(main, "dgCart"), DataGridView)
+        grid.CurrentCell = grid.Rows(0).Cells(1)
+        main.GetType().GetMethod("dgCart_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, New Object() {grid, New DataGridViewCellEventArgs(1, 0)})
+        CType(control(main, "rd5_CustomPizza"), CheckBox).Checked = True
+        click(main, "btnOK_CustomPizza")
+        answer("frmError", "btnOk")
+        click(main, "btnSendThenPay")
+        Assert.Equal("Please complete your Half & Half Pizzas before processing!", shown("frmError", "lblError"))
+        Constants.optionsDTO.staffDiscountNoteProperty = 1
+        frmMain.cartDTO.Clear()
+        click(main, "btn_left_cat_1")
+        press(main, "btn_cat_2", "btn_pro_1", "btnAddDiscount", "btn10_Discount", "btnOK_Discount", "btnSendThenPay")
+        Constants.optionsDTO.staffDiscountNoteProperty = 0
+        Assert.Equal(New Drawing.Point(147, 68), control(main, "xPanel_DiscoutNote").Location)
+        Dim before = CInt(sql("select count(*) from orders where t_orderNotes = 'TABLE: 7'"))
+        Dim change = answer("frmChangeSimple", "btnOk")
+        press(main, "presetDiscount1", "btnApply_DiscountNote")
+        change.Stop()
+        Assert.Equal(before + 1, CInt(sql("select count(*) from orders where t_orderNotes = 'TABLE: 7'")))
+        Assert.NotEqual("", CStr(sql("select isnull(t_discount_note, '') from orders where t_orderID = (select max(t_orderID) from orders)")))
         main.Dispose()
     End Sub
 
