@@ -32,21 +32,27 @@ Public Class floorPlanTakeaway
     End Sub
 
     ''' <summary>
-    ''' Opens the chosen order in frmPayOrder with its total and what is left to pay.
+    ''' Opens the chosen order in frmPayOrder with its total, tips and what is left to pay; a
+    ''' discount or tips added there (comeBackHere) reopen it with the new totals.
     ''' </summary>
     Private Sub order_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim o As openOrders = CType(sender, Button).Tag
-        For Each p As paymentRestaurantDTO In New orderDAOImpl().getRestaurantTotalOrder(o.TableNameProperty, 0)
-            If p.OrderIDProperty = o.theOrderIDProperty Then
-                frmPayOrder.orderID = p.OrderIDProperty
-                frmPayOrder.isMulti = 0
-                frmPayOrder.orderTotal = p.orderTotalProperty
-                frmPayOrder.orderRemaining = p.OrderRemainingProperty
-                frmPayOrder.lblOrderID.Text = p.OrderIDProperty
-                frmPayOrder.ShowDialog()
-                Exit For
-            End If
-        Next
+        Dim orders As New orderDAOImpl
+        Do
+            frmPayOrder.comeBackHere = 0
+            For Each p As paymentRestaurantDTO In orders.getRestaurantTotalOrder(o.TableNameProperty, 0)
+                If p.OrderIDProperty = o.theOrderIDProperty Then
+                    frmPayOrder.orderID = p.OrderIDProperty
+                    frmPayOrder.isMulti = 0
+                    frmPayOrder.orderTotal = p.orderTotalProperty
+                    frmPayOrder.orderRemaining = p.OrderRemainingProperty
+                    frmPayOrder.lblOrderID.Text = p.OrderIDProperty
+                    frmPayOrder.lblTipsTotal.Text = orders.getTips(p.OrderIDProperty)
+                    frmPayOrder.ShowDialog()
+                    Exit For
+                End If
+            Next
+        Loop While frmPayOrder.comeBackHere = 1
         loadTakeaways()
     End Sub
 

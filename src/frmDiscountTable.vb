@@ -2,12 +2,13 @@ Public Class frmDiscountTable
 
     ''' <summary>
     ''' Set by the caller: the order total and ID. Read back: amountEntered (0 when cancelled)
-    ''' and btnMinusPlus, 1 for a discount and 0 for a surcharge.
+    ''' and btnMinusPlus, 0 for a discount and 1 for a surcharge (the caller
+    ''' negates it: a negative discount adds to the total).
     ''' </summary>
     Public orderTotal As Double = 0
     Public t_orderID As String = ""
     Public amountEntered As Double = 0
-    Public btnMinusPlus As Integer = 1
+    Public btnMinusPlus As Integer = 0
 
     Public Sub me_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         If e.KeyChar = Chr(27) Then
@@ -19,7 +20,7 @@ Public Class frmDiscountTable
 
     Private Sub frmDiscountTable_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         amountEntered = 0
-        btnMinusPlus = 1
+        btnMinusPlus = 0
         txtAmount.Text = ""
         chkPercent.Checked = False
         lblOrder.Text = "Order: " & t_orderID & vbNewLine & "Total: " & String.Format("{0:C}", orderTotal)
@@ -38,11 +39,11 @@ Public Class frmDiscountTable
     End Sub
 
     Private Sub btnDiscount_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDiscount.Click
-        setAmount(1)
+        setAmount(0)
     End Sub
 
     Private Sub btnSurcharge_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSurcharge.Click
-        setAmount(0)
+        setAmount(1)
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click

@@ -21,7 +21,7 @@ Public Class PayTableTests
     End Sub
 
     ' An order on the table, stored through the program's DAO: each item a product ID and its price with tax.
-    Private Function tableOrder(ByVal table As Integer, ByVal ParamArray items As Object()) As Integer
+    Private Function tableOrder(ByVal table As Object, ByVal ParamArray items As Object()) As Integer
         Dim orders As New orderDAOImpl
         Dim lines As New List(Of orderItemsDTO)
         Dim total As Double = 0
@@ -31,7 +31,7 @@ Public Class PayTableTests
             total += CDbl(items(k + 2))
         Next
         Dim id As Integer = orders.createOrder(New orderDTO With {.t_customerProperty = "Cash Sale", .t_staffStringProperty = "Admin", .t_soldTo1Property = "", .t_soldTo2Property = "",
-            .t_soldTo3Property = "", .t_deliveredTo1Property = "", .t_deliveredTo2Property = "", .t_deliveredTo3Property = "", .t_orderNotesProperty = "TABLE: " & table, .t_orderTotalProperty = total, .t_customerIDProperty = 1000, .t_showProperty = 1})
+            .t_soldTo3Property = "", .t_deliveredTo1Property = "", .t_deliveredTo2Property = "", .t_deliveredTo3Property = "", .t_orderNotesProperty = If(TypeOf table Is String, table, "TABLE: " & table), .t_orderTotalProperty = total, .t_customerIDProperty = 1000, .t_showProperty = 1})
         For Each l In lines
             l.t_orderIDProperty = id
         Next
@@ -61,8 +61,11 @@ Public Class PayTableTests
             If f.Visible AndAlso f.Name = answers.Peek()(0) Then
                 Dim a As Object() = answers.Dequeue()
                 shown.Add(String.Join(" ", f.Controls.Find("lblInformation", True).Concat(f.Controls.Find("lblError", True)).Select(Function(l) l.Text)))
-                If a(2) IsNot Nothing Then CType(a(2), Action(Of Form))(f)
-                CType(f.Controls.Find(a(1), True)(0), Button).PerformClick()
+                ' Run after this tick, so that a dialog the click opens gets its own answers.
+                f.BeginInvoke(New Action(Sub()
+                                             If a(2) IsNot Nothing Then CType(a(2), Action(Of Form))(f)
+                                             If a(1) IsNot Nothing Then CType(f.Controls.Find(a(1), True)(0), Button).PerformClick()
+                                         End Sub))
                 Exit Sub
             End If
         Next
@@ -70,6 +73,12 @@ Public Class PayTableTests
 
     Private Sub answer(ByVal formName As String, ByVal button As String, Optional ByVal first As Action(Of Form) = Nothing)
         answers.Enqueue(New Object() {formName, button, first})
+    End Sub
+
+    Private Shared Sub press(ByVal f As Form, ByVal ParamArray names As String())
+        For Each n As String In names
+            CType(f.Controls.Find(n, True)(0), Button).PerformClick()
+        Next
     End Sub
 
     Private Function spooled() As String
@@ -196,5 +205,36 @@ Public Class PayTableTests
         Assert.Contains("less than the remaining or equal to: " & String.Format(New Globalization.CultureInfo(JALRATIX.Common.Constants.defaultCulture, False), "{0:C}", 19.5), Assert.Single(shown))
         Assert.Equal(String.Format("{0:C}", 0), control(main, "txtAmountEntered_2").Text)
         Assert.Empty(payments(id))
+    End Sub
+
+    <Fact>
+    Public Sub PayOrderScreenTakesADiscountRefusesCardsOverTheBillAndTakesCash()
+        Dim id As Integer = tableOrder("TAKEAWAY: 77", 3, "Burger", 15, 1, "Coffee", 4.5)
+        main = startProgram()
+        login(main, "1234")
+        JALRATIX.frmMain.TableTakeawaySelected = 77
+        main.selectTableTakeaway()
+
+        ' Pay Take lists the open takeaways; the order opens on frmPayOrder. A 2.50 discount
+        ' reopens it at 17.00; a split with 20 by Visa is refused; 20 in cash pays it.
+        answer("floorPlanTakeaway", Nothing, Sub(f) f.Controls.Find("Panel2", True)(0).Controls.OfType(Of Button)().First(Function(b) CType(b.Tag, JALRATIX.DTO.Order.openOrders).theOrderIDProperty = id).PerformClick())
+        answer("frmPayOrder", "btnDiscount")
+        answer("frmDiscountTable", "btnDiscount", Sub(f) f.Controls.Find("txtAmount", True)(0).Text = "2.50")
+        Dim reopenedAt As String = ""
+        answer("frmPayOrder", "btnSplit", Sub(f) reopenedAt = f.Controls.Find("txtTotal", True)(0).Text)
+        answer("frmSplitBill", "btnVisa", Sub(f) f.Controls.Find("txtAmount", True)(0).Text = "20")
+        answer("frmError", "btnOk")
+        answer("frmPayOrder", "btnCash", Sub(f) press(f, "btn_2", "btn_0"))
+        answer("floorPlanTakeaway", "btnClose")
+        click(main, "btnPayTake")
+
+        Dim money As Func(Of Double, String) = Function(x) String.Format(New Globalization.CultureInfo(JALRATIX.Common.Constants.defaultCulture, False), "{0:C}", x)
+        Assert.Empty(answers)
+        Assert.Equal(money(17), reopenedAt)
+        Assert.Contains(shown, Function(t) t.Contains("Please enter an amount less than: " & money(17)))
+        Assert.Equal(2.5, CDbl(scalar("select t_discount from orders where t_orderID = " & id)))
+        Assert.Equal({"Cash 17.00"}, payments(id))
+        Assert.Equal(3.0, CDbl(scalar("select t_change from orders where t_orderID = " & id)))
+        Assert.Contains("Cash: ", spooled())
     End Sub
 End Class

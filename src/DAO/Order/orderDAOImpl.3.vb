@@ -375,7 +375,9 @@ Partial Public Class orderDAOImpl : Implements orderDAO
                     ' For 4-, 5- and 6-digit IDs this keeps the last three digits as the short
                     ' takeaway number, e.g. 1234 gives "234", 12345 gives "345" and 123456 gives
                     ' "456".
-                    If sqlReader("t_orderID") <= 99999 Then
+                    If sqlReader("t_orderID") < 1000 Then
+                        openOrderItem.OrderIDProperty = CStr(sqlReader("t_orderID"))
+                    ElseIf sqlReader("t_orderID") <= 99999 Then
                         If sqlReader("t_orderID") < 10000 Then
                             openOrderItem.OrderIDProperty = CStr(sqlReader("t_orderID")).ToString.Substring(1, 3)
                         Else
