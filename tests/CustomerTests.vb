@@ -15,11 +15,15 @@ Public Class CustomerTests
         End Using
     End Function
 
+    ''' <summary>Answers each modal dialog by the given action each time it shows; lists them in seen.</summary>
     Private Shared Function answering(ByVal answer As Action(Of Form), ByVal seen As List(Of Form)) As Timer
         Dim t As New Timer With {.Interval = 100}
+        Dim answered As New List(Of Form)
         AddHandler t.Tick, Sub()
+                               answered.RemoveAll(Function(f) Not f.Visible)
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.Modal And Not seen.Contains(f) Then
+                                   If f.Modal And f.Visible And Not answered.Contains(f) Then
+                                       answered.Add(f)
                                        seen.Add(f)
                                        answer(f)
                                    End If
@@ -94,8 +98,17 @@ Public Class CustomerTests
         main.Dispose()
     End Sub
 
+    ''' <summary>Pumps messages until the test is met or 20 s have passed.</summary>
+    Private Shared Sub waitFor(ByVal test As Func(Of Boolean))
+        Dim until As Date = Now.AddSeconds(20)
+        While Not test() And Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+    End Sub
+
     <Fact>
-    Public Sub TopsUpACustomersAccountAndReloadsItsUsual()
+    Public Sub TopsUpAnAccountPaysFromItAndSavesAndReloadsUsuals()
         Dim main = startProgram()
         login(main, "1234")
         Dim name As String = "BEN" & Guid.NewGuid().ToString("N").Substring(0, 6).ToUpper
@@ -104,29 +117,62 @@ Public Class CustomerTests
         scalar("insert into orderItems (t_orderID, t_productID, t_dsca, t_qana, t_amta, t_copr, t_tax) values (" & order & ", 1, 'Coffee', 2, 8.18, 0, 10)")
         scalar("insert into customerUsuals (t_customerID, t_orderID, t_name, t_date) values (" & id & ", " & order & ", 'Morning', {fn now()})")
         Call New JALRATIX.DAO.Cache.cacheDAOImpl().doCustomers()
-        main.showMainPanel()
-
-        findCustomer(main, name, id)
-        Assert.Equal(New Drawing.Point(147, 68), control(main, "xPanel_SelectUsual").Location)
-        Dim dg = CType(control(main, "dgAll_SelectUsual"), DataGridView)
-        dg.CurrentCell = dg.Rows(0).Cells(3)
-        dg.Rows(0).Selected = True
-        click(main, "btnSkip_SelectUsual")
-        Assert.Equal("Coffee", JALRATIX.frmMain.cartDTO.Last().t_productProperty)
-
         Dim seen As New List(Of Form)
         Using answering(Sub(f)
-                            f.Controls.Find("txtAmount", True)(0).Text = "50"
-                            CType(f.Controls.Find("btnCash", True)(0), Button).PerformClick()
-                            CType(f.Controls.Find("btnInvoices", True)(0), Button).PerformClick()
+                            If TypeOf f Is JALRATIX.frmRechargeLoyaltyFrontend Then
+                                f.Controls.Find("txtAmount", True)(0).Text = "50"
+                                CType(f.Controls.Find("btnCash", True)(0), Button).PerformClick()
+                                CType(f.Controls.Find("btnInvoices", True)(0), Button).PerformClick()
+                            Else
+                                f.Close()
+                            End If
                         End Sub, seen)
-            CType(control(main, "lnkCustomerStatement"), LinkLabel).GetType().GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(control(main, "lnkCustomerStatement"), New Object() {New LinkLabelLinkClickedEventArgs(Nothing)})
+            JALRATIX.frmMain.TableTakeawaySelected = 51
+            main.showMainPanel()
+
+            ' The customer's usual is offered and reloaded into the cart.
+            findCustomer(main, name, id)
+            Assert.Equal(New Drawing.Point(147, 68), control(main, "xPanel_SelectUsual").Location)
+            Dim dg = CType(control(main, "dgAll_SelectUsual"), DataGridView)
+            dg.CurrentCell = dg.Rows(0).Cells(3)
+            dg.Rows(0).Selected = True
+            click(main, "btnSkip_SelectUsual")
+            Assert.Equal("Coffee", JALRATIX.frmMain.cartDTO.Single().t_productProperty)
+            Assert.Equal(2.0, JALRATIX.frmMain.cartDTO.Single().t_qtyProperty)
+
+            ' The statement tops the account up; its invoices are listed (search mode 5).
+            Dim link = control(main, "lnkCustomerStatement")
+            link.GetType().GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(link, New Object() {New LinkLabelLinkClickedEventArgs(Nothing)})
+            Assert.Equal("Account" & vbCrLf & String.Format("{0:C}", 50), control(main, "btnLoyalty").Text)
+            Assert.Equal("Remaining", control(main, "lbl5_customer_Search").Text)
+            Assert.Equal(order, CInt(CType(control(main, "dg_Search"), DataGridView).Rows(0).Cells(0).Value))
+            click(main, "btnCloseSearch")
+
+            ' Paid from the account: the credit falls by the total.
+            Dim total As Double = JALRATIX.frmMain.orderTotal
+            click(main, "btn_show_pay", "btnLoyalty")
+            waitFor(Function() JALRATIX.frmMain.cartDTO.Count = 0)
+            Assert.Equal(50 - total, New JALRATIX.DAO.Customer.CustomerDAOImpl().getTotalCreditRemaining(id), 2)
+
+            ' A new order of this customer is offered as a usual and saved under a new name (on a till
+            ' whose serverIP is ".", as test.sh sets it without JALRATIX_LISTEN).
+            Constants.isServer = 0
+            findCustomer(main, name, id)
+            click(main, "btnCancelSelectUsual", "btn_pro_1", "btn_show_pay", "btnLoyalty")
+            waitFor(Function() control(main, "xPanel_Usuals").Location.X = 147)
+            Dim paid As Integer = CInt(scalar("select max(t_orderID) from orders where t_customerID = " & id))
+            click(main, "btnSave_Usuals")
+            Assert.Equal("Please enter a Friendly Name.", control(main, "lblInformation").Text)
+            click(main, "btnOkInformation")
+            control(main, "t_name_Usuals").Text = "Morning"
+            click(main, "btnSave_Usuals")
+            Assert.Contains("already exists", control(main, "lblInformation").Text)
+            click(main, "btnOkInformation")
+            control(main, "t_name_Usuals").Text = "Lunch"
+            click(main, "btnSave_Usuals")
+            Assert.Equal(New Drawing.Point(5000, 5000), control(main, "xPanel_Usuals").Location)
+            Assert.Equal(paid, CInt(scalar("select t_orderID from customerUsuals where t_customerID = " & id & " and t_name = 'Lunch'")))
         End Using
-        Assert.Equal("Account" & vbCrLf & String.Format("{0:C}", 50), control(main, "btnLoyalty").Text)
-        Assert.Equal(50.0, New JALRATIX.DAO.Customer.CustomerDAOImpl().getTotalCreditRemaining(id))
-        ' Show Invoices lists the customer's invoices (search mode 5).
-        Assert.Equal(New Drawing.Point(15, 20), control(main, "xPanel_Search").Location)
-        Assert.Equal("Remaining", control(main, "lbl5_customer_Search").Text)
         main.Dispose()
     End Sub
 End Class

@@ -32,12 +32,15 @@ Public Class OrderSearchTests
         row.Selected = True
     End Sub
 
-    ''' <summary>Answers each modal dialog by the given action; keeps the forms seen.</summary>
+    ''' <summary>Answers each modal dialog by the given action each time it shows; lists them in seen.</summary>
     Private Shared Function answering(ByVal answer As Action(Of Form), ByVal seen As List(Of Form)) As Timer
         Dim t As New Timer With {.Interval = 100}
+        Dim answered As New List(Of Form)
         AddHandler t.Tick, Sub()
+                               answered.RemoveAll(Function(f) Not f.Visible)
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.Modal And Not seen.Contains(f) Then
+                                   If f.Modal And f.Visible And Not answered.Contains(f) Then
+                                       answered.Add(f)
                                        seen.Add(f)
                                        answer(f)
                                    End If
