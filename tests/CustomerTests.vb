@@ -33,6 +33,11 @@ Public Class CustomerTests
         Return t
     End Function
 
+    Private Shared Sub linkClick(ByVal main As Form, ByVal name As String)
+        Dim link = control(main, name)
+        link.GetType().GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(link, New Object() {New LinkLabelLinkClickedEventArgs(Nothing)})
+    End Sub
+
     ''' <summary>Opens Select Customer, types the name and takes the customer found.</summary>
     Private Shared Sub findCustomer(ByVal main As Form, ByVal name As String, ByVal id As Integer)
         click(main, "btnMyCustomer")
@@ -51,6 +56,9 @@ Public Class CustomerTests
         If CInt(scalar("select count(*) from products where t_product = 'DELIVERY CHARGE'")) = 0 Then
             scalar("insert into products (t_product, t_product_long, t_product_invoice, t_barcode, t_line1, t_line2, t_category, t_supplier, t_location, t_stock, t_notify, t_Tax_c, t_ExTax_c, t_IncTax_c, t_Tax_s, t_ExTax_s, t_IncTax_s, t_Tax_h, t_ExTax_h, t_IncTax_h, t_IncTax_hh, t_picture, t_ignoreStock, t_date, lastUpdate, t_show, t_sentToPrinter, t_sentToPrinterBar, t_sentToPrinterPizza, t_sentToPrinter_a, t_sentToPrinter_b, t_sentToPrinter_c, t_sentToPrinter_d, t_sentToPrinter_e, t_popupID, t_itemCategory, t_half, doNotDiscount, isPizza, t_scale) VALUES (N'DELIVERY CHARGE', N'DELIVERY CHARGE', N'', N'', N'', N'', N'Delivery', N'', N'', 99, 0, 10, 0, 0, 10, 4.5455, 5.0, 10, 4.5455, 5.0, 5.0, N'', 1, {fn now()}, {fn now()}, 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 99, 0, 0, 0)")
         End If
+        If CInt(scalar("select count(*) from deliveryAddress where t_postcode = '3053'")) = 0 Then
+            scalar("insert into deliveryAddress (t_street, t_suburb, t_postcode) values ('LYGON', 'CARLTON', '3053'); insert into deliveryAddress (t_street, t_suburb, t_postcode) values ('DRUMMOND', 'CARLTON', '3053'); insert into deliveryAddress (t_street, t_suburb, t_postcode) values ('ROYAL PDE', 'PARKVILLE', '3053')")
+        End If
         Dim main = startProgram()
         login(main, "1234")
         Dim name As String = "ANNA" & Guid.NewGuid().ToString("N").Substring(0, 6).ToUpper
@@ -61,10 +69,14 @@ Public Class CustomerTests
             Assert.Equal("Please enter at least a Customer Name!", control(seen.Single(), "lblError").Text)
             control(main, "t_nameNewCustomer").Text = name
             control(main, "t_surname").Text = "SMITH"
-            control(main, "t_no").Text = "12"
-            control(main, "cboStreet").Text = "LYGON"
-            control(main, "cboSuburb").Text = "CARLTON"
+            ' The postcode gives its suburbs, the suburb its streets.
             control(main, "t_postcode").Text = "3053"
+            linkClick(main, "lnkValidate")
+            Assert.Equal({"CARLTON", "PARKVILLE"}, CType(control(main, "cboSuburb"), ComboBox).Items.Cast(Of String).ToArray())
+            linkClick(main, "lnkPopulateStreets")
+            Assert.Equal({"DRUMMOND", "LYGON"}, CType(control(main, "cboStreet"), ComboBox).Items.Cast(Of String).ToArray())
+            CType(control(main, "cboStreet"), ComboBox).SelectedItem = "LYGON"
+            control(main, "t_no").Text = "12"
             click(main, "btnDoAddNewCustomer")
         End Using
         Dim id As Integer = CInt(scalar("select t_customerID from customers where t_name = '" & name & "'"))
@@ -78,8 +90,9 @@ Public Class CustomerTests
         Assert.Equal(name & " SMITH", control(main, "btnMyCustomer").Text)
 
         ' The pay panel shows the Delivery button (setTableOrTakeaway).
-        main.setTableOrTakeaway()
-        click(main, "btnDelivery")
+        Assert.False(control(main, "btnDelivery").Visible)
+        click(main, "btn_show_pay", "btnCancelPayTakeaway", "btnDelivery")
+        Assert.Equal(New Drawing.Point(147, 68), control(main, "xPanel_Delivery").Location)
         CType(control(main, "rd3_delivery"), RadioButton).Checked = True
         control(main, "t_address1_delivery").Text = "12"
         control(main, "t_address4_delivery").Text = "LYGON ST"
@@ -141,8 +154,7 @@ Public Class CustomerTests
             Assert.Equal(2.0, JALRATIX.frmMain.cartDTO.Single().t_qtyProperty)
 
             ' The statement tops the account up; its invoices are listed (search mode 5).
-            Dim link = control(main, "lnkCustomerStatement")
-            link.GetType().GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(link, New Object() {New LinkLabelLinkClickedEventArgs(Nothing)})
+            linkClick(main, "lnkCustomerStatement")
             Assert.Equal("Account" & vbCrLf & String.Format("{0:C}", 50), control(main, "btnLoyalty").Text)
             Assert.Equal("Remaining", control(main, "lbl5_customer_Search").Text)
             Assert.Equal(order, CInt(CType(control(main, "dg_Search"), DataGridView).Rows(0).Cells(0).Value))
