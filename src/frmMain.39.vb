@@ -141,17 +141,17 @@ Partial Public Class frmMain
         Dim cache As New DAO.Cache.cacheDAOImpl
 
         customerList = cache.getCustomerCache()
+        dgSearchResults.DataSource = customerList
         If customerList.Count > 0 Then
             btnSave_customer.Visible = True
-            dgSearchResults.DataSource = customerList
             ' With more than 10 rows, clearSearchDG makes column 15 82 wide instead of 99, which
             ' is 17 narrower.
             If customerList.Count > 10 Then
                 anyRecords = 1
             End If
         End If
-        ' With an empty cache the grid is not rebound here. clearSearchDG then indexes whatever
-        ' columns the grid already has and needs at least 24 of them.
+        ' The grid is bound even to an empty cache, so clearSearchDG finds the 24 columns of
+        ' customerDTO.
         clearSearchDG(anyRecords)
         btnSave_customer.Select()
         ' The main panel stays disabled until doHideCustomer turns it back on.

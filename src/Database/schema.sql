@@ -207,14 +207,6 @@ CREATE TABLE [customerUsuals] (
 )
 GO
 
-CREATE TABLE [deliveryAddress] (
-    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    t_street nvarchar(200) NULL,
-    t_suburb nvarchar(100) NULL,
-    t_postcode nvarchar(20) NULL
-)
-GO
-
 CREATE TABLE [customerLoyalty] (
     ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     t_invoice int NULL,
