@@ -32,6 +32,15 @@ Partial Public Class frmMain
 
         strPrinterStatusTemp = String.Empty
 
+        ' 12-hour clock with designator, e.g. 14:05 shows as "02:05 PM".
+        lblTimeNow.Text = Now.ToString("hh:mm tt")
+        lblTimeNowFloor.Text = Now.ToString("hh:mm tt")
+
+        ' The right-hand printer log is refreshed only on screens at least 1280 wide.
+        If screenSize >= 1280 Then
+            refreshPrinterLogsRight()
+        End If
+
         Dim strGetPrinters As String = "winmgmts://localhost"
         Dim WMILocator = GetObject(strGetPrinters)
         PrinterList = WMILocator.InstancesOf("win32_Printer")
@@ -66,15 +75,6 @@ Partial Public Class frmMain
 
             End If
         Next
-
-        ' 12-hour clock with designator, e.g. 14:05 shows as "02:05 PM".
-        lblTimeNow.Text = Now.ToString("hh:mm tt")
-        lblTimeNowFloor.Text = Now.ToString("hh:mm tt")
-
-        ' The right-hand printer log is refreshed only on screens at least 1280 wide.
-        If screenSize >= 1280 Then
-            refreshPrinterLogsRight()
-        End If
 
         ' This must run before the job loop. It hides all eight slots, and the loop below re-shows
         ' only those with a job still queued. Calling it afterwards would hide every slot.

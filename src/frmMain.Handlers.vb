@@ -210,10 +210,11 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Cash for the online order: the drawer opens and the panel closes as paid.
+    ''' Cash for the online order: the order is marked paid by cash, the drawer opens and the panel closes as paid.
     ''' </summary>
     Private Sub btnCash_i_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCash_i.Click
         If barcodePending() Then Exit Sub
+        Call New DAO.OnlineOrdering.onlineOrderingDAOImpl().setOrderAsPaid(boxID, "Cash")
         Common.mainFunctions.opendrawer()
         doHidePayiTakeOut(1)
     End Sub

@@ -562,6 +562,7 @@ Partial Public Class frmMain
         txtAmountEntered_i.Text = String.Format("{0:C}", 0)
         lblAlreadyPaid_i.Text = ""
         lblTotal_2_i.Text = "Order: " & boxID
+        txtTotal_i.Text = String.Format("{0:C}", New DAO.OnlineOrdering.onlineOrderingDAOImpl().getOrderTotal(boxID))
         xPanel_OnlineLogs.Location = New Point(5000, 5000)
         xPanel_Main.Enabled = False
         xPanel_PayiTakeOut.Location = New Point(147, 68)
@@ -577,9 +578,10 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Redraws the printer preview of the kitchen dockets for the order on screen.
+    ''' What kitchen screens 0 to 3 show, one slot each.
     ''' </summary>
     Public Sub DoKitchenPreview()
+        allDTO_PrinterPreview = New DAO.KitchenDisplay.kitchenDisplayDAOImpl().getKitchenPreview()
         doLoadPrinterPreview()
     End Sub
 #End Region

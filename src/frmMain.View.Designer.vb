@@ -3480,175 +3480,179 @@ Partial Class frmMain
         Me.inner_PrinterPreview.Size = New System.Drawing.Size(830, 660)
         Me.inner_PrinterPreview.TabIndex = 0
         'Panel4_PrinterPreview
-        Me.Panel4_PrinterPreview.Location = New System.Drawing.Point(116, 212)
+        Me.Panel4_PrinterPreview.Location = New System.Drawing.Point(8, 90)
         Me.Panel4_PrinterPreview.Name = "Panel4_PrinterPreview"
-        Me.Panel4_PrinterPreview.Size = New System.Drawing.Size(200, 30)
+        Me.Panel4_PrinterPreview.Size = New System.Drawing.Size(196, 1)
         Me.Panel4_PrinterPreview.TabIndex = 0
         'lbl_inv_1_PrinterPreview
-        Me.lbl_inv_1_PrinterPreview.Location = New System.Drawing.Point(142, 8)
+        Me.lbl_inv_1_PrinterPreview.Location = New System.Drawing.Point(8, 8)
         Me.lbl_inv_1_PrinterPreview.Name = "lbl_inv_1_PrinterPreview"
-        Me.lbl_inv_1_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_inv_1_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_inv_1_PrinterPreview.TabIndex = 1
         'lbl_1_PrinterPreview
-        Me.lbl_1_PrinterPreview.Location = New System.Drawing.Point(8, 8)
+        Me.lbl_1_PrinterPreview.Location = New System.Drawing.Point(8, 92)
         Me.lbl_1_PrinterPreview.Name = "lbl_1_PrinterPreview"
-        Me.lbl_1_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_1_PrinterPreview.Size = New System.Drawing.Size(196, 480)
         Me.lbl_1_PrinterPreview.TabIndex = 2
         'btnClose_PrinterPreview
-        Me.btnClose_PrinterPreview.Location = New System.Drawing.Point(8, 212)
+        Me.btnClose_PrinterPreview.Location = New System.Drawing.Point(8, 600)
         Me.btnClose_PrinterPreview.Name = "btnClose_PrinterPreview"
-        Me.btnClose_PrinterPreview.Size = New System.Drawing.Size(100, 54)
+        Me.btnClose_PrinterPreview.Size = New System.Drawing.Size(100, 50)
         Me.btnClose_PrinterPreview.TabIndex = 3
         Me.btnClose_PrinterPreview.Text = "Close"
         Me.btnClose_PrinterPreview.UseVisualStyleBackColor = True
         'Panel6_PrinterPreview
-        Me.Panel6_PrinterPreview.Location = New System.Drawing.Point(324, 212)
+        Me.Panel6_PrinterPreview.Location = New System.Drawing.Point(212, 90)
         Me.Panel6_PrinterPreview.Name = "Panel6_PrinterPreview"
-        Me.Panel6_PrinterPreview.Size = New System.Drawing.Size(200, 30)
+        Me.Panel6_PrinterPreview.Size = New System.Drawing.Size(196, 1)
         Me.Panel6_PrinterPreview.TabIndex = 4
         'Panel7_PrinterPreview
-        Me.Panel7_PrinterPreview.Location = New System.Drawing.Point(532, 212)
+        Me.Panel7_PrinterPreview.Location = New System.Drawing.Point(212, 574)
         Me.Panel7_PrinterPreview.Name = "Panel7_PrinterPreview"
-        Me.Panel7_PrinterPreview.Size = New System.Drawing.Size(200, 30)
+        Me.Panel7_PrinterPreview.Size = New System.Drawing.Size(196, 1)
         Me.Panel7_PrinterPreview.TabIndex = 5
         'lbl_printer_id_2_PrinterPreview
-        Me.lbl_printer_id_2_PrinterPreview.Location = New System.Drawing.Point(410, 60)
+        Me.lbl_printer_id_2_PrinterPreview.Location = New System.Drawing.Point(212, 8)
         Me.lbl_printer_id_2_PrinterPreview.Name = "lbl_printer_id_2_PrinterPreview"
-        Me.lbl_printer_id_2_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_id_2_PrinterPreview.Size = New System.Drawing.Size(10, 10)
+        Me.lbl_printer_id_2_PrinterPreview.Visible = False
         Me.lbl_printer_id_2_PrinterPreview.TabIndex = 6
         Me.lbl_printer_id_2_PrinterPreview.Text = "Printer id 2"
         'lbl_time_2_PrinterPreview
-        Me.lbl_time_2_PrinterPreview.Location = New System.Drawing.Point(678, 60)
+        Me.lbl_time_2_PrinterPreview.Location = New System.Drawing.Point(212, 48)
         Me.lbl_time_2_PrinterPreview.Name = "lbl_time_2_PrinterPreview"
-        Me.lbl_time_2_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_time_2_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_time_2_PrinterPreview.TabIndex = 7
         'lbl_sent_by_2_PrinterPreview
-        Me.lbl_sent_by_2_PrinterPreview.Location = New System.Drawing.Point(544, 60)
+        Me.lbl_sent_by_2_PrinterPreview.Location = New System.Drawing.Point(212, 28)
         Me.lbl_sent_by_2_PrinterPreview.Name = "lbl_sent_by_2_PrinterPreview"
-        Me.lbl_sent_by_2_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_sent_by_2_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_sent_by_2_PrinterPreview.TabIndex = 8
         'lbl_printer_2_PrinterPreview
-        Me.lbl_printer_2_PrinterPreview.Location = New System.Drawing.Point(276, 60)
+        Me.lbl_printer_2_PrinterPreview.Location = New System.Drawing.Point(212, 68)
         Me.lbl_printer_2_PrinterPreview.Name = "lbl_printer_2_PrinterPreview"
-        Me.lbl_printer_2_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_2_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_printer_2_PrinterPreview.TabIndex = 9
         'lbl_inv_2_PrinterPreview
-        Me.lbl_inv_2_PrinterPreview.Location = New System.Drawing.Point(142, 60)
+        Me.lbl_inv_2_PrinterPreview.Location = New System.Drawing.Point(212, 8)
         Me.lbl_inv_2_PrinterPreview.Name = "lbl_inv_2_PrinterPreview"
-        Me.lbl_inv_2_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_inv_2_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_inv_2_PrinterPreview.TabIndex = 10
         'lbl_2_PrinterPreview
-        Me.lbl_2_PrinterPreview.Location = New System.Drawing.Point(8, 60)
+        Me.lbl_2_PrinterPreview.Location = New System.Drawing.Point(212, 92)
         Me.lbl_2_PrinterPreview.Name = "lbl_2_PrinterPreview"
-        Me.lbl_2_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_2_PrinterPreview.Size = New System.Drawing.Size(196, 480)
         Me.lbl_2_PrinterPreview.TabIndex = 11
         'Panel8_PrinterPreview
-        Me.Panel8_PrinterPreview.Location = New System.Drawing.Point(8, 274)
+        Me.Panel8_PrinterPreview.Location = New System.Drawing.Point(416, 90)
         Me.Panel8_PrinterPreview.Name = "Panel8_PrinterPreview"
-        Me.Panel8_PrinterPreview.Size = New System.Drawing.Size(200, 30)
+        Me.Panel8_PrinterPreview.Size = New System.Drawing.Size(196, 1)
         Me.Panel8_PrinterPreview.TabIndex = 12
         'Panel9_PrinterPreview
-        Me.Panel9_PrinterPreview.Location = New System.Drawing.Point(216, 274)
+        Me.Panel9_PrinterPreview.Location = New System.Drawing.Point(416, 574)
         Me.Panel9_PrinterPreview.Name = "Panel9_PrinterPreview"
-        Me.Panel9_PrinterPreview.Size = New System.Drawing.Size(200, 30)
+        Me.Panel9_PrinterPreview.Size = New System.Drawing.Size(196, 1)
         Me.Panel9_PrinterPreview.TabIndex = 13
         'lbl_printer_id_3_PrinterPreview
-        Me.lbl_printer_id_3_PrinterPreview.Location = New System.Drawing.Point(410, 112)
+        Me.lbl_printer_id_3_PrinterPreview.Location = New System.Drawing.Point(416, 8)
         Me.lbl_printer_id_3_PrinterPreview.Name = "lbl_printer_id_3_PrinterPreview"
-        Me.lbl_printer_id_3_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_id_3_PrinterPreview.Size = New System.Drawing.Size(10, 10)
+        Me.lbl_printer_id_3_PrinterPreview.Visible = False
         Me.lbl_printer_id_3_PrinterPreview.TabIndex = 14
         Me.lbl_printer_id_3_PrinterPreview.Text = "Printer id 3"
         'lbl_time_3_PrinterPreview
-        Me.lbl_time_3_PrinterPreview.Location = New System.Drawing.Point(678, 112)
+        Me.lbl_time_3_PrinterPreview.Location = New System.Drawing.Point(416, 48)
         Me.lbl_time_3_PrinterPreview.Name = "lbl_time_3_PrinterPreview"
-        Me.lbl_time_3_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_time_3_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_time_3_PrinterPreview.TabIndex = 15
         'lbl_sent_by_3_PrinterPreview
-        Me.lbl_sent_by_3_PrinterPreview.Location = New System.Drawing.Point(544, 112)
+        Me.lbl_sent_by_3_PrinterPreview.Location = New System.Drawing.Point(416, 28)
         Me.lbl_sent_by_3_PrinterPreview.Name = "lbl_sent_by_3_PrinterPreview"
-        Me.lbl_sent_by_3_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_sent_by_3_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_sent_by_3_PrinterPreview.TabIndex = 16
         'lbl_printer_3_PrinterPreview
-        Me.lbl_printer_3_PrinterPreview.Location = New System.Drawing.Point(276, 112)
+        Me.lbl_printer_3_PrinterPreview.Location = New System.Drawing.Point(416, 68)
         Me.lbl_printer_3_PrinterPreview.Name = "lbl_printer_3_PrinterPreview"
-        Me.lbl_printer_3_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_3_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_printer_3_PrinterPreview.TabIndex = 17
         'lbl_inv_3_PrinterPreview
-        Me.lbl_inv_3_PrinterPreview.Location = New System.Drawing.Point(142, 112)
+        Me.lbl_inv_3_PrinterPreview.Location = New System.Drawing.Point(416, 8)
         Me.lbl_inv_3_PrinterPreview.Name = "lbl_inv_3_PrinterPreview"
-        Me.lbl_inv_3_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_inv_3_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_inv_3_PrinterPreview.TabIndex = 18
         'lbl_3_PrinterPreview
-        Me.lbl_3_PrinterPreview.Location = New System.Drawing.Point(8, 112)
+        Me.lbl_3_PrinterPreview.Location = New System.Drawing.Point(416, 92)
         Me.lbl_3_PrinterPreview.Name = "lbl_3_PrinterPreview"
-        Me.lbl_3_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_3_PrinterPreview.Size = New System.Drawing.Size(196, 480)
         Me.lbl_3_PrinterPreview.TabIndex = 19
         'Panel10_PrinterPreview
-        Me.Panel10_PrinterPreview.Location = New System.Drawing.Point(424, 274)
+        Me.Panel10_PrinterPreview.Location = New System.Drawing.Point(620, 90)
         Me.Panel10_PrinterPreview.Name = "Panel10_PrinterPreview"
-        Me.Panel10_PrinterPreview.Size = New System.Drawing.Size(200, 30)
+        Me.Panel10_PrinterPreview.Size = New System.Drawing.Size(196, 1)
         Me.Panel10_PrinterPreview.TabIndex = 20
         'Panel11_PrinterPreview
-        Me.Panel11_PrinterPreview.Location = New System.Drawing.Point(8, 312)
+        Me.Panel11_PrinterPreview.Location = New System.Drawing.Point(620, 574)
         Me.Panel11_PrinterPreview.Name = "Panel11_PrinterPreview"
-        Me.Panel11_PrinterPreview.Size = New System.Drawing.Size(200, 30)
+        Me.Panel11_PrinterPreview.Size = New System.Drawing.Size(196, 1)
         Me.Panel11_PrinterPreview.TabIndex = 21
         'lbl_printer_id_4_PrinterPreview
-        Me.lbl_printer_id_4_PrinterPreview.Location = New System.Drawing.Point(410, 164)
+        Me.lbl_printer_id_4_PrinterPreview.Location = New System.Drawing.Point(620, 8)
         Me.lbl_printer_id_4_PrinterPreview.Name = "lbl_printer_id_4_PrinterPreview"
-        Me.lbl_printer_id_4_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_id_4_PrinterPreview.Size = New System.Drawing.Size(10, 10)
+        Me.lbl_printer_id_4_PrinterPreview.Visible = False
         Me.lbl_printer_id_4_PrinterPreview.TabIndex = 22
         Me.lbl_printer_id_4_PrinterPreview.Text = "Printer id 4"
         'lbl_time_4_PrinterPreview
-        Me.lbl_time_4_PrinterPreview.Location = New System.Drawing.Point(678, 164)
+        Me.lbl_time_4_PrinterPreview.Location = New System.Drawing.Point(620, 48)
         Me.lbl_time_4_PrinterPreview.Name = "lbl_time_4_PrinterPreview"
-        Me.lbl_time_4_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_time_4_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_time_4_PrinterPreview.TabIndex = 23
         'lbl_sent_by_4_PrinterPreview
-        Me.lbl_sent_by_4_PrinterPreview.Location = New System.Drawing.Point(544, 164)
+        Me.lbl_sent_by_4_PrinterPreview.Location = New System.Drawing.Point(620, 28)
         Me.lbl_sent_by_4_PrinterPreview.Name = "lbl_sent_by_4_PrinterPreview"
-        Me.lbl_sent_by_4_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_sent_by_4_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_sent_by_4_PrinterPreview.TabIndex = 24
         'lbl_printer_4_PrinterPreview
-        Me.lbl_printer_4_PrinterPreview.Location = New System.Drawing.Point(276, 164)
+        Me.lbl_printer_4_PrinterPreview.Location = New System.Drawing.Point(620, 68)
         Me.lbl_printer_4_PrinterPreview.Name = "lbl_printer_4_PrinterPreview"
-        Me.lbl_printer_4_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_4_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_printer_4_PrinterPreview.TabIndex = 25
         'lbl_inv_4_PrinterPreview
-        Me.lbl_inv_4_PrinterPreview.Location = New System.Drawing.Point(142, 164)
+        Me.lbl_inv_4_PrinterPreview.Location = New System.Drawing.Point(620, 8)
         Me.lbl_inv_4_PrinterPreview.Name = "lbl_inv_4_PrinterPreview"
-        Me.lbl_inv_4_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_inv_4_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_inv_4_PrinterPreview.TabIndex = 26
         'lbl_4_PrinterPreview
-        Me.lbl_4_PrinterPreview.Location = New System.Drawing.Point(8, 164)
+        Me.lbl_4_PrinterPreview.Location = New System.Drawing.Point(620, 92)
         Me.lbl_4_PrinterPreview.Name = "lbl_4_PrinterPreview"
-        Me.lbl_4_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_4_PrinterPreview.Size = New System.Drawing.Size(196, 480)
         Me.lbl_4_PrinterPreview.TabIndex = 27
         'Panel5_PrinterPreview
-        Me.Panel5_PrinterPreview.Location = New System.Drawing.Point(216, 312)
+        Me.Panel5_PrinterPreview.Location = New System.Drawing.Point(8, 574)
         Me.Panel5_PrinterPreview.Name = "Panel5_PrinterPreview"
-        Me.Panel5_PrinterPreview.Size = New System.Drawing.Size(200, 30)
+        Me.Panel5_PrinterPreview.Size = New System.Drawing.Size(196, 1)
         Me.Panel5_PrinterPreview.TabIndex = 28
         'lbl_printer_id_1_PrinterPreview
-        Me.lbl_printer_id_1_PrinterPreview.Location = New System.Drawing.Point(410, 8)
+        Me.lbl_printer_id_1_PrinterPreview.Location = New System.Drawing.Point(8, 8)
         Me.lbl_printer_id_1_PrinterPreview.Name = "lbl_printer_id_1_PrinterPreview"
-        Me.lbl_printer_id_1_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_id_1_PrinterPreview.Size = New System.Drawing.Size(10, 10)
+        Me.lbl_printer_id_1_PrinterPreview.Visible = False
         Me.lbl_printer_id_1_PrinterPreview.TabIndex = 29
         Me.lbl_printer_id_1_PrinterPreview.Text = "Printer id 1"
         'lbl_time_1_PrinterPreview
-        Me.lbl_time_1_PrinterPreview.Location = New System.Drawing.Point(678, 8)
+        Me.lbl_time_1_PrinterPreview.Location = New System.Drawing.Point(8, 48)
         Me.lbl_time_1_PrinterPreview.Name = "lbl_time_1_PrinterPreview"
-        Me.lbl_time_1_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_time_1_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_time_1_PrinterPreview.TabIndex = 30
         'lbl_sent_by_1_PrinterPreview
-        Me.lbl_sent_by_1_PrinterPreview.Location = New System.Drawing.Point(544, 8)
+        Me.lbl_sent_by_1_PrinterPreview.Location = New System.Drawing.Point(8, 28)
         Me.lbl_sent_by_1_PrinterPreview.Name = "lbl_sent_by_1_PrinterPreview"
-        Me.lbl_sent_by_1_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_sent_by_1_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_sent_by_1_PrinterPreview.TabIndex = 31
         'lbl_printer_1_PrinterPreview
-        Me.lbl_printer_1_PrinterPreview.Location = New System.Drawing.Point(276, 8)
+        Me.lbl_printer_1_PrinterPreview.Location = New System.Drawing.Point(8, 68)
         Me.lbl_printer_1_PrinterPreview.Name = "lbl_printer_1_PrinterPreview"
-        Me.lbl_printer_1_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_1_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_printer_1_PrinterPreview.TabIndex = 32
         'xPanel_BarcodeSearch
         Me.xPanel_BarcodeSearch.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
@@ -5197,9 +5201,9 @@ Partial Class frmMain
         Me.inner_OnlineLogs.Controls.Add(Me.lbl_inv_1_OnlineLogs)
         Me.inner_OnlineLogs.Controls.Add(Me.lbl_1_OnlineLogs)
         Me.inner_OnlineLogs.Controls.Add(Me.btnClose_OnlineLogs)
-        Me.inner_OnlineLogs.Controls.Add(Me.lnkiTakeOutSample)
-        Me.inner_OnlineLogs.Controls.Add(Me.lnkiTakeOut)
-        Me.inner_OnlineLogs.Controls.Add(Me.btnCloseiTakeOut)
+        Me.xPanel_OnlineLogs.Controls.Add(Me.lnkiTakeOutSample)
+        Me.xPanel_OnlineLogs.Controls.Add(Me.lnkiTakeOut)
+        Me.xPanel_OnlineLogs.Controls.Add(Me.btnCloseiTakeOut)
         Me.inner_OnlineLogs.Controls.Add(Me.btnPrint_4_OnlineLogs)
         Me.inner_OnlineLogs.Controls.Add(Me.btnPrint_3_OnlineLogs)
         Me.inner_OnlineLogs.Controls.Add(Me.btnPrint_2_OnlineLogs)
@@ -5213,302 +5217,306 @@ Partial Class frmMain
         Me.inner_OnlineLogs.Size = New System.Drawing.Size(830, 660)
         Me.inner_OnlineLogs.TabIndex = 0
         'btnFirst_OnlineLogs
-        Me.btnFirst_OnlineLogs.Location = New System.Drawing.Point(8, 416)
+        Me.btnFirst_OnlineLogs.Location = New System.Drawing.Point(8, 600)
         Me.btnFirst_OnlineLogs.Name = "btnFirst_OnlineLogs"
-        Me.btnFirst_OnlineLogs.Size = New System.Drawing.Size(100, 54)
+        Me.btnFirst_OnlineLogs.Size = New System.Drawing.Size(100, 50)
         Me.btnFirst_OnlineLogs.TabIndex = 0
         Me.btnFirst_OnlineLogs.Text = "First"
         Me.btnFirst_OnlineLogs.UseVisualStyleBackColor = True
         'btnNext_OnlineLogs
-        Me.btnNext_OnlineLogs.Location = New System.Drawing.Point(116, 416)
+        Me.btnNext_OnlineLogs.Location = New System.Drawing.Point(224, 600)
         Me.btnNext_OnlineLogs.Name = "btnNext_OnlineLogs"
-        Me.btnNext_OnlineLogs.Size = New System.Drawing.Size(100, 54)
+        Me.btnNext_OnlineLogs.Size = New System.Drawing.Size(100, 50)
         Me.btnNext_OnlineLogs.TabIndex = 1
         Me.btnNext_OnlineLogs.Text = "Next"
         Me.btnNext_OnlineLogs.UseVisualStyleBackColor = True
         'btnPrevious_OnlineLogs
-        Me.btnPrevious_OnlineLogs.Location = New System.Drawing.Point(224, 416)
+        Me.btnPrevious_OnlineLogs.Location = New System.Drawing.Point(116, 600)
         Me.btnPrevious_OnlineLogs.Name = "btnPrevious_OnlineLogs"
-        Me.btnPrevious_OnlineLogs.Size = New System.Drawing.Size(100, 54)
+        Me.btnPrevious_OnlineLogs.Size = New System.Drawing.Size(100, 50)
         Me.btnPrevious_OnlineLogs.TabIndex = 2
         Me.btnPrevious_OnlineLogs.Text = "Previous"
         Me.btnPrevious_OnlineLogs.UseVisualStyleBackColor = True
         'Panel10_OnlineLogs
-        Me.Panel10_OnlineLogs.Location = New System.Drawing.Point(8, 478)
+        Me.Panel10_OnlineLogs.Location = New System.Drawing.Point(620, 90)
         Me.Panel10_OnlineLogs.Name = "Panel10_OnlineLogs"
-        Me.Panel10_OnlineLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel10_OnlineLogs.Size = New System.Drawing.Size(196, 1)
         Me.Panel10_OnlineLogs.TabIndex = 3
         'Panel11_OnlineLogs
-        Me.Panel11_OnlineLogs.Location = New System.Drawing.Point(216, 478)
+        Me.Panel11_OnlineLogs.Location = New System.Drawing.Point(620, 484)
         Me.Panel11_OnlineLogs.Name = "Panel11_OnlineLogs"
-        Me.Panel11_OnlineLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel11_OnlineLogs.Size = New System.Drawing.Size(196, 1)
         Me.Panel11_OnlineLogs.TabIndex = 4
         'lbl_printer_id_4_OnlineLogs
-        Me.lbl_printer_id_4_OnlineLogs.Location = New System.Drawing.Point(410, 324)
+        Me.lbl_printer_id_4_OnlineLogs.Location = New System.Drawing.Point(620, 8)
         Me.lbl_printer_id_4_OnlineLogs.Name = "lbl_printer_id_4_OnlineLogs"
-        Me.lbl_printer_id_4_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_id_4_OnlineLogs.Size = New System.Drawing.Size(10, 10)
+        Me.lbl_printer_id_4_OnlineLogs.Visible = False
         Me.lbl_printer_id_4_OnlineLogs.TabIndex = 5
         'lbl_time_4_OnlineLogs
-        Me.lbl_time_4_OnlineLogs.Location = New System.Drawing.Point(678, 324)
+        Me.lbl_time_4_OnlineLogs.Location = New System.Drawing.Point(620, 48)
         Me.lbl_time_4_OnlineLogs.Name = "lbl_time_4_OnlineLogs"
-        Me.lbl_time_4_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_time_4_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_time_4_OnlineLogs.TabIndex = 6
         'lbl_sent_by_4_OnlineLogs
-        Me.lbl_sent_by_4_OnlineLogs.Location = New System.Drawing.Point(544, 324)
+        Me.lbl_sent_by_4_OnlineLogs.Location = New System.Drawing.Point(620, 28)
         Me.lbl_sent_by_4_OnlineLogs.Name = "lbl_sent_by_4_OnlineLogs"
-        Me.lbl_sent_by_4_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_sent_by_4_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_sent_by_4_OnlineLogs.TabIndex = 7
         'lbl_printer_4_OnlineLogs
-        Me.lbl_printer_4_OnlineLogs.Location = New System.Drawing.Point(276, 324)
+        Me.lbl_printer_4_OnlineLogs.Location = New System.Drawing.Point(620, 68)
         Me.lbl_printer_4_OnlineLogs.Name = "lbl_printer_4_OnlineLogs"
-        Me.lbl_printer_4_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_4_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_printer_4_OnlineLogs.TabIndex = 8
         'btnReprint_4_OnlineLogs
-        Me.btnReprint_4_OnlineLogs.Location = New System.Drawing.Point(236, 368)
+        Me.btnReprint_4_OnlineLogs.Location = New System.Drawing.Point(720, 532)
         Me.btnReprint_4_OnlineLogs.Name = "btnReprint_4_OnlineLogs"
-        Me.btnReprint_4_OnlineLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnReprint_4_OnlineLogs.Size = New System.Drawing.Size(96, 40)
         Me.btnReprint_4_OnlineLogs.TabIndex = 9
-        Me.btnReprint_4_OnlineLogs.Text = "Reprint 4"
+        Me.btnReprint_4_OnlineLogs.Text = "Reprint"
         Me.btnReprint_4_OnlineLogs.UseVisualStyleBackColor = True
         'lbl_inv_4_OnlineLogs
-        Me.lbl_inv_4_OnlineLogs.Location = New System.Drawing.Point(142, 324)
+        Me.lbl_inv_4_OnlineLogs.Location = New System.Drawing.Point(620, 8)
         Me.lbl_inv_4_OnlineLogs.Name = "lbl_inv_4_OnlineLogs"
-        Me.lbl_inv_4_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_inv_4_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_inv_4_OnlineLogs.TabIndex = 10
         'lbl_4_OnlineLogs
-        Me.lbl_4_OnlineLogs.Location = New System.Drawing.Point(8, 324)
+        Me.lbl_4_OnlineLogs.Location = New System.Drawing.Point(620, 92)
         Me.lbl_4_OnlineLogs.Name = "lbl_4_OnlineLogs"
-        Me.lbl_4_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_4_OnlineLogs.Size = New System.Drawing.Size(196, 390)
         Me.lbl_4_OnlineLogs.TabIndex = 11
         'Panel8_OnlineLogs
-        Me.Panel8_OnlineLogs.Location = New System.Drawing.Point(424, 478)
+        Me.Panel8_OnlineLogs.Location = New System.Drawing.Point(416, 90)
         Me.Panel8_OnlineLogs.Name = "Panel8_OnlineLogs"
-        Me.Panel8_OnlineLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel8_OnlineLogs.Size = New System.Drawing.Size(196, 1)
         Me.Panel8_OnlineLogs.TabIndex = 12
         'Panel9_OnlineLogs
-        Me.Panel9_OnlineLogs.Location = New System.Drawing.Point(8, 516)
+        Me.Panel9_OnlineLogs.Location = New System.Drawing.Point(416, 484)
         Me.Panel9_OnlineLogs.Name = "Panel9_OnlineLogs"
-        Me.Panel9_OnlineLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel9_OnlineLogs.Size = New System.Drawing.Size(196, 1)
         Me.Panel9_OnlineLogs.TabIndex = 13
         'lbl_printer_id_3_OnlineLogs
-        Me.lbl_printer_id_3_OnlineLogs.Location = New System.Drawing.Point(410, 228)
+        Me.lbl_printer_id_3_OnlineLogs.Location = New System.Drawing.Point(416, 8)
         Me.lbl_printer_id_3_OnlineLogs.Name = "lbl_printer_id_3_OnlineLogs"
-        Me.lbl_printer_id_3_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_id_3_OnlineLogs.Size = New System.Drawing.Size(10, 10)
+        Me.lbl_printer_id_3_OnlineLogs.Visible = False
         Me.lbl_printer_id_3_OnlineLogs.TabIndex = 14
         'lbl_time_3_OnlineLogs
-        Me.lbl_time_3_OnlineLogs.Location = New System.Drawing.Point(678, 228)
+        Me.lbl_time_3_OnlineLogs.Location = New System.Drawing.Point(416, 48)
         Me.lbl_time_3_OnlineLogs.Name = "lbl_time_3_OnlineLogs"
-        Me.lbl_time_3_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_time_3_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_time_3_OnlineLogs.TabIndex = 15
         'lbl_sent_by_3_OnlineLogs
-        Me.lbl_sent_by_3_OnlineLogs.Location = New System.Drawing.Point(544, 228)
+        Me.lbl_sent_by_3_OnlineLogs.Location = New System.Drawing.Point(416, 28)
         Me.lbl_sent_by_3_OnlineLogs.Name = "lbl_sent_by_3_OnlineLogs"
-        Me.lbl_sent_by_3_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_sent_by_3_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_sent_by_3_OnlineLogs.TabIndex = 16
         'lbl_printer_3_OnlineLogs
-        Me.lbl_printer_3_OnlineLogs.Location = New System.Drawing.Point(276, 228)
+        Me.lbl_printer_3_OnlineLogs.Location = New System.Drawing.Point(416, 68)
         Me.lbl_printer_3_OnlineLogs.Name = "lbl_printer_3_OnlineLogs"
-        Me.lbl_printer_3_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_3_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_printer_3_OnlineLogs.TabIndex = 17
         'btnReprint_3_OnlineLogs
-        Me.btnReprint_3_OnlineLogs.Location = New System.Drawing.Point(236, 272)
+        Me.btnReprint_3_OnlineLogs.Location = New System.Drawing.Point(516, 532)
         Me.btnReprint_3_OnlineLogs.Name = "btnReprint_3_OnlineLogs"
-        Me.btnReprint_3_OnlineLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnReprint_3_OnlineLogs.Size = New System.Drawing.Size(96, 40)
         Me.btnReprint_3_OnlineLogs.TabIndex = 18
-        Me.btnReprint_3_OnlineLogs.Text = "Reprint 3"
+        Me.btnReprint_3_OnlineLogs.Text = "Reprint"
         Me.btnReprint_3_OnlineLogs.UseVisualStyleBackColor = True
         'lbl_inv_3_OnlineLogs
-        Me.lbl_inv_3_OnlineLogs.Location = New System.Drawing.Point(142, 228)
+        Me.lbl_inv_3_OnlineLogs.Location = New System.Drawing.Point(416, 8)
         Me.lbl_inv_3_OnlineLogs.Name = "lbl_inv_3_OnlineLogs"
-        Me.lbl_inv_3_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_inv_3_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_inv_3_OnlineLogs.TabIndex = 19
         'lbl_3_OnlineLogs
-        Me.lbl_3_OnlineLogs.Location = New System.Drawing.Point(8, 228)
+        Me.lbl_3_OnlineLogs.Location = New System.Drawing.Point(416, 92)
         Me.lbl_3_OnlineLogs.Name = "lbl_3_OnlineLogs"
-        Me.lbl_3_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_3_OnlineLogs.Size = New System.Drawing.Size(196, 390)
         Me.lbl_3_OnlineLogs.TabIndex = 20
         'Panel6_OnlineLogs
-        Me.Panel6_OnlineLogs.Location = New System.Drawing.Point(216, 516)
+        Me.Panel6_OnlineLogs.Location = New System.Drawing.Point(212, 90)
         Me.Panel6_OnlineLogs.Name = "Panel6_OnlineLogs"
-        Me.Panel6_OnlineLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel6_OnlineLogs.Size = New System.Drawing.Size(196, 1)
         Me.Panel6_OnlineLogs.TabIndex = 21
         'Panel7_OnlineLogs
-        Me.Panel7_OnlineLogs.Location = New System.Drawing.Point(424, 516)
+        Me.Panel7_OnlineLogs.Location = New System.Drawing.Point(212, 484)
         Me.Panel7_OnlineLogs.Name = "Panel7_OnlineLogs"
-        Me.Panel7_OnlineLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel7_OnlineLogs.Size = New System.Drawing.Size(196, 1)
         Me.Panel7_OnlineLogs.TabIndex = 22
         'lbl_printer_id_2_OnlineLogs
-        Me.lbl_printer_id_2_OnlineLogs.Location = New System.Drawing.Point(410, 132)
+        Me.lbl_printer_id_2_OnlineLogs.Location = New System.Drawing.Point(212, 8)
         Me.lbl_printer_id_2_OnlineLogs.Name = "lbl_printer_id_2_OnlineLogs"
-        Me.lbl_printer_id_2_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_id_2_OnlineLogs.Size = New System.Drawing.Size(10, 10)
+        Me.lbl_printer_id_2_OnlineLogs.Visible = False
         Me.lbl_printer_id_2_OnlineLogs.TabIndex = 23
         'lbl_time_2_OnlineLogs
-        Me.lbl_time_2_OnlineLogs.Location = New System.Drawing.Point(678, 132)
+        Me.lbl_time_2_OnlineLogs.Location = New System.Drawing.Point(212, 48)
         Me.lbl_time_2_OnlineLogs.Name = "lbl_time_2_OnlineLogs"
-        Me.lbl_time_2_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_time_2_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_time_2_OnlineLogs.TabIndex = 24
         'lbl_sent_by_2_OnlineLogs
-        Me.lbl_sent_by_2_OnlineLogs.Location = New System.Drawing.Point(544, 132)
+        Me.lbl_sent_by_2_OnlineLogs.Location = New System.Drawing.Point(212, 28)
         Me.lbl_sent_by_2_OnlineLogs.Name = "lbl_sent_by_2_OnlineLogs"
-        Me.lbl_sent_by_2_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_sent_by_2_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_sent_by_2_OnlineLogs.TabIndex = 25
         'lbl_printer_2_OnlineLogs
-        Me.lbl_printer_2_OnlineLogs.Location = New System.Drawing.Point(276, 132)
+        Me.lbl_printer_2_OnlineLogs.Location = New System.Drawing.Point(212, 68)
         Me.lbl_printer_2_OnlineLogs.Name = "lbl_printer_2_OnlineLogs"
-        Me.lbl_printer_2_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_2_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_printer_2_OnlineLogs.TabIndex = 26
         'btnReprint_2_OnlineLogs
-        Me.btnReprint_2_OnlineLogs.Location = New System.Drawing.Point(236, 176)
+        Me.btnReprint_2_OnlineLogs.Location = New System.Drawing.Point(312, 532)
         Me.btnReprint_2_OnlineLogs.Name = "btnReprint_2_OnlineLogs"
-        Me.btnReprint_2_OnlineLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnReprint_2_OnlineLogs.Size = New System.Drawing.Size(96, 40)
         Me.btnReprint_2_OnlineLogs.TabIndex = 27
-        Me.btnReprint_2_OnlineLogs.Text = "Reprint 2"
+        Me.btnReprint_2_OnlineLogs.Text = "Reprint"
         Me.btnReprint_2_OnlineLogs.UseVisualStyleBackColor = True
         'lbl_inv_2_OnlineLogs
-        Me.lbl_inv_2_OnlineLogs.Location = New System.Drawing.Point(142, 132)
+        Me.lbl_inv_2_OnlineLogs.Location = New System.Drawing.Point(212, 8)
         Me.lbl_inv_2_OnlineLogs.Name = "lbl_inv_2_OnlineLogs"
-        Me.lbl_inv_2_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_inv_2_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_inv_2_OnlineLogs.TabIndex = 28
         'lbl_2_OnlineLogs
-        Me.lbl_2_OnlineLogs.Location = New System.Drawing.Point(8, 132)
+        Me.lbl_2_OnlineLogs.Location = New System.Drawing.Point(212, 92)
         Me.lbl_2_OnlineLogs.Name = "lbl_2_OnlineLogs"
-        Me.lbl_2_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_2_OnlineLogs.Size = New System.Drawing.Size(196, 390)
         Me.lbl_2_OnlineLogs.TabIndex = 29
         'btnRefresh_OnlineLogs
-        Me.btnRefresh_OnlineLogs.Location = New System.Drawing.Point(332, 416)
+        Me.btnRefresh_OnlineLogs.Location = New System.Drawing.Point(332, 600)
         Me.btnRefresh_OnlineLogs.Name = "btnRefresh_OnlineLogs"
-        Me.btnRefresh_OnlineLogs.Size = New System.Drawing.Size(100, 54)
+        Me.btnRefresh_OnlineLogs.Size = New System.Drawing.Size(100, 50)
         Me.btnRefresh_OnlineLogs.TabIndex = 30
         Me.btnRefresh_OnlineLogs.Text = "Refresh"
         Me.btnRefresh_OnlineLogs.UseVisualStyleBackColor = True
         'Panel4_OnlineLogs
-        Me.Panel4_OnlineLogs.Location = New System.Drawing.Point(8, 554)
+        Me.Panel4_OnlineLogs.Location = New System.Drawing.Point(8, 90)
         Me.Panel4_OnlineLogs.Name = "Panel4_OnlineLogs"
-        Me.Panel4_OnlineLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel4_OnlineLogs.Size = New System.Drawing.Size(196, 1)
         Me.Panel4_OnlineLogs.TabIndex = 31
         'Panel5_OnlineLogs
-        Me.Panel5_OnlineLogs.Location = New System.Drawing.Point(216, 554)
+        Me.Panel5_OnlineLogs.Location = New System.Drawing.Point(8, 484)
         Me.Panel5_OnlineLogs.Name = "Panel5_OnlineLogs"
-        Me.Panel5_OnlineLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel5_OnlineLogs.Size = New System.Drawing.Size(196, 1)
         Me.Panel5_OnlineLogs.TabIndex = 32
         'lbl_printer_id_1_OnlineLogs
-        Me.lbl_printer_id_1_OnlineLogs.Location = New System.Drawing.Point(410, 36)
+        Me.lbl_printer_id_1_OnlineLogs.Location = New System.Drawing.Point(8, 8)
         Me.lbl_printer_id_1_OnlineLogs.Name = "lbl_printer_id_1_OnlineLogs"
-        Me.lbl_printer_id_1_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_id_1_OnlineLogs.Size = New System.Drawing.Size(10, 10)
+        Me.lbl_printer_id_1_OnlineLogs.Visible = False
         Me.lbl_printer_id_1_OnlineLogs.TabIndex = 33
         'lbl_time_1_OnlineLogs
-        Me.lbl_time_1_OnlineLogs.Location = New System.Drawing.Point(678, 36)
+        Me.lbl_time_1_OnlineLogs.Location = New System.Drawing.Point(8, 48)
         Me.lbl_time_1_OnlineLogs.Name = "lbl_time_1_OnlineLogs"
-        Me.lbl_time_1_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_time_1_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_time_1_OnlineLogs.TabIndex = 34
         'lbl_sent_by_1_OnlineLogs
-        Me.lbl_sent_by_1_OnlineLogs.Location = New System.Drawing.Point(544, 36)
+        Me.lbl_sent_by_1_OnlineLogs.Location = New System.Drawing.Point(8, 28)
         Me.lbl_sent_by_1_OnlineLogs.Name = "lbl_sent_by_1_OnlineLogs"
-        Me.lbl_sent_by_1_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_sent_by_1_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_sent_by_1_OnlineLogs.TabIndex = 35
         'lbl_printer_1_OnlineLogs
-        Me.lbl_printer_1_OnlineLogs.Location = New System.Drawing.Point(276, 36)
+        Me.lbl_printer_1_OnlineLogs.Location = New System.Drawing.Point(8, 68)
         Me.lbl_printer_1_OnlineLogs.Name = "lbl_printer_1_OnlineLogs"
-        Me.lbl_printer_1_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_1_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_printer_1_OnlineLogs.TabIndex = 36
         'btnReprint_1_OnlineLogs
-        Me.btnReprint_1_OnlineLogs.Location = New System.Drawing.Point(236, 80)
+        Me.btnReprint_1_OnlineLogs.Location = New System.Drawing.Point(108, 532)
         Me.btnReprint_1_OnlineLogs.Name = "btnReprint_1_OnlineLogs"
-        Me.btnReprint_1_OnlineLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnReprint_1_OnlineLogs.Size = New System.Drawing.Size(96, 40)
         Me.btnReprint_1_OnlineLogs.TabIndex = 37
-        Me.btnReprint_1_OnlineLogs.Text = "Reprint 1"
+        Me.btnReprint_1_OnlineLogs.Text = "Reprint"
         Me.btnReprint_1_OnlineLogs.UseVisualStyleBackColor = True
         'lbl_inv_1_OnlineLogs
-        Me.lbl_inv_1_OnlineLogs.Location = New System.Drawing.Point(142, 36)
+        Me.lbl_inv_1_OnlineLogs.Location = New System.Drawing.Point(8, 8)
         Me.lbl_inv_1_OnlineLogs.Name = "lbl_inv_1_OnlineLogs"
-        Me.lbl_inv_1_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_inv_1_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_inv_1_OnlineLogs.TabIndex = 38
         'lbl_1_OnlineLogs
-        Me.lbl_1_OnlineLogs.Location = New System.Drawing.Point(8, 36)
+        Me.lbl_1_OnlineLogs.Location = New System.Drawing.Point(8, 92)
         Me.lbl_1_OnlineLogs.Name = "lbl_1_OnlineLogs"
-        Me.lbl_1_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_1_OnlineLogs.Size = New System.Drawing.Size(196, 390)
         Me.lbl_1_OnlineLogs.TabIndex = 39
         'btnClose_OnlineLogs
-        Me.btnClose_OnlineLogs.Location = New System.Drawing.Point(440, 416)
+        Me.btnClose_OnlineLogs.Location = New System.Drawing.Point(440, 600)
         Me.btnClose_OnlineLogs.Name = "btnClose_OnlineLogs"
-        Me.btnClose_OnlineLogs.Size = New System.Drawing.Size(100, 54)
+        Me.btnClose_OnlineLogs.Size = New System.Drawing.Size(100, 50)
         Me.btnClose_OnlineLogs.TabIndex = 40
         Me.btnClose_OnlineLogs.Text = "Close"
         Me.btnClose_OnlineLogs.UseVisualStyleBackColor = True
         'lnkiTakeOutSample
-        Me.lnkiTakeOutSample.Location = New System.Drawing.Point(8, 8)
+        Me.lnkiTakeOutSample.Location = New System.Drawing.Point(20, 50)
         Me.lnkiTakeOutSample.Name = "lnkiTakeOutSample"
-        Me.lnkiTakeOutSample.Size = New System.Drawing.Size(146, 20)
+        Me.lnkiTakeOutSample.Size = New System.Drawing.Size(300, 24)
         Me.lnkiTakeOutSample.TabIndex = 41
-        Me.lnkiTakeOutSample.Text = "I Take Out Sample"
+        Me.lnkiTakeOutSample.Text = "A sample iTakeOut shop"
         'lnkiTakeOut
-        Me.lnkiTakeOut.Location = New System.Drawing.Point(162, 8)
+        Me.lnkiTakeOut.Location = New System.Drawing.Point(20, 20)
         Me.lnkiTakeOut.Name = "lnkiTakeOut"
-        Me.lnkiTakeOut.Size = New System.Drawing.Size(100, 20)
+        Me.lnkiTakeOut.Size = New System.Drawing.Size(300, 24)
         Me.lnkiTakeOut.TabIndex = 42
-        Me.lnkiTakeOut.Text = "I Take Out"
+        Me.lnkiTakeOut.Text = "iTakeOut online ordering"
         'btnCloseiTakeOut
-        Me.btnCloseiTakeOut.Location = New System.Drawing.Point(548, 416)
+        Me.btnCloseiTakeOut.Location = New System.Drawing.Point(20, 90)
         Me.btnCloseiTakeOut.Name = "btnCloseiTakeOut"
         Me.btnCloseiTakeOut.Size = New System.Drawing.Size(100, 54)
         Me.btnCloseiTakeOut.TabIndex = 43
         Me.btnCloseiTakeOut.Text = "Close"
         Me.btnCloseiTakeOut.UseVisualStyleBackColor = True
         'btnPrint_4_OnlineLogs
-        Me.btnPrint_4_OnlineLogs.Location = New System.Drawing.Point(122, 368)
+        Me.btnPrint_4_OnlineLogs.Location = New System.Drawing.Point(620, 532)
         Me.btnPrint_4_OnlineLogs.Name = "btnPrint_4_OnlineLogs"
-        Me.btnPrint_4_OnlineLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnPrint_4_OnlineLogs.Size = New System.Drawing.Size(96, 40)
         Me.btnPrint_4_OnlineLogs.TabIndex = 44
-        Me.btnPrint_4_OnlineLogs.Text = "Print 4"
+        Me.btnPrint_4_OnlineLogs.Text = "SMS"
         Me.btnPrint_4_OnlineLogs.UseVisualStyleBackColor = True
         'btnPrint_3_OnlineLogs
-        Me.btnPrint_3_OnlineLogs.Location = New System.Drawing.Point(122, 272)
+        Me.btnPrint_3_OnlineLogs.Location = New System.Drawing.Point(416, 532)
         Me.btnPrint_3_OnlineLogs.Name = "btnPrint_3_OnlineLogs"
-        Me.btnPrint_3_OnlineLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnPrint_3_OnlineLogs.Size = New System.Drawing.Size(96, 40)
         Me.btnPrint_3_OnlineLogs.TabIndex = 45
-        Me.btnPrint_3_OnlineLogs.Text = "Print 3"
+        Me.btnPrint_3_OnlineLogs.Text = "SMS"
         Me.btnPrint_3_OnlineLogs.UseVisualStyleBackColor = True
         'btnPrint_2_OnlineLogs
-        Me.btnPrint_2_OnlineLogs.Location = New System.Drawing.Point(122, 176)
+        Me.btnPrint_2_OnlineLogs.Location = New System.Drawing.Point(212, 532)
         Me.btnPrint_2_OnlineLogs.Name = "btnPrint_2_OnlineLogs"
-        Me.btnPrint_2_OnlineLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnPrint_2_OnlineLogs.Size = New System.Drawing.Size(96, 40)
         Me.btnPrint_2_OnlineLogs.TabIndex = 46
-        Me.btnPrint_2_OnlineLogs.Text = "Print 2"
+        Me.btnPrint_2_OnlineLogs.Text = "SMS"
         Me.btnPrint_2_OnlineLogs.UseVisualStyleBackColor = True
         'btnPrint_1_OnlineLogs
-        Me.btnPrint_1_OnlineLogs.Location = New System.Drawing.Point(122, 80)
+        Me.btnPrint_1_OnlineLogs.Location = New System.Drawing.Point(8, 532)
         Me.btnPrint_1_OnlineLogs.Name = "btnPrint_1_OnlineLogs"
-        Me.btnPrint_1_OnlineLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnPrint_1_OnlineLogs.Size = New System.Drawing.Size(96, 40)
         Me.btnPrint_1_OnlineLogs.TabIndex = 47
-        Me.btnPrint_1_OnlineLogs.Text = "Print 1"
+        Me.btnPrint_1_OnlineLogs.Text = "SMS"
         Me.btnPrint_1_OnlineLogs.UseVisualStyleBackColor = True
         'btnPrintOrder_4_OnlineLogs
-        Me.btnPrintOrder_4_OnlineLogs.Location = New System.Drawing.Point(8, 368)
+        Me.btnPrintOrder_4_OnlineLogs.Location = New System.Drawing.Point(620, 488)
         Me.btnPrintOrder_4_OnlineLogs.Name = "btnPrintOrder_4_OnlineLogs"
-        Me.btnPrintOrder_4_OnlineLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnPrintOrder_4_OnlineLogs.Size = New System.Drawing.Size(196, 40)
         Me.btnPrintOrder_4_OnlineLogs.TabIndex = 48
-        Me.btnPrintOrder_4_OnlineLogs.Text = "Print Order 4"
+        Me.btnPrintOrder_4_OnlineLogs.Text = "Pay"
         Me.btnPrintOrder_4_OnlineLogs.UseVisualStyleBackColor = True
         'btnPrintOrder_3_OnlineLogs
-        Me.btnPrintOrder_3_OnlineLogs.Location = New System.Drawing.Point(8, 272)
+        Me.btnPrintOrder_3_OnlineLogs.Location = New System.Drawing.Point(416, 488)
         Me.btnPrintOrder_3_OnlineLogs.Name = "btnPrintOrder_3_OnlineLogs"
-        Me.btnPrintOrder_3_OnlineLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnPrintOrder_3_OnlineLogs.Size = New System.Drawing.Size(196, 40)
         Me.btnPrintOrder_3_OnlineLogs.TabIndex = 49
-        Me.btnPrintOrder_3_OnlineLogs.Text = "Print Order 3"
+        Me.btnPrintOrder_3_OnlineLogs.Text = "Pay"
         Me.btnPrintOrder_3_OnlineLogs.UseVisualStyleBackColor = True
         'btnPrintOrder_2_OnlineLogs
-        Me.btnPrintOrder_2_OnlineLogs.Location = New System.Drawing.Point(8, 176)
+        Me.btnPrintOrder_2_OnlineLogs.Location = New System.Drawing.Point(212, 488)
         Me.btnPrintOrder_2_OnlineLogs.Name = "btnPrintOrder_2_OnlineLogs"
-        Me.btnPrintOrder_2_OnlineLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnPrintOrder_2_OnlineLogs.Size = New System.Drawing.Size(196, 40)
         Me.btnPrintOrder_2_OnlineLogs.TabIndex = 50
-        Me.btnPrintOrder_2_OnlineLogs.Text = "Print Order 2"
+        Me.btnPrintOrder_2_OnlineLogs.Text = "Pay"
         Me.btnPrintOrder_2_OnlineLogs.UseVisualStyleBackColor = True
         'btnPrintOrder_1_OnlineLogs
-        Me.btnPrintOrder_1_OnlineLogs.Location = New System.Drawing.Point(8, 80)
+        Me.btnPrintOrder_1_OnlineLogs.Location = New System.Drawing.Point(8, 488)
         Me.btnPrintOrder_1_OnlineLogs.Name = "btnPrintOrder_1_OnlineLogs"
-        Me.btnPrintOrder_1_OnlineLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnPrintOrder_1_OnlineLogs.Size = New System.Drawing.Size(196, 40)
         Me.btnPrintOrder_1_OnlineLogs.TabIndex = 51
-        Me.btnPrintOrder_1_OnlineLogs.Text = "Print Order 1"
+        Me.btnPrintOrder_1_OnlineLogs.Text = "Pay"
         Me.btnPrintOrder_1_OnlineLogs.UseVisualStyleBackColor = True
         'xPanel_SMSPro
         Me.xPanel_SMSPro.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
@@ -7815,228 +7823,232 @@ Partial Class frmMain
         Me.inner_PrinterLogs.Size = New System.Drawing.Size(1342, 712)
         Me.inner_PrinterLogs.TabIndex = 0
         'btnRefresh_PrinterLogs
-        Me.btnRefresh_PrinterLogs.Location = New System.Drawing.Point(1058, 8)
+        Me.btnRefresh_PrinterLogs.Location = New System.Drawing.Point(1024, 8)
         Me.btnRefresh_PrinterLogs.Name = "btnRefresh_PrinterLogs"
         Me.btnRefresh_PrinterLogs.Size = New System.Drawing.Size(100, 54)
         Me.btnRefresh_PrinterLogs.TabIndex = 0
         Me.btnRefresh_PrinterLogs.Text = "Refresh"
         Me.btnRefresh_PrinterLogs.UseVisualStyleBackColor = True
         'Panel4_PrinterLogs
-        Me.Panel4_PrinterLogs.Location = New System.Drawing.Point(332, 212)
+        Me.Panel4_PrinterLogs.Location = New System.Drawing.Point(8, 152)
         Me.Panel4_PrinterLogs.Name = "Panel4_PrinterLogs"
-        Me.Panel4_PrinterLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel4_PrinterLogs.Size = New System.Drawing.Size(324, 1)
         Me.Panel4_PrinterLogs.TabIndex = 1
         'btnReprint_1_PrinterLogs
-        Me.btnReprint_1_PrinterLogs.Location = New System.Drawing.Point(940, 8)
+        Me.btnReprint_1_PrinterLogs.Location = New System.Drawing.Point(8, 630)
         Me.btnReprint_1_PrinterLogs.Name = "btnReprint_1_PrinterLogs"
-        Me.btnReprint_1_PrinterLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnReprint_1_PrinterLogs.Size = New System.Drawing.Size(324, 50)
         Me.btnReprint_1_PrinterLogs.TabIndex = 2
-        Me.btnReprint_1_PrinterLogs.Text = "Reprint 1"
+        Me.btnReprint_1_PrinterLogs.Text = "Resend"
         Me.btnReprint_1_PrinterLogs.UseVisualStyleBackColor = True
         'lbl_inv_1_PrinterLogs
-        Me.lbl_inv_1_PrinterLogs.Location = New System.Drawing.Point(270, 8)
+        Me.lbl_inv_1_PrinterLogs.Location = New System.Drawing.Point(8, 70)
         Me.lbl_inv_1_PrinterLogs.Name = "lbl_inv_1_PrinterLogs"
-        Me.lbl_inv_1_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_inv_1_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_inv_1_PrinterLogs.TabIndex = 3
         'lbl_1_PrinterLogs
-        Me.lbl_1_PrinterLogs.Location = New System.Drawing.Point(136, 8)
+        Me.lbl_1_PrinterLogs.Location = New System.Drawing.Point(8, 154)
         Me.lbl_1_PrinterLogs.Name = "lbl_1_PrinterLogs"
-        Me.lbl_1_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_1_PrinterLogs.Size = New System.Drawing.Size(324, 470)
         Me.lbl_1_PrinterLogs.TabIndex = 4
         'btnClose_PrinterLogs
-        Me.btnClose_PrinterLogs.Location = New System.Drawing.Point(1166, 8)
+        Me.btnClose_PrinterLogs.Location = New System.Drawing.Point(1132, 8)
         Me.btnClose_PrinterLogs.Name = "btnClose_PrinterLogs"
         Me.btnClose_PrinterLogs.Size = New System.Drawing.Size(100, 54)
         Me.btnClose_PrinterLogs.TabIndex = 5
         Me.btnClose_PrinterLogs.Text = "Close"
         Me.btnClose_PrinterLogs.UseVisualStyleBackColor = True
         'Panel6_PrinterLogs
-        Me.Panel6_PrinterLogs.Location = New System.Drawing.Point(540, 212)
+        Me.Panel6_PrinterLogs.Location = New System.Drawing.Point(340, 152)
         Me.Panel6_PrinterLogs.Name = "Panel6_PrinterLogs"
-        Me.Panel6_PrinterLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel6_PrinterLogs.Size = New System.Drawing.Size(324, 1)
         Me.Panel6_PrinterLogs.TabIndex = 6
         'Panel7_PrinterLogs
-        Me.Panel7_PrinterLogs.Location = New System.Drawing.Point(748, 212)
+        Me.Panel7_PrinterLogs.Location = New System.Drawing.Point(340, 626)
         Me.Panel7_PrinterLogs.Name = "Panel7_PrinterLogs"
-        Me.Panel7_PrinterLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel7_PrinterLogs.Size = New System.Drawing.Size(324, 1)
         Me.Panel7_PrinterLogs.TabIndex = 7
         'lbl_printer_id_2_PrinterLogs
-        Me.lbl_printer_id_2_PrinterLogs.Location = New System.Drawing.Point(538, 60)
+        Me.lbl_printer_id_2_PrinterLogs.Location = New System.Drawing.Point(340, 70)
         Me.lbl_printer_id_2_PrinterLogs.Name = "lbl_printer_id_2_PrinterLogs"
-        Me.lbl_printer_id_2_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_id_2_PrinterLogs.Size = New System.Drawing.Size(10, 10)
+        Me.lbl_printer_id_2_PrinterLogs.Visible = False
         Me.lbl_printer_id_2_PrinterLogs.TabIndex = 8
         'lbl_time_2_PrinterLogs
-        Me.lbl_time_2_PrinterLogs.Location = New System.Drawing.Point(806, 60)
+        Me.lbl_time_2_PrinterLogs.Location = New System.Drawing.Point(340, 110)
         Me.lbl_time_2_PrinterLogs.Name = "lbl_time_2_PrinterLogs"
-        Me.lbl_time_2_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_time_2_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_time_2_PrinterLogs.TabIndex = 9
         'lbl_sent_by_2_PrinterLogs
-        Me.lbl_sent_by_2_PrinterLogs.Location = New System.Drawing.Point(672, 60)
+        Me.lbl_sent_by_2_PrinterLogs.Location = New System.Drawing.Point(340, 90)
         Me.lbl_sent_by_2_PrinterLogs.Name = "lbl_sent_by_2_PrinterLogs"
-        Me.lbl_sent_by_2_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_sent_by_2_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_sent_by_2_PrinterLogs.TabIndex = 10
         'lbl_printer_2_PrinterLogs
-        Me.lbl_printer_2_PrinterLogs.Location = New System.Drawing.Point(404, 60)
+        Me.lbl_printer_2_PrinterLogs.Location = New System.Drawing.Point(340, 130)
         Me.lbl_printer_2_PrinterLogs.Name = "lbl_printer_2_PrinterLogs"
-        Me.lbl_printer_2_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_2_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_printer_2_PrinterLogs.TabIndex = 11
         'btnReprint_2_PrinterLogs
-        Me.btnReprint_2_PrinterLogs.Location = New System.Drawing.Point(940, 60)
+        Me.btnReprint_2_PrinterLogs.Location = New System.Drawing.Point(340, 630)
         Me.btnReprint_2_PrinterLogs.Name = "btnReprint_2_PrinterLogs"
-        Me.btnReprint_2_PrinterLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnReprint_2_PrinterLogs.Size = New System.Drawing.Size(324, 50)
         Me.btnReprint_2_PrinterLogs.TabIndex = 12
-        Me.btnReprint_2_PrinterLogs.Text = "Reprint 2"
+        Me.btnReprint_2_PrinterLogs.Text = "Resend"
         Me.btnReprint_2_PrinterLogs.UseVisualStyleBackColor = True
         'lbl_inv_2_PrinterLogs
-        Me.lbl_inv_2_PrinterLogs.Location = New System.Drawing.Point(270, 60)
+        Me.lbl_inv_2_PrinterLogs.Location = New System.Drawing.Point(340, 70)
         Me.lbl_inv_2_PrinterLogs.Name = "lbl_inv_2_PrinterLogs"
-        Me.lbl_inv_2_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_inv_2_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_inv_2_PrinterLogs.TabIndex = 13
         'lbl_2_PrinterLogs
-        Me.lbl_2_PrinterLogs.Location = New System.Drawing.Point(136, 60)
+        Me.lbl_2_PrinterLogs.Location = New System.Drawing.Point(340, 154)
         Me.lbl_2_PrinterLogs.Name = "lbl_2_PrinterLogs"
-        Me.lbl_2_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_2_PrinterLogs.Size = New System.Drawing.Size(324, 470)
         Me.lbl_2_PrinterLogs.TabIndex = 14
         'Panel8_PrinterLogs
-        Me.Panel8_PrinterLogs.Location = New System.Drawing.Point(956, 212)
+        Me.Panel8_PrinterLogs.Location = New System.Drawing.Point(672, 152)
         Me.Panel8_PrinterLogs.Name = "Panel8_PrinterLogs"
-        Me.Panel8_PrinterLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel8_PrinterLogs.Size = New System.Drawing.Size(324, 1)
         Me.Panel8_PrinterLogs.TabIndex = 15
         'Panel9_PrinterLogs
-        Me.Panel9_PrinterLogs.Location = New System.Drawing.Point(8, 274)
+        Me.Panel9_PrinterLogs.Location = New System.Drawing.Point(672, 626)
         Me.Panel9_PrinterLogs.Name = "Panel9_PrinterLogs"
-        Me.Panel9_PrinterLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel9_PrinterLogs.Size = New System.Drawing.Size(324, 1)
         Me.Panel9_PrinterLogs.TabIndex = 16
         'lbl_printer_id_3_PrinterLogs
-        Me.lbl_printer_id_3_PrinterLogs.Location = New System.Drawing.Point(538, 112)
+        Me.lbl_printer_id_3_PrinterLogs.Location = New System.Drawing.Point(672, 70)
         Me.lbl_printer_id_3_PrinterLogs.Name = "lbl_printer_id_3_PrinterLogs"
-        Me.lbl_printer_id_3_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_id_3_PrinterLogs.Size = New System.Drawing.Size(10, 10)
+        Me.lbl_printer_id_3_PrinterLogs.Visible = False
         Me.lbl_printer_id_3_PrinterLogs.TabIndex = 17
         'lbl_time_3_PrinterLogs
-        Me.lbl_time_3_PrinterLogs.Location = New System.Drawing.Point(806, 112)
+        Me.lbl_time_3_PrinterLogs.Location = New System.Drawing.Point(672, 110)
         Me.lbl_time_3_PrinterLogs.Name = "lbl_time_3_PrinterLogs"
-        Me.lbl_time_3_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_time_3_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_time_3_PrinterLogs.TabIndex = 18
         'lbl_sent_by_3_PrinterLogs
-        Me.lbl_sent_by_3_PrinterLogs.Location = New System.Drawing.Point(672, 112)
+        Me.lbl_sent_by_3_PrinterLogs.Location = New System.Drawing.Point(672, 90)
         Me.lbl_sent_by_3_PrinterLogs.Name = "lbl_sent_by_3_PrinterLogs"
-        Me.lbl_sent_by_3_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_sent_by_3_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_sent_by_3_PrinterLogs.TabIndex = 19
         'lbl_printer_3_PrinterLogs
-        Me.lbl_printer_3_PrinterLogs.Location = New System.Drawing.Point(404, 112)
+        Me.lbl_printer_3_PrinterLogs.Location = New System.Drawing.Point(672, 130)
         Me.lbl_printer_3_PrinterLogs.Name = "lbl_printer_3_PrinterLogs"
-        Me.lbl_printer_3_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_3_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_printer_3_PrinterLogs.TabIndex = 20
         'btnReprint_3_PrinterLogs
-        Me.btnReprint_3_PrinterLogs.Location = New System.Drawing.Point(940, 112)
+        Me.btnReprint_3_PrinterLogs.Location = New System.Drawing.Point(672, 630)
         Me.btnReprint_3_PrinterLogs.Name = "btnReprint_3_PrinterLogs"
-        Me.btnReprint_3_PrinterLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnReprint_3_PrinterLogs.Size = New System.Drawing.Size(324, 50)
         Me.btnReprint_3_PrinterLogs.TabIndex = 21
-        Me.btnReprint_3_PrinterLogs.Text = "Reprint 3"
+        Me.btnReprint_3_PrinterLogs.Text = "Resend"
         Me.btnReprint_3_PrinterLogs.UseVisualStyleBackColor = True
         'lbl_inv_3_PrinterLogs
-        Me.lbl_inv_3_PrinterLogs.Location = New System.Drawing.Point(270, 112)
+        Me.lbl_inv_3_PrinterLogs.Location = New System.Drawing.Point(672, 70)
         Me.lbl_inv_3_PrinterLogs.Name = "lbl_inv_3_PrinterLogs"
-        Me.lbl_inv_3_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_inv_3_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_inv_3_PrinterLogs.TabIndex = 22
         'lbl_3_PrinterLogs
-        Me.lbl_3_PrinterLogs.Location = New System.Drawing.Point(136, 112)
+        Me.lbl_3_PrinterLogs.Location = New System.Drawing.Point(672, 154)
         Me.lbl_3_PrinterLogs.Name = "lbl_3_PrinterLogs"
-        Me.lbl_3_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_3_PrinterLogs.Size = New System.Drawing.Size(324, 470)
         Me.lbl_3_PrinterLogs.TabIndex = 23
         'Panel10_PrinterLogs
-        Me.Panel10_PrinterLogs.Location = New System.Drawing.Point(216, 274)
+        Me.Panel10_PrinterLogs.Location = New System.Drawing.Point(1004, 152)
         Me.Panel10_PrinterLogs.Name = "Panel10_PrinterLogs"
-        Me.Panel10_PrinterLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel10_PrinterLogs.Size = New System.Drawing.Size(324, 1)
         Me.Panel10_PrinterLogs.TabIndex = 24
         'Panel11_PrinterLogs
-        Me.Panel11_PrinterLogs.Location = New System.Drawing.Point(424, 274)
+        Me.Panel11_PrinterLogs.Location = New System.Drawing.Point(1004, 626)
         Me.Panel11_PrinterLogs.Name = "Panel11_PrinterLogs"
-        Me.Panel11_PrinterLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel11_PrinterLogs.Size = New System.Drawing.Size(324, 1)
         Me.Panel11_PrinterLogs.TabIndex = 25
         'lbl_printer_id_4_PrinterLogs
-        Me.lbl_printer_id_4_PrinterLogs.Location = New System.Drawing.Point(538, 164)
+        Me.lbl_printer_id_4_PrinterLogs.Location = New System.Drawing.Point(1004, 70)
         Me.lbl_printer_id_4_PrinterLogs.Name = "lbl_printer_id_4_PrinterLogs"
-        Me.lbl_printer_id_4_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_id_4_PrinterLogs.Size = New System.Drawing.Size(10, 10)
+        Me.lbl_printer_id_4_PrinterLogs.Visible = False
         Me.lbl_printer_id_4_PrinterLogs.TabIndex = 26
         'lbl_time_4_PrinterLogs
-        Me.lbl_time_4_PrinterLogs.Location = New System.Drawing.Point(806, 164)
+        Me.lbl_time_4_PrinterLogs.Location = New System.Drawing.Point(1004, 110)
         Me.lbl_time_4_PrinterLogs.Name = "lbl_time_4_PrinterLogs"
-        Me.lbl_time_4_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_time_4_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_time_4_PrinterLogs.TabIndex = 27
         'lbl_sent_by_4_PrinterLogs
-        Me.lbl_sent_by_4_PrinterLogs.Location = New System.Drawing.Point(672, 164)
+        Me.lbl_sent_by_4_PrinterLogs.Location = New System.Drawing.Point(1004, 90)
         Me.lbl_sent_by_4_PrinterLogs.Name = "lbl_sent_by_4_PrinterLogs"
-        Me.lbl_sent_by_4_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_sent_by_4_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_sent_by_4_PrinterLogs.TabIndex = 28
         'lbl_printer_4_PrinterLogs
-        Me.lbl_printer_4_PrinterLogs.Location = New System.Drawing.Point(404, 164)
+        Me.lbl_printer_4_PrinterLogs.Location = New System.Drawing.Point(1004, 130)
         Me.lbl_printer_4_PrinterLogs.Name = "lbl_printer_4_PrinterLogs"
-        Me.lbl_printer_4_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_4_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_printer_4_PrinterLogs.TabIndex = 29
         'btnReprint_4_PrinterLogs
-        Me.btnReprint_4_PrinterLogs.Location = New System.Drawing.Point(940, 164)
+        Me.btnReprint_4_PrinterLogs.Location = New System.Drawing.Point(1004, 630)
         Me.btnReprint_4_PrinterLogs.Name = "btnReprint_4_PrinterLogs"
-        Me.btnReprint_4_PrinterLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnReprint_4_PrinterLogs.Size = New System.Drawing.Size(324, 50)
         Me.btnReprint_4_PrinterLogs.TabIndex = 30
-        Me.btnReprint_4_PrinterLogs.Text = "Reprint 4"
+        Me.btnReprint_4_PrinterLogs.Text = "Resend"
         Me.btnReprint_4_PrinterLogs.UseVisualStyleBackColor = True
         'lbl_inv_4_PrinterLogs
-        Me.lbl_inv_4_PrinterLogs.Location = New System.Drawing.Point(270, 164)
+        Me.lbl_inv_4_PrinterLogs.Location = New System.Drawing.Point(1004, 70)
         Me.lbl_inv_4_PrinterLogs.Name = "lbl_inv_4_PrinterLogs"
-        Me.lbl_inv_4_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_inv_4_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_inv_4_PrinterLogs.TabIndex = 31
         'lbl_4_PrinterLogs
-        Me.lbl_4_PrinterLogs.Location = New System.Drawing.Point(136, 164)
+        Me.lbl_4_PrinterLogs.Location = New System.Drawing.Point(1004, 154)
         Me.lbl_4_PrinterLogs.Name = "lbl_4_PrinterLogs"
-        Me.lbl_4_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_4_PrinterLogs.Size = New System.Drawing.Size(324, 470)
         Me.lbl_4_PrinterLogs.TabIndex = 32
         'Panel5_PrinterLogs
-        Me.Panel5_PrinterLogs.Location = New System.Drawing.Point(632, 274)
+        Me.Panel5_PrinterLogs.Location = New System.Drawing.Point(8, 626)
         Me.Panel5_PrinterLogs.Name = "Panel5_PrinterLogs"
-        Me.Panel5_PrinterLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel5_PrinterLogs.Size = New System.Drawing.Size(324, 1)
         Me.Panel5_PrinterLogs.TabIndex = 33
         'lbl_printer_id_1_PrinterLogs
-        Me.lbl_printer_id_1_PrinterLogs.Location = New System.Drawing.Point(538, 8)
+        Me.lbl_printer_id_1_PrinterLogs.Location = New System.Drawing.Point(8, 70)
         Me.lbl_printer_id_1_PrinterLogs.Name = "lbl_printer_id_1_PrinterLogs"
-        Me.lbl_printer_id_1_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_id_1_PrinterLogs.Size = New System.Drawing.Size(10, 10)
+        Me.lbl_printer_id_1_PrinterLogs.Visible = False
         Me.lbl_printer_id_1_PrinterLogs.TabIndex = 34
         'lbl_time_1_PrinterLogs
-        Me.lbl_time_1_PrinterLogs.Location = New System.Drawing.Point(806, 8)
+        Me.lbl_time_1_PrinterLogs.Location = New System.Drawing.Point(8, 110)
         Me.lbl_time_1_PrinterLogs.Name = "lbl_time_1_PrinterLogs"
-        Me.lbl_time_1_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_time_1_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_time_1_PrinterLogs.TabIndex = 35
         'lbl_sent_by_1_PrinterLogs
-        Me.lbl_sent_by_1_PrinterLogs.Location = New System.Drawing.Point(672, 8)
+        Me.lbl_sent_by_1_PrinterLogs.Location = New System.Drawing.Point(8, 90)
         Me.lbl_sent_by_1_PrinterLogs.Name = "lbl_sent_by_1_PrinterLogs"
-        Me.lbl_sent_by_1_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_sent_by_1_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_sent_by_1_PrinterLogs.TabIndex = 36
         'lbl_printer_1_PrinterLogs
-        Me.lbl_printer_1_PrinterLogs.Location = New System.Drawing.Point(404, 8)
+        Me.lbl_printer_1_PrinterLogs.Location = New System.Drawing.Point(8, 130)
         Me.lbl_printer_1_PrinterLogs.Name = "lbl_printer_1_PrinterLogs"
-        Me.lbl_printer_1_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_1_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_printer_1_PrinterLogs.TabIndex = 37
         'lblTimeNow_PrinterLogs
-        Me.lblTimeNow_PrinterLogs.Location = New System.Drawing.Point(8, 8)
+        Me.lblTimeNow_PrinterLogs.Location = New System.Drawing.Point(8, 20)
         Me.lblTimeNow_PrinterLogs.Name = "lblTimeNow_PrinterLogs"
-        Me.lblTimeNow_PrinterLogs.Size = New System.Drawing.Size(120, 24)
+        Me.lblTimeNow_PrinterLogs.Size = New System.Drawing.Size(200, 24)
         Me.lblTimeNow_PrinterLogs.TabIndex = 38
         'btnFirst_PrinterLogs
-        Me.btnFirst_PrinterLogs.Location = New System.Drawing.Point(8, 212)
+        Me.btnFirst_PrinterLogs.Location = New System.Drawing.Point(700, 8)
         Me.btnFirst_PrinterLogs.Name = "btnFirst_PrinterLogs"
         Me.btnFirst_PrinterLogs.Size = New System.Drawing.Size(100, 54)
         Me.btnFirst_PrinterLogs.TabIndex = 39
         Me.btnFirst_PrinterLogs.Text = "First"
         Me.btnFirst_PrinterLogs.UseVisualStyleBackColor = True
         'btnNext_PrinterLogs
-        Me.btnNext_PrinterLogs.Location = New System.Drawing.Point(116, 212)
+        Me.btnNext_PrinterLogs.Location = New System.Drawing.Point(916, 8)
         Me.btnNext_PrinterLogs.Name = "btnNext_PrinterLogs"
         Me.btnNext_PrinterLogs.Size = New System.Drawing.Size(100, 54)
         Me.btnNext_PrinterLogs.TabIndex = 40
         Me.btnNext_PrinterLogs.Text = "Next"
         Me.btnNext_PrinterLogs.UseVisualStyleBackColor = True
         'btnPrevious_PrinterLogs
-        Me.btnPrevious_PrinterLogs.Location = New System.Drawing.Point(224, 212)
+        Me.btnPrevious_PrinterLogs.Location = New System.Drawing.Point(808, 8)
         Me.btnPrevious_PrinterLogs.Name = "btnPrevious_PrinterLogs"
         Me.btnPrevious_PrinterLogs.Size = New System.Drawing.Size(100, 54)
         Me.btnPrevious_PrinterLogs.TabIndex = 41

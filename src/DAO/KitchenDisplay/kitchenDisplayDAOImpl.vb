@@ -62,5 +62,39 @@ Namespace DAO.KitchenDisplay
             Return theList
         End Function
 
+        ''' <summary>
+        ''' What kitchen screens 0 to 3 show: on each, the lines of the latest order sent to it
+        ''' (items "qty x item\r\n"); a screen with none has empty orderItems.
+        ''' </summary>
+        Function getKitchenPreview() As List(Of DTO.KitchenDisplay.kitchenDisplayPreviewDTO)
+            Dim cmd As New SqlCommand("select t_item, isnull(t_qty, 0) as t_qty, isnull(tableName, '') as tableName, isnull(staffName, '') as staffName, t_date from kitchenMonitor " &
+                "where t_monitor = @monitor and t_orderID = (select max(t_orderID) from kitchenMonitor where t_monitor = @monitor) order by ID", DBConnection)
+            cmd.Parameters.AddWithValue("@monitor", 0)
+            Dim theList As New List(Of DTO.KitchenDisplay.kitchenDisplayPreviewDTO)
+            Try
+                DBConnection.Open()
+                For monitor As Integer = 0 To 3
+                    Dim k As New DTO.KitchenDisplay.kitchenDisplayPreviewDTO
+                    k.t_monitorProperty = monitor
+                    k.orderItemsProperty = ""
+                    cmd.Parameters("@monitor").Value = monitor
+                    Using r As SqlDataReader = cmd.ExecuteReader()
+                        While r.Read()
+                            k.orderItemsProperty &= CDbl(r("t_qty")) & " x " & r("t_item") & "\r\n"
+                            k.tableNameProperty = r("tableName")
+                            k.staffNameProperty = r("staffName")
+                            k.dateNowProperty = CDate(r("t_date"))
+                        End While
+                    End Using
+                    theList.Add(k)
+                Next
+            Catch ex As Exception
+                errorDAO.insertError("K3 " & ex.Message)
+            Finally
+                DBConnection.Close()
+            End Try
+            Return theList
+        End Function
+
     End Class
 End Namespace

@@ -84,5 +84,38 @@ Namespace DAO.OnlineOrdering
             End Try
         End Sub
 
+        ''' <summary>
+        ''' What is left to pay on one online order: its total less its discount.
+        ''' </summary>
+        Function getOrderTotal(ByVal orderID As Integer) As Double
+            Dim cmd As New SqlCommand("select isnull(t_total, 0) - isnull(t_discount, 0) from onlineOrders where onlineOrderID = @orderID", DBConnection)
+            cmd.Parameters.AddWithValue("@orderID", CStr(orderID))
+            Dim total As Double = 0
+            Try
+                DBConnection.Open()
+                Dim r As SqlDataReader = cmd.ExecuteReader()
+                If r.Read() Then total = CDbl(r(0))
+            Catch ex As Exception
+                errorDAO.insertError("O4 " & ex.Message)
+            Finally
+                DBConnection.Close()
+            End Try
+            Return total
+        End Function
+
+        Sub setOrderAsPaid(ByVal orderID As Integer, ByVal paymentMethod As String)
+            Dim cmd As New SqlCommand("update onlineOrders set t_paid = @paid where onlineOrderID = @orderID", DBConnection)
+            cmd.Parameters.AddWithValue("@paid", paymentMethod)
+            cmd.Parameters.AddWithValue("@orderID", CStr(orderID))
+            Try
+                DBConnection.Open()
+                cmd.ExecuteNonQuery()
+            Catch ex As Exception
+                errorDAO.insertError("O5 " & ex.Message)
+            Finally
+                DBConnection.Close()
+            End Try
+        End Sub
+
     End Class
 End Namespace
