@@ -56,7 +56,7 @@ Partial Public Class frmMain
                             btnReprint_1_OnlineLogs.Enabled = True
                             lbl_time_1_OnlineLogs.Text = rec(0).t_onlineDateProperty
                             displayPrinter_OnlineLogs(rec(0).t_printerIDProperty, 1)
-                            lbl_printer_id_1_OnlineLogs.Text = rec(0).t_printerIDProperty
+                            lbl_printer_id_1_OnlineLogs.Text = rec(0).t_printerIDProperty - 1
 
                             theOrderID = rec(0).onlineOrderIDProperty
                             isPrinted = rec(0).t_isPrintedProperty
@@ -103,7 +103,7 @@ Partial Public Class frmMain
                             btnReprint_2_OnlineLogs.Enabled = True
                             lbl_time_2_OnlineLogs.Text = rec(0).t_onlineDateProperty
                             displayPrinter_OnlineLogs(rec(0).t_printerIDProperty, 2)
-                            lbl_printer_id_2_OnlineLogs.Text = rec(0).t_printerIDProperty
+                            lbl_printer_id_2_OnlineLogs.Text = rec(0).t_printerIDProperty - 1
 
                             theOrderID = rec(0).onlineOrderIDProperty
                             isPrinted = rec(0).t_isPrintedProperty
@@ -137,7 +137,7 @@ Partial Public Class frmMain
                             btnReprint_3_OnlineLogs.Enabled = True
                             lbl_time_3_OnlineLogs.Text = rec(0).t_onlineDateProperty
                             displayPrinter_OnlineLogs(rec(0).t_printerIDProperty, 3)
-                            lbl_printer_id_3_OnlineLogs.Text = rec(0).t_printerIDProperty
+                            lbl_printer_id_3_OnlineLogs.Text = rec(0).t_printerIDProperty - 1
 
                             theOrderID = rec(0).onlineOrderIDProperty
                             isPrinted = rec(0).t_isPrintedProperty
@@ -170,7 +170,7 @@ Partial Public Class frmMain
                             btnReprint_4_OnlineLogs.Enabled = True
                             lbl_time_4_OnlineLogs.Text = rec(0).t_onlineDateProperty
                             displayPrinter_OnlineLogs(rec(0).t_printerIDProperty, 4)
-                            lbl_printer_id_4_OnlineLogs.Text = rec(0).t_printerIDProperty
+                            lbl_printer_id_4_OnlineLogs.Text = rec(0).t_printerIDProperty - 1
 
                             theOrderID = rec(0).onlineOrderIDProperty
                             isPrinted = rec(0).t_isPrintedProperty
@@ -260,8 +260,8 @@ Partial Public Class frmMain
         End If
 
 
-        ' printerID is ByVal, so this shift stays local. The raw ID is what the slot's printer-ID
-        ' label keeps and what printing uses.
+        ' printerID is ByVal; the slot's printer-ID label keeps the same shifted ID, which printing
+        ' uses (-1, LOCAL, is the default printer).
         printerID = printerID - 1
         Select Case printerID
             Case -1
