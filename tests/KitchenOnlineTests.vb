@@ -115,21 +115,26 @@ Public Class KitchenOnlineTests
         login(main, "1234")
         Dim orders As New JALRATIX.DAO.Order.orderDAOImpl
         Dim id As Integer = orders.createOrder(New JALRATIX.DTO.Order.orderDTO With {.t_customerProperty = "Cash Sale", .t_staffStringProperty = "Admin", .t_soldTo1Property = "", .t_soldTo2Property = "",
-            .t_soldTo3Property = "", .t_deliveredTo1Property = "", .t_deliveredTo2Property = "", .t_deliveredTo3Property = "", .t_orderNotesProperty = "TABLE: 8", .t_orderTotalProperty = 12, .t_customerIDProperty = 1000})
-        orders.addToKitchenMonitor(id, 1, "Soup", 2)
+            .t_soldTo3Property = "", .t_deliveredTo1Property = "", .t_deliveredTo2Property = "", .t_deliveredTo3Property = "", .t_orderNotesProperty = "TABLE: 8", .t_orderTotalProperty = 30, .t_customerIDProperty = 1000})
+        Dim items As New List(Of JALRATIX.DTO.Order.orderItemsDTO) From {New JALRATIX.DTO.Order.orderItemsDTO With {.t_orderIDProperty = id, .t_productIDProperty = 3, .t_dscaProperty = "Burger", .t_qanaProperty = 2, .t_amtaProperty = 27.2727, .t_coprProperty = 13.6364, .t_taxProperty = 10}}
+        orders.createOrderItems(items, items)
+        orders.addToKitchenMonitor(id, 1, "Burger", 2)
         orders.addToKitchenMonitor(id, 1, "Bread", 1)
-
-        JALRATIX.frmMain.TableTakeawaySelected = 51
-        main.showMainPanel()
-        click(main, "btnPreview")
-        Assert.Equal(New Drawing.Point(147, 68), control(main, "xPanel_PrinterPreview").Location)
-        Dim screen2 As String = control(main, "lbl_2_PrinterPreview").Text
-        Assert.StartsWith("TABLE: 8", screen2)
-        Assert.Contains("2 X SOUP" & vbNewLine & "1 X BREAD", screen2)
-        Assert.Equal("Bar", control(main, "lbl_printer_2_PrinterPreview").Text)
-        Assert.Equal("Admin", control(main, "lbl_sent_by_2_PrinterPreview").Text)
-        click(main, "btnClose_PrinterPreview")
-        Assert.True(control(main, "xPanel_Main").Enabled)
+        Try
+            JALRATIX.frmMain.TableTakeawaySelected = 51
+            main.showMainPanel()
+            click(main, "btnPreview")
+            Assert.Equal(New Drawing.Point(147, 68), control(main, "xPanel_PrinterPreview").Location)
+            Dim screen2 As String = control(main, "lbl_2_PrinterPreview").Text
+            Assert.StartsWith("TABLE: 8", screen2)
+            Assert.Contains("2 X BURGER" & vbNewLine & "1 X BREAD", screen2)
+            Assert.Equal("Bar", control(main, "lbl_printer_2_PrinterPreview").Text)
+            Assert.Equal("Admin", control(main, "lbl_sent_by_2_PrinterPreview").Text)
+            click(main, "btnClose_PrinterPreview")
+            Assert.True(control(main, "xPanel_Main").Enabled)
+        Finally
+            scalar("delete from orderItems where t_orderID = " & id & "; delete from orders where t_orderID = " & id)
+        End Try
         main.Dispose()
     End Sub
 
