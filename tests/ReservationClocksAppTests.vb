@@ -87,7 +87,8 @@ Public Class ReservationClocksAppTests
         Try
             login(main, "1234")
             Assert.True(StartLoginTests.waitFor(Function() control(main, "tbl1").BackColor <> Drawing.SystemColors.Control))
-            Dim table As Integer = Enumerable.Range(1, 50).Reverse().First(Function(n) control(main, "tbl" & n).Visible And control(main, "tbl" & n).BackColor = Drawing.Color.FromArgb(51, 51, 51))
+            ' Tables 30-39: no other test opens them, and this booking stays for the run.
+            Dim table As Integer = Enumerable.Range(30, 10).Reverse().First(Function(n) control(main, "tbl" & n).Visible And control(main, "tbl" & n).BackColor = Drawing.Color.FromArgb(51, 51, 51))
             Dim name As String = "Booking " & table & "-" & Now.Ticks Mod 100000
             StartLoginTests.answer("frmAddReservation", Sub(f)
                                                             CType(f.Controls.Find("numTable", True)(0), NumericUpDown).Value = table
