@@ -95,7 +95,7 @@ Partial Class frmBack
         Me.MainMenuStrip = Me.MenuStrip1
         Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         Me.Name = "frmBack"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "ELRODEX Back Office"
         Me.MenuStrip1.ResumeLayout(False)
         Me.MenuStrip1.PerformLayout()

@@ -5,6 +5,7 @@ Public Class frmBack
     ''' </summary>
     Private Sub frmBack_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         MenuStrip1.Visible = False
+        frmDashboard.isHeadOfficeMenuCreated = 0
         frmBackLogin.MdiParent = Me
         frmBackLogin.Show()
     End Sub

@@ -376,6 +376,7 @@ Namespace DAO.simplyTouchForTakeaway
                 DBConnection.Open()
                 Dim r As SqlDataReader = cmd.ExecuteReader()
                 While r.Read()
+                    If theList.Count = 0 Then theList.Add("Select one...")
                     theList.Add(r("t_nickname"))
                 End While
             Catch ex As Exception
