@@ -18,6 +18,13 @@ Partial Class frmMain
     Friend WithEvents lblClocksPasscodeCaption As System.Windows.Forms.Label
     Friend WithEvents lblClocksBranchCaption As System.Windows.Forms.Label
     Friend WithEvents btn1 As System.Windows.Forms.Button
+    Friend WithEvents btnKey_A As System.Windows.Forms.Button
+    Friend WithEvents btnKey_B As System.Windows.Forms.Button
+    Friend WithEvents btnKey_C As System.Windows.Forms.Button
+    Friend WithEvents btnKey_D As System.Windows.Forms.Button
+    Friend WithEvents btnKey_E As System.Windows.Forms.Button
+    Friend WithEvents btn_Other_covers As System.Windows.Forms.Button
+    Friend WithEvents btnCancel_covers As System.Windows.Forms.Button
     Friend WithEvents btnSkip As System.Windows.Forms.Button
     Friend WithEvents btnSkipAll As System.Windows.Forms.Button
     Friend WithEvents btnRestart As System.Windows.Forms.Button
@@ -143,6 +150,8 @@ Partial Class frmMain
     Friend WithEvents btnTillFloat_Main As System.Windows.Forms.Button
     Friend WithEvents btnAccount As System.Windows.Forms.Button
     Friend WithEvents btnPayTableOrder As System.Windows.Forms.Button
+    Friend WithEvents btnTableAddTips As System.Windows.Forms.Button
+    Friend WithEvents btnCancelTableOptions As System.Windows.Forms.Button
     Friend WithEvents btnNoSale As System.Windows.Forms.Button
     Friend WithEvents btn_show_options As System.Windows.Forms.Button
     Friend WithEvents btnVisa_Split As System.Windows.Forms.Button
@@ -942,6 +951,11 @@ Partial Class frmMain
         Me.t_number = New System.Windows.Forms.TextBox()
         Me.t_name = New System.Windows.Forms.TextBox()
         Me.btnGo = New System.Windows.Forms.Button()
+        Me.btnKey_A = New System.Windows.Forms.Button()
+        Me.btnKey_B = New System.Windows.Forms.Button()
+        Me.btnKey_C = New System.Windows.Forms.Button()
+        Me.btnKey_D = New System.Windows.Forms.Button()
+        Me.btnKey_E = New System.Windows.Forms.Button()
         Me.xPanel_Trial = New System.Windows.Forms.Panel()
         Me.lnkBuyNow = New System.Windows.Forms.LinkLabel()
         Me.panel_trial_2 = New System.Windows.Forms.TextBox()
@@ -1285,6 +1299,8 @@ Partial Class frmMain
         Me.btnCovers = New System.Windows.Forms.Button()
         Me.lblTapNumber = New System.Windows.Forms.Label()
         Me.btnPayTableOrder = New System.Windows.Forms.Button()
+        Me.btnTableAddTips = New System.Windows.Forms.Button()
+        Me.btnCancelTableOptions = New System.Windows.Forms.Button()
         Me.Panel1_Login_New = New System.Windows.Forms.Panel()
         Me.lblLogin_Login_New = New System.Windows.Forms.Label()
         Me.btnClear_Login_New = New System.Windows.Forms.Button()
@@ -1312,6 +1328,8 @@ Partial Class frmMain
         Me.xPanel_covers = New System.Windows.Forms.Panel()
         Me.btn_15_covers = New System.Windows.Forms.Button()
         Me.btn_20_covers = New System.Windows.Forms.Button()
+        Me.btn_Other_covers = New System.Windows.Forms.Button()
+        Me.btnCancel_covers = New System.Windows.Forms.Button()
         Me.btn_19_covers = New System.Windows.Forms.Button()
         Me.btn_18_covers = New System.Windows.Forms.Button()
         Me.btn_17_covers = New System.Windows.Forms.Button()
@@ -3588,175 +3606,179 @@ Partial Class frmMain
         Me.inner_PrinterPreview.Size = New System.Drawing.Size(830, 660)
         Me.inner_PrinterPreview.TabIndex = 0
         'Panel4_PrinterPreview
-        Me.Panel4_PrinterPreview.Location = New System.Drawing.Point(116, 212)
+        Me.Panel4_PrinterPreview.Location = New System.Drawing.Point(8, 90)
         Me.Panel4_PrinterPreview.Name = "Panel4_PrinterPreview"
-        Me.Panel4_PrinterPreview.Size = New System.Drawing.Size(200, 30)
+        Me.Panel4_PrinterPreview.Size = New System.Drawing.Size(196, 1)
         Me.Panel4_PrinterPreview.TabIndex = 0
         'lbl_inv_1_PrinterPreview
-        Me.lbl_inv_1_PrinterPreview.Location = New System.Drawing.Point(142, 8)
+        Me.lbl_inv_1_PrinterPreview.Location = New System.Drawing.Point(8, 8)
         Me.lbl_inv_1_PrinterPreview.Name = "lbl_inv_1_PrinterPreview"
-        Me.lbl_inv_1_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_inv_1_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_inv_1_PrinterPreview.TabIndex = 1
         'lbl_1_PrinterPreview
-        Me.lbl_1_PrinterPreview.Location = New System.Drawing.Point(8, 8)
+        Me.lbl_1_PrinterPreview.Location = New System.Drawing.Point(8, 92)
         Me.lbl_1_PrinterPreview.Name = "lbl_1_PrinterPreview"
-        Me.lbl_1_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_1_PrinterPreview.Size = New System.Drawing.Size(196, 480)
         Me.lbl_1_PrinterPreview.TabIndex = 2
         'btnClose_PrinterPreview
-        Me.btnClose_PrinterPreview.Location = New System.Drawing.Point(8, 212)
+        Me.btnClose_PrinterPreview.Location = New System.Drawing.Point(8, 600)
         Me.btnClose_PrinterPreview.Name = "btnClose_PrinterPreview"
-        Me.btnClose_PrinterPreview.Size = New System.Drawing.Size(100, 54)
+        Me.btnClose_PrinterPreview.Size = New System.Drawing.Size(100, 50)
         Me.btnClose_PrinterPreview.TabIndex = 3
         Me.btnClose_PrinterPreview.Text = "Close"
         Me.btnClose_PrinterPreview.UseVisualStyleBackColor = True
         'Panel6_PrinterPreview
-        Me.Panel6_PrinterPreview.Location = New System.Drawing.Point(324, 212)
+        Me.Panel6_PrinterPreview.Location = New System.Drawing.Point(212, 90)
         Me.Panel6_PrinterPreview.Name = "Panel6_PrinterPreview"
-        Me.Panel6_PrinterPreview.Size = New System.Drawing.Size(200, 30)
+        Me.Panel6_PrinterPreview.Size = New System.Drawing.Size(196, 1)
         Me.Panel6_PrinterPreview.TabIndex = 4
         'Panel7_PrinterPreview
-        Me.Panel7_PrinterPreview.Location = New System.Drawing.Point(532, 212)
+        Me.Panel7_PrinterPreview.Location = New System.Drawing.Point(212, 574)
         Me.Panel7_PrinterPreview.Name = "Panel7_PrinterPreview"
-        Me.Panel7_PrinterPreview.Size = New System.Drawing.Size(200, 30)
+        Me.Panel7_PrinterPreview.Size = New System.Drawing.Size(196, 1)
         Me.Panel7_PrinterPreview.TabIndex = 5
         'lbl_printer_id_2_PrinterPreview
-        Me.lbl_printer_id_2_PrinterPreview.Location = New System.Drawing.Point(410, 60)
+        Me.lbl_printer_id_2_PrinterPreview.Location = New System.Drawing.Point(212, 8)
         Me.lbl_printer_id_2_PrinterPreview.Name = "lbl_printer_id_2_PrinterPreview"
-        Me.lbl_printer_id_2_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_id_2_PrinterPreview.Size = New System.Drawing.Size(10, 10)
+        Me.lbl_printer_id_2_PrinterPreview.Visible = False
         Me.lbl_printer_id_2_PrinterPreview.TabIndex = 6
         Me.lbl_printer_id_2_PrinterPreview.Text = "Printer id 2"
         'lbl_time_2_PrinterPreview
-        Me.lbl_time_2_PrinterPreview.Location = New System.Drawing.Point(678, 60)
+        Me.lbl_time_2_PrinterPreview.Location = New System.Drawing.Point(212, 48)
         Me.lbl_time_2_PrinterPreview.Name = "lbl_time_2_PrinterPreview"
-        Me.lbl_time_2_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_time_2_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_time_2_PrinterPreview.TabIndex = 7
         'lbl_sent_by_2_PrinterPreview
-        Me.lbl_sent_by_2_PrinterPreview.Location = New System.Drawing.Point(544, 60)
+        Me.lbl_sent_by_2_PrinterPreview.Location = New System.Drawing.Point(212, 28)
         Me.lbl_sent_by_2_PrinterPreview.Name = "lbl_sent_by_2_PrinterPreview"
-        Me.lbl_sent_by_2_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_sent_by_2_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_sent_by_2_PrinterPreview.TabIndex = 8
         'lbl_printer_2_PrinterPreview
-        Me.lbl_printer_2_PrinterPreview.Location = New System.Drawing.Point(276, 60)
+        Me.lbl_printer_2_PrinterPreview.Location = New System.Drawing.Point(212, 68)
         Me.lbl_printer_2_PrinterPreview.Name = "lbl_printer_2_PrinterPreview"
-        Me.lbl_printer_2_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_2_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_printer_2_PrinterPreview.TabIndex = 9
         'lbl_inv_2_PrinterPreview
-        Me.lbl_inv_2_PrinterPreview.Location = New System.Drawing.Point(142, 60)
+        Me.lbl_inv_2_PrinterPreview.Location = New System.Drawing.Point(212, 8)
         Me.lbl_inv_2_PrinterPreview.Name = "lbl_inv_2_PrinterPreview"
-        Me.lbl_inv_2_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_inv_2_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_inv_2_PrinterPreview.TabIndex = 10
         'lbl_2_PrinterPreview
-        Me.lbl_2_PrinterPreview.Location = New System.Drawing.Point(8, 60)
+        Me.lbl_2_PrinterPreview.Location = New System.Drawing.Point(212, 92)
         Me.lbl_2_PrinterPreview.Name = "lbl_2_PrinterPreview"
-        Me.lbl_2_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_2_PrinterPreview.Size = New System.Drawing.Size(196, 480)
         Me.lbl_2_PrinterPreview.TabIndex = 11
         'Panel8_PrinterPreview
-        Me.Panel8_PrinterPreview.Location = New System.Drawing.Point(8, 274)
+        Me.Panel8_PrinterPreview.Location = New System.Drawing.Point(416, 90)
         Me.Panel8_PrinterPreview.Name = "Panel8_PrinterPreview"
-        Me.Panel8_PrinterPreview.Size = New System.Drawing.Size(200, 30)
+        Me.Panel8_PrinterPreview.Size = New System.Drawing.Size(196, 1)
         Me.Panel8_PrinterPreview.TabIndex = 12
         'Panel9_PrinterPreview
-        Me.Panel9_PrinterPreview.Location = New System.Drawing.Point(216, 274)
+        Me.Panel9_PrinterPreview.Location = New System.Drawing.Point(416, 574)
         Me.Panel9_PrinterPreview.Name = "Panel9_PrinterPreview"
-        Me.Panel9_PrinterPreview.Size = New System.Drawing.Size(200, 30)
+        Me.Panel9_PrinterPreview.Size = New System.Drawing.Size(196, 1)
         Me.Panel9_PrinterPreview.TabIndex = 13
         'lbl_printer_id_3_PrinterPreview
-        Me.lbl_printer_id_3_PrinterPreview.Location = New System.Drawing.Point(410, 112)
+        Me.lbl_printer_id_3_PrinterPreview.Location = New System.Drawing.Point(416, 8)
         Me.lbl_printer_id_3_PrinterPreview.Name = "lbl_printer_id_3_PrinterPreview"
-        Me.lbl_printer_id_3_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_id_3_PrinterPreview.Size = New System.Drawing.Size(10, 10)
+        Me.lbl_printer_id_3_PrinterPreview.Visible = False
         Me.lbl_printer_id_3_PrinterPreview.TabIndex = 14
         Me.lbl_printer_id_3_PrinterPreview.Text = "Printer id 3"
         'lbl_time_3_PrinterPreview
-        Me.lbl_time_3_PrinterPreview.Location = New System.Drawing.Point(678, 112)
+        Me.lbl_time_3_PrinterPreview.Location = New System.Drawing.Point(416, 48)
         Me.lbl_time_3_PrinterPreview.Name = "lbl_time_3_PrinterPreview"
-        Me.lbl_time_3_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_time_3_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_time_3_PrinterPreview.TabIndex = 15
         'lbl_sent_by_3_PrinterPreview
-        Me.lbl_sent_by_3_PrinterPreview.Location = New System.Drawing.Point(544, 112)
+        Me.lbl_sent_by_3_PrinterPreview.Location = New System.Drawing.Point(416, 28)
         Me.lbl_sent_by_3_PrinterPreview.Name = "lbl_sent_by_3_PrinterPreview"
-        Me.lbl_sent_by_3_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_sent_by_3_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_sent_by_3_PrinterPreview.TabIndex = 16
         'lbl_printer_3_PrinterPreview
-        Me.lbl_printer_3_PrinterPreview.Location = New System.Drawing.Point(276, 112)
+        Me.lbl_printer_3_PrinterPreview.Location = New System.Drawing.Point(416, 68)
         Me.lbl_printer_3_PrinterPreview.Name = "lbl_printer_3_PrinterPreview"
-        Me.lbl_printer_3_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_3_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_printer_3_PrinterPreview.TabIndex = 17
         'lbl_inv_3_PrinterPreview
-        Me.lbl_inv_3_PrinterPreview.Location = New System.Drawing.Point(142, 112)
+        Me.lbl_inv_3_PrinterPreview.Location = New System.Drawing.Point(416, 8)
         Me.lbl_inv_3_PrinterPreview.Name = "lbl_inv_3_PrinterPreview"
-        Me.lbl_inv_3_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_inv_3_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_inv_3_PrinterPreview.TabIndex = 18
         'lbl_3_PrinterPreview
-        Me.lbl_3_PrinterPreview.Location = New System.Drawing.Point(8, 112)
+        Me.lbl_3_PrinterPreview.Location = New System.Drawing.Point(416, 92)
         Me.lbl_3_PrinterPreview.Name = "lbl_3_PrinterPreview"
-        Me.lbl_3_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_3_PrinterPreview.Size = New System.Drawing.Size(196, 480)
         Me.lbl_3_PrinterPreview.TabIndex = 19
         'Panel10_PrinterPreview
-        Me.Panel10_PrinterPreview.Location = New System.Drawing.Point(424, 274)
+        Me.Panel10_PrinterPreview.Location = New System.Drawing.Point(620, 90)
         Me.Panel10_PrinterPreview.Name = "Panel10_PrinterPreview"
-        Me.Panel10_PrinterPreview.Size = New System.Drawing.Size(200, 30)
+        Me.Panel10_PrinterPreview.Size = New System.Drawing.Size(196, 1)
         Me.Panel10_PrinterPreview.TabIndex = 20
         'Panel11_PrinterPreview
-        Me.Panel11_PrinterPreview.Location = New System.Drawing.Point(8, 312)
+        Me.Panel11_PrinterPreview.Location = New System.Drawing.Point(620, 574)
         Me.Panel11_PrinterPreview.Name = "Panel11_PrinterPreview"
-        Me.Panel11_PrinterPreview.Size = New System.Drawing.Size(200, 30)
+        Me.Panel11_PrinterPreview.Size = New System.Drawing.Size(196, 1)
         Me.Panel11_PrinterPreview.TabIndex = 21
         'lbl_printer_id_4_PrinterPreview
-        Me.lbl_printer_id_4_PrinterPreview.Location = New System.Drawing.Point(410, 164)
+        Me.lbl_printer_id_4_PrinterPreview.Location = New System.Drawing.Point(620, 8)
         Me.lbl_printer_id_4_PrinterPreview.Name = "lbl_printer_id_4_PrinterPreview"
-        Me.lbl_printer_id_4_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_id_4_PrinterPreview.Size = New System.Drawing.Size(10, 10)
+        Me.lbl_printer_id_4_PrinterPreview.Visible = False
         Me.lbl_printer_id_4_PrinterPreview.TabIndex = 22
         Me.lbl_printer_id_4_PrinterPreview.Text = "Printer id 4"
         'lbl_time_4_PrinterPreview
-        Me.lbl_time_4_PrinterPreview.Location = New System.Drawing.Point(678, 164)
+        Me.lbl_time_4_PrinterPreview.Location = New System.Drawing.Point(620, 48)
         Me.lbl_time_4_PrinterPreview.Name = "lbl_time_4_PrinterPreview"
-        Me.lbl_time_4_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_time_4_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_time_4_PrinterPreview.TabIndex = 23
         'lbl_sent_by_4_PrinterPreview
-        Me.lbl_sent_by_4_PrinterPreview.Location = New System.Drawing.Point(544, 164)
+        Me.lbl_sent_by_4_PrinterPreview.Location = New System.Drawing.Point(620, 28)
         Me.lbl_sent_by_4_PrinterPreview.Name = "lbl_sent_by_4_PrinterPreview"
-        Me.lbl_sent_by_4_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_sent_by_4_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_sent_by_4_PrinterPreview.TabIndex = 24
         'lbl_printer_4_PrinterPreview
-        Me.lbl_printer_4_PrinterPreview.Location = New System.Drawing.Point(276, 164)
+        Me.lbl_printer_4_PrinterPreview.Location = New System.Drawing.Point(620, 68)
         Me.lbl_printer_4_PrinterPreview.Name = "lbl_printer_4_PrinterPreview"
-        Me.lbl_printer_4_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_4_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_printer_4_PrinterPreview.TabIndex = 25
         'lbl_inv_4_PrinterPreview
-        Me.lbl_inv_4_PrinterPreview.Location = New System.Drawing.Point(142, 164)
+        Me.lbl_inv_4_PrinterPreview.Location = New System.Drawing.Point(620, 8)
         Me.lbl_inv_4_PrinterPreview.Name = "lbl_inv_4_PrinterPreview"
-        Me.lbl_inv_4_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_inv_4_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_inv_4_PrinterPreview.TabIndex = 26
         'lbl_4_PrinterPreview
-        Me.lbl_4_PrinterPreview.Location = New System.Drawing.Point(8, 164)
+        Me.lbl_4_PrinterPreview.Location = New System.Drawing.Point(620, 92)
         Me.lbl_4_PrinterPreview.Name = "lbl_4_PrinterPreview"
-        Me.lbl_4_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_4_PrinterPreview.Size = New System.Drawing.Size(196, 480)
         Me.lbl_4_PrinterPreview.TabIndex = 27
         'Panel5_PrinterPreview
-        Me.Panel5_PrinterPreview.Location = New System.Drawing.Point(216, 312)
+        Me.Panel5_PrinterPreview.Location = New System.Drawing.Point(8, 574)
         Me.Panel5_PrinterPreview.Name = "Panel5_PrinterPreview"
-        Me.Panel5_PrinterPreview.Size = New System.Drawing.Size(200, 30)
+        Me.Panel5_PrinterPreview.Size = New System.Drawing.Size(196, 1)
         Me.Panel5_PrinterPreview.TabIndex = 28
         'lbl_printer_id_1_PrinterPreview
-        Me.lbl_printer_id_1_PrinterPreview.Location = New System.Drawing.Point(410, 8)
+        Me.lbl_printer_id_1_PrinterPreview.Location = New System.Drawing.Point(8, 8)
         Me.lbl_printer_id_1_PrinterPreview.Name = "lbl_printer_id_1_PrinterPreview"
-        Me.lbl_printer_id_1_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_id_1_PrinterPreview.Size = New System.Drawing.Size(10, 10)
+        Me.lbl_printer_id_1_PrinterPreview.Visible = False
         Me.lbl_printer_id_1_PrinterPreview.TabIndex = 29
         Me.lbl_printer_id_1_PrinterPreview.Text = "Printer id 1"
         'lbl_time_1_PrinterPreview
-        Me.lbl_time_1_PrinterPreview.Location = New System.Drawing.Point(678, 8)
+        Me.lbl_time_1_PrinterPreview.Location = New System.Drawing.Point(8, 48)
         Me.lbl_time_1_PrinterPreview.Name = "lbl_time_1_PrinterPreview"
-        Me.lbl_time_1_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_time_1_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_time_1_PrinterPreview.TabIndex = 30
         'lbl_sent_by_1_PrinterPreview
-        Me.lbl_sent_by_1_PrinterPreview.Location = New System.Drawing.Point(544, 8)
+        Me.lbl_sent_by_1_PrinterPreview.Location = New System.Drawing.Point(8, 28)
         Me.lbl_sent_by_1_PrinterPreview.Name = "lbl_sent_by_1_PrinterPreview"
-        Me.lbl_sent_by_1_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_sent_by_1_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_sent_by_1_PrinterPreview.TabIndex = 31
         'lbl_printer_1_PrinterPreview
-        Me.lbl_printer_1_PrinterPreview.Location = New System.Drawing.Point(276, 8)
+        Me.lbl_printer_1_PrinterPreview.Location = New System.Drawing.Point(8, 68)
         Me.lbl_printer_1_PrinterPreview.Name = "lbl_printer_1_PrinterPreview"
-        Me.lbl_printer_1_PrinterPreview.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_1_PrinterPreview.Size = New System.Drawing.Size(196, 20)
         Me.lbl_printer_1_PrinterPreview.TabIndex = 32
         'xPanel_BarcodeSearch
         Me.xPanel_BarcodeSearch.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
@@ -5512,9 +5534,9 @@ Partial Class frmMain
         Me.inner_OnlineLogs.Controls.Add(Me.lbl_inv_1_OnlineLogs)
         Me.inner_OnlineLogs.Controls.Add(Me.lbl_1_OnlineLogs)
         Me.inner_OnlineLogs.Controls.Add(Me.btnClose_OnlineLogs)
-        Me.inner_OnlineLogs.Controls.Add(Me.lnkiTakeOutSample)
-        Me.inner_OnlineLogs.Controls.Add(Me.lnkiTakeOut)
-        Me.inner_OnlineLogs.Controls.Add(Me.btnCloseiTakeOut)
+        Me.xPanel_OnlineLogs.Controls.Add(Me.lnkiTakeOutSample)
+        Me.xPanel_OnlineLogs.Controls.Add(Me.lnkiTakeOut)
+        Me.xPanel_OnlineLogs.Controls.Add(Me.btnCloseiTakeOut)
         Me.inner_OnlineLogs.Controls.Add(Me.btnPrint_4_OnlineLogs)
         Me.inner_OnlineLogs.Controls.Add(Me.btnPrint_3_OnlineLogs)
         Me.inner_OnlineLogs.Controls.Add(Me.btnPrint_2_OnlineLogs)
@@ -5528,302 +5550,306 @@ Partial Class frmMain
         Me.inner_OnlineLogs.Size = New System.Drawing.Size(830, 660)
         Me.inner_OnlineLogs.TabIndex = 0
         'btnFirst_OnlineLogs
-        Me.btnFirst_OnlineLogs.Location = New System.Drawing.Point(8, 416)
+        Me.btnFirst_OnlineLogs.Location = New System.Drawing.Point(8, 600)
         Me.btnFirst_OnlineLogs.Name = "btnFirst_OnlineLogs"
-        Me.btnFirst_OnlineLogs.Size = New System.Drawing.Size(100, 54)
+        Me.btnFirst_OnlineLogs.Size = New System.Drawing.Size(100, 50)
         Me.btnFirst_OnlineLogs.TabIndex = 0
         Me.btnFirst_OnlineLogs.Text = "First"
         Me.btnFirst_OnlineLogs.UseVisualStyleBackColor = True
         'btnNext_OnlineLogs
-        Me.btnNext_OnlineLogs.Location = New System.Drawing.Point(116, 416)
+        Me.btnNext_OnlineLogs.Location = New System.Drawing.Point(224, 600)
         Me.btnNext_OnlineLogs.Name = "btnNext_OnlineLogs"
-        Me.btnNext_OnlineLogs.Size = New System.Drawing.Size(100, 54)
+        Me.btnNext_OnlineLogs.Size = New System.Drawing.Size(100, 50)
         Me.btnNext_OnlineLogs.TabIndex = 1
         Me.btnNext_OnlineLogs.Text = "Next"
         Me.btnNext_OnlineLogs.UseVisualStyleBackColor = True
         'btnPrevious_OnlineLogs
-        Me.btnPrevious_OnlineLogs.Location = New System.Drawing.Point(224, 416)
+        Me.btnPrevious_OnlineLogs.Location = New System.Drawing.Point(116, 600)
         Me.btnPrevious_OnlineLogs.Name = "btnPrevious_OnlineLogs"
-        Me.btnPrevious_OnlineLogs.Size = New System.Drawing.Size(100, 54)
+        Me.btnPrevious_OnlineLogs.Size = New System.Drawing.Size(100, 50)
         Me.btnPrevious_OnlineLogs.TabIndex = 2
         Me.btnPrevious_OnlineLogs.Text = "Previous"
         Me.btnPrevious_OnlineLogs.UseVisualStyleBackColor = True
         'Panel10_OnlineLogs
-        Me.Panel10_OnlineLogs.Location = New System.Drawing.Point(8, 478)
+        Me.Panel10_OnlineLogs.Location = New System.Drawing.Point(620, 90)
         Me.Panel10_OnlineLogs.Name = "Panel10_OnlineLogs"
-        Me.Panel10_OnlineLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel10_OnlineLogs.Size = New System.Drawing.Size(196, 1)
         Me.Panel10_OnlineLogs.TabIndex = 3
         'Panel11_OnlineLogs
-        Me.Panel11_OnlineLogs.Location = New System.Drawing.Point(216, 478)
+        Me.Panel11_OnlineLogs.Location = New System.Drawing.Point(620, 484)
         Me.Panel11_OnlineLogs.Name = "Panel11_OnlineLogs"
-        Me.Panel11_OnlineLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel11_OnlineLogs.Size = New System.Drawing.Size(196, 1)
         Me.Panel11_OnlineLogs.TabIndex = 4
         'lbl_printer_id_4_OnlineLogs
-        Me.lbl_printer_id_4_OnlineLogs.Location = New System.Drawing.Point(410, 324)
+        Me.lbl_printer_id_4_OnlineLogs.Location = New System.Drawing.Point(620, 8)
         Me.lbl_printer_id_4_OnlineLogs.Name = "lbl_printer_id_4_OnlineLogs"
-        Me.lbl_printer_id_4_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_id_4_OnlineLogs.Size = New System.Drawing.Size(10, 10)
+        Me.lbl_printer_id_4_OnlineLogs.Visible = False
         Me.lbl_printer_id_4_OnlineLogs.TabIndex = 5
         'lbl_time_4_OnlineLogs
-        Me.lbl_time_4_OnlineLogs.Location = New System.Drawing.Point(678, 324)
+        Me.lbl_time_4_OnlineLogs.Location = New System.Drawing.Point(620, 48)
         Me.lbl_time_4_OnlineLogs.Name = "lbl_time_4_OnlineLogs"
-        Me.lbl_time_4_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_time_4_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_time_4_OnlineLogs.TabIndex = 6
         'lbl_sent_by_4_OnlineLogs
-        Me.lbl_sent_by_4_OnlineLogs.Location = New System.Drawing.Point(544, 324)
+        Me.lbl_sent_by_4_OnlineLogs.Location = New System.Drawing.Point(620, 28)
         Me.lbl_sent_by_4_OnlineLogs.Name = "lbl_sent_by_4_OnlineLogs"
-        Me.lbl_sent_by_4_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_sent_by_4_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_sent_by_4_OnlineLogs.TabIndex = 7
         'lbl_printer_4_OnlineLogs
-        Me.lbl_printer_4_OnlineLogs.Location = New System.Drawing.Point(276, 324)
+        Me.lbl_printer_4_OnlineLogs.Location = New System.Drawing.Point(620, 68)
         Me.lbl_printer_4_OnlineLogs.Name = "lbl_printer_4_OnlineLogs"
-        Me.lbl_printer_4_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_4_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_printer_4_OnlineLogs.TabIndex = 8
         'btnReprint_4_OnlineLogs
-        Me.btnReprint_4_OnlineLogs.Location = New System.Drawing.Point(236, 368)
+        Me.btnReprint_4_OnlineLogs.Location = New System.Drawing.Point(720, 532)
         Me.btnReprint_4_OnlineLogs.Name = "btnReprint_4_OnlineLogs"
-        Me.btnReprint_4_OnlineLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnReprint_4_OnlineLogs.Size = New System.Drawing.Size(96, 40)
         Me.btnReprint_4_OnlineLogs.TabIndex = 9
-        Me.btnReprint_4_OnlineLogs.Text = "Reprint 4"
+        Me.btnReprint_4_OnlineLogs.Text = "Reprint"
         Me.btnReprint_4_OnlineLogs.UseVisualStyleBackColor = True
         'lbl_inv_4_OnlineLogs
-        Me.lbl_inv_4_OnlineLogs.Location = New System.Drawing.Point(142, 324)
+        Me.lbl_inv_4_OnlineLogs.Location = New System.Drawing.Point(620, 8)
         Me.lbl_inv_4_OnlineLogs.Name = "lbl_inv_4_OnlineLogs"
-        Me.lbl_inv_4_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_inv_4_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_inv_4_OnlineLogs.TabIndex = 10
         'lbl_4_OnlineLogs
-        Me.lbl_4_OnlineLogs.Location = New System.Drawing.Point(8, 324)
+        Me.lbl_4_OnlineLogs.Location = New System.Drawing.Point(620, 92)
         Me.lbl_4_OnlineLogs.Name = "lbl_4_OnlineLogs"
-        Me.lbl_4_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_4_OnlineLogs.Size = New System.Drawing.Size(196, 390)
         Me.lbl_4_OnlineLogs.TabIndex = 11
         'Panel8_OnlineLogs
-        Me.Panel8_OnlineLogs.Location = New System.Drawing.Point(424, 478)
+        Me.Panel8_OnlineLogs.Location = New System.Drawing.Point(416, 90)
         Me.Panel8_OnlineLogs.Name = "Panel8_OnlineLogs"
-        Me.Panel8_OnlineLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel8_OnlineLogs.Size = New System.Drawing.Size(196, 1)
         Me.Panel8_OnlineLogs.TabIndex = 12
         'Panel9_OnlineLogs
-        Me.Panel9_OnlineLogs.Location = New System.Drawing.Point(8, 516)
+        Me.Panel9_OnlineLogs.Location = New System.Drawing.Point(416, 484)
         Me.Panel9_OnlineLogs.Name = "Panel9_OnlineLogs"
-        Me.Panel9_OnlineLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel9_OnlineLogs.Size = New System.Drawing.Size(196, 1)
         Me.Panel9_OnlineLogs.TabIndex = 13
         'lbl_printer_id_3_OnlineLogs
-        Me.lbl_printer_id_3_OnlineLogs.Location = New System.Drawing.Point(410, 228)
+        Me.lbl_printer_id_3_OnlineLogs.Location = New System.Drawing.Point(416, 8)
         Me.lbl_printer_id_3_OnlineLogs.Name = "lbl_printer_id_3_OnlineLogs"
-        Me.lbl_printer_id_3_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_id_3_OnlineLogs.Size = New System.Drawing.Size(10, 10)
+        Me.lbl_printer_id_3_OnlineLogs.Visible = False
         Me.lbl_printer_id_3_OnlineLogs.TabIndex = 14
         'lbl_time_3_OnlineLogs
-        Me.lbl_time_3_OnlineLogs.Location = New System.Drawing.Point(678, 228)
+        Me.lbl_time_3_OnlineLogs.Location = New System.Drawing.Point(416, 48)
         Me.lbl_time_3_OnlineLogs.Name = "lbl_time_3_OnlineLogs"
-        Me.lbl_time_3_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_time_3_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_time_3_OnlineLogs.TabIndex = 15
         'lbl_sent_by_3_OnlineLogs
-        Me.lbl_sent_by_3_OnlineLogs.Location = New System.Drawing.Point(544, 228)
+        Me.lbl_sent_by_3_OnlineLogs.Location = New System.Drawing.Point(416, 28)
         Me.lbl_sent_by_3_OnlineLogs.Name = "lbl_sent_by_3_OnlineLogs"
-        Me.lbl_sent_by_3_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_sent_by_3_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_sent_by_3_OnlineLogs.TabIndex = 16
         'lbl_printer_3_OnlineLogs
-        Me.lbl_printer_3_OnlineLogs.Location = New System.Drawing.Point(276, 228)
+        Me.lbl_printer_3_OnlineLogs.Location = New System.Drawing.Point(416, 68)
         Me.lbl_printer_3_OnlineLogs.Name = "lbl_printer_3_OnlineLogs"
-        Me.lbl_printer_3_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_3_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_printer_3_OnlineLogs.TabIndex = 17
         'btnReprint_3_OnlineLogs
-        Me.btnReprint_3_OnlineLogs.Location = New System.Drawing.Point(236, 272)
+        Me.btnReprint_3_OnlineLogs.Location = New System.Drawing.Point(516, 532)
         Me.btnReprint_3_OnlineLogs.Name = "btnReprint_3_OnlineLogs"
-        Me.btnReprint_3_OnlineLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnReprint_3_OnlineLogs.Size = New System.Drawing.Size(96, 40)
         Me.btnReprint_3_OnlineLogs.TabIndex = 18
-        Me.btnReprint_3_OnlineLogs.Text = "Reprint 3"
+        Me.btnReprint_3_OnlineLogs.Text = "Reprint"
         Me.btnReprint_3_OnlineLogs.UseVisualStyleBackColor = True
         'lbl_inv_3_OnlineLogs
-        Me.lbl_inv_3_OnlineLogs.Location = New System.Drawing.Point(142, 228)
+        Me.lbl_inv_3_OnlineLogs.Location = New System.Drawing.Point(416, 8)
         Me.lbl_inv_3_OnlineLogs.Name = "lbl_inv_3_OnlineLogs"
-        Me.lbl_inv_3_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_inv_3_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_inv_3_OnlineLogs.TabIndex = 19
         'lbl_3_OnlineLogs
-        Me.lbl_3_OnlineLogs.Location = New System.Drawing.Point(8, 228)
+        Me.lbl_3_OnlineLogs.Location = New System.Drawing.Point(416, 92)
         Me.lbl_3_OnlineLogs.Name = "lbl_3_OnlineLogs"
-        Me.lbl_3_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_3_OnlineLogs.Size = New System.Drawing.Size(196, 390)
         Me.lbl_3_OnlineLogs.TabIndex = 20
         'Panel6_OnlineLogs
-        Me.Panel6_OnlineLogs.Location = New System.Drawing.Point(216, 516)
+        Me.Panel6_OnlineLogs.Location = New System.Drawing.Point(212, 90)
         Me.Panel6_OnlineLogs.Name = "Panel6_OnlineLogs"
-        Me.Panel6_OnlineLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel6_OnlineLogs.Size = New System.Drawing.Size(196, 1)
         Me.Panel6_OnlineLogs.TabIndex = 21
         'Panel7_OnlineLogs
-        Me.Panel7_OnlineLogs.Location = New System.Drawing.Point(424, 516)
+        Me.Panel7_OnlineLogs.Location = New System.Drawing.Point(212, 484)
         Me.Panel7_OnlineLogs.Name = "Panel7_OnlineLogs"
-        Me.Panel7_OnlineLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel7_OnlineLogs.Size = New System.Drawing.Size(196, 1)
         Me.Panel7_OnlineLogs.TabIndex = 22
         'lbl_printer_id_2_OnlineLogs
-        Me.lbl_printer_id_2_OnlineLogs.Location = New System.Drawing.Point(410, 132)
+        Me.lbl_printer_id_2_OnlineLogs.Location = New System.Drawing.Point(212, 8)
         Me.lbl_printer_id_2_OnlineLogs.Name = "lbl_printer_id_2_OnlineLogs"
-        Me.lbl_printer_id_2_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_id_2_OnlineLogs.Size = New System.Drawing.Size(10, 10)
+        Me.lbl_printer_id_2_OnlineLogs.Visible = False
         Me.lbl_printer_id_2_OnlineLogs.TabIndex = 23
         'lbl_time_2_OnlineLogs
-        Me.lbl_time_2_OnlineLogs.Location = New System.Drawing.Point(678, 132)
+        Me.lbl_time_2_OnlineLogs.Location = New System.Drawing.Point(212, 48)
         Me.lbl_time_2_OnlineLogs.Name = "lbl_time_2_OnlineLogs"
-        Me.lbl_time_2_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_time_2_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_time_2_OnlineLogs.TabIndex = 24
         'lbl_sent_by_2_OnlineLogs
-        Me.lbl_sent_by_2_OnlineLogs.Location = New System.Drawing.Point(544, 132)
+        Me.lbl_sent_by_2_OnlineLogs.Location = New System.Drawing.Point(212, 28)
         Me.lbl_sent_by_2_OnlineLogs.Name = "lbl_sent_by_2_OnlineLogs"
-        Me.lbl_sent_by_2_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_sent_by_2_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_sent_by_2_OnlineLogs.TabIndex = 25
         'lbl_printer_2_OnlineLogs
-        Me.lbl_printer_2_OnlineLogs.Location = New System.Drawing.Point(276, 132)
+        Me.lbl_printer_2_OnlineLogs.Location = New System.Drawing.Point(212, 68)
         Me.lbl_printer_2_OnlineLogs.Name = "lbl_printer_2_OnlineLogs"
-        Me.lbl_printer_2_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_2_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_printer_2_OnlineLogs.TabIndex = 26
         'btnReprint_2_OnlineLogs
-        Me.btnReprint_2_OnlineLogs.Location = New System.Drawing.Point(236, 176)
+        Me.btnReprint_2_OnlineLogs.Location = New System.Drawing.Point(312, 532)
         Me.btnReprint_2_OnlineLogs.Name = "btnReprint_2_OnlineLogs"
-        Me.btnReprint_2_OnlineLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnReprint_2_OnlineLogs.Size = New System.Drawing.Size(96, 40)
         Me.btnReprint_2_OnlineLogs.TabIndex = 27
-        Me.btnReprint_2_OnlineLogs.Text = "Reprint 2"
+        Me.btnReprint_2_OnlineLogs.Text = "Reprint"
         Me.btnReprint_2_OnlineLogs.UseVisualStyleBackColor = True
         'lbl_inv_2_OnlineLogs
-        Me.lbl_inv_2_OnlineLogs.Location = New System.Drawing.Point(142, 132)
+        Me.lbl_inv_2_OnlineLogs.Location = New System.Drawing.Point(212, 8)
         Me.lbl_inv_2_OnlineLogs.Name = "lbl_inv_2_OnlineLogs"
-        Me.lbl_inv_2_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_inv_2_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_inv_2_OnlineLogs.TabIndex = 28
         'lbl_2_OnlineLogs
-        Me.lbl_2_OnlineLogs.Location = New System.Drawing.Point(8, 132)
+        Me.lbl_2_OnlineLogs.Location = New System.Drawing.Point(212, 92)
         Me.lbl_2_OnlineLogs.Name = "lbl_2_OnlineLogs"
-        Me.lbl_2_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_2_OnlineLogs.Size = New System.Drawing.Size(196, 390)
         Me.lbl_2_OnlineLogs.TabIndex = 29
         'btnRefresh_OnlineLogs
-        Me.btnRefresh_OnlineLogs.Location = New System.Drawing.Point(332, 416)
+        Me.btnRefresh_OnlineLogs.Location = New System.Drawing.Point(332, 600)
         Me.btnRefresh_OnlineLogs.Name = "btnRefresh_OnlineLogs"
-        Me.btnRefresh_OnlineLogs.Size = New System.Drawing.Size(100, 54)
+        Me.btnRefresh_OnlineLogs.Size = New System.Drawing.Size(100, 50)
         Me.btnRefresh_OnlineLogs.TabIndex = 30
         Me.btnRefresh_OnlineLogs.Text = "Refresh"
         Me.btnRefresh_OnlineLogs.UseVisualStyleBackColor = True
         'Panel4_OnlineLogs
-        Me.Panel4_OnlineLogs.Location = New System.Drawing.Point(8, 554)
+        Me.Panel4_OnlineLogs.Location = New System.Drawing.Point(8, 90)
         Me.Panel4_OnlineLogs.Name = "Panel4_OnlineLogs"
-        Me.Panel4_OnlineLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel4_OnlineLogs.Size = New System.Drawing.Size(196, 1)
         Me.Panel4_OnlineLogs.TabIndex = 31
         'Panel5_OnlineLogs
-        Me.Panel5_OnlineLogs.Location = New System.Drawing.Point(216, 554)
+        Me.Panel5_OnlineLogs.Location = New System.Drawing.Point(8, 484)
         Me.Panel5_OnlineLogs.Name = "Panel5_OnlineLogs"
-        Me.Panel5_OnlineLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel5_OnlineLogs.Size = New System.Drawing.Size(196, 1)
         Me.Panel5_OnlineLogs.TabIndex = 32
         'lbl_printer_id_1_OnlineLogs
-        Me.lbl_printer_id_1_OnlineLogs.Location = New System.Drawing.Point(410, 36)
+        Me.lbl_printer_id_1_OnlineLogs.Location = New System.Drawing.Point(8, 8)
         Me.lbl_printer_id_1_OnlineLogs.Name = "lbl_printer_id_1_OnlineLogs"
-        Me.lbl_printer_id_1_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_id_1_OnlineLogs.Size = New System.Drawing.Size(10, 10)
+        Me.lbl_printer_id_1_OnlineLogs.Visible = False
         Me.lbl_printer_id_1_OnlineLogs.TabIndex = 33
         'lbl_time_1_OnlineLogs
-        Me.lbl_time_1_OnlineLogs.Location = New System.Drawing.Point(678, 36)
+        Me.lbl_time_1_OnlineLogs.Location = New System.Drawing.Point(8, 48)
         Me.lbl_time_1_OnlineLogs.Name = "lbl_time_1_OnlineLogs"
-        Me.lbl_time_1_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_time_1_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_time_1_OnlineLogs.TabIndex = 34
         'lbl_sent_by_1_OnlineLogs
-        Me.lbl_sent_by_1_OnlineLogs.Location = New System.Drawing.Point(544, 36)
+        Me.lbl_sent_by_1_OnlineLogs.Location = New System.Drawing.Point(8, 28)
         Me.lbl_sent_by_1_OnlineLogs.Name = "lbl_sent_by_1_OnlineLogs"
-        Me.lbl_sent_by_1_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_sent_by_1_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_sent_by_1_OnlineLogs.TabIndex = 35
         'lbl_printer_1_OnlineLogs
-        Me.lbl_printer_1_OnlineLogs.Location = New System.Drawing.Point(276, 36)
+        Me.lbl_printer_1_OnlineLogs.Location = New System.Drawing.Point(8, 68)
         Me.lbl_printer_1_OnlineLogs.Name = "lbl_printer_1_OnlineLogs"
-        Me.lbl_printer_1_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_1_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_printer_1_OnlineLogs.TabIndex = 36
         'btnReprint_1_OnlineLogs
-        Me.btnReprint_1_OnlineLogs.Location = New System.Drawing.Point(236, 80)
+        Me.btnReprint_1_OnlineLogs.Location = New System.Drawing.Point(108, 532)
         Me.btnReprint_1_OnlineLogs.Name = "btnReprint_1_OnlineLogs"
-        Me.btnReprint_1_OnlineLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnReprint_1_OnlineLogs.Size = New System.Drawing.Size(96, 40)
         Me.btnReprint_1_OnlineLogs.TabIndex = 37
-        Me.btnReprint_1_OnlineLogs.Text = "Reprint 1"
+        Me.btnReprint_1_OnlineLogs.Text = "Reprint"
         Me.btnReprint_1_OnlineLogs.UseVisualStyleBackColor = True
         'lbl_inv_1_OnlineLogs
-        Me.lbl_inv_1_OnlineLogs.Location = New System.Drawing.Point(142, 36)
+        Me.lbl_inv_1_OnlineLogs.Location = New System.Drawing.Point(8, 8)
         Me.lbl_inv_1_OnlineLogs.Name = "lbl_inv_1_OnlineLogs"
-        Me.lbl_inv_1_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_inv_1_OnlineLogs.Size = New System.Drawing.Size(196, 20)
         Me.lbl_inv_1_OnlineLogs.TabIndex = 38
         'lbl_1_OnlineLogs
-        Me.lbl_1_OnlineLogs.Location = New System.Drawing.Point(8, 36)
+        Me.lbl_1_OnlineLogs.Location = New System.Drawing.Point(8, 92)
         Me.lbl_1_OnlineLogs.Name = "lbl_1_OnlineLogs"
-        Me.lbl_1_OnlineLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_1_OnlineLogs.Size = New System.Drawing.Size(196, 390)
         Me.lbl_1_OnlineLogs.TabIndex = 39
         'btnClose_OnlineLogs
-        Me.btnClose_OnlineLogs.Location = New System.Drawing.Point(440, 416)
+        Me.btnClose_OnlineLogs.Location = New System.Drawing.Point(440, 600)
         Me.btnClose_OnlineLogs.Name = "btnClose_OnlineLogs"
-        Me.btnClose_OnlineLogs.Size = New System.Drawing.Size(100, 54)
+        Me.btnClose_OnlineLogs.Size = New System.Drawing.Size(100, 50)
         Me.btnClose_OnlineLogs.TabIndex = 40
         Me.btnClose_OnlineLogs.Text = "Close"
         Me.btnClose_OnlineLogs.UseVisualStyleBackColor = True
         'lnkiTakeOutSample
-        Me.lnkiTakeOutSample.Location = New System.Drawing.Point(8, 8)
+        Me.lnkiTakeOutSample.Location = New System.Drawing.Point(20, 50)
         Me.lnkiTakeOutSample.Name = "lnkiTakeOutSample"
-        Me.lnkiTakeOutSample.Size = New System.Drawing.Size(146, 20)
+        Me.lnkiTakeOutSample.Size = New System.Drawing.Size(300, 24)
         Me.lnkiTakeOutSample.TabIndex = 41
-        Me.lnkiTakeOutSample.Text = "I Take Out Sample"
+        Me.lnkiTakeOutSample.Text = "A sample iTakeOut shop"
         'lnkiTakeOut
-        Me.lnkiTakeOut.Location = New System.Drawing.Point(162, 8)
+        Me.lnkiTakeOut.Location = New System.Drawing.Point(20, 20)
         Me.lnkiTakeOut.Name = "lnkiTakeOut"
-        Me.lnkiTakeOut.Size = New System.Drawing.Size(100, 20)
+        Me.lnkiTakeOut.Size = New System.Drawing.Size(300, 24)
         Me.lnkiTakeOut.TabIndex = 42
-        Me.lnkiTakeOut.Text = "I Take Out"
+        Me.lnkiTakeOut.Text = "iTakeOut online ordering"
         'btnCloseiTakeOut
-        Me.btnCloseiTakeOut.Location = New System.Drawing.Point(548, 416)
+        Me.btnCloseiTakeOut.Location = New System.Drawing.Point(20, 90)
         Me.btnCloseiTakeOut.Name = "btnCloseiTakeOut"
         Me.btnCloseiTakeOut.Size = New System.Drawing.Size(100, 54)
         Me.btnCloseiTakeOut.TabIndex = 43
         Me.btnCloseiTakeOut.Text = "Close"
         Me.btnCloseiTakeOut.UseVisualStyleBackColor = True
         'btnPrint_4_OnlineLogs
-        Me.btnPrint_4_OnlineLogs.Location = New System.Drawing.Point(122, 368)
+        Me.btnPrint_4_OnlineLogs.Location = New System.Drawing.Point(620, 532)
         Me.btnPrint_4_OnlineLogs.Name = "btnPrint_4_OnlineLogs"
-        Me.btnPrint_4_OnlineLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnPrint_4_OnlineLogs.Size = New System.Drawing.Size(96, 40)
         Me.btnPrint_4_OnlineLogs.TabIndex = 44
-        Me.btnPrint_4_OnlineLogs.Text = "Print 4"
+        Me.btnPrint_4_OnlineLogs.Text = "SMS"
         Me.btnPrint_4_OnlineLogs.UseVisualStyleBackColor = True
         'btnPrint_3_OnlineLogs
-        Me.btnPrint_3_OnlineLogs.Location = New System.Drawing.Point(122, 272)
+        Me.btnPrint_3_OnlineLogs.Location = New System.Drawing.Point(416, 532)
         Me.btnPrint_3_OnlineLogs.Name = "btnPrint_3_OnlineLogs"
-        Me.btnPrint_3_OnlineLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnPrint_3_OnlineLogs.Size = New System.Drawing.Size(96, 40)
         Me.btnPrint_3_OnlineLogs.TabIndex = 45
-        Me.btnPrint_3_OnlineLogs.Text = "Print 3"
+        Me.btnPrint_3_OnlineLogs.Text = "SMS"
         Me.btnPrint_3_OnlineLogs.UseVisualStyleBackColor = True
         'btnPrint_2_OnlineLogs
-        Me.btnPrint_2_OnlineLogs.Location = New System.Drawing.Point(122, 176)
+        Me.btnPrint_2_OnlineLogs.Location = New System.Drawing.Point(212, 532)
         Me.btnPrint_2_OnlineLogs.Name = "btnPrint_2_OnlineLogs"
-        Me.btnPrint_2_OnlineLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnPrint_2_OnlineLogs.Size = New System.Drawing.Size(96, 40)
         Me.btnPrint_2_OnlineLogs.TabIndex = 46
-        Me.btnPrint_2_OnlineLogs.Text = "Print 2"
+        Me.btnPrint_2_OnlineLogs.Text = "SMS"
         Me.btnPrint_2_OnlineLogs.UseVisualStyleBackColor = True
         'btnPrint_1_OnlineLogs
-        Me.btnPrint_1_OnlineLogs.Location = New System.Drawing.Point(122, 80)
+        Me.btnPrint_1_OnlineLogs.Location = New System.Drawing.Point(8, 532)
         Me.btnPrint_1_OnlineLogs.Name = "btnPrint_1_OnlineLogs"
-        Me.btnPrint_1_OnlineLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnPrint_1_OnlineLogs.Size = New System.Drawing.Size(96, 40)
         Me.btnPrint_1_OnlineLogs.TabIndex = 47
-        Me.btnPrint_1_OnlineLogs.Text = "Print 1"
+        Me.btnPrint_1_OnlineLogs.Text = "SMS"
         Me.btnPrint_1_OnlineLogs.UseVisualStyleBackColor = True
         'btnPrintOrder_4_OnlineLogs
-        Me.btnPrintOrder_4_OnlineLogs.Location = New System.Drawing.Point(8, 368)
+        Me.btnPrintOrder_4_OnlineLogs.Location = New System.Drawing.Point(620, 488)
         Me.btnPrintOrder_4_OnlineLogs.Name = "btnPrintOrder_4_OnlineLogs"
-        Me.btnPrintOrder_4_OnlineLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnPrintOrder_4_OnlineLogs.Size = New System.Drawing.Size(196, 40)
         Me.btnPrintOrder_4_OnlineLogs.TabIndex = 48
-        Me.btnPrintOrder_4_OnlineLogs.Text = "Print Order 4"
+        Me.btnPrintOrder_4_OnlineLogs.Text = "Pay"
         Me.btnPrintOrder_4_OnlineLogs.UseVisualStyleBackColor = True
         'btnPrintOrder_3_OnlineLogs
-        Me.btnPrintOrder_3_OnlineLogs.Location = New System.Drawing.Point(8, 272)
+        Me.btnPrintOrder_3_OnlineLogs.Location = New System.Drawing.Point(416, 488)
         Me.btnPrintOrder_3_OnlineLogs.Name = "btnPrintOrder_3_OnlineLogs"
-        Me.btnPrintOrder_3_OnlineLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnPrintOrder_3_OnlineLogs.Size = New System.Drawing.Size(196, 40)
         Me.btnPrintOrder_3_OnlineLogs.TabIndex = 49
-        Me.btnPrintOrder_3_OnlineLogs.Text = "Print Order 3"
+        Me.btnPrintOrder_3_OnlineLogs.Text = "Pay"
         Me.btnPrintOrder_3_OnlineLogs.UseVisualStyleBackColor = True
         'btnPrintOrder_2_OnlineLogs
-        Me.btnPrintOrder_2_OnlineLogs.Location = New System.Drawing.Point(8, 176)
+        Me.btnPrintOrder_2_OnlineLogs.Location = New System.Drawing.Point(212, 488)
         Me.btnPrintOrder_2_OnlineLogs.Name = "btnPrintOrder_2_OnlineLogs"
-        Me.btnPrintOrder_2_OnlineLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnPrintOrder_2_OnlineLogs.Size = New System.Drawing.Size(196, 40)
         Me.btnPrintOrder_2_OnlineLogs.TabIndex = 50
-        Me.btnPrintOrder_2_OnlineLogs.Text = "Print Order 2"
+        Me.btnPrintOrder_2_OnlineLogs.Text = "Pay"
         Me.btnPrintOrder_2_OnlineLogs.UseVisualStyleBackColor = True
         'btnPrintOrder_1_OnlineLogs
-        Me.btnPrintOrder_1_OnlineLogs.Location = New System.Drawing.Point(8, 80)
+        Me.btnPrintOrder_1_OnlineLogs.Location = New System.Drawing.Point(8, 488)
         Me.btnPrintOrder_1_OnlineLogs.Name = "btnPrintOrder_1_OnlineLogs"
-        Me.btnPrintOrder_1_OnlineLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnPrintOrder_1_OnlineLogs.Size = New System.Drawing.Size(196, 40)
         Me.btnPrintOrder_1_OnlineLogs.TabIndex = 51
-        Me.btnPrintOrder_1_OnlineLogs.Text = "Print Order 1"
+        Me.btnPrintOrder_1_OnlineLogs.Text = "Pay"
         Me.btnPrintOrder_1_OnlineLogs.UseVisualStyleBackColor = True
         'xPanel_SMSPro
         Me.xPanel_SMSPro.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
@@ -7711,6 +7737,11 @@ Partial Class frmMain
         Me.xPanel_Tap.Controls.Add(Me.t_number)
         Me.xPanel_Tap.Controls.Add(Me.t_name)
         Me.xPanel_Tap.Controls.Add(Me.btnGo)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_A)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_B)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_C)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_D)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_E)
         Me.xPanel_Tap.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_Tap.Name = "xPanel_Tap"
         Me.xPanel_Tap.Size = New System.Drawing.Size(816, 640)
@@ -7809,6 +7840,41 @@ Partial Class frmMain
         Me.t_name.Name = "t_name"
         Me.t_name.Size = New System.Drawing.Size(360, 30)
         Me.t_name.TabIndex = 13
+        'btnKey_A
+        Me.btnKey_A.Location = New System.Drawing.Point(20, 345)
+        Me.btnKey_A.Name = "btnKey_A"
+        Me.btnKey_A.Size = New System.Drawing.Size(80, 60)
+        Me.btnKey_A.TabIndex = 20
+        Me.btnKey_A.Text = "A"
+        Me.btnKey_A.UseVisualStyleBackColor = True
+        'btnKey_B
+        Me.btnKey_B.Location = New System.Drawing.Point(106, 345)
+        Me.btnKey_B.Name = "btnKey_B"
+        Me.btnKey_B.Size = New System.Drawing.Size(80, 60)
+        Me.btnKey_B.TabIndex = 21
+        Me.btnKey_B.Text = "B"
+        Me.btnKey_B.UseVisualStyleBackColor = True
+        'btnKey_C
+        Me.btnKey_C.Location = New System.Drawing.Point(192, 345)
+        Me.btnKey_C.Name = "btnKey_C"
+        Me.btnKey_C.Size = New System.Drawing.Size(80, 60)
+        Me.btnKey_C.TabIndex = 22
+        Me.btnKey_C.Text = "C"
+        Me.btnKey_C.UseVisualStyleBackColor = True
+        'btnKey_D
+        Me.btnKey_D.Location = New System.Drawing.Point(278, 345)
+        Me.btnKey_D.Name = "btnKey_D"
+        Me.btnKey_D.Size = New System.Drawing.Size(80, 60)
+        Me.btnKey_D.TabIndex = 23
+        Me.btnKey_D.Text = "D"
+        Me.btnKey_D.UseVisualStyleBackColor = True
+        'btnKey_E
+        Me.btnKey_E.Location = New System.Drawing.Point(364, 345)
+        Me.btnKey_E.Name = "btnKey_E"
+        Me.btnKey_E.Size = New System.Drawing.Size(80, 60)
+        Me.btnKey_E.TabIndex = 24
+        Me.btnKey_E.Text = "E"
+        Me.btnKey_E.UseVisualStyleBackColor = True
         'btnGo
         Me.btnGo.Location = New System.Drawing.Point(20, 250)
         Me.btnGo.Name = "btnGo"
@@ -8271,228 +8337,232 @@ Partial Class frmMain
         Me.inner_PrinterLogs.Size = New System.Drawing.Size(1342, 712)
         Me.inner_PrinterLogs.TabIndex = 0
         'btnRefresh_PrinterLogs
-        Me.btnRefresh_PrinterLogs.Location = New System.Drawing.Point(1058, 8)
+        Me.btnRefresh_PrinterLogs.Location = New System.Drawing.Point(1024, 8)
         Me.btnRefresh_PrinterLogs.Name = "btnRefresh_PrinterLogs"
         Me.btnRefresh_PrinterLogs.Size = New System.Drawing.Size(100, 54)
         Me.btnRefresh_PrinterLogs.TabIndex = 0
         Me.btnRefresh_PrinterLogs.Text = "Refresh"
         Me.btnRefresh_PrinterLogs.UseVisualStyleBackColor = True
         'Panel4_PrinterLogs
-        Me.Panel4_PrinterLogs.Location = New System.Drawing.Point(332, 212)
+        Me.Panel4_PrinterLogs.Location = New System.Drawing.Point(8, 152)
         Me.Panel4_PrinterLogs.Name = "Panel4_PrinterLogs"
-        Me.Panel4_PrinterLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel4_PrinterLogs.Size = New System.Drawing.Size(324, 1)
         Me.Panel4_PrinterLogs.TabIndex = 1
         'btnReprint_1_PrinterLogs
-        Me.btnReprint_1_PrinterLogs.Location = New System.Drawing.Point(940, 8)
+        Me.btnReprint_1_PrinterLogs.Location = New System.Drawing.Point(8, 630)
         Me.btnReprint_1_PrinterLogs.Name = "btnReprint_1_PrinterLogs"
-        Me.btnReprint_1_PrinterLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnReprint_1_PrinterLogs.Size = New System.Drawing.Size(324, 50)
         Me.btnReprint_1_PrinterLogs.TabIndex = 2
-        Me.btnReprint_1_PrinterLogs.Text = "Reprint 1"
+        Me.btnReprint_1_PrinterLogs.Text = "Resend"
         Me.btnReprint_1_PrinterLogs.UseVisualStyleBackColor = True
         'lbl_inv_1_PrinterLogs
-        Me.lbl_inv_1_PrinterLogs.Location = New System.Drawing.Point(270, 8)
+        Me.lbl_inv_1_PrinterLogs.Location = New System.Drawing.Point(8, 70)
         Me.lbl_inv_1_PrinterLogs.Name = "lbl_inv_1_PrinterLogs"
-        Me.lbl_inv_1_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_inv_1_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_inv_1_PrinterLogs.TabIndex = 3
         'lbl_1_PrinterLogs
-        Me.lbl_1_PrinterLogs.Location = New System.Drawing.Point(136, 8)
+        Me.lbl_1_PrinterLogs.Location = New System.Drawing.Point(8, 154)
         Me.lbl_1_PrinterLogs.Name = "lbl_1_PrinterLogs"
-        Me.lbl_1_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_1_PrinterLogs.Size = New System.Drawing.Size(324, 470)
         Me.lbl_1_PrinterLogs.TabIndex = 4
         'btnClose_PrinterLogs
-        Me.btnClose_PrinterLogs.Location = New System.Drawing.Point(1166, 8)
+        Me.btnClose_PrinterLogs.Location = New System.Drawing.Point(1132, 8)
         Me.btnClose_PrinterLogs.Name = "btnClose_PrinterLogs"
         Me.btnClose_PrinterLogs.Size = New System.Drawing.Size(100, 54)
         Me.btnClose_PrinterLogs.TabIndex = 5
         Me.btnClose_PrinterLogs.Text = "Close"
         Me.btnClose_PrinterLogs.UseVisualStyleBackColor = True
         'Panel6_PrinterLogs
-        Me.Panel6_PrinterLogs.Location = New System.Drawing.Point(540, 212)
+        Me.Panel6_PrinterLogs.Location = New System.Drawing.Point(340, 152)
         Me.Panel6_PrinterLogs.Name = "Panel6_PrinterLogs"
-        Me.Panel6_PrinterLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel6_PrinterLogs.Size = New System.Drawing.Size(324, 1)
         Me.Panel6_PrinterLogs.TabIndex = 6
         'Panel7_PrinterLogs
-        Me.Panel7_PrinterLogs.Location = New System.Drawing.Point(748, 212)
+        Me.Panel7_PrinterLogs.Location = New System.Drawing.Point(340, 626)
         Me.Panel7_PrinterLogs.Name = "Panel7_PrinterLogs"
-        Me.Panel7_PrinterLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel7_PrinterLogs.Size = New System.Drawing.Size(324, 1)
         Me.Panel7_PrinterLogs.TabIndex = 7
         'lbl_printer_id_2_PrinterLogs
-        Me.lbl_printer_id_2_PrinterLogs.Location = New System.Drawing.Point(538, 60)
+        Me.lbl_printer_id_2_PrinterLogs.Location = New System.Drawing.Point(340, 70)
         Me.lbl_printer_id_2_PrinterLogs.Name = "lbl_printer_id_2_PrinterLogs"
-        Me.lbl_printer_id_2_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_id_2_PrinterLogs.Size = New System.Drawing.Size(10, 10)
+        Me.lbl_printer_id_2_PrinterLogs.Visible = False
         Me.lbl_printer_id_2_PrinterLogs.TabIndex = 8
         'lbl_time_2_PrinterLogs
-        Me.lbl_time_2_PrinterLogs.Location = New System.Drawing.Point(806, 60)
+        Me.lbl_time_2_PrinterLogs.Location = New System.Drawing.Point(340, 110)
         Me.lbl_time_2_PrinterLogs.Name = "lbl_time_2_PrinterLogs"
-        Me.lbl_time_2_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_time_2_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_time_2_PrinterLogs.TabIndex = 9
         'lbl_sent_by_2_PrinterLogs
-        Me.lbl_sent_by_2_PrinterLogs.Location = New System.Drawing.Point(672, 60)
+        Me.lbl_sent_by_2_PrinterLogs.Location = New System.Drawing.Point(340, 90)
         Me.lbl_sent_by_2_PrinterLogs.Name = "lbl_sent_by_2_PrinterLogs"
-        Me.lbl_sent_by_2_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_sent_by_2_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_sent_by_2_PrinterLogs.TabIndex = 10
         'lbl_printer_2_PrinterLogs
-        Me.lbl_printer_2_PrinterLogs.Location = New System.Drawing.Point(404, 60)
+        Me.lbl_printer_2_PrinterLogs.Location = New System.Drawing.Point(340, 130)
         Me.lbl_printer_2_PrinterLogs.Name = "lbl_printer_2_PrinterLogs"
-        Me.lbl_printer_2_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_2_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_printer_2_PrinterLogs.TabIndex = 11
         'btnReprint_2_PrinterLogs
-        Me.btnReprint_2_PrinterLogs.Location = New System.Drawing.Point(940, 60)
+        Me.btnReprint_2_PrinterLogs.Location = New System.Drawing.Point(340, 630)
         Me.btnReprint_2_PrinterLogs.Name = "btnReprint_2_PrinterLogs"
-        Me.btnReprint_2_PrinterLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnReprint_2_PrinterLogs.Size = New System.Drawing.Size(324, 50)
         Me.btnReprint_2_PrinterLogs.TabIndex = 12
-        Me.btnReprint_2_PrinterLogs.Text = "Reprint 2"
+        Me.btnReprint_2_PrinterLogs.Text = "Resend"
         Me.btnReprint_2_PrinterLogs.UseVisualStyleBackColor = True
         'lbl_inv_2_PrinterLogs
-        Me.lbl_inv_2_PrinterLogs.Location = New System.Drawing.Point(270, 60)
+        Me.lbl_inv_2_PrinterLogs.Location = New System.Drawing.Point(340, 70)
         Me.lbl_inv_2_PrinterLogs.Name = "lbl_inv_2_PrinterLogs"
-        Me.lbl_inv_2_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_inv_2_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_inv_2_PrinterLogs.TabIndex = 13
         'lbl_2_PrinterLogs
-        Me.lbl_2_PrinterLogs.Location = New System.Drawing.Point(136, 60)
+        Me.lbl_2_PrinterLogs.Location = New System.Drawing.Point(340, 154)
         Me.lbl_2_PrinterLogs.Name = "lbl_2_PrinterLogs"
-        Me.lbl_2_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_2_PrinterLogs.Size = New System.Drawing.Size(324, 470)
         Me.lbl_2_PrinterLogs.TabIndex = 14
         'Panel8_PrinterLogs
-        Me.Panel8_PrinterLogs.Location = New System.Drawing.Point(956, 212)
+        Me.Panel8_PrinterLogs.Location = New System.Drawing.Point(672, 152)
         Me.Panel8_PrinterLogs.Name = "Panel8_PrinterLogs"
-        Me.Panel8_PrinterLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel8_PrinterLogs.Size = New System.Drawing.Size(324, 1)
         Me.Panel8_PrinterLogs.TabIndex = 15
         'Panel9_PrinterLogs
-        Me.Panel9_PrinterLogs.Location = New System.Drawing.Point(8, 274)
+        Me.Panel9_PrinterLogs.Location = New System.Drawing.Point(672, 626)
         Me.Panel9_PrinterLogs.Name = "Panel9_PrinterLogs"
-        Me.Panel9_PrinterLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel9_PrinterLogs.Size = New System.Drawing.Size(324, 1)
         Me.Panel9_PrinterLogs.TabIndex = 16
         'lbl_printer_id_3_PrinterLogs
-        Me.lbl_printer_id_3_PrinterLogs.Location = New System.Drawing.Point(538, 112)
+        Me.lbl_printer_id_3_PrinterLogs.Location = New System.Drawing.Point(672, 70)
         Me.lbl_printer_id_3_PrinterLogs.Name = "lbl_printer_id_3_PrinterLogs"
-        Me.lbl_printer_id_3_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_id_3_PrinterLogs.Size = New System.Drawing.Size(10, 10)
+        Me.lbl_printer_id_3_PrinterLogs.Visible = False
         Me.lbl_printer_id_3_PrinterLogs.TabIndex = 17
         'lbl_time_3_PrinterLogs
-        Me.lbl_time_3_PrinterLogs.Location = New System.Drawing.Point(806, 112)
+        Me.lbl_time_3_PrinterLogs.Location = New System.Drawing.Point(672, 110)
         Me.lbl_time_3_PrinterLogs.Name = "lbl_time_3_PrinterLogs"
-        Me.lbl_time_3_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_time_3_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_time_3_PrinterLogs.TabIndex = 18
         'lbl_sent_by_3_PrinterLogs
-        Me.lbl_sent_by_3_PrinterLogs.Location = New System.Drawing.Point(672, 112)
+        Me.lbl_sent_by_3_PrinterLogs.Location = New System.Drawing.Point(672, 90)
         Me.lbl_sent_by_3_PrinterLogs.Name = "lbl_sent_by_3_PrinterLogs"
-        Me.lbl_sent_by_3_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_sent_by_3_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_sent_by_3_PrinterLogs.TabIndex = 19
         'lbl_printer_3_PrinterLogs
-        Me.lbl_printer_3_PrinterLogs.Location = New System.Drawing.Point(404, 112)
+        Me.lbl_printer_3_PrinterLogs.Location = New System.Drawing.Point(672, 130)
         Me.lbl_printer_3_PrinterLogs.Name = "lbl_printer_3_PrinterLogs"
-        Me.lbl_printer_3_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_3_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_printer_3_PrinterLogs.TabIndex = 20
         'btnReprint_3_PrinterLogs
-        Me.btnReprint_3_PrinterLogs.Location = New System.Drawing.Point(940, 112)
+        Me.btnReprint_3_PrinterLogs.Location = New System.Drawing.Point(672, 630)
         Me.btnReprint_3_PrinterLogs.Name = "btnReprint_3_PrinterLogs"
-        Me.btnReprint_3_PrinterLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnReprint_3_PrinterLogs.Size = New System.Drawing.Size(324, 50)
         Me.btnReprint_3_PrinterLogs.TabIndex = 21
-        Me.btnReprint_3_PrinterLogs.Text = "Reprint 3"
+        Me.btnReprint_3_PrinterLogs.Text = "Resend"
         Me.btnReprint_3_PrinterLogs.UseVisualStyleBackColor = True
         'lbl_inv_3_PrinterLogs
-        Me.lbl_inv_3_PrinterLogs.Location = New System.Drawing.Point(270, 112)
+        Me.lbl_inv_3_PrinterLogs.Location = New System.Drawing.Point(672, 70)
         Me.lbl_inv_3_PrinterLogs.Name = "lbl_inv_3_PrinterLogs"
-        Me.lbl_inv_3_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_inv_3_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_inv_3_PrinterLogs.TabIndex = 22
         'lbl_3_PrinterLogs
-        Me.lbl_3_PrinterLogs.Location = New System.Drawing.Point(136, 112)
+        Me.lbl_3_PrinterLogs.Location = New System.Drawing.Point(672, 154)
         Me.lbl_3_PrinterLogs.Name = "lbl_3_PrinterLogs"
-        Me.lbl_3_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_3_PrinterLogs.Size = New System.Drawing.Size(324, 470)
         Me.lbl_3_PrinterLogs.TabIndex = 23
         'Panel10_PrinterLogs
-        Me.Panel10_PrinterLogs.Location = New System.Drawing.Point(216, 274)
+        Me.Panel10_PrinterLogs.Location = New System.Drawing.Point(1004, 152)
         Me.Panel10_PrinterLogs.Name = "Panel10_PrinterLogs"
-        Me.Panel10_PrinterLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel10_PrinterLogs.Size = New System.Drawing.Size(324, 1)
         Me.Panel10_PrinterLogs.TabIndex = 24
         'Panel11_PrinterLogs
-        Me.Panel11_PrinterLogs.Location = New System.Drawing.Point(424, 274)
+        Me.Panel11_PrinterLogs.Location = New System.Drawing.Point(1004, 626)
         Me.Panel11_PrinterLogs.Name = "Panel11_PrinterLogs"
-        Me.Panel11_PrinterLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel11_PrinterLogs.Size = New System.Drawing.Size(324, 1)
         Me.Panel11_PrinterLogs.TabIndex = 25
         'lbl_printer_id_4_PrinterLogs
-        Me.lbl_printer_id_4_PrinterLogs.Location = New System.Drawing.Point(538, 164)
+        Me.lbl_printer_id_4_PrinterLogs.Location = New System.Drawing.Point(1004, 70)
         Me.lbl_printer_id_4_PrinterLogs.Name = "lbl_printer_id_4_PrinterLogs"
-        Me.lbl_printer_id_4_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_id_4_PrinterLogs.Size = New System.Drawing.Size(10, 10)
+        Me.lbl_printer_id_4_PrinterLogs.Visible = False
         Me.lbl_printer_id_4_PrinterLogs.TabIndex = 26
         'lbl_time_4_PrinterLogs
-        Me.lbl_time_4_PrinterLogs.Location = New System.Drawing.Point(806, 164)
+        Me.lbl_time_4_PrinterLogs.Location = New System.Drawing.Point(1004, 110)
         Me.lbl_time_4_PrinterLogs.Name = "lbl_time_4_PrinterLogs"
-        Me.lbl_time_4_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_time_4_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_time_4_PrinterLogs.TabIndex = 27
         'lbl_sent_by_4_PrinterLogs
-        Me.lbl_sent_by_4_PrinterLogs.Location = New System.Drawing.Point(672, 164)
+        Me.lbl_sent_by_4_PrinterLogs.Location = New System.Drawing.Point(1004, 90)
         Me.lbl_sent_by_4_PrinterLogs.Name = "lbl_sent_by_4_PrinterLogs"
-        Me.lbl_sent_by_4_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_sent_by_4_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_sent_by_4_PrinterLogs.TabIndex = 28
         'lbl_printer_4_PrinterLogs
-        Me.lbl_printer_4_PrinterLogs.Location = New System.Drawing.Point(404, 164)
+        Me.lbl_printer_4_PrinterLogs.Location = New System.Drawing.Point(1004, 130)
         Me.lbl_printer_4_PrinterLogs.Name = "lbl_printer_4_PrinterLogs"
-        Me.lbl_printer_4_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_4_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_printer_4_PrinterLogs.TabIndex = 29
         'btnReprint_4_PrinterLogs
-        Me.btnReprint_4_PrinterLogs.Location = New System.Drawing.Point(940, 164)
+        Me.btnReprint_4_PrinterLogs.Location = New System.Drawing.Point(1004, 630)
         Me.btnReprint_4_PrinterLogs.Name = "btnReprint_4_PrinterLogs"
-        Me.btnReprint_4_PrinterLogs.Size = New System.Drawing.Size(110, 40)
+        Me.btnReprint_4_PrinterLogs.Size = New System.Drawing.Size(324, 50)
         Me.btnReprint_4_PrinterLogs.TabIndex = 30
-        Me.btnReprint_4_PrinterLogs.Text = "Reprint 4"
+        Me.btnReprint_4_PrinterLogs.Text = "Resend"
         Me.btnReprint_4_PrinterLogs.UseVisualStyleBackColor = True
         'lbl_inv_4_PrinterLogs
-        Me.lbl_inv_4_PrinterLogs.Location = New System.Drawing.Point(270, 164)
+        Me.lbl_inv_4_PrinterLogs.Location = New System.Drawing.Point(1004, 70)
         Me.lbl_inv_4_PrinterLogs.Name = "lbl_inv_4_PrinterLogs"
-        Me.lbl_inv_4_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_inv_4_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_inv_4_PrinterLogs.TabIndex = 31
         'lbl_4_PrinterLogs
-        Me.lbl_4_PrinterLogs.Location = New System.Drawing.Point(136, 164)
+        Me.lbl_4_PrinterLogs.Location = New System.Drawing.Point(1004, 154)
         Me.lbl_4_PrinterLogs.Name = "lbl_4_PrinterLogs"
-        Me.lbl_4_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_4_PrinterLogs.Size = New System.Drawing.Size(324, 470)
         Me.lbl_4_PrinterLogs.TabIndex = 32
         'Panel5_PrinterLogs
-        Me.Panel5_PrinterLogs.Location = New System.Drawing.Point(632, 274)
+        Me.Panel5_PrinterLogs.Location = New System.Drawing.Point(8, 626)
         Me.Panel5_PrinterLogs.Name = "Panel5_PrinterLogs"
-        Me.Panel5_PrinterLogs.Size = New System.Drawing.Size(200, 30)
+        Me.Panel5_PrinterLogs.Size = New System.Drawing.Size(324, 1)
         Me.Panel5_PrinterLogs.TabIndex = 33
         'lbl_printer_id_1_PrinterLogs
-        Me.lbl_printer_id_1_PrinterLogs.Location = New System.Drawing.Point(538, 8)
+        Me.lbl_printer_id_1_PrinterLogs.Location = New System.Drawing.Point(8, 70)
         Me.lbl_printer_id_1_PrinterLogs.Name = "lbl_printer_id_1_PrinterLogs"
-        Me.lbl_printer_id_1_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_id_1_PrinterLogs.Size = New System.Drawing.Size(10, 10)
+        Me.lbl_printer_id_1_PrinterLogs.Visible = False
         Me.lbl_printer_id_1_PrinterLogs.TabIndex = 34
         'lbl_time_1_PrinterLogs
-        Me.lbl_time_1_PrinterLogs.Location = New System.Drawing.Point(806, 8)
+        Me.lbl_time_1_PrinterLogs.Location = New System.Drawing.Point(8, 110)
         Me.lbl_time_1_PrinterLogs.Name = "lbl_time_1_PrinterLogs"
-        Me.lbl_time_1_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_time_1_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_time_1_PrinterLogs.TabIndex = 35
         'lbl_sent_by_1_PrinterLogs
-        Me.lbl_sent_by_1_PrinterLogs.Location = New System.Drawing.Point(672, 8)
+        Me.lbl_sent_by_1_PrinterLogs.Location = New System.Drawing.Point(8, 90)
         Me.lbl_sent_by_1_PrinterLogs.Name = "lbl_sent_by_1_PrinterLogs"
-        Me.lbl_sent_by_1_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_sent_by_1_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_sent_by_1_PrinterLogs.TabIndex = 36
         'lbl_printer_1_PrinterLogs
-        Me.lbl_printer_1_PrinterLogs.Location = New System.Drawing.Point(404, 8)
+        Me.lbl_printer_1_PrinterLogs.Location = New System.Drawing.Point(8, 130)
         Me.lbl_printer_1_PrinterLogs.Name = "lbl_printer_1_PrinterLogs"
-        Me.lbl_printer_1_PrinterLogs.Size = New System.Drawing.Size(130, 40)
+        Me.lbl_printer_1_PrinterLogs.Size = New System.Drawing.Size(324, 20)
         Me.lbl_printer_1_PrinterLogs.TabIndex = 37
         'lblTimeNow_PrinterLogs
-        Me.lblTimeNow_PrinterLogs.Location = New System.Drawing.Point(8, 8)
+        Me.lblTimeNow_PrinterLogs.Location = New System.Drawing.Point(8, 20)
         Me.lblTimeNow_PrinterLogs.Name = "lblTimeNow_PrinterLogs"
-        Me.lblTimeNow_PrinterLogs.Size = New System.Drawing.Size(120, 24)
+        Me.lblTimeNow_PrinterLogs.Size = New System.Drawing.Size(200, 24)
         Me.lblTimeNow_PrinterLogs.TabIndex = 38
         'btnFirst_PrinterLogs
-        Me.btnFirst_PrinterLogs.Location = New System.Drawing.Point(8, 212)
+        Me.btnFirst_PrinterLogs.Location = New System.Drawing.Point(700, 8)
         Me.btnFirst_PrinterLogs.Name = "btnFirst_PrinterLogs"
         Me.btnFirst_PrinterLogs.Size = New System.Drawing.Size(100, 54)
         Me.btnFirst_PrinterLogs.TabIndex = 39
         Me.btnFirst_PrinterLogs.Text = "First"
         Me.btnFirst_PrinterLogs.UseVisualStyleBackColor = True
         'btnNext_PrinterLogs
-        Me.btnNext_PrinterLogs.Location = New System.Drawing.Point(116, 212)
+        Me.btnNext_PrinterLogs.Location = New System.Drawing.Point(916, 8)
         Me.btnNext_PrinterLogs.Name = "btnNext_PrinterLogs"
         Me.btnNext_PrinterLogs.Size = New System.Drawing.Size(100, 54)
         Me.btnNext_PrinterLogs.TabIndex = 40
         Me.btnNext_PrinterLogs.Text = "Next"
         Me.btnNext_PrinterLogs.UseVisualStyleBackColor = True
         'btnPrevious_PrinterLogs
-        Me.btnPrevious_PrinterLogs.Location = New System.Drawing.Point(224, 212)
+        Me.btnPrevious_PrinterLogs.Location = New System.Drawing.Point(808, 8)
         Me.btnPrevious_PrinterLogs.Name = "btnPrevious_PrinterLogs"
         Me.btnPrevious_PrinterLogs.Size = New System.Drawing.Size(100, 54)
         Me.btnPrevious_PrinterLogs.TabIndex = 41
@@ -10241,6 +10311,8 @@ Partial Class frmMain
         Me.xPanel_TableOptions.Controls.Add(Me.btnCovers)
         Me.xPanel_TableOptions.Controls.Add(Me.lblTapNumber)
         Me.xPanel_TableOptions.Controls.Add(Me.btnPayTableOrder)
+        Me.xPanel_TableOptions.Controls.Add(Me.btnTableAddTips)
+        Me.xPanel_TableOptions.Controls.Add(Me.btnCancelTableOptions)
         Me.xPanel_TableOptions.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_TableOptions.Name = "xPanel_TableOptions"
         Me.xPanel_TableOptions.Size = New System.Drawing.Size(1342, 712)
@@ -10306,6 +10378,20 @@ Partial Class frmMain
         Me.lblTapNumber.Name = "lblTapNumber"
         Me.lblTapNumber.Size = New System.Drawing.Size(200, 28)
         Me.lblTapNumber.TabIndex = 9
+        'btnTableAddTips
+        Me.btnTableAddTips.Location = New System.Drawing.Point(704, 614)
+        Me.btnTableAddTips.Name = "btnTableAddTips"
+        Me.btnTableAddTips.Size = New System.Drawing.Size(170, 70)
+        Me.btnTableAddTips.TabIndex = 12
+        Me.btnTableAddTips.Text = "Add Tip"
+        Me.btnTableAddTips.UseVisualStyleBackColor = True
+        'btnCancelTableOptions
+        Me.btnCancelTableOptions.Location = New System.Drawing.Point(1160, 614)
+        Me.btnCancelTableOptions.Name = "btnCancelTableOptions"
+        Me.btnCancelTableOptions.Size = New System.Drawing.Size(170, 70)
+        Me.btnCancelTableOptions.TabIndex = 13
+        Me.btnCancelTableOptions.Text = "Floor Map"
+        Me.btnCancelTableOptions.UseVisualStyleBackColor = True
         'btnPayTableOrder
         Me.btnPayTableOrder.Location = New System.Drawing.Point(8, 614)
         Me.btnPayTableOrder.Name = "btnPayTableOrder"
@@ -10664,6 +10750,8 @@ Partial Class frmMain
         Me.xPanel_covers.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.xPanel_covers.Controls.Add(Me.btn_15_covers)
         Me.xPanel_covers.Controls.Add(Me.btn_20_covers)
+        Me.xPanel_covers.Controls.Add(Me.btn_Other_covers)
+        Me.xPanel_covers.Controls.Add(Me.btnCancel_covers)
         Me.xPanel_covers.Controls.Add(Me.btn_19_covers)
         Me.xPanel_covers.Controls.Add(Me.btn_18_covers)
         Me.xPanel_covers.Controls.Add(Me.btn_17_covers)
@@ -10694,6 +10782,20 @@ Partial Class frmMain
         Me.btn_15_covers.TabIndex = 0
         Me.btn_15_covers.Text = "15"
         Me.btn_15_covers.UseVisualStyleBackColor = True
+        'btn_Other_covers
+        Me.btn_Other_covers.Location = New System.Drawing.Point(8, 545)
+        Me.btn_Other_covers.Name = "btn_Other_covers"
+        Me.btn_Other_covers.Size = New System.Drawing.Size(116, 67)
+        Me.btn_Other_covers.TabIndex = 30
+        Me.btn_Other_covers.Text = "Other"
+        Me.btn_Other_covers.UseVisualStyleBackColor = True
+        'btnCancel_covers
+        Me.btnCancel_covers.Location = New System.Drawing.Point(128, 545)
+        Me.btnCancel_covers.Name = "btnCancel_covers"
+        Me.btnCancel_covers.Size = New System.Drawing.Size(116, 67)
+        Me.btnCancel_covers.TabIndex = 31
+        Me.btnCancel_covers.Text = "Cancel"
+        Me.btnCancel_covers.UseVisualStyleBackColor = True
         'btn_20_covers
         Me.btn_20_covers.Location = New System.Drawing.Point(88, 466)
         Me.btn_20_covers.Name = "btn_20_covers"
@@ -10838,245 +10940,305 @@ Partial Class frmMain
         Me.panelToHideFloor.Size = New System.Drawing.Size(0, 0)
         Me.panelToHideFloor.TabIndex = 1
         'tbl116
-        Me.tbl116.Location = New System.Drawing.Point(612, 602)
+        Me.tbl116.Location = New System.Drawing.Point(305, 61)
         Me.tbl116.Name = "tbl116"
         Me.tbl116.Size = New System.Drawing.Size(60, 42)
         Me.tbl116.TabIndex = 2
         Me.tbl116.Text = "116"
+        Me.tbl116.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl116.ForeColor = System.Drawing.Color.White
         Me.tbl116.Visible = False
-        Me.tbl116.UseVisualStyleBackColor = True
+        Me.tbl116.UseVisualStyleBackColor = False
         'tbl149
-        Me.tbl149.Location = New System.Drawing.Point(612, 602)
+        Me.tbl149.Location = New System.Drawing.Point(488, 244)
         Me.tbl149.Name = "tbl149"
         Me.tbl149.Size = New System.Drawing.Size(60, 42)
         Me.tbl149.TabIndex = 3
         Me.tbl149.Text = "149"
+        Me.tbl149.BackColor = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.tbl149.ForeColor = System.Drawing.Color.White
         Me.tbl149.Visible = False
-        Me.tbl149.UseVisualStyleBackColor = True
+        Me.tbl149.UseVisualStyleBackColor = False
         'tbl142
-        Me.tbl142.Location = New System.Drawing.Point(612, 602)
+        Me.tbl142.Location = New System.Drawing.Point(61, 244)
         Me.tbl142.Name = "tbl142"
         Me.tbl142.Size = New System.Drawing.Size(60, 42)
         Me.tbl142.TabIndex = 4
         Me.tbl142.Text = "142"
+        Me.tbl142.BackColor = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.tbl142.ForeColor = System.Drawing.Color.White
         Me.tbl142.Visible = False
-        Me.tbl142.UseVisualStyleBackColor = True
+        Me.tbl142.UseVisualStyleBackColor = False
         'tbl123
-        Me.tbl123.Location = New System.Drawing.Point(612, 602)
+        Me.tbl123.Location = New System.Drawing.Point(122, 122)
         Me.tbl123.Name = "tbl123"
         Me.tbl123.Size = New System.Drawing.Size(60, 42)
         Me.tbl123.TabIndex = 5
         Me.tbl123.Text = "123"
+        Me.tbl123.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl123.ForeColor = System.Drawing.Color.White
         Me.tbl123.Visible = False
-        Me.tbl123.UseVisualStyleBackColor = True
+        Me.tbl123.UseVisualStyleBackColor = False
         'tbl137
-        Me.tbl137.Location = New System.Drawing.Point(612, 602)
+        Me.tbl137.Location = New System.Drawing.Point(366, 183)
         Me.tbl137.Name = "tbl137"
         Me.tbl137.Size = New System.Drawing.Size(60, 42)
         Me.tbl137.TabIndex = 6
         Me.tbl137.Text = "137"
+        Me.tbl137.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl137.ForeColor = System.Drawing.Color.White
         Me.tbl137.Visible = False
-        Me.tbl137.UseVisualStyleBackColor = True
+        Me.tbl137.UseVisualStyleBackColor = False
         'tbl105
-        Me.tbl105.Location = New System.Drawing.Point(612, 602)
+        Me.tbl105.Location = New System.Drawing.Point(244, 0)
         Me.tbl105.Name = "tbl105"
         Me.tbl105.Size = New System.Drawing.Size(60, 42)
         Me.tbl105.TabIndex = 7
         Me.tbl105.Text = "105"
+        Me.tbl105.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl105.ForeColor = System.Drawing.Color.White
         Me.tbl105.Visible = False
-        Me.tbl105.UseVisualStyleBackColor = True
+        Me.tbl105.UseVisualStyleBackColor = False
         'tbl111
-        Me.tbl111.Location = New System.Drawing.Point(612, 602)
+        Me.tbl111.Location = New System.Drawing.Point(0, 61)
         Me.tbl111.Name = "tbl111"
         Me.tbl111.Size = New System.Drawing.Size(60, 42)
         Me.tbl111.TabIndex = 8
         Me.tbl111.Text = "111"
+        Me.tbl111.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl111.ForeColor = System.Drawing.Color.White
         Me.tbl111.Visible = False
-        Me.tbl111.UseVisualStyleBackColor = True
+        Me.tbl111.UseVisualStyleBackColor = False
         'tbl131
-        Me.tbl131.Location = New System.Drawing.Point(612, 602)
+        Me.tbl131.Location = New System.Drawing.Point(0, 183)
         Me.tbl131.Name = "tbl131"
         Me.tbl131.Size = New System.Drawing.Size(60, 42)
         Me.tbl131.TabIndex = 9
         Me.tbl131.Text = "131"
+        Me.tbl131.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl131.ForeColor = System.Drawing.Color.White
         Me.tbl131.Visible = False
-        Me.tbl131.UseVisualStyleBackColor = True
+        Me.tbl131.UseVisualStyleBackColor = False
         'tbl117
-        Me.tbl117.Location = New System.Drawing.Point(612, 602)
+        Me.tbl117.Location = New System.Drawing.Point(366, 61)
         Me.tbl117.Name = "tbl117"
         Me.tbl117.Size = New System.Drawing.Size(60, 42)
         Me.tbl117.TabIndex = 10
         Me.tbl117.Text = "117"
+        Me.tbl117.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl117.ForeColor = System.Drawing.Color.White
         Me.tbl117.Visible = False
-        Me.tbl117.UseVisualStyleBackColor = True
+        Me.tbl117.UseVisualStyleBackColor = False
         'tbl148
-        Me.tbl148.Location = New System.Drawing.Point(612, 602)
+        Me.tbl148.Location = New System.Drawing.Point(427, 244)
         Me.tbl148.Name = "tbl148"
         Me.tbl148.Size = New System.Drawing.Size(60, 42)
         Me.tbl148.TabIndex = 11
         Me.tbl148.Text = "148"
+        Me.tbl148.BackColor = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.tbl148.ForeColor = System.Drawing.Color.White
         Me.tbl148.Visible = False
-        Me.tbl148.UseVisualStyleBackColor = True
+        Me.tbl148.UseVisualStyleBackColor = False
         'tbl143
-        Me.tbl143.Location = New System.Drawing.Point(612, 602)
+        Me.tbl143.Location = New System.Drawing.Point(122, 244)
         Me.tbl143.Name = "tbl143"
         Me.tbl143.Size = New System.Drawing.Size(60, 42)
         Me.tbl143.TabIndex = 12
         Me.tbl143.Text = "143"
+        Me.tbl143.BackColor = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.tbl143.ForeColor = System.Drawing.Color.White
         Me.tbl143.Visible = False
-        Me.tbl143.UseVisualStyleBackColor = True
+        Me.tbl143.UseVisualStyleBackColor = False
         'tbl122
-        Me.tbl122.Location = New System.Drawing.Point(612, 602)
+        Me.tbl122.Location = New System.Drawing.Point(61, 122)
         Me.tbl122.Name = "tbl122"
         Me.tbl122.Size = New System.Drawing.Size(60, 42)
         Me.tbl122.TabIndex = 13
         Me.tbl122.Text = "122"
+        Me.tbl122.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl122.ForeColor = System.Drawing.Color.White
         Me.tbl122.Visible = False
-        Me.tbl122.UseVisualStyleBackColor = True
+        Me.tbl122.UseVisualStyleBackColor = False
         'tbl136
-        Me.tbl136.Location = New System.Drawing.Point(612, 602)
+        Me.tbl136.Location = New System.Drawing.Point(305, 183)
         Me.tbl136.Name = "tbl136"
         Me.tbl136.Size = New System.Drawing.Size(60, 42)
         Me.tbl136.TabIndex = 14
         Me.tbl136.Text = "136"
+        Me.tbl136.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl136.ForeColor = System.Drawing.Color.White
         Me.tbl136.Visible = False
-        Me.tbl136.UseVisualStyleBackColor = True
+        Me.tbl136.UseVisualStyleBackColor = False
         'tbl106
-        Me.tbl106.Location = New System.Drawing.Point(612, 602)
+        Me.tbl106.Location = New System.Drawing.Point(305, 0)
         Me.tbl106.Name = "tbl106"
         Me.tbl106.Size = New System.Drawing.Size(60, 42)
         Me.tbl106.TabIndex = 15
         Me.tbl106.Text = "106"
+        Me.tbl106.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl106.ForeColor = System.Drawing.Color.White
         Me.tbl106.Visible = False
-        Me.tbl106.UseVisualStyleBackColor = True
+        Me.tbl106.UseVisualStyleBackColor = False
         'tbl110
-        Me.tbl110.Location = New System.Drawing.Point(612, 602)
+        Me.tbl110.Location = New System.Drawing.Point(549, 0)
         Me.tbl110.Name = "tbl110"
         Me.tbl110.Size = New System.Drawing.Size(60, 42)
         Me.tbl110.TabIndex = 16
         Me.tbl110.Text = "110"
+        Me.tbl110.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl110.ForeColor = System.Drawing.Color.White
         Me.tbl110.Visible = False
-        Me.tbl110.UseVisualStyleBackColor = True
+        Me.tbl110.UseVisualStyleBackColor = False
         'tbl132
-        Me.tbl132.Location = New System.Drawing.Point(612, 602)
+        Me.tbl132.Location = New System.Drawing.Point(61, 183)
         Me.tbl132.Name = "tbl132"
         Me.tbl132.Size = New System.Drawing.Size(60, 42)
         Me.tbl132.TabIndex = 17
         Me.tbl132.Text = "132"
+        Me.tbl132.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl132.ForeColor = System.Drawing.Color.White
         Me.tbl132.Visible = False
-        Me.tbl132.UseVisualStyleBackColor = True
+        Me.tbl132.UseVisualStyleBackColor = False
         'tbl118
-        Me.tbl118.Location = New System.Drawing.Point(612, 602)
+        Me.tbl118.Location = New System.Drawing.Point(427, 61)
         Me.tbl118.Name = "tbl118"
         Me.tbl118.Size = New System.Drawing.Size(60, 42)
         Me.tbl118.TabIndex = 18
         Me.tbl118.Text = "118"
+        Me.tbl118.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl118.ForeColor = System.Drawing.Color.White
         Me.tbl118.Visible = False
-        Me.tbl118.UseVisualStyleBackColor = True
+        Me.tbl118.UseVisualStyleBackColor = False
         'tbl147
-        Me.tbl147.Location = New System.Drawing.Point(612, 602)
+        Me.tbl147.Location = New System.Drawing.Point(366, 244)
         Me.tbl147.Name = "tbl147"
         Me.tbl147.Size = New System.Drawing.Size(60, 42)
         Me.tbl147.TabIndex = 19
         Me.tbl147.Text = "147"
+        Me.tbl147.BackColor = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.tbl147.ForeColor = System.Drawing.Color.White
         Me.tbl147.Visible = False
-        Me.tbl147.UseVisualStyleBackColor = True
+        Me.tbl147.UseVisualStyleBackColor = False
         'tbl144
-        Me.tbl144.Location = New System.Drawing.Point(612, 602)
+        Me.tbl144.Location = New System.Drawing.Point(183, 244)
         Me.tbl144.Name = "tbl144"
         Me.tbl144.Size = New System.Drawing.Size(60, 42)
         Me.tbl144.TabIndex = 20
         Me.tbl144.Text = "144"
+        Me.tbl144.BackColor = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.tbl144.ForeColor = System.Drawing.Color.White
         Me.tbl144.Visible = False
-        Me.tbl144.UseVisualStyleBackColor = True
+        Me.tbl144.UseVisualStyleBackColor = False
         'tbl121
-        Me.tbl121.Location = New System.Drawing.Point(612, 602)
+        Me.tbl121.Location = New System.Drawing.Point(0, 122)
         Me.tbl121.Name = "tbl121"
         Me.tbl121.Size = New System.Drawing.Size(60, 42)
         Me.tbl121.TabIndex = 21
         Me.tbl121.Text = "121"
+        Me.tbl121.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl121.ForeColor = System.Drawing.Color.White
         Me.tbl121.Visible = False
-        Me.tbl121.UseVisualStyleBackColor = True
+        Me.tbl121.UseVisualStyleBackColor = False
         'tbl135
-        Me.tbl135.Location = New System.Drawing.Point(612, 602)
+        Me.tbl135.Location = New System.Drawing.Point(244, 183)
         Me.tbl135.Name = "tbl135"
         Me.tbl135.Size = New System.Drawing.Size(60, 42)
         Me.tbl135.TabIndex = 22
         Me.tbl135.Text = "135"
+        Me.tbl135.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl135.ForeColor = System.Drawing.Color.White
         Me.tbl135.Visible = False
-        Me.tbl135.UseVisualStyleBackColor = True
+        Me.tbl135.UseVisualStyleBackColor = False
         'tbl107
-        Me.tbl107.Location = New System.Drawing.Point(612, 602)
+        Me.tbl107.Location = New System.Drawing.Point(366, 0)
         Me.tbl107.Name = "tbl107"
         Me.tbl107.Size = New System.Drawing.Size(60, 42)
         Me.tbl107.TabIndex = 23
         Me.tbl107.Text = "107"
+        Me.tbl107.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl107.ForeColor = System.Drawing.Color.White
         Me.tbl107.Visible = False
-        Me.tbl107.UseVisualStyleBackColor = True
+        Me.tbl107.UseVisualStyleBackColor = False
         'tbl109
-        Me.tbl109.Location = New System.Drawing.Point(612, 602)
+        Me.tbl109.Location = New System.Drawing.Point(488, 0)
         Me.tbl109.Name = "tbl109"
         Me.tbl109.Size = New System.Drawing.Size(60, 42)
         Me.tbl109.TabIndex = 24
         Me.tbl109.Text = "109"
+        Me.tbl109.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl109.ForeColor = System.Drawing.Color.White
         Me.tbl109.Visible = False
-        Me.tbl109.UseVisualStyleBackColor = True
+        Me.tbl109.UseVisualStyleBackColor = False
         'tbl133
-        Me.tbl133.Location = New System.Drawing.Point(612, 602)
+        Me.tbl133.Location = New System.Drawing.Point(122, 183)
         Me.tbl133.Name = "tbl133"
         Me.tbl133.Size = New System.Drawing.Size(60, 42)
         Me.tbl133.TabIndex = 25
         Me.tbl133.Text = "133"
+        Me.tbl133.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl133.ForeColor = System.Drawing.Color.White
         Me.tbl133.Visible = False
-        Me.tbl133.UseVisualStyleBackColor = True
+        Me.tbl133.UseVisualStyleBackColor = False
         'tbl119
-        Me.tbl119.Location = New System.Drawing.Point(612, 602)
+        Me.tbl119.Location = New System.Drawing.Point(488, 61)
         Me.tbl119.Name = "tbl119"
         Me.tbl119.Size = New System.Drawing.Size(60, 42)
         Me.tbl119.TabIndex = 26
         Me.tbl119.Text = "119"
+        Me.tbl119.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl119.ForeColor = System.Drawing.Color.White
         Me.tbl119.Visible = False
-        Me.tbl119.UseVisualStyleBackColor = True
+        Me.tbl119.UseVisualStyleBackColor = False
         'tbl146
-        Me.tbl146.Location = New System.Drawing.Point(612, 602)
+        Me.tbl146.Location = New System.Drawing.Point(305, 244)
         Me.tbl146.Name = "tbl146"
         Me.tbl146.Size = New System.Drawing.Size(60, 42)
         Me.tbl146.TabIndex = 27
         Me.tbl146.Text = "146"
+        Me.tbl146.BackColor = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.tbl146.ForeColor = System.Drawing.Color.White
         Me.tbl146.Visible = False
-        Me.tbl146.UseVisualStyleBackColor = True
+        Me.tbl146.UseVisualStyleBackColor = False
         'tbl145
-        Me.tbl145.Location = New System.Drawing.Point(612, 602)
+        Me.tbl145.Location = New System.Drawing.Point(244, 244)
         Me.tbl145.Name = "tbl145"
         Me.tbl145.Size = New System.Drawing.Size(60, 42)
         Me.tbl145.TabIndex = 28
         Me.tbl145.Text = "145"
+        Me.tbl145.BackColor = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.tbl145.ForeColor = System.Drawing.Color.White
         Me.tbl145.Visible = False
-        Me.tbl145.UseVisualStyleBackColor = True
+        Me.tbl145.UseVisualStyleBackColor = False
         'tbl120
-        Me.tbl120.Location = New System.Drawing.Point(612, 602)
+        Me.tbl120.Location = New System.Drawing.Point(549, 61)
         Me.tbl120.Name = "tbl120"
         Me.tbl120.Size = New System.Drawing.Size(60, 42)
         Me.tbl120.TabIndex = 29
         Me.tbl120.Text = "120"
+        Me.tbl120.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl120.ForeColor = System.Drawing.Color.White
         Me.tbl120.Visible = False
-        Me.tbl120.UseVisualStyleBackColor = True
+        Me.tbl120.UseVisualStyleBackColor = False
         'tbl134
-        Me.tbl134.Location = New System.Drawing.Point(612, 602)
+        Me.tbl134.Location = New System.Drawing.Point(183, 183)
         Me.tbl134.Name = "tbl134"
         Me.tbl134.Size = New System.Drawing.Size(60, 42)
         Me.tbl134.TabIndex = 30
         Me.tbl134.Text = "134"
+        Me.tbl134.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl134.ForeColor = System.Drawing.Color.White
         Me.tbl134.Visible = False
-        Me.tbl134.UseVisualStyleBackColor = True
+        Me.tbl134.UseVisualStyleBackColor = False
         'tbl108
-        Me.tbl108.Location = New System.Drawing.Point(612, 602)
+        Me.tbl108.Location = New System.Drawing.Point(427, 0)
         Me.tbl108.Name = "tbl108"
         Me.tbl108.Size = New System.Drawing.Size(60, 42)
         Me.tbl108.TabIndex = 31
         Me.tbl108.Text = "108"
+        Me.tbl108.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl108.ForeColor = System.Drawing.Color.White
         Me.tbl108.Visible = False
-        Me.tbl108.UseVisualStyleBackColor = True
+        Me.tbl108.UseVisualStyleBackColor = False
         'lblReservation2
         Me.lblReservation2.Location = New System.Drawing.Point(774, 432)
         Me.lblReservation2.Name = "lblReservation2"
@@ -12097,165 +12259,205 @@ Partial Class frmMain
         Me.tbl50.Text = "50"
         Me.tbl50.UseVisualStyleBackColor = True
         'tbl101
-        Me.tbl101.Location = New System.Drawing.Point(612, 602)
+        Me.tbl101.Location = New System.Drawing.Point(0, 0)
         Me.tbl101.Name = "tbl101"
         Me.tbl101.Size = New System.Drawing.Size(60, 42)
         Me.tbl101.TabIndex = 143
         Me.tbl101.Text = "101"
+        Me.tbl101.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl101.ForeColor = System.Drawing.Color.White
         Me.tbl101.Visible = False
-        Me.tbl101.UseVisualStyleBackColor = True
+        Me.tbl101.UseVisualStyleBackColor = False
         'tbl102
-        Me.tbl102.Location = New System.Drawing.Point(612, 602)
+        Me.tbl102.Location = New System.Drawing.Point(61, 0)
         Me.tbl102.Name = "tbl102"
         Me.tbl102.Size = New System.Drawing.Size(60, 42)
         Me.tbl102.TabIndex = 144
         Me.tbl102.Text = "102"
+        Me.tbl102.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl102.ForeColor = System.Drawing.Color.White
         Me.tbl102.Visible = False
-        Me.tbl102.UseVisualStyleBackColor = True
+        Me.tbl102.UseVisualStyleBackColor = False
         'tbl103
-        Me.tbl103.Location = New System.Drawing.Point(612, 602)
+        Me.tbl103.Location = New System.Drawing.Point(122, 0)
         Me.tbl103.Name = "tbl103"
         Me.tbl103.Size = New System.Drawing.Size(60, 42)
         Me.tbl103.TabIndex = 145
         Me.tbl103.Text = "103"
+        Me.tbl103.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl103.ForeColor = System.Drawing.Color.White
         Me.tbl103.Visible = False
-        Me.tbl103.UseVisualStyleBackColor = True
+        Me.tbl103.UseVisualStyleBackColor = False
         'tbl104
-        Me.tbl104.Location = New System.Drawing.Point(612, 602)
+        Me.tbl104.Location = New System.Drawing.Point(183, 0)
         Me.tbl104.Name = "tbl104"
         Me.tbl104.Size = New System.Drawing.Size(60, 42)
         Me.tbl104.TabIndex = 146
         Me.tbl104.Text = "104"
+        Me.tbl104.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl104.ForeColor = System.Drawing.Color.White
         Me.tbl104.Visible = False
-        Me.tbl104.UseVisualStyleBackColor = True
+        Me.tbl104.UseVisualStyleBackColor = False
         'tbl112
-        Me.tbl112.Location = New System.Drawing.Point(612, 602)
+        Me.tbl112.Location = New System.Drawing.Point(61, 61)
         Me.tbl112.Name = "tbl112"
         Me.tbl112.Size = New System.Drawing.Size(60, 42)
         Me.tbl112.TabIndex = 147
         Me.tbl112.Text = "112"
+        Me.tbl112.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl112.ForeColor = System.Drawing.Color.White
         Me.tbl112.Visible = False
-        Me.tbl112.UseVisualStyleBackColor = True
+        Me.tbl112.UseVisualStyleBackColor = False
         'tbl113
-        Me.tbl113.Location = New System.Drawing.Point(612, 602)
+        Me.tbl113.Location = New System.Drawing.Point(122, 61)
         Me.tbl113.Name = "tbl113"
         Me.tbl113.Size = New System.Drawing.Size(60, 42)
         Me.tbl113.TabIndex = 148
         Me.tbl113.Text = "113"
+        Me.tbl113.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl113.ForeColor = System.Drawing.Color.White
         Me.tbl113.Visible = False
-        Me.tbl113.UseVisualStyleBackColor = True
+        Me.tbl113.UseVisualStyleBackColor = False
         'tbl114
-        Me.tbl114.Location = New System.Drawing.Point(612, 602)
+        Me.tbl114.Location = New System.Drawing.Point(183, 61)
         Me.tbl114.Name = "tbl114"
         Me.tbl114.Size = New System.Drawing.Size(60, 42)
         Me.tbl114.TabIndex = 149
         Me.tbl114.Text = "114"
+        Me.tbl114.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl114.ForeColor = System.Drawing.Color.White
         Me.tbl114.Visible = False
-        Me.tbl114.UseVisualStyleBackColor = True
+        Me.tbl114.UseVisualStyleBackColor = False
         'tbl115
-        Me.tbl115.Location = New System.Drawing.Point(612, 602)
+        Me.tbl115.Location = New System.Drawing.Point(244, 61)
         Me.tbl115.Name = "tbl115"
         Me.tbl115.Size = New System.Drawing.Size(60, 42)
         Me.tbl115.TabIndex = 150
         Me.tbl115.Text = "115"
+        Me.tbl115.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.tbl115.ForeColor = System.Drawing.Color.White
         Me.tbl115.Visible = False
-        Me.tbl115.UseVisualStyleBackColor = True
+        Me.tbl115.UseVisualStyleBackColor = False
         'tbl124
-        Me.tbl124.Location = New System.Drawing.Point(612, 602)
+        Me.tbl124.Location = New System.Drawing.Point(183, 122)
         Me.tbl124.Name = "tbl124"
         Me.tbl124.Size = New System.Drawing.Size(60, 42)
         Me.tbl124.TabIndex = 151
         Me.tbl124.Text = "124"
+        Me.tbl124.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl124.ForeColor = System.Drawing.Color.White
         Me.tbl124.Visible = False
-        Me.tbl124.UseVisualStyleBackColor = True
+        Me.tbl124.UseVisualStyleBackColor = False
         'tbl125
-        Me.tbl125.Location = New System.Drawing.Point(612, 602)
+        Me.tbl125.Location = New System.Drawing.Point(244, 122)
         Me.tbl125.Name = "tbl125"
         Me.tbl125.Size = New System.Drawing.Size(60, 42)
         Me.tbl125.TabIndex = 152
         Me.tbl125.Text = "125"
+        Me.tbl125.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl125.ForeColor = System.Drawing.Color.White
         Me.tbl125.Visible = False
-        Me.tbl125.UseVisualStyleBackColor = True
+        Me.tbl125.UseVisualStyleBackColor = False
         'tbl126
-        Me.tbl126.Location = New System.Drawing.Point(612, 602)
+        Me.tbl126.Location = New System.Drawing.Point(305, 122)
         Me.tbl126.Name = "tbl126"
         Me.tbl126.Size = New System.Drawing.Size(60, 42)
         Me.tbl126.TabIndex = 153
         Me.tbl126.Text = "126"
+        Me.tbl126.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl126.ForeColor = System.Drawing.Color.White
         Me.tbl126.Visible = False
-        Me.tbl126.UseVisualStyleBackColor = True
+        Me.tbl126.UseVisualStyleBackColor = False
         'tbl127
-        Me.tbl127.Location = New System.Drawing.Point(612, 602)
+        Me.tbl127.Location = New System.Drawing.Point(366, 122)
         Me.tbl127.Name = "tbl127"
         Me.tbl127.Size = New System.Drawing.Size(60, 42)
         Me.tbl127.TabIndex = 154
         Me.tbl127.Text = "127"
+        Me.tbl127.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl127.ForeColor = System.Drawing.Color.White
         Me.tbl127.Visible = False
-        Me.tbl127.UseVisualStyleBackColor = True
+        Me.tbl127.UseVisualStyleBackColor = False
         'tbl128
-        Me.tbl128.Location = New System.Drawing.Point(612, 602)
+        Me.tbl128.Location = New System.Drawing.Point(427, 122)
         Me.tbl128.Name = "tbl128"
         Me.tbl128.Size = New System.Drawing.Size(60, 42)
         Me.tbl128.TabIndex = 155
         Me.tbl128.Text = "128"
+        Me.tbl128.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl128.ForeColor = System.Drawing.Color.White
         Me.tbl128.Visible = False
-        Me.tbl128.UseVisualStyleBackColor = True
+        Me.tbl128.UseVisualStyleBackColor = False
         'tbl129
-        Me.tbl129.Location = New System.Drawing.Point(612, 602)
+        Me.tbl129.Location = New System.Drawing.Point(488, 122)
         Me.tbl129.Name = "tbl129"
         Me.tbl129.Size = New System.Drawing.Size(60, 42)
         Me.tbl129.TabIndex = 156
         Me.tbl129.Text = "129"
+        Me.tbl129.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl129.ForeColor = System.Drawing.Color.White
         Me.tbl129.Visible = False
-        Me.tbl129.UseVisualStyleBackColor = True
+        Me.tbl129.UseVisualStyleBackColor = False
         'tbl130
-        Me.tbl130.Location = New System.Drawing.Point(612, 602)
+        Me.tbl130.Location = New System.Drawing.Point(549, 122)
         Me.tbl130.Name = "tbl130"
         Me.tbl130.Size = New System.Drawing.Size(60, 42)
         Me.tbl130.TabIndex = 157
         Me.tbl130.Text = "130"
+        Me.tbl130.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl130.ForeColor = System.Drawing.Color.White
         Me.tbl130.Visible = False
-        Me.tbl130.UseVisualStyleBackColor = True
+        Me.tbl130.UseVisualStyleBackColor = False
         'tbl138
-        Me.tbl138.Location = New System.Drawing.Point(612, 602)
+        Me.tbl138.Location = New System.Drawing.Point(427, 183)
         Me.tbl138.Name = "tbl138"
         Me.tbl138.Size = New System.Drawing.Size(60, 42)
         Me.tbl138.TabIndex = 158
         Me.tbl138.Text = "138"
+        Me.tbl138.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl138.ForeColor = System.Drawing.Color.White
         Me.tbl138.Visible = False
-        Me.tbl138.UseVisualStyleBackColor = True
+        Me.tbl138.UseVisualStyleBackColor = False
         'tbl139
-        Me.tbl139.Location = New System.Drawing.Point(612, 602)
+        Me.tbl139.Location = New System.Drawing.Point(488, 183)
         Me.tbl139.Name = "tbl139"
         Me.tbl139.Size = New System.Drawing.Size(60, 42)
         Me.tbl139.TabIndex = 159
         Me.tbl139.Text = "139"
+        Me.tbl139.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl139.ForeColor = System.Drawing.Color.White
         Me.tbl139.Visible = False
-        Me.tbl139.UseVisualStyleBackColor = True
+        Me.tbl139.UseVisualStyleBackColor = False
         'tbl140
-        Me.tbl140.Location = New System.Drawing.Point(612, 602)
+        Me.tbl140.Location = New System.Drawing.Point(549, 183)
         Me.tbl140.Name = "tbl140"
         Me.tbl140.Size = New System.Drawing.Size(60, 42)
         Me.tbl140.TabIndex = 160
         Me.tbl140.Text = "140"
+        Me.tbl140.BackColor = System.Drawing.Color.FromArgb(CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(74, Byte), Integer))
+        Me.tbl140.ForeColor = System.Drawing.Color.White
         Me.tbl140.Visible = False
-        Me.tbl140.UseVisualStyleBackColor = True
+        Me.tbl140.UseVisualStyleBackColor = False
         'tbl141
-        Me.tbl141.Location = New System.Drawing.Point(612, 602)
+        Me.tbl141.Location = New System.Drawing.Point(0, 244)
         Me.tbl141.Name = "tbl141"
         Me.tbl141.Size = New System.Drawing.Size(60, 42)
         Me.tbl141.TabIndex = 161
         Me.tbl141.Text = "141"
+        Me.tbl141.BackColor = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.tbl141.ForeColor = System.Drawing.Color.White
         Me.tbl141.Visible = False
-        Me.tbl141.UseVisualStyleBackColor = True
+        Me.tbl141.UseVisualStyleBackColor = False
         'tbl150
-        Me.tbl150.Location = New System.Drawing.Point(612, 602)
+        Me.tbl150.Location = New System.Drawing.Point(549, 244)
         Me.tbl150.Name = "tbl150"
         Me.tbl150.Size = New System.Drawing.Size(60, 42)
         Me.tbl150.TabIndex = 162
         Me.tbl150.Text = "150"
+        Me.tbl150.BackColor = System.Drawing.Color.FromArgb(CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.tbl150.ForeColor = System.Drawing.Color.White
         Me.tbl150.Visible = False
-        Me.tbl150.UseVisualStyleBackColor = True
+        Me.tbl150.UseVisualStyleBackColor = False
         'xPanel_Main
         Me.xPanel_Main.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.xPanel_Main.Controls.Add(Me.btnTillFloat_Main)
