@@ -42,8 +42,8 @@ Public Class BackOfficeTests
         Return New Drawing.Point(stored.theXProperty, stored.theYProperty)
     End Function
 
-    Private Shared Sub mouse(ByVal c As Control, ByVal what As String, ByVal x As Integer, ByVal y As Integer)
-        c.GetType().GetMethod("OnMouse" & what, Flags).Invoke(c, New Object() {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+    Private Shared Sub mouse(ByVal c As Control, ByVal what As String, ByVal x As Integer, ByVal y As Integer, Optional ByVal clicks As Integer = 1)
+        c.GetType().GetMethod("OnMouse" & what, Flags).Invoke(c, New Object() {New MouseEventArgs(MouseButtons.Left, clicks, x, y, 0)})
         Application.DoEvents()
     End Sub
 
@@ -178,6 +178,31 @@ Public Class BackOfficeTests
             lnk.GetType().GetMethod("OnLinkClicked", Flags).Invoke(lnk, New Object() {New LinkLabelLinkClickedEventArgs(lnk.Links(0))})
             Assert.Equal(0, CInt(StartLoginTests.sql("select count(*) from floorMapNames where t_nickname = '" & name & "'")))
         Finally
+            If openForm("frmBack") IsNot Nothing Then openForm("frmBack").Close()
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ATableSetToLevelTwoAndRoundShowsOnLevelTwo()
+        Dim main = startProgram()
+        Try
+            Dim editor As Form = floorMapEditor(backOffice(main, "1234"))
+            Dim table As Control = control(editor, "tbl45")
+            StartLoginTests.answer("frmTableLevel", Sub(f)
+                                                        CType(control(f, "nudLevel"), NumericUpDown).Value = 2
+                                                        CType(control(f, "cboShape"), ComboBox).SelectedIndex = 1
+                                                        click(f, "btnSave")
+                                                    End Sub)
+            table.Focus()
+            mouse(table, "Down", 5, 5, 2)
+            mouse(table, "Up", 5, 5)
+            Assert.False(table.Visible)
+            click(editor, "btn2")
+            Assert.True(table.Visible)
+            Assert.Equal(New Drawing.Size(60, 60), table.Size)
+        Finally
+            StartLoginTests.sql("update floorMap set t_level = 1, t_style = 0 where tableNumber = 45")
             If openForm("frmBack") IsNot Nothing Then openForm("frmBack").Close()
             main.Dispose()
         End Try
