@@ -5,11 +5,17 @@ Imports System.Windows.Forms
 
 ''' <summary>
 ''' The floor map, seating a table, bar tabs, the takeaway floor plan and table options, driven
-''' through frmMain. Tables 41-49 and tabs 141-149 are these tests' own; each test closes what an
-''' earlier run left open on them.
+''' through frmMain. Tables 31-36 and tab 107 are these tests' own; each test closes them before
+''' and after.
 ''' </summary>
 Public Class FloorMapTests
+    Implements IDisposable
     Private Shared ReadOnly Grey As Color = Color.FromArgb(51, 51, 51)
+    Private ReadOnly watches As New List(Of Timer)
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        watches.ForEach(Sub(t) t.Dispose())
+    End Sub
 
     Private Shared Function sql(ByVal text As String, ByVal ParamArray values As Object()) As Object
         Using c As New SqlConnection(JALRATIX.Common.Constants.dbConnectionString)
@@ -67,7 +73,7 @@ Public Class FloorMapTests
     End Sub
 
     ''' <summary>When a modal form of that name opens, runs the action on it (e.g. presses its button).</summary>
-    Private Shared Function onDialog(ByVal name As String, ByVal action As Action(Of Form)) As Timer
+    Private Function onDialog(ByVal name As String, ByVal action As Action(Of Form)) As Timer
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
@@ -79,6 +85,7 @@ Public Class FloorMapTests
                                Next
                            End Sub
         t.Start()
+        watches.Add(t)
         Return t
     End Function
 
@@ -91,48 +98,50 @@ Public Class FloorMapTests
     <Fact>
     Public Sub FloorMapShowsTablesAtTheirPlacesWithOpenOrdersAndBookings()
         Dim main = loggedIn()
-        closeTables("43", "44", "45")
-        openOrder("43", 2)
-        openOrder("44", 5)
-        reserve(45, Now.AddMinutes(20), "Floortest", 6)
+        closeTables("33", "34", "35")
+        openOrder("33", 2)
+        openOrder("34", 5)
+        reserve(35, Now.AddMinutes(20), "Floortest", 6)
 
-        Dim tbl43 = control(main, "tbl43")
-        waitFor(Function() tbl43.BackColor = Color.FromArgb(0, 173, 238) And control(main, "tbl44").BackColor = Color.FromArgb(0, 173, 238))
-        Assert.Equal("43" & vbCrLf & "12Min.", tbl43.Text)
-        Assert.Equal(Grey, control(main, "tbl42").BackColor)
+        Dim tbl33 = control(main, "tbl33")
+        waitFor(Function() tbl33.BackColor = Color.FromArgb(0, 173, 238) And control(main, "tbl34").BackColor = Color.FromArgb(0, 173, 238))
+        Assert.Equal("33" & vbCrLf & "12Min.", tbl33.Text)
+        Assert.Equal(Grey, control(main, "tbl32").BackColor)
         Assert.True(control(main, "tbl1").Visible)
         Assert.Equal(New Point(0, 0), control(main, "tbl1").Location)
         Assert.Equal(New Size(60, 49), control(main, "tbl1").Size)
         Assert.False(control(main, "tbl151").Visible)
         If bookingsChecked() Then
-            waitFor(Function() control(main, "tbl45").BackColor = Color.FromArgb(245, 152, 41))
+            waitFor(Function() control(main, "tbl35").BackColor = Color.FromArgb(245, 152, 41))
             Dim grid = CType(control(main, "dgReservations"), DataGridView)
             waitFor(Function() grid.Rows.Cast(Of DataGridViewRow).Any(Function(r) r.Cells.Cast(Of DataGridViewCell).Any(Function(c) CStr(c.Value) = "Floortest")))
         End If
+        closeTables("33", "34", "35")
         main.Dispose()
     End Sub
 
     <Fact>
     Public Sub SeatingAFreeTableAsksForCoversThenOpensTheOrderScreen()
         Dim main = loggedIn()
-        closeTables("42")
+        closeTables("32")
         Dim booked As String = ""
-        If bookingsChecked() Then reserve(42, Now, "Seattest", 2)
+        If bookingsChecked() Then reserve(32, Now, "Seattest", 2)
         onDialog("frmTableBooked", Sub(f)
                                        booked = f.Controls("lblInformation").Text
                                        CType(f.Controls("btnContinue"), Button).PerformClick()
                                    End Sub)
-        Dim tbl42 = control(main, "tbl42")
-        waitFor(Function() tbl42.BackColor = Grey Or tbl42.BackColor = Color.FromArgb(245, 152, 41))
-        click(main, "tbl42")
+        Dim tbl32 = control(main, "tbl32")
+        waitFor(Function() tbl32.BackColor = Grey Or tbl32.BackColor = Color.FromArgb(245, 152, 41))
+        click(main, "tbl32")
         If bookingsChecked() Then Assert.Contains("Seattest", booked)
         Assert.Equal(control(main, "Panel3").Location, control(main, "xPanel_covers").Location)
-        Assert.Equal("Table: 42", control(main, "lblTableForCovers").Text)
+        Assert.Equal("Table: 32", control(main, "lblTableForCovers").Text)
 
         click(main, "btn_3_covers")
         Assert.True(control(main, "xPanel_Main").Visible)
-        Assert.Equal("TABLE: 42", control(main, "btnSelectTable").Text)
+        Assert.Equal("TABLE: 32", control(main, "btnSelectTable").Text)
         Assert.Equal(3, JALRATIX.frmMain.numberOfPeople)
+        closeTables("32")
         main.Dispose()
     End Sub
 
@@ -140,7 +149,7 @@ Public Class FloorMapTests
     Public Sub BarTabTakesNameNumberAndCoversThenOpensTheOrderScreen()
         Dim main = loggedIn()
         closeTables("107")
-        click(main, "tbl107")
+        click(main, "btn5", "tbl107")
         Assert.Equal(New Point(CInt(Screen.PrimaryScreen.Bounds.Width / 2 - 408), 63), control(main, "xPanel_Tap").Location)
         control(main, "t_name").Text = "ANNA"
         control(main, "t_number").Focus()
@@ -160,9 +169,9 @@ Public Class FloorMapTests
         sql("update orders set t_show = 0 where t_orderNotes = N'TAKEAWAY: 99'")
         Dim id As Integer = CInt(sql("insert into orders (t_orderNotes, t_orderTotal, t_discount, t_gst, t_date, numberOfPeople, t_show, t_staff) values (N'TAKEAWAY: 99', 12, 0, 1.09, @p0, 0, 1, 1); select scope_identity()", Now))
         sql("insert into orderItems (t_orderID, t_productID, t_dsca, t_qana, t_amta, t_copr, t_tax) values (@p0, 1, N'Chips', 1, 10.91, 3, 10)", id)
-        closeTables("41")
-        waitFor(Function() control(main, "tbl41").BackColor = Grey)
-        click(main, "tbl41", "btn_1_covers")
+        closeTables("31")
+        waitFor(Function() control(main, "tbl31").BackColor = Grey)
+        click(main, "tbl31", "btn_1_covers")
         Dim listed As String = ""
         onDialog("floorPlanTakeaway", Sub(f)
                                           listed = String.Join("|", f.Controls.Find("Panel2", True)(0).Controls.Cast(Of Control).Select(Function(b) b.Text))
@@ -171,20 +180,22 @@ Public Class FloorMapTests
         click(main, "btnPayTake")
         Assert.Contains("TAKEAWAY: 99" & vbNewLine & "#" & If(id < 1000, CStr(id), Right(CStr(id), 3)), listed)
         Assert.True(control(main, "xPanel_Main").Enabled)
+        closeTables("31")
+        sql("update orders set t_show = 0 where t_orderNotes = N'TAKEAWAY: 99'")
         main.Dispose()
     End Sub
 
     <Fact>
     Public Sub TableOptionsShowTheBillTakeATipAndLeadToPaymentOrderAndFloor()
         Dim main = loggedIn()
-        closeTables("46")
-        openOrder("46", 4)
-        openOrder("46", 4)
-        Dim tbl46 = control(main, "tbl46")
-        waitFor(Function() tbl46.BackColor = Color.FromArgb(0, 173, 238))
-        click(main, "tbl46")
+        closeTables("36")
+        openOrder("36", 4)
+        openOrder("36", 4)
+        Dim tbl36 = control(main, "tbl36")
+        waitFor(Function() tbl36.BackColor = Color.FromArgb(0, 173, 238))
+        click(main, "tbl36")
         Assert.Equal(New Point(15, 20), control(main, "xPanel_TableOptions").Location)
-        Assert.Equal("TABLE: 46", control(main, "lblTableNumber").Text)
+        Assert.Equal("TABLE: 36", control(main, "lblTableNumber").Text)
         Assert.Equal("Covers: 4", control(main, "btnCovers").Text)
         Assert.Equal(40.0, Double.Parse(control(main, "lblTableTotal").Text, Globalization.NumberStyles.Currency))
         click(main, "btnDisplayOrderItems")
@@ -203,9 +214,10 @@ Public Class FloorMapTests
 
         click(main, "btnCancelTableOptions")
         Assert.True(control(main, "xPanel_Floor").Visible)
-        click(main, "tbl46", "btnAddToTable")
+        click(main, "tbl36", "btnAddToTable")
         Assert.True(control(main, "xPanel_Main").Visible)
-        Assert.Equal("TABLE: 46", control(main, "btnSelectTable").Text)
+        Assert.Equal("TABLE: 36", control(main, "btnSelectTable").Text)
+        closeTables("36")
         main.Dispose()
     End Sub
 End Class
