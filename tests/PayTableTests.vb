@@ -16,11 +16,14 @@ Public Class PayTableTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        watch.Dispose()
         If main IsNot Nothing Then main.Dispose()
         If Directory.Exists(spool) Then Directory.Delete(spool, True)
     End Sub
 
     ' An order on the table, stored through the program's DAO: each item a product ID and its price with tax.
+    Private driver As Integer = 0
+
     Private Function tableOrder(ByVal table As Object, ByVal ParamArray items As Object()) As Integer
         Dim orders As New orderDAOImpl
         Dim lines As New List(Of orderItemsDTO)
@@ -31,7 +34,7 @@ Public Class PayTableTests
             total += CDbl(items(k + 2))
         Next
         Dim id As Integer = orders.createOrder(New orderDTO With {.t_customerProperty = "Cash Sale", .t_staffStringProperty = "Admin", .t_soldTo1Property = "", .t_soldTo2Property = "",
-            .t_soldTo3Property = "", .t_deliveredTo1Property = "", .t_deliveredTo2Property = "", .t_deliveredTo3Property = "", .t_orderNotesProperty = If(TypeOf table Is String, table, "TABLE: " & table), .t_orderTotalProperty = total, .t_customerIDProperty = 1000, .t_showProperty = 1})
+            .t_soldTo3Property = "", .t_deliveredTo1Property = "", .t_deliveredTo2Property = "", .t_deliveredTo3Property = "", .t_orderNotesProperty = If(TypeOf table Is String, table, "TABLE: " & table), .t_orderTotalProperty = total, .t_customerIDProperty = 1000, .t_showProperty = 1, .t_driverProperty = driver})
         For Each l In lines
             l.t_orderIDProperty = id
         Next
@@ -50,19 +53,35 @@ Public Class PayTableTests
         Assert.Equal(New Drawing.Point(15, 20), control(main, "xPanel_PayTable").Location)
     End Sub
 
-    ' Answers the next dialog (frmError, frmInformation, the change dialog ...) that opens, by its button; its label text is kept.
+    ' Answers the next dialog that opens (floorPlanTakeaway, frmPayOrder, the change dialog ...) by its
+    ' button; messages (frmError, frmInformation) are answered with their OK whenever they show.
     Private ReadOnly answers As New Queue(Of Object())
-    Private ReadOnly shown As New List(Of String)
     Private WithEvents watch As New Timer With {.Interval = 100, .Enabled = True}
+    Private ReadOnly started As Stopwatch = Stopwatch.StartNew()
+    Private busy As Boolean
 
     Private Sub watch_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles watch.Tick
-        If answers.Count = 0 Then Exit Sub
-        For Each f As Form In Application.OpenForms
-            If f.Visible AndAlso f.Name = answers.Peek()(0) Then
-                Dim a As Object() = answers.Dequeue()
-                shown.Add(String.Join(" ", f.Controls.Find("lblInformation", True).Concat(f.Controls.Find("lblError", True)).Select(Function(l) l.Text)))
+        If busy Then Exit Sub
+        ' A dialog left unanswered is closed after a while, so that a broken job fails instead of hanging.
+        If started.Elapsed.TotalSeconds > 40 Then
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
+                f.Close()
+            Next
+            Exit Sub
+        End If
+        Dim open As List(Of Form) = Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible).ToList()
+        For Each f As Form In open.Where(Function(x) x.Name = "frmError" Or x.Name = "frmInformation").Concat(open)
+            Dim a As Object() = Nothing
+            If f.Name = "frmError" Or f.Name = "frmInformation" Then
+                a = New Object() {f.Name, If(f.Name = "frmError", "btnOk", "btnPrintReport"), Nothing}
+            ElseIf answers.Count > 0 AndAlso f.Name = answers.Peek()(0) Then
+                a = answers.Dequeue()
+            End If
+            If a IsNot Nothing Then
                 ' Run after this tick, so that a dialog the click opens gets its own answers.
+                busy = True
                 f.BeginInvoke(New Action(Sub()
+                                             busy = False
                                              If a(2) IsNot Nothing Then CType(a(2), Action(Of Form))(f)
                                              If a(1) IsNot Nothing Then CType(f.Controls.Find(a(1), True)(0), Button).PerformClick()
                                          End Sub))
@@ -200,9 +219,10 @@ Public Class PayTableTests
         openPayTable(45)
         JALRATIX.Common.Constants.optionsDTO.isPCEftposProperty = 0
         JALRATIX.Common.Constants.optionsDTO.isTyroProperty = 0
-        answer("frmInformation", "btnPrintReport")
         click(main, "YYbtn_5", "YYbtn_0", "YYbtnVisa")
-        Assert.Contains("less than the remaining or equal to: " & String.Format(New Globalization.CultureInfo(JALRATIX.Common.Constants.defaultCulture, False), "{0:C}", 19.5), Assert.Single(shown))
+        ' Read from the dialog itself: another test's watcher may have answered it.
+        Dim info As Form = GetType(JALRATIX.frmMain).Assembly.GetType("JALRATIX.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing).frmInformation
+        Assert.Contains("less than the remaining or equal to: " & String.Format(New Globalization.CultureInfo(JALRATIX.Common.Constants.defaultCulture, False), "{0:C}", 19.5), info.Controls.Find("lblInformation", True)(0).Text)
         Assert.Equal(String.Format("{0:C}", 0), control(main, "txtAmountEntered_2").Text)
         Assert.Empty(payments(id))
     End Sub
@@ -215,15 +235,14 @@ Public Class PayTableTests
         JALRATIX.frmMain.TableTakeawaySelected = 77
         main.selectTableTakeaway()
 
-        ' Pay Take lists the open takeaways; the order opens on frmPayOrder. A 2.50 discount
-        ' reopens it at 17.00; a split with 20 by Visa is refused; 20 in cash pays it.
+        ' Pay Take lists the open takeaways; the order opens on frmPayOrder. Its bill prints; a 2.50
+        ' discount reopens it at 17.00; a split with 20 by Visa is refused; 20 in cash pays it.
         answer("floorPlanTakeaway", Nothing, Sub(f) f.Controls.Find("Panel2", True)(0).Controls.OfType(Of Button)().First(Function(b) CType(b.Tag, JALRATIX.DTO.Order.openOrders).theOrderIDProperty = id).PerformClick())
-        answer("frmPayOrder", "btnDiscount")
+        answer("frmPayOrder", "btnDiscount", Sub(f) press(f, "btnPrint"))
         answer("frmDiscountTable", "btnDiscount", Sub(f) f.Controls.Find("txtAmount", True)(0).Text = "2.50")
         Dim reopenedAt As String = ""
         answer("frmPayOrder", "btnSplit", Sub(f) reopenedAt = f.Controls.Find("txtTotal", True)(0).Text)
         answer("frmSplitBill", "btnVisa", Sub(f) f.Controls.Find("txtAmount", True)(0).Text = "20")
-        answer("frmError", "btnOk")
         answer("frmPayOrder", "btnCash", Sub(f) press(f, "btn_2", "btn_0"))
         answer("floorPlanTakeaway", "btnClose")
         click(main, "btnPayTake")
@@ -231,10 +250,33 @@ Public Class PayTableTests
         Dim money As Func(Of Double, String) = Function(x) String.Format(New Globalization.CultureInfo(JALRATIX.Common.Constants.defaultCulture, False), "{0:C}", x)
         Assert.Empty(answers)
         Assert.Equal(money(17), reopenedAt)
-        Assert.Contains(shown, Function(t) t.Contains("Please enter an amount less than: " & money(17)))
+        Dim errorForm As Form = GetType(JALRATIX.frmMain).Assembly.GetType("JALRATIX.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing).frmError
+        Assert.Contains("Please enter an amount less than: " & money(17), errorForm.Controls.Find("lblError", True)(0).Text)
         Assert.Equal(2.5, CDbl(scalar("select t_discount from orders where t_orderID = " & id)))
         Assert.Equal({"Cash 17.00"}, payments(id))
         Assert.Equal(3.0, CDbl(scalar("select t_change from orders where t_orderID = " & id)))
-        Assert.Contains("Cash: ", spooled())
+        Dim jobs As String() = Directory.GetFiles(spool, "*.txt").OrderBy(Function(f) f).Select(Function(f) File.ReadAllText(f)).ToArray()
+        Assert.Contains("Burger", jobs(0))
+        Assert.DoesNotContain("Cash: ", jobs(0))
+        Assert.Contains(jobs, Function(j) j.Contains("Cash: "))
+    End Sub
+
+    <Fact>
+    Public Sub PayOrderScreenChangesTheDriver()
+        driver = 99
+        Dim id As Integer = tableOrder("TAKEAWAY: 78", 1, "Coffee", 4.5)
+        main = startProgram()
+        login(main, "1234")
+        JALRATIX.frmMain.TableTakeawaySelected = 78
+        main.selectTableTakeaway()
+
+        answer("floorPlanTakeaway", Nothing, Sub(f) f.Controls.Find("Panel2", True)(0).Controls.OfType(Of Button)().First(Function(b) CType(b.Tag, JALRATIX.DTO.Order.openOrders).theOrderIDProperty = id).PerformClick())
+        answer("frmPayOrder", "btnUpdateDriver", Sub(f) CType(f.Controls.Find("cboStaff_delivery", True)(0), ComboBox).SelectedItem = "Admin")
+        answer("floorPlanTakeaway", "btnClose")
+        click(main, "btnPayTake")
+
+        Assert.Empty(answers)
+        Assert.Equal(JALRATIX.frmMain.theStaffID, CInt(scalar("select t_driver from orders where t_orderID = " & id)))
+        Assert.Empty(payments(id))
     End Sub
 End Class
