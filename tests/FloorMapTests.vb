@@ -77,7 +77,7 @@ Public Class FloorMapTests
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
-                                   If f.Name = name And f.Visible Then
+                                   If (f.Name = name Or f.GetType().Name = name) And f.Visible Then
                                        t.Stop()
                                        action(f)
                                        Exit For
@@ -209,6 +209,8 @@ Public Class FloorMapTests
         Assert.Equal(45.0, Double.Parse(control(main, "lblTableTotal").Text, Globalization.NumberStyles.Currency))
         Assert.True(control(main, "lblTipsTotal").Visible)
 
+        ' Orders that other runs left without items today are reported in a message box first.
+        onDialog("MessageBoxForm", Sub(f) f.Close())
         click(main, "btnPayTableOrder")
         Assert.Equal(New Point(15, 20), control(main, "xPanel_PayTable").Location)
 
