@@ -11,4 +11,18 @@ dotnet build JALRATIX.slnx -nologo -v q
 data="$(mktemp -d)"
 standins_start "$data"
 export JALRATIX_SPOOL="${JALRATIX_SPOOL:-$data/spool}"
-xvfb-run -a -s "-screen 0 1366x768x24" dotnet test JALRATIX.slnx --no-build -nologo --blame-hang-timeout 3m
+# Each test class runs in a process of its own, on a new database, so that no form, dialog or row
+# of one reaches another.
+passed=0; failed=0
+for file in $(grep -l "<Fact" tests/*.vb); do
+  class=$(basename "$file" .vb)
+  kill "$SQLSERVER_PID"; wait "$SQLSERVER_PID" 2>/dev/null || true
+  sqlserver_start "$data/$class.db"
+  if xvfb-run -a -s "-screen 0 1366x768x24" dotnet test tests/JALRATIX.Tests.vbproj --no-build -nologo \
+       --blame-hang-timeout 3m --filter "FullyQualifiedName~JALRATIX.Tests.$class." | tee "$data/$class.log"; then :; fi
+  p=$(grep -oP 'Passed:\s+\K\d+' "$data/$class.log" | tail -1); f=$(grep -oP 'Failed:\s+\K\d+' "$data/$class.log" | tail -1)
+  passed=$((passed + ${p:-0})); failed=$((failed + ${f:-0}))
+  grep -qE "Passed!|Failed!" "$data/$class.log" || failed=$((failed + 1))
+done
+echo "$passed passed, $failed failed"
+[ "$failed" = 0 ]

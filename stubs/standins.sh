@@ -3,18 +3,20 @@
 # JALRATIX_LISTEN=127.0.0.N keeps the SQL Server stand-in on that loopback address and sets
 # serverIP to it (else serverIP "." reaches it through this machine's name). exe_path gets the
 # value the program's own first run writes (checkClientOrServer), so the subscription window holds.
+sqlserver_start() {
+  local where="--host-addresses"; [ -n "${JALRATIX_LISTEN:-}" ] && where="--listen $JALRATIX_LISTEN"
+  dotnet stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll --db "$1" $where \
+    --init src/Database/schema.sql --init src/Database/seed.sql > "$1.log" 2>&1 &
+  SQLSERVER_PID="$!"
+  for _ in $(seq 150); do grep -qi ready "$1.log" 2>/dev/null && break; sleep 0.2; done
+}
 standins_start() {
   local data="$1"; mkdir -p "$data"
-  local where="--host-addresses"; [ -n "${JALRATIX_LISTEN:-}" ] && where="--listen $JALRATIX_LISTEN"
-  dotnet stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll --db "$data/simplyTouch.db" $where \
-    --init src/Database/schema.sql --init src/Database/seed.sql > "$data/sqlserver.log" 2>&1 &
-  STANDIN_PIDS="$!"
   dotnet stubs/WebServices/bin/Debug/net10.0/WebServices.dll --data "$data/clocksapp.xml" > "$data/webservices.log" 2>&1 &
-  STANDIN_PIDS="$STANDIN_PIDS $!"
+  WEBSERVICES_PID="$!"
   trap standins_stop EXIT
-  for log in sqlserver webservices; do
-    for _ in $(seq 150); do grep -qiE "ready|listening" "$data/$log.log" 2>/dev/null && break; sleep 0.2; done
-  done
+  sqlserver_start "$data/simplyTouch.db"
+  for _ in $(seq 150); do grep -qi listening "$data/webservices.log" 2>/dev/null && break; sleep 0.2; done
   SERVER_IP="${JALRATIX_LISTEN:-}" csharp -e 'var k = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("Software\\POS Inc."); var ip = System.Environment.GetEnvironmentVariable("SERVER_IP"); if (ip != "") k.SetValue("serverIP", ip); else if (k.GetValue("serverIP") == null) k.SetValue("serverIP", "."); if (k.GetValue("exe_path") == null) k.SetValue("exe_path", "wilplda.dll"); k.Close();'
 }
-standins_stop() { kill $STANDIN_PIDS 2>/dev/null || true; }
+standins_stop() { kill $WEBSERVICES_PID $SQLSERVER_PID 2>/dev/null || true; }
