@@ -17,6 +17,6 @@ standins_start() {
   trap standins_stop EXIT
   sqlserver_start "$data/simplyTouch.db"
   for _ in $(seq 150); do grep -qi listening "$data/webservices.log" 2>/dev/null && break; sleep 0.2; done
-  SERVER_IP="${JALRATIX_LISTEN:-}" csharp -e 'var k = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("Software\\POS Inc."); var ip = System.Environment.GetEnvironmentVariable("SERVER_IP"); if (ip != "") k.SetValue("serverIP", ip); else if (k.GetValue("serverIP") == null) k.SetValue("serverIP", "."); if (k.GetValue("exe_path") == null) k.SetValue("exe_path", "wilplda.dll"); k.Close();'
+  SERVER_IP="${JALRATIX_LISTEN:-.}" csharp -e 'var k = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("Software\\POS Inc."); k.SetValue("serverIP", System.Environment.GetEnvironmentVariable("SERVER_IP")); if (k.GetValue("exe_path") == null) k.SetValue("exe_path", "wilplda.dll"); k.Close();'
 }
 standins_stop() { kill $WEBSERVICES_PID $SQLSERVER_PID 2>/dev/null || true; }
