@@ -652,7 +652,15 @@ Partial Public Class frmMain
         Dim slot As Integer = Array.IndexOf(New Button() {btn_pro_1, btn_pro_2, btn_pro_3, btn_pro_4, btn_pro_5, btn_pro_6, btn_pro_7, btn_pro_8, btn_pro_9, btn_pro_10, btn_pro_11, btn_pro_12, btn_pro_13, btn_pro_14, btn_pro_15, btn_pro_16, btn_pro_17, btn_pro_18, btn_pro_19, btn_pro_20, btn_pro_21, btn_pro_22, btn_pro_23, btn_pro_24, btn_pro_25, btn_pro_26, btn_pro_27, btn_pro_28, btn_pro_29, btn_pro_30, btn_pro_31, btn_pro_32, btn_pro_33, btn_pro_34, btn_pro_35}, sender) + 1
         Dim category As Integer = If(catPage = 1, categoryClicked, If(catPage = 3, categoryClicked + 12, If(catPage = 4, categoryClicked + 18, categoryClicked + 6)))
         Dim productID As Integer = productDAO.getProductByQuick(category, (productPage - 1) * 35 + slot)
-        If productID > 0 Then updateCart(productID, "", 0.0)
+        If productID = 0 Then Exit Sub
+        ' A miscellaneous product ("Misc", "Misc. GST Free") takes its price on the misc keypad.
+        Dim product As List(Of DTO.Product.productDTO) = New DAO.Cache.cacheDAOImpl().getProductCache(productID)
+        If product.Count > 0 AndAlso UCase(product(0).t_productProperty).StartsWith("MISC") Then
+            miscProductID = productID
+            doLoadMisc()
+        Else
+            updateCart(productID, "", 0.0)
+        End If
     End Sub
 
     ''' <summary>

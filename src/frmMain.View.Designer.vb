@@ -8002,6 +8002,7 @@ Partial Class frmMain
         Me.xPanel_Split.Controls.Add(Me.btnBill_1)
         Me.xPanel_Split.Controls.Add(Me.lblSplitSelectedBill)
         Me.xPanel_Split.Controls.Add(Me.lblSplitOrderTotal)
+        Me.xPanel_Split.Controls.Add(Me.btnCalculatorEqual)
         Me.xPanel_Split.Controls.Add(Me.btnVisa_Split)
         Me.xPanel_Split.Controls.Add(Me.btnMasterCard_Split)
         Me.xPanel_Split.Controls.Add(Me.btnAMEX_Split)
@@ -8012,7 +8013,7 @@ Partial Class frmMain
         Me.xPanel_Split.Controls.Add(Me.lblLocked)
         Me.xPanel_Split.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_Split.Name = "xPanel_Split"
-        Me.xPanel_Split.Size = New System.Drawing.Size(816, 640)
+        Me.xPanel_Split.Size = New System.Drawing.Size(816, 690)
         Me.xPanel_Split.TabIndex = 30
         'pnlHideSplit
         Me.pnlHideSplit.Location = New System.Drawing.Point(0, 0)
@@ -12488,7 +12489,6 @@ Partial Class frmMain
         Me.xPanel_Main.Controls.Add(Me.btnTillReport_Main)
         Me.xPanel_Main.Controls.Add(Me.btnEnablePositionPanel)
         Me.xPanel_Main.Controls.Add(Me.btnPOSSettings)
-        Me.xPanel_Main.Controls.Add(Me.btnCalculatorEqual)
         Me.xPanel_Main.Controls.Add(Me.lnkSupportReply)
         Me.xPanel_Main.Controls.Add(Me.btnAddNewCustomer)
         Me.xPanel_Main.Controls.Add(Me.lnkCustomerStatement)
@@ -12744,11 +12744,11 @@ Partial Class frmMain
         Me.btnPOSSettings.Text = "POSSettings"
         Me.btnPOSSettings.UseVisualStyleBackColor = True
         'btnCalculatorEqual
-        Me.btnCalculatorEqual.Location = New System.Drawing.Point(214, 662)
+        Me.btnCalculatorEqual.Location = New System.Drawing.Point(8, 630)
         Me.btnCalculatorEqual.Name = "btnCalculatorEqual"
-        Me.btnCalculatorEqual.Size = New System.Drawing.Size(101, 40)
+        Me.btnCalculatorEqual.Size = New System.Drawing.Size(156, 50)
         Me.btnCalculatorEqual.TabIndex = 26
-        Me.btnCalculatorEqual.Text = "Calculator Equal"
+        Me.btnCalculatorEqual.Text = "Calculator"
         Me.btnCalculatorEqual.UseVisualStyleBackColor = True
         'lnkSupportReply
         Me.lnkSupportReply.Location = New System.Drawing.Point(340, 552)

@@ -57,7 +57,7 @@ Partial Public Class frmPayOrder
             ' assign amount
             addDisc = frmDiscountTable.amountEntered
 
-            ' multiply by -1 if it is a discount
+            ' multiply by -1 if it is a surcharge
             If frmDiscountTable.btnMinusPlus = 1 Then addDisc *= -1
 
         End If
@@ -66,9 +66,8 @@ Partial Public Class frmPayOrder
         ' the form stays open.
         If addDisc <> 0 Then
 
-            ' VB converts the label text to a number for this comparison. Discounts are negative
-            ' at this point, so the check only limits positive additions larger than the displayed
-            ' total.
+            ' VB converts the label text to a number for this comparison. Surcharges are negative
+            ' at this point, so the check only limits discounts larger than the displayed total.
             If addDisc > lblOrderTotal.Text Then
                 frmInformation.lblInformation.Text = ("Please enter a number less than: " & lblOrderTotal.Text)
                 Me.Enabled = False

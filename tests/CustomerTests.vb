@@ -168,24 +168,25 @@ Public Class CustomerTests
             waitFor(Function() JALRATIX.frmMain.cartDTO.Count = 0)
             Assert.Equal(50 - total, New JALRATIX.DAO.Customer.CustomerDAOImpl().getTotalCreditRemaining(id), 2)
 
-            ' A new order of this customer is offered as a usual and saved under a new name (on a till
-            ' whose serverIP is ".", as test.sh sets it without JALRATIX_LISTEN).
+            ' With no usual saved in the shop, a new order of this customer is still offered as one (on
+            ' a till whose serverIP is ".", as test.sh sets it without JALRATIX_LISTEN); the next order
+            ' can't take a name in use.
             Constants.isServer = 0
-            findCustomer(main, name, id)
-            click(main, "btnCancelSelectUsual", "btn_pro_1", "btn_show_pay", "btnLoyalty")
-            waitFor(Function() control(main, "xPanel_Usuals").Location.X = 147)
-            Dim paid As Integer = CInt(scalar("select max(t_orderID) from orders where t_customerID = " & id))
-            click(main, "btnSave_Usuals")
-            Assert.Equal("Please enter a Friendly Name.", control(main, "lblInformation").Text)
-            click(main, "btnOkInformation")
-            control(main, "t_name_Usuals").Text = "Morning"
-            click(main, "btnSave_Usuals")
-            Assert.Contains("already exists", control(main, "lblInformation").Text)
-            click(main, "btnOkInformation")
-            control(main, "t_name_Usuals").Text = "Lunch"
-            click(main, "btnSave_Usuals")
-            Assert.Equal(New Drawing.Point(5000, 5000), control(main, "xPanel_Usuals").Location)
-            Assert.Equal(paid, CInt(scalar("select t_orderID from customerUsuals where t_customerID = " & id & " and t_name = 'Lunch'")))
+            scalar("delete from customerUsuals")
+            For Each usual As String In {"Morning", "Lunch"}
+                findCustomer(main, name, id)
+                click(main, "btnCancelSelectUsual", "btn_pro_1", "btn_show_pay", "btnLoyalty")
+                waitFor(Function() control(main, "xPanel_Usuals").Location.X = 147)
+                Dim paid As Integer = CInt(scalar("select max(t_orderID) from orders where t_customerID = " & id))
+                control(main, "t_name_Usuals").Text = If(usual = "Lunch", "Morning", "")
+                click(main, "btnSave_Usuals")
+                Assert.Contains(If(usual = "Lunch", "already exists", "Please enter a Friendly Name."), control(main, "lblInformation").Text)
+                click(main, "btnOkInformation")
+                control(main, "t_name_Usuals").Text = usual
+                click(main, "btnSave_Usuals")
+                Assert.Equal(New Drawing.Point(5000, 5000), control(main, "xPanel_Usuals").Location)
+                Assert.Equal(paid, CInt(scalar("select t_orderID from customerUsuals where t_customerID = " & id & " and t_name = '" & usual & "'")))
+            Next
         End Using
         main.Dispose()
     End Sub

@@ -222,4 +222,33 @@ Public Class FloorMapTests
         closeTables("36")
         main.Dispose()
     End Sub
+    <Fact>
+    Public Sub PayTableAttachesACustomerAndTakesTheirLoyaltyDiscount()
+        Dim main = loggedIn()
+        closeTables("35")
+        Dim first As Integer = openOrder("35", 2)
+        openOrder("35", 2)
+        Dim id As Integer = CInt(sql("insert into customers (t_name, t_surname, t_company, t_phone, t_mobile, t_email, t_loyaltyDiscount, t_show) values (N'Ann', N'Loyal', N'', N'', N'', N'', N'10', 1); select scope_identity()"))
+        waitFor(Function() control(main, "tbl35").BackColor = Color.FromArgb(0, 173, 238))
+        onDialog("MessageBoxForm", Sub(f) f.Close())
+        click(main, "tbl35", "btnPayTableOrder")
+        onDialog("frmSearch", Sub(f)
+                                  f.Controls.Find("txtSearch", True)(0).Text = "Loyal"
+                                  CType(f.Controls.Find("btnSearch", True)(0), Button).PerformClick()
+                                  Dim grid = CType(f.Controls.Find("dg_Search", True)(0), DataGridView)
+                                  grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CInt(r.Cells(0).Value) = id).Selected = True
+                                  CType(f.Controls.Find("btnSelect", True)(0), Button).PerformClick()
+                              End Sub)
+        click(main, "btnSearchCustomersTable")
+
+        ' 10% of the table's 40.00 comes off its first order, which notes whose loyalty it was; the
+        ' payment screen stays, now for 36.00.
+        Assert.Equal("Ann Loyal", control(main, "btnSearchCustomersTable").Text)
+        Assert.Equal(New Point(15, 20), control(main, "xPanel_PayTable").Location)
+        Assert.Equal(36.0, Double.Parse(control(main, "txtTotal_2").Text, Globalization.NumberStyles.Currency))
+        Assert.Equal(4.0, CDbl(sql("select t_discount from orders where t_orderID = @p0", first)))
+        Assert.Contains("**Loyalty - Ann Loyal : 10%.", CStr(sql("select t_discount_note from orders where t_orderID = @p0", first)))
+        closeTables("35")
+        main.Dispose()
+    End Sub
 End Class

@@ -185,6 +185,21 @@ Public Class OrderScreenTests
     End Sub
 
     <Fact>
+    Public Sub MiscProductTakesItsPriceOnTheKeypad()
+        Dim main = openTakeaway()
+        click(main, "btn_left_cat_1")
+        press(main, "btn_cat_2", "btn_pro_3")
+        Assert.Equal(New Drawing.Point(147, 68), control(main, "xPanel_Misc").Location)
+        press(main, "btnCancel_Misc")
+        Assert.Empty(lines())
+        press(main, "btn_pro_3", "btn_1_Misc", "btn_2_Misc", "btn_5_Misc", "btn_0_Misc", "btnGo_Misc")
+        Assert.Equal({"Misc. GST Free"}, lines())
+        Assert.Equal("$12.50", control(main, "lblTotal").Text)
+        Assert.Equal(New Drawing.Point(5000, 5000), control(main, "xPanel_Misc").Location)
+        main.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub EditsALineWithPriceQuantityNotesCourseFlagsAndDelete()
         Dim main = openTakeaway()
         click(main, "btn_left_cat_1")

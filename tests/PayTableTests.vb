@@ -155,6 +155,14 @@ Public Class PayTableTests
         JALRATIX.Common.Constants.optionsDTO.isTyroProperty = 0
         click(main, "btnSplit")
         Assert.True(control(main, "xPanel_Split").Location.X < 5000)
+        ' The calculator shares the bill's 19.50 between three.
+        Dim perPerson As String = ""
+        answer("frmCalculator", "btnClose", Sub(f)
+                                                CType(f.Controls.Find("nudPeople", True)(0), NumericUpDown).Value = 3
+                                                perPerson = f.Controls.Find("lblEach", True)(0).Text
+                                            End Sub)
+        click(main, "btnCalculatorEqual")
+        Assert.Equal(String.Format("{0:C}", 6.5) & " each", perPerson)
 
         ' The burger to bill 1, the coffee to bill 2; bill 1 in cash, bill 2 by Visa.
         touchLine("dgSplitMain", 0)

@@ -606,7 +606,8 @@ CREATE TABLE [otherSettings] (
     t_inside nvarchar(50) NULL,
     t_outside nvarchar(50) NULL,
     t_upstairs nvarchar(50) NULL,
-    t_downstairs nvarchar(50) NULL
+    t_downstairs nvarchar(50) NULL,
+    t_usuals int NULL
 )
 GO
 

@@ -174,11 +174,11 @@ Namespace DAO.Customer
         End Sub
 
         ''' <summary>
-        ''' The number of saved usual orders; above 0 the usuals feature is in use.
+        ''' Above 0 when the shop offers to save orders as usuals (otherSettings.t_usuals).
         ''' </summary>
         Public ReadOnly Property anyUsuals() As Integer
             Get
-                Return CInt(readNumber(New SqlCommand("select count(*) from customerUsuals"), "CU8"))
+                Return CInt(readNumber(New SqlCommand("select isnull(max(t_usuals), 0) from otherSettings"), "CU8"))
             End Get
         End Property
 
