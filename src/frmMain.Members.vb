@@ -106,6 +106,7 @@ Partial Public Class frmMain
         xPanel_Main.Location = New Point(15, 20)
         xPanel_Main.Enabled = True
         showMainPanel_2()
+        setTableOrTakeaway()
         ' The staff member's default page for this time of day: t_from to t_until, else the
         ' second slot t_from_2 to t_until_2 (which may run past midnight).
         Dim h As Integer = Now.Hour

@@ -86,14 +86,13 @@ Public Class CustomerTests
         Assert.Equal(name & " SMITH", control(main, "btnMyCustomer").Text)
 
         main.startNewOrder()
+        main.showMainPanel()
         Assert.Equal(1000, JALRATIX.frmMain.customerID)
         findCustomer(main, name, id)
         Assert.Equal(id, JALRATIX.frmMain.customerID)
         Assert.Equal(name & " SMITH", control(main, "btnMyCustomer").Text)
 
-        ' The pay panel shows the Delivery button (setTableOrTakeaway).
-        Assert.False(control(main, "btnDelivery").Visible)
-        click(main, "btn_show_pay", "btnCancelPayTakeaway", "btnDelivery")
+        click(main, "btnDelivery")
         Assert.Equal(New Drawing.Point(147, 68), control(main, "xPanel_Delivery").Location)
         CType(control(main, "rd3_delivery"), RadioButton).Checked = True
         control(main, "t_address1_delivery").Text = "12"

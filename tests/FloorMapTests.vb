@@ -141,6 +141,11 @@ Public Class FloorMapTests
         Assert.True(control(main, "xPanel_Main").Visible)
         Assert.Equal("TABLE: 32", control(main, "btnSelectTable").Text)
         Assert.Equal(3, JALRATIX.frmMain.numberOfPeople)
+
+        ' A coffee sent to the kitchen is the table's open order; the floor shows the table taken.
+        click(main, "btn_pro_1", "btnAccount_2")
+        Assert.Equal(4.5, CDbl(sql("select t_orderTotal from orders where t_orderNotes = N'TABLE: 32' and t_show = 1")))
+        waitFor(Function() control(main, "xPanel_Floor").Visible And tbl32.BackColor = Color.FromArgb(0, 173, 238))
         closeTables("32")
         main.Dispose()
     End Sub
