@@ -122,6 +122,38 @@ Public Class BackOfficeTests
     End Sub
 
     <Fact>
+    Public Sub TheSupportCodeIsRefusedByTheLicenceServer()
+        Dim main = startProgram()
+        Dim told As Boolean = False
+        Dim closer As New Timer With {.Interval = 200}
+        AddHandler closer.Tick, Sub()
+                                    For Each f As Form In Application.OpenForms
+                                        If f.GetType().Name = "MessageBoxForm" And f.Visible Then
+                                            told = True
+                                            f.Close()
+                                            Exit For
+                                        End If
+                                    Next
+                                End Sub
+        Try
+            Dim back As Form = backOffice(main, "1234")
+            Dim dashboard As Form = openForm("frmDashboard")
+            Dim reveal As LinkLabel = CType(control(dashboard, "lnkRevealCode"), LinkLabel)
+            Assert.True(reveal.Visible)
+            closer.Start()
+            reveal.GetType().GetMethod("OnLinkClicked", Flags).Invoke(reveal, New Object() {New LinkLabelLinkClickedEventArgs(reveal.Links(0))})
+            ' The refusal is told in a message box; the link stays for another try and no code is kept.
+            Assert.True(told)
+            Assert.True(reveal.Visible)
+            Assert.Null(Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\POS Inc.").GetValue("supportCode"))
+        Finally
+            closer.Dispose()
+            If openForm("frmBack") IsNot Nothing Then openForm("frmBack").Close()
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub POSSettingsStoresTheOptions()
         Dim main = startProgram()
         Try
