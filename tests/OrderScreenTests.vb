@@ -62,18 +62,10 @@ Public Class OrderScreenTests
         End Using
     End Function
 
-    ''' <summary>A product of its own for one test (barcode "B" + name); returns its ID.</summary>
-    Private Shared Function newProduct(ByVal name As String, ByVal price As Double, Optional ByVal columns As String = "", Optional ByVal values As String = "") As Integer
-        Return CInt(sql("insert into products (t_product, t_product_long, t_barcode, t_line1, t_category, t_stock, t_notify, t_Tax_s, t_IncTax_s, t_IncTax_c, t_ignoreStock, t_show, t_sentToPrinter, t_popupID, t_half, isPizza, t_scale" & columns & ") values (N'" & name & "', N'" & name & " long', N'B" & name & "', N'', N'Mains', 99, 0, 10, " & price & ", 1, 1, 1, 1, 0, 99, 0, 0" & values & "); select max(t_productID) from products"))
-    End Function
-
-    ''' <summary>Finds a product on the barcode search panel by code or name and adds it.</summary>
-    Private Shared Sub search(ByVal main As frmMain, ByVal text As String)
-        click(main, "btnBarcodeSearch")
-        control(main, "t_barcode_BarcodeSearch").Text = ""
-        control(main, "t_barcode_BarcodeSearch").Text = text
-        CType(control(main, "dg_BarcodeSearch"), DataGridView).Rows(0).Selected = True
-        click(main, "btnSkip_BarcodeSearch")
+    ''' <summary>Presses the seed's product at the given place of the Specials page.</summary>
+    Private Shared Sub special(ByVal main As frmMain, ByVal place As Integer)
+        click(main, "btn_left_cat_1")
+        press(main, "btn_cat_3", "btn_pro_" & place)
     End Sub
 
     ''' <summary>Keys from a keyboard-wedge scanner: "~", the code, Enter.</summary>
@@ -94,10 +86,6 @@ Public Class OrderScreenTests
         Return frmMain.cartDTO.Select(Function(c) CStr(c.t_productProperty)).ToArray()
     End Function
 
-    Private Shared Function uniq() As String
-        Return Guid.NewGuid().ToString("N").Substring(0, 8)
-    End Function
-
     <Fact>
     Public Sub BrowsesPagesAndAddsProductsWithTotals()
         Dim main = openTakeaway()
@@ -116,24 +104,21 @@ Public Class OrderScreenTests
 
     <Fact>
     Public Sub PopupOptionsWithBackSkipRestartAndSkipAll()
-        Dim u = uniq()
-        Dim id = newProduct("Latte" & u, 5, ", t_popupID", ", 0")
-        sql("update products set t_line1 = N'Options', t_popupID = " & id & " where t_productID = " & id & "; insert into popups (t_popupCategory, t_name, t_extra, t_color, t_loop) values (N'" & id & "', N'Milk" & u & "', 0, 0, 0), (N'" & id & "', N'Size" & u & "', 0, 0, 0), (N'Milk" & u & "', N'Soy', 0.5, 1, 0), (N'Milk" & u & "', N'Oat', 0.7, 2, 0), (N'Size" & u & "', N'Large', 1, 3, 0); select 1")
         Dim main = openTakeaway()
-        search(main, "B" & "Latte" & u)
+        special(main, 1)
         Assert.Equal(New Drawing.Point(147, 68), control(main, "xPanel_popup").Location)
         Assert.Equal("Soy", control(main, "x_btn_pro_1").Text)
         press(main, "x_btn_pro_1")
         Assert.Equal("Large", control(main, "x_btn_pro_1").Text)
         press(main, "btnPopupBack", "x_btn_pro_2", "btnSkip")
-        Assert.Equal("Latte" & u & vbNewLine & " • Oat", lines()(0))
+        Assert.Equal("Latte" & vbNewLine & " • Oat", lines()(0))
         Assert.Equal(5.7, frmMain.cartDTO(0).t_sellingPriceProperty, 2)
-        search(main, "B" & "Latte" & u)
+        press(main, "btn_pro_1")
         Assert.Equal(New Drawing.Point(147, 68), control(main, "xPanel_popup").Location)
         press(main, "x_btn_pro_1", "btnRestart")
         Assert.Equal("Soy", control(main, "x_btn_pro_1").Text)
         press(main, "btnSkipAll")
-        Assert.Equal("Latte" & u & " (Options)", lines()(1))
+        Assert.Equal("Latte (Options)", lines()(1))
         Assert.Equal("$10.70", control(main, "lblTotal").Text)
         Assert.Equal(New Drawing.Point(5000, 5000), control(main, "xPanel_popup").Location)
         main.Dispose()
@@ -141,25 +126,22 @@ Public Class OrderScreenTests
 
     <Fact>
     Public Sub BarcodeSearchAndScanWithStockWarnings()
-        Dim u = uniq()
-        Dim id = newProduct("Cola" & u, 3)
-        sql("update products set t_stock = 1, t_notify = 0, t_ignoreStock = 0 where t_productID = " & id & "; select 1")
         Dim main = openTakeaway()
         Constants.optionsDTO.outOfStockReminderProperty = 1
         Constants.optionsDTO.stockReminderProperty = 1
         click(main, "btnBarcodeSearch")
-        answer("frmKeyboard", "btnOk", "Cola" & u)
+        answer("frmKeyboard", "btnOk", "Cola")
         CType(control(main, "cboProduct_BarcodeSearch"), CheckBox).Checked = True
         CType(control(main, "dg_BarcodeSearch"), DataGridView).Rows(0).Selected = True
         click(main, "btnSkip_BarcodeSearch")
-        Assert.Equal({"Cola" & u}, lines())
+        Assert.Equal({"Cola"}, lines())
         Assert.StartsWith("REMINDER: You are running out of stock", control(main, "lblInformation").Text)
         click(main, "btnOkInformation")
         answer("frmError", "btnCancel")
-        scan(main, "B" & "Cola" & u)
+        scan(main, "9300001")
         Assert.Contains("We only have 1 in Stock!", shown("frmError", "lblError"))
         Assert.Single(lines())
-        scan(main, "NOSUCH" & u)
+        scan(main, "NOSUCH")
         Assert.Single(lines())
         Constants.optionsDTO.outOfStockReminderProperty = 0
         Constants.optionsDTO.stockReminderProperty = 0
@@ -168,8 +150,6 @@ Public Class OrderScreenTests
 
     <Fact>
     Public Sub AppendsExtrasToALine()
-        Dim u = uniq()
-        sql("update appendItems set t_item = N'Cheese" & u & "', t_cost = 1.5, t_show = 1, t_color = 1 where ID = 1; update appendItems set t_item = N'Onion" & u & "', t_cost = 0, t_show = 1, t_color = 2 where ID = 62; select 1")
         Dim main = openTakeaway()
         click(main, "btnAppend")
         Assert.StartsWith("Please make sure that you have added at least 1 item", control(main, "lblInformation").Text)
@@ -177,9 +157,9 @@ Public Class OrderScreenTests
         click(main, "btn_left_cat_1")
         press(main, "btn_cat_2")
         press(main, "btn_pro_1", "btnAppend")
-        Assert.Equal("Cheese" & u, control(main, "btn_append_pro_1").Text)
+        Assert.Equal("Cheese", control(main, "btn_append_pro_1").Text)
         press(main, "btnExtraAppend", "btn_append_pro_1", "btn2Append", "btnTakeOutAppend", "btn_append_pro_1", "btnCancelAppend")
-        Assert.Equal("Burger" & vbNewLine & "EX: Cheese" & u & vbNewLine & "NO: Onion" & u, lines()(0).Trim())
+        Assert.Equal("Burger" & vbNewLine & "EX: Cheese" & vbNewLine & "NO: Onion", lines()(0).Trim())
         Assert.Equal("$16.50", control(main, "lblTotal").Text)
         main.Dispose()
     End Sub
@@ -278,15 +258,11 @@ Public Class OrderScreenTests
 
     <Fact>
     Public Sub WeighedProductWithoutAScaleGoesInAtItsPrice()
-        Dim u = uniq()
-        Dim id = newProduct("Prawns" & u, 30)
-        sql("update products set t_line1 = N'per/Kg.', t_popupID = " & id & ", t_scale = 1 where t_productID = " & id & "; insert into popups (t_popupCategory, t_name, t_extra, t_color, t_loop) values (N'" & id & "', N'Cut" & u & "', 0, 0, 0), (N'Cut" & u & "', N'Peeled', 0, 0, 0); select 1")
         Dim main = openTakeaway()
-        main.isScaleEnabled = 1
-        search(main, "B" & "Prawns" & u)
+        special(main, 4)
         Assert.Equal(New Drawing.Point(147, 68), control(main, "xPanel_popup").Location)
         press(main, "btnSkipAll")
-        Assert.Equal({"Prawns" & u & " (per/Kg.)"}, lines())
+        Assert.Equal({"Prawns (per/Kg.)"}, lines())
         Assert.Equal("$30.00", control(main, "lblTotal").Text)
         Assert.True(main.Visible)
         main.Dispose()
@@ -294,13 +270,9 @@ Public Class OrderScreenTests
 
     <Fact>
     Public Sub PizzaSizeBaseToppingsAndExtras()
-        Dim u = uniq()
-        Dim id = newProduct("Pizza" & u, 14)
-        sql("update products set isPizza = 1, t_half = 2 where t_productID = " & id & "; insert into pizzaSize (productID, t_item, t_itemCost) values (" & id & ", N'Regular', 0), (" & id & ", N'Large', 4); insert into pizzaBase (productID, t_item, t_itemCost) values (" & id & ", N'Standard', 0), (" & id & ", N'Thin', 0); insert into pizzaToppings (productID, t_item, t_itemCost) values (" & id & ", N'Olives', 0), (" & id & ", N'Ham', 0); insert into pizzaAdditional (productID, t_item, t_itemCost) values (" & id & ", N'Bacon', 2); select 1")
         Dim main = openTakeaway()
         click(main, "btn_left_cat_1")
-        press(main, "btn_cat_2", "btn_pro_2")
-        search(main, "B" & "Pizza" & u)
+        press(main, "btn_cat_2", "btn_pro_2", "btn_cat_3", "btn_pro_2")
         Dim grid As DataGridView = CType(control(main, "dgCart"), DataGridView)
         grid.CurrentCell = grid.Rows(1).Cells(1)
         main.GetType().GetMethod("dgCart_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, New Object() {grid, New DataGridViewCellEventArgs(1, 1)})
@@ -314,7 +286,7 @@ Public Class OrderScreenTests
         bacon.Focus()
         bacon.Checked = True
         click(main, "btnOK_CustomPizza")
-        Assert.Equal("Pizza" & u & vbCrLf & "** Large  | Thin " & vbCrLf & "(-) Olives" & vbCrLf & "(+) Bacon", lines()(1))
+        Assert.Equal("Margherita" & vbCrLf & "** Large  | Thin " & vbCrLf & "(-) Olives" & vbCrLf & "(+) Bacon", lines()(1))
         Assert.Equal("$26.00", control(main, "lblTotal").Text)
         main.Dispose()
     End Sub
@@ -348,9 +320,6 @@ Public Class OrderScreenTests
 
     <Fact>
     Public Sub IncompleteHalfAndHalfAndADiscountReasonBeforeTheOrderIsSent()
-        Dim u = uniq()
-        Dim id = newProduct("Half" & u, 10)
-        sql("update products set isPizza = 1, t_half = 2 where t_productID = " & id & "; insert into pizzaSize (productID, t_item, t_itemCost) values (" & id & ", N'Regular', 0); insert into pizzaBase (productID, t_item, t_itemCost) values (" & id & ", N'Standard', 0); select 1")
         Dim main = startProgram()
         login(main, "1234")
         frmMain.cartDTO.Clear()
@@ -358,7 +327,7 @@ Public Class OrderScreenTests
         frmMain.TableTakeawaySelected = 7
         main.selectTableTakeaway()
         If control(main, "xPanel_TableOptions").Location.X = 15 Then click(main, "btnAddToTable")
-        search(main, "B" & "Half" & u)
+        special(main, 2)
         Dim grid As DataGridView = CType(control(main, "dgCart"), DataGridView)
         grid.CurrentCell = grid.Rows(0).Cells(1)
         main.GetType().GetMethod("dgCart_CellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, New Object() {grid, New DataGridViewCellEventArgs(1, 0)})

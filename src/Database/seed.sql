@@ -1,13 +1,19 @@
 -- Rows the program needs to start on a new simplyTouch database: settings rows, the administrator
 -- (passcode 1234), a few products, the quick-menu, append, table-name and floor-map positions.
+-- For the jobs no screen can set up: a shift manager (passcode 4744), waiter POS on, a gift voucher,
+-- two shown append extras, and products 6-10 (DELIVERY CHARGE; on the Specials page a Latte with
+-- an option popup, a Margherita pizza, a low-stock Cola with barcode 9300001 and Prawns sold by
+-- weight, with the scale on and no port).
 -- dbFieldsDAOImpl grows quickProducts (140 -> 700) and appendItems (122 -> 427) at start.
 INSERT INTO [options] (t_printerName, t_sentToPrinterBar, t_sentToPrinterPizza, t_printerA, t_printerB, t_printerC, t_printerD, t_printerE, t_cashDrawer, alwaysPrint, customerDisplay, isPCEftpos, isTyro, outOfStockReminder, stockReminder, reLogout, staffDiscountNote) VALUES (N'', N'', N'', N'', N'', N'', N'', N'', N'Main Till', 0, 0, 0, 0, 0, 0, 0, 0);
 INSERT INTO [invoiceDetails] (t_businessName, t_abn, t_address, t_phone) VALUES (N'JALRATIX Cafe', N'00 000 000 000', N'1 Example Street', N'00 0000 0000');
 INSERT INTO [otherSettings] (t_font, t_orderOrTakeaway, t_page_1, t_page_2, t_page_3, t_page_4, t_restType, t_inside, t_outside, t_upstairs, t_downstairs, t_usuals) VALUES (12, 0, N'Page 1', N'Page 2', N'Page 3', N'Page 4', 0, N'Inside', N'Outside', N'Upstairs', N'Downstairs', 1);
-INSERT INTO [scaleSettings] (isActive, t_port, t_baudRate) VALUES (0, N'', 9600);
+INSERT INTO [scaleSettings] (isActive, t_port, t_baudRate) VALUES (1, N'', 9600);
 INSERT INTO [docketOffers] (isEnabled, t_value, t_message, t_expiry) VALUES (0, 0, N'', 0);
 INSERT INTO [till] (t_orderID, t_paymentID, t_date) VALUES (0, 0, {fn now()});
 INSERT INTO [staff] (t_name, t_passcode, t_admin, t_show, t_defaultCat, t_defaultSubCat, t_defaultPage, t_defaultCat_2, t_defaultSubCat_2, t_from, t_from_2, t_until, t_until_2) VALUES (N'Admin', 1234, 1, 1, 1, 1, 1, 1, 1, 5, 12, 12, 3);
+INSERT INTO [staff] (t_name, t_passcode, t_admin, t_show, t_defaultCat, t_defaultSubCat, t_defaultPage, t_defaultCat_2, t_defaultSubCat_2, t_from, t_from_2, t_until, t_until_2) VALUES (N'Shift Manager', 4744, 4, 1, 1, 1, 1, 1, 1, 5, 12, 12, 3);
+INSERT INTO [giftVouchers] (t_voucherID, t_amount, t_staffID, t_used) VALUES (N'GV1001', 50, 1, 0);
 GO
 
 INSERT INTO [printerNames] (ID, t_name, t_isDisplay) VALUES (1, N'Main', 0);
@@ -34,11 +40,16 @@ INSERT INTO [products] (t_product, t_product_long, t_product_invoice, t_barcode,
 INSERT INTO [products] (t_product, t_product_long, t_product_invoice, t_barcode, t_line1, t_line2, t_category, t_supplier, t_location, t_stock, t_notify, t_Tax_c, t_ExTax_c, t_IncTax_c, t_Tax_s, t_ExTax_s, t_IncTax_s, t_Tax_h, t_ExTax_h, t_IncTax_h, t_IncTax_hh, t_picture, t_ignoreStock, t_date, lastUpdate, t_show, t_sentToPrinter, t_sentToPrinterBar, t_sentToPrinterPizza, t_sentToPrinter_a, t_sentToPrinter_b, t_sentToPrinter_c, t_sentToPrinter_d, t_sentToPrinter_e, t_popupID, t_itemCategory, t_half, doNotDiscount, isPizza, t_scale) VALUES (N'Burger', N'Burger', N'', N'', N'', N'', N'Mains', N'', N'', 99, 0, 10, 0, 0, 10, 13.6364, 15.0, 10, 13.6364, 15.0, 15.0, N'', 1, {fn now()}, {fn now()}, 1, 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 99, 0, 0, 0);
 INSERT INTO [products] (t_product, t_product_long, t_product_invoice, t_barcode, t_line1, t_line2, t_category, t_supplier, t_location, t_stock, t_notify, t_Tax_c, t_ExTax_c, t_IncTax_c, t_Tax_s, t_ExTax_s, t_IncTax_s, t_Tax_h, t_ExTax_h, t_IncTax_h, t_IncTax_hh, t_picture, t_ignoreStock, t_date, lastUpdate, t_show, t_sentToPrinter, t_sentToPrinterBar, t_sentToPrinterPizza, t_sentToPrinter_a, t_sentToPrinter_b, t_sentToPrinter_c, t_sentToPrinter_d, t_sentToPrinter_e, t_popupID, t_itemCategory, t_half, doNotDiscount, isPizza, t_scale) VALUES (N'Fries', N'Fries', N'', N'', N'', N'', N'Mains', N'', N'', 99, 0, 10, 0, 0, 10, 5.4545, 6.0, 10, 5.4545, 6.0, 6.0, N'', 1, {fn now()}, {fn now()}, 1, 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 99, 0, 0, 0);
 INSERT INTO [products] (t_product, t_product_long, t_product_invoice, t_barcode, t_line1, t_line2, t_category, t_supplier, t_location, t_stock, t_notify, t_Tax_c, t_ExTax_c, t_IncTax_c, t_Tax_s, t_ExTax_s, t_IncTax_s, t_Tax_h, t_ExTax_h, t_IncTax_h, t_IncTax_hh, t_picture, t_ignoreStock, t_date, lastUpdate, t_show, t_sentToPrinter, t_sentToPrinterBar, t_sentToPrinterPizza, t_sentToPrinter_a, t_sentToPrinter_b, t_sentToPrinter_c, t_sentToPrinter_d, t_sentToPrinter_e, t_popupID, t_itemCategory, t_half, doNotDiscount, isPizza, t_scale) VALUES (N'Misc. GST Free', N'Misc. GST Free', N'', N'', N'', N'', N'Mains', N'', N'', 99, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, N'', 1, {fn now()}, {fn now()}, 1, 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 99, 0, 0, 0);
+INSERT INTO [products] (t_product, t_product_long, t_product_invoice, t_barcode, t_line1, t_line2, t_category, t_supplier, t_location, t_stock, t_notify, t_Tax_c, t_ExTax_c, t_IncTax_c, t_Tax_s, t_ExTax_s, t_IncTax_s, t_Tax_h, t_ExTax_h, t_IncTax_h, t_IncTax_hh, t_picture, t_ignoreStock, t_date, lastUpdate, t_show, t_sentToPrinter, t_sentToPrinterBar, t_sentToPrinterPizza, t_sentToPrinter_a, t_sentToPrinter_b, t_sentToPrinter_c, t_sentToPrinter_d, t_sentToPrinter_e, t_popupID, t_itemCategory, t_half, doNotDiscount, isPizza, t_scale) VALUES (N'DELIVERY CHARGE', N'DELIVERY CHARGE', N'', N'', N'', N'', N'Delivery', N'', N'', 99, 0, 10, 0, 0, 10, 4.5455, 5.0, 10, 4.5455, 5.0, 5.0, N'', 1, {fn now()}, {fn now()}, 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 99, 0, 0, 0);
+INSERT INTO [products] (t_product, t_product_long, t_product_invoice, t_barcode, t_line1, t_line2, t_category, t_supplier, t_location, t_stock, t_notify, t_Tax_c, t_ExTax_c, t_IncTax_c, t_Tax_s, t_ExTax_s, t_IncTax_s, t_Tax_h, t_ExTax_h, t_IncTax_h, t_IncTax_hh, t_picture, t_ignoreStock, t_date, lastUpdate, t_show, t_sentToPrinter, t_sentToPrinterBar, t_sentToPrinterPizza, t_sentToPrinter_a, t_sentToPrinter_b, t_sentToPrinter_c, t_sentToPrinter_d, t_sentToPrinter_e, t_popupID, t_itemCategory, t_half, doNotDiscount, isPizza, t_scale) VALUES (N'Latte', N'Latte', N'', N'', N'Options', N'', N'Drinks', N'', N'', 99, 0, 10, 0, 0, 10, 4.5455, 5.0, 10, 4.5455, 5.0, 5.0, N'', 1, {fn now()}, {fn now()}, 1, 0, 0, 0, 0, 0, 0, 0, 0, 7, 0, 99, 0, 0, 0);
+INSERT INTO [products] (t_product, t_product_long, t_product_invoice, t_barcode, t_line1, t_line2, t_category, t_supplier, t_location, t_stock, t_notify, t_Tax_c, t_ExTax_c, t_IncTax_c, t_Tax_s, t_ExTax_s, t_IncTax_s, t_Tax_h, t_ExTax_h, t_IncTax_h, t_IncTax_hh, t_picture, t_ignoreStock, t_date, lastUpdate, t_show, t_sentToPrinter, t_sentToPrinterBar, t_sentToPrinterPizza, t_sentToPrinter_a, t_sentToPrinter_b, t_sentToPrinter_c, t_sentToPrinter_d, t_sentToPrinter_e, t_popupID, t_itemCategory, t_half, doNotDiscount, isPizza, t_scale) VALUES (N'Margherita', N'Margherita', N'', N'', N'', N'', N'Pizza', N'', N'', 99, 0, 10, 0, 0, 10, 12.7273, 14.0, 10, 12.7273, 14.0, 14.0, N'', 1, {fn now()}, {fn now()}, 1, 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 2, 0, 1, 0);
+INSERT INTO [products] (t_product, t_product_long, t_product_invoice, t_barcode, t_line1, t_line2, t_category, t_supplier, t_location, t_stock, t_notify, t_Tax_c, t_ExTax_c, t_IncTax_c, t_Tax_s, t_ExTax_s, t_IncTax_s, t_Tax_h, t_ExTax_h, t_IncTax_h, t_IncTax_hh, t_picture, t_ignoreStock, t_date, lastUpdate, t_show, t_sentToPrinter, t_sentToPrinterBar, t_sentToPrinterPizza, t_sentToPrinter_a, t_sentToPrinter_b, t_sentToPrinter_c, t_sentToPrinter_d, t_sentToPrinter_e, t_popupID, t_itemCategory, t_half, doNotDiscount, isPizza, t_scale) VALUES (N'Cola', N'Cola', N'', N'9300001', N'', N'', N'Drinks', N'', N'', 1, 0, 10, 0, 0, 10, 2.7273, 3.0, 10, 2.7273, 3.0, 3.0, N'', 0, {fn now()}, {fn now()}, 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 99, 0, 0, 0);
+INSERT INTO [products] (t_product, t_product_long, t_product_invoice, t_barcode, t_line1, t_line2, t_category, t_supplier, t_location, t_stock, t_notify, t_Tax_c, t_ExTax_c, t_IncTax_c, t_Tax_s, t_ExTax_s, t_IncTax_s, t_Tax_h, t_ExTax_h, t_IncTax_h, t_IncTax_hh, t_picture, t_ignoreStock, t_date, lastUpdate, t_show, t_sentToPrinter, t_sentToPrinterBar, t_sentToPrinterPizza, t_sentToPrinter_a, t_sentToPrinter_b, t_sentToPrinter_c, t_sentToPrinter_d, t_sentToPrinter_e, t_popupID, t_itemCategory, t_half, doNotDiscount, isPizza, t_scale) VALUES (N'Prawns', N'Prawns', N'', N'', N'per/Kg.', N'', N'Seafood', N'', N'', 99, 0, 10, 0, 0, 10, 27.2727, 30.0, 10, 27.2727, 30.0, 30.0, N'', 1, {fn now()}, {fn now()}, 1, 1, 0, 0, 0, 0, 0, 0, 0, 10, 0, 99, 0, 0, 1);
 GO
 
 INSERT INTO [quickCategories] (ID, category, t_show) VALUES (1, N'Drinks', 1);
 INSERT INTO [quickCategories] (ID, category, t_show) VALUES (2, N'Mains', 1);
-INSERT INTO [quickCategories] (ID, category, t_show) VALUES (3, N'', 0);
+INSERT INTO [quickCategories] (ID, category, t_show) VALUES (3, N'Specials', 1);
 INSERT INTO [quickCategories] (ID, category, t_show) VALUES (4, N'', 0);
 INSERT INTO [quickCategories] (ID, category, t_show) VALUES (5, N'', 0);
 INSERT INTO [quickCategories] (ID, category, t_show) VALUES (6, N'', 0);
@@ -62,10 +73,10 @@ INSERT INTO [quickCategories] (ID, category, t_show) VALUES (23, N'', 0);
 INSERT INTO [quickCategories] (ID, category, t_show) VALUES (24, N'', 0);
 GO
 
-INSERT INTO [quickProducts] (ID, productID_1, description_1, picture_1, color_1, t_show_1, productID_2, description_2, picture_2, color_2, t_show_2) VALUES (1, 1, N'Coffee', N'', N'green', 1, 3, N'Burger', N'', N'green', 1);
-INSERT INTO [quickProducts] (ID, productID_1, description_1, picture_1, color_1, t_show_1, productID_2, description_2, picture_2, color_2, t_show_2) VALUES (2, 2, N'Tea', N'', N'green', 1, 4, N'Fries', N'', N'green', 1);
-INSERT INTO [quickProducts] (ID, productID_2, description_2, picture_2, color_2, t_show_2) VALUES (3, 5, N'Misc. GST Free', N'', N'green', 1);
-INSERT INTO [quickProducts] (ID) VALUES (4);
+INSERT INTO [quickProducts] (ID, productID_1, description_1, picture_1, color_1, t_show_1, productID_2, description_2, picture_2, color_2, t_show_2, productID_3, description_3, picture_3, color_3, t_show_3) VALUES (1, 1, N'Coffee', N'', N'green', 1, 3, N'Burger', N'', N'green', 1, 7, N'Latte', N'', N'green', 1);
+INSERT INTO [quickProducts] (ID, productID_1, description_1, picture_1, color_1, t_show_1, productID_2, description_2, picture_2, color_2, t_show_2, productID_3, description_3, picture_3, color_3, t_show_3) VALUES (2, 2, N'Tea', N'', N'green', 1, 4, N'Fries', N'', N'green', 1, 8, N'Margherita', N'', N'green', 1);
+INSERT INTO [quickProducts] (ID, productID_2, description_2, picture_2, color_2, t_show_2, productID_3, description_3, picture_3, color_3, t_show_3) VALUES (3, 5, N'Misc. GST Free', N'', N'green', 1, 9, N'Cola', N'', N'green', 1);
+INSERT INTO [quickProducts] (ID, productID_3, description_3, picture_3, color_3, t_show_3) VALUES (4, 10, N'Prawns', N'', N'green', 1);
 INSERT INTO [quickProducts] (ID) VALUES (5);
 INSERT INTO [quickProducts] (ID) VALUES (6);
 INSERT INTO [quickProducts] (ID) VALUES (7);
@@ -204,7 +215,7 @@ INSERT INTO [quickProducts] (ID) VALUES (139);
 INSERT INTO [quickProducts] (ID) VALUES (140);
 GO
 
-INSERT INTO [appendItems] (ID, t_item, t_cost, t_show, t_color) VALUES (1, N'', 0, 0, 0);
+INSERT INTO [appendItems] (ID, t_item, t_cost, t_show, t_color) VALUES (1, N'Cheese', 1.5, 1, 1);
 INSERT INTO [appendItems] (ID, t_item, t_cost, t_show, t_color) VALUES (2, N'', 0, 0, 0);
 INSERT INTO [appendItems] (ID, t_item, t_cost, t_show, t_color) VALUES (3, N'', 0, 0, 0);
 INSERT INTO [appendItems] (ID, t_item, t_cost, t_show, t_color) VALUES (4, N'', 0, 0, 0);
@@ -265,7 +276,7 @@ INSERT INTO [appendItems] (ID, t_item, t_cost, t_show, t_color) VALUES (58, N'',
 INSERT INTO [appendItems] (ID, t_item, t_cost, t_show, t_color) VALUES (59, N'', 0, 0, 0);
 INSERT INTO [appendItems] (ID, t_item, t_cost, t_show, t_color) VALUES (60, N'', 0, 0, 0);
 INSERT INTO [appendItems] (ID, t_item, t_cost, t_show, t_color) VALUES (61, N'', 0, 0, 0);
-INSERT INTO [appendItems] (ID, t_item, t_cost, t_show, t_color) VALUES (62, N'', 0, 0, 0);
+INSERT INTO [appendItems] (ID, t_item, t_cost, t_show, t_color) VALUES (62, N'Onion', 0, 1, 2);
 INSERT INTO [appendItems] (ID, t_item, t_cost, t_show, t_color) VALUES (63, N'', 0, 0, 0);
 INSERT INTO [appendItems] (ID, t_item, t_cost, t_show, t_color) VALUES (64, N'', 0, 0, 0);
 INSERT INTO [appendItems] (ID, t_item, t_cost, t_show, t_color) VALUES (65, N'', 0, 0, 0);
@@ -580,4 +591,26 @@ INSERT INTO [floorMap] (tableNumber, theX, theY, t_level, t_style) VALUES (97, 3
 INSERT INTO [floorMap] (tableNumber, theX, theY, t_level, t_style) VALUES (98, 427, 244, 2, 0);
 INSERT INTO [floorMap] (tableNumber, theX, theY, t_level, t_style) VALUES (99, 488, 244, 2, 0);
 INSERT INTO [floorMap] (tableNumber, theX, theY, t_level, t_style) VALUES (100, 549, 244, 2, 0);
+GO
+
+INSERT INTO [popups] (t_popupCategory, t_name, t_extra, t_color, t_loop) VALUES (N'7', N'Milk', 0, 0, 0);
+INSERT INTO [popups] (t_popupCategory, t_name, t_extra, t_color, t_loop) VALUES (N'7', N'Size', 0, 0, 0);
+INSERT INTO [popups] (t_popupCategory, t_name, t_extra, t_color, t_loop) VALUES (N'Milk', N'Soy', 0.5, 1, 0);
+INSERT INTO [popups] (t_popupCategory, t_name, t_extra, t_color, t_loop) VALUES (N'Milk', N'Oat', 0.7, 2, 0);
+INSERT INTO [popups] (t_popupCategory, t_name, t_extra, t_color, t_loop) VALUES (N'Size', N'Large', 1, 3, 0);
+INSERT INTO [popups] (t_popupCategory, t_name, t_extra, t_color, t_loop) VALUES (N'10', N'Cut', 0, 0, 0);
+INSERT INTO [popups] (t_popupCategory, t_name, t_extra, t_color, t_loop) VALUES (N'Cut', N'Peeled', 0, 0, 0);
+INSERT INTO [pizzaSize] (productID, t_item, t_itemCost) VALUES (8, N'Regular', 0);
+INSERT INTO [pizzaSize] (productID, t_item, t_itemCost) VALUES (8, N'Large', 4);
+INSERT INTO [pizzaBase] (productID, t_item, t_itemCost) VALUES (8, N'Standard', 0);
+INSERT INTO [pizzaBase] (productID, t_item, t_itemCost) VALUES (8, N'Thin', 0);
+INSERT INTO [pizzaToppings] (productID, t_item, t_itemCost) VALUES (8, N'Olives', 0);
+INSERT INTO [pizzaToppings] (productID, t_item, t_itemCost) VALUES (8, N'Ham', 0);
+INSERT INTO [pizzaAdditional] (productID, t_item, t_itemCost) VALUES (8, N'Bacon', 2);
+GO
+
+-- Waiter POS on: the table the start would add (dbFieldsDAOImpl.createWaiterPOSTables) with the row
+-- ProductDAOImpl.activateWaiterPOS writes, so that Clock In/Out on the login screen record staffClock.
+CREATE TABLE productOptions (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, productID int NULL, t_type int NULL, t_typeDescription nvarchar(100) NULL, t_item nvarchar(200) NULL, t_itemExtra float NULL);
+INSERT INTO productOptions (productID, t_type, t_typeDescription, t_item, t_itemExtra) VALUES (1, '1', '1', 'activate', 1);
 GO
