@@ -53,9 +53,6 @@ Public Class CustomerTests
     <Fact>
     Public Sub AddsACustomerFindsItAgainAndDeliversToIt()
         UseProgramDatabase()
-        If CInt(scalar("select count(*) from products where t_product = 'DELIVERY CHARGE'")) = 0 Then
-            scalar("insert into products (t_product, t_product_long, t_product_invoice, t_barcode, t_line1, t_line2, t_category, t_supplier, t_location, t_stock, t_notify, t_Tax_c, t_ExTax_c, t_IncTax_c, t_Tax_s, t_ExTax_s, t_IncTax_s, t_Tax_h, t_ExTax_h, t_IncTax_h, t_IncTax_hh, t_picture, t_ignoreStock, t_date, lastUpdate, t_show, t_sentToPrinter, t_sentToPrinterBar, t_sentToPrinterPizza, t_sentToPrinter_a, t_sentToPrinter_b, t_sentToPrinter_c, t_sentToPrinter_d, t_sentToPrinter_e, t_popupID, t_itemCategory, t_half, doNotDiscount, isPizza, t_scale) VALUES (N'DELIVERY CHARGE', N'DELIVERY CHARGE', N'', N'', N'', N'', N'Delivery', N'', N'', 99, 0, 10, 0, 0, 10, 4.5455, 5.0, 10, 4.5455, 5.0, 5.0, N'', 1, {fn now()}, {fn now()}, 1, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 99, 0, 0, 0)")
-        End If
         Dim main = startProgram()
         ' A till whose serverIP is "." adds the delivery address table at its start (addNewDBFields).
         If Constants.isServer = 1 Then main.addNewDBFields()

@@ -51,10 +51,10 @@ Public Class FormsDaoTests
     Public Sub GiftVoucherOffersWhatVoucherPaymentsLeftOfIt()
         Using conn As New SqlConnection(Constants.dbConnectionString)
             conn.Open()
-            Dim cmd As New SqlCommand("insert into giftVouchers (t_voucherID, t_amount, t_staffID, t_date, t_used) values ('GV77', 50, 1, {fn now()}, 0); insert into payments (t_orderID, t_paid, t_datePaid, t_paymentMethod, cashDrawer, paidBy, t_voucherID) values (1, 20, {fn now()}, 'Voucher', '', 1, 'GV77')", conn)
+            Dim cmd As New SqlCommand("insert into payments (t_orderID, t_paid, t_datePaid, t_paymentMethod, cashDrawer, paidBy, t_voucherID) values (1, 20, {fn now()}, 'Voucher', '', 1, 'GV1001')", conn)
             cmd.ExecuteNonQuery()
         End Using
-        Dim voucher = New simplyTouchDAOImpl().getGiftVouchers().Single(Function(v) v.t_voucherIDProperty = "GV77")
+        Dim voucher = New simplyTouchDAOImpl().getGiftVouchers().Single(Function(v) v.t_voucherIDProperty = "GV1001")
         Assert.Equal(30.0, CDbl(voucher.t_voucherAmountProperty))
     End Sub
 

@@ -173,23 +173,22 @@ Public Class FormsTests
     End Sub
 
     ''' <summary>
-    ''' On the pay-table screen ($50 left), the gift voucher chosen pays its $30 balance.
+    ''' On the pay-table screen ($80 left), the seed's gift voucher chosen pays its $50 balance.
     ''' </summary>
     <Fact>
     Public Sub GiftVoucherChosenPaysPartOfTheTable()
-        sqlNumber("insert into giftVouchers (t_voucherID, t_amount, t_staffID, t_date, t_used) values ('GV9', 30, 1, {fn now()}, 0); select 1")
         Dim main As frmMain = member(myForms, "frmMain")
         member(main, "lblTableNumber").Text = "5"
-        member(main, "txtTotal_2").Text = "$50.00"
-        main.GetType().GetField("YYremainingTotal", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(main, 50.0)
+        member(main, "txtTotal_2").Text = "$80.00"
+        main.GetType().GetField("YYremainingTotal", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(main, 80.0)
         answer("frmGiftVouchers", Sub(f)
                                       CType(ctl(f, "dg_Vouchers"), DataGridView).Rows(0).Selected = True
                                       ctl(f, "btnApply").PerformClick()
                                   End Sub)
         click(main, "btnVoucher_Click")
-        Assert.Equal("GV9", frmMain.voucherToUse.Last().t_voucherIDProperty)
+        Assert.Equal("GV1001", frmMain.voucherToUse.Last().t_voucherIDProperty)
         Assert.Equal("5", frmMain.voucherToUse.Last().tableNameProperty)
-        Assert.Equal("$20.00", member(main, "txtTotal_2").Text)
+        Assert.Equal("$30.00", member(main, "txtTotal_2").Text)
     End Sub
 
     ''' <summary>

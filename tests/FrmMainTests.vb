@@ -58,15 +58,11 @@ Public Class FrmMainTests
         Assert.Equal("Coffee", JALRATIX.frmMain.cartDTO(0).t_productProperty)
         Assert.Equal(String.Format("{0:C}", 4.5), control(main, "lblTotal").Text)
 
-        ' A scanner types "~", the code and Enter: the product with that barcode joins the cart.
-        Using conn As New Data.SqlClient.SqlConnection(JALRATIX.Common.Constants.dbConnectionString)
-            conn.Open()
-            Call New Data.SqlClient.SqlCommand("update products set t_barcode = '9300001' where t_product = 'Tea'", conn).ExecuteNonQuery()
-        End Using
+        ' A scanner types "~", the code and Enter: the seed's product with that barcode joins the cart.
         For Each key As Char In "~9300001" & Chr(13)
             main.me_KeyPress(main, New KeyPressEventArgs(key))
         Next
-        Assert.Equal("Tea", JALRATIX.frmMain.cartDTO(1).t_productProperty)
+        Assert.Equal("Cola", JALRATIX.frmMain.cartDTO(1).t_productProperty)
 
         ' The till-expense keypad and note keyboard, then OK records the expense.
         click(main, "btnTillExpenses_Main", "btn_1_TillExpenses", "btn_2_TillExpenses", "btn_Dot_TillExpenses", "btn_7_TillExpenses")

@@ -105,9 +105,6 @@ Public Class OrderSearchTests
     <Fact>
     Public Sub AShiftManagerDeletesAnOrderWithAReason()
         Dim main = startProgram()
-        If CInt(scalar("select count(*) from staff where t_passcode = 4744")) = 0 Then
-            scalar("insert into staff (t_name, t_passcode, t_admin, t_show, t_defaultCat, t_defaultSubCat, t_defaultPage, t_defaultCat_2, t_defaultSubCat_2, t_from, t_from_2, t_until, t_until_2) values ('Shift', 4744, 4, 1, 1, 1, 1, 1, 1, 5, 12, 12, 3)")
-        End If
         login(main, "4744")
         Dim keep As Integer = newOrder("TABLE: 10")
         Dim gone As Integer = newOrder("TABLE: 11")

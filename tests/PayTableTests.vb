@@ -198,13 +198,7 @@ Public Class PayTableTests
 
     <Fact>
     Public Sub GiftVoucherPaysTheTable()
-        Dim code As String = "GV" & Guid.NewGuid().ToString("N").Substring(0, 8)
-        Using conn As New Data.SqlClient.SqlConnection(JALRATIX.Common.Constants.dbConnectionString)
-            conn.Open()
-            Dim cmd As New Data.SqlClient.SqlCommand("insert into giftVouchers (t_voucherID, t_amount, t_used) values (@v, 50, 0)", conn)
-            cmd.Parameters.AddWithValue("@v", code)
-            cmd.ExecuteNonQuery()
-        End Using
+        Dim code As String = "GV1001"
         Dim id As Integer = tableOrder(44, 3, "Burger", 15, 1, "Coffee", 4.5)
         openPayTable(44)
 

@@ -91,9 +91,7 @@ Public Class StartLoginTests
     Public Sub ClockInAndOutWithAPinOnTheLoginScreen()
         Dim main = startProgram()
         Try
-            If CInt(sql("select count(*) from productOptions")) = 0 Then sql("insert into productOptions (productID, t_type, t_typeDescription, t_item, t_itemExtra) values (1, 1, 'Size', 'Large', 0)")
-            Dim pin As Integer = 70000 + CInt(sql("select count(*) from staff"))
-            sql("insert into staff (t_name, t_passcode, t_admin, t_show) values ('clock tester', " & pin & ", 0, 1)")
+            Dim pin As Integer = 4744
             Dim typePin = Sub(p As String)
                               For Each d As Char In p
                                   click(main, "btn_" & d & "_Login_New")
@@ -101,7 +99,7 @@ Public Class StartLoginTests
                           End Sub
             typePin(pin.ToString())
             click(main, "btnClockIn_Login_New")
-            Assert.Equal("Thanks Clock Tester, you've been clocked-in.", control(main, "lblClock_Login_New").Text)
+            Assert.Equal("Thanks Shift Manager, you've been clocked-in.", control(main, "lblClock_Login_New").Text)
             Dim said As String = ""
             answer("frmInformation", Sub(f)
                                          said = f.Controls.Find("lblInformation", True)(0).Text
@@ -109,11 +107,11 @@ Public Class StartLoginTests
                                      End Sub)
             typePin(pin.ToString())
             click(main, "btnClockIn_Login_New")
-            Assert.Equal("Hey Clock Tester, you're already clocked-in!", said)
+            Assert.Equal("Hey Shift Manager, you're already clocked-in!", said)
             typePin(pin.ToString())
             click(main, "btnClockOut_Login_New")
-            Assert.Equal("Thanks Clock Tester, you've been clocked-out.", control(main, "lblClock_Login_New").Text)
-            Assert.Equal(1, CInt(sql("select count(*) from staffClock where t_staffName = 'Clock Tester' and t_clockOut is not null")))
+            Assert.Equal("Thanks Shift Manager, you've been clocked-out.", control(main, "lblClock_Login_New").Text)
+            Assert.Equal(1, CInt(sql("select count(*) from staffClock where t_staffName = 'Shift Manager' and t_clockOut is not null")))
             answer("frmError", Sub(f)
                                    said = f.Controls.Find("lblError", True)(0).Text
                                    f.Close()
