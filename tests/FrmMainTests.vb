@@ -63,6 +63,7 @@ Public Class FrmMainTests
             main.me_KeyPress(main, New KeyPressEventArgs(key))
         Next
         Assert.Equal("Cola", JALRATIX.frmMain.cartDTO(1).t_productProperty)
+        click(main, "btnOkInformation")
 
         ' The till-expense keypad and note keyboard, then OK records the expense.
         click(main, "btnTillExpenses_Main", "btn_1_TillExpenses", "btn_2_TillExpenses", "btn_Dot_TillExpenses", "btn_7_TillExpenses")

@@ -127,8 +127,6 @@ Public Class OrderScreenTests
     <Fact>
     Public Sub BarcodeSearchAndScanWithStockWarnings()
         Dim main = openTakeaway()
-        Constants.optionsDTO.outOfStockReminderProperty = 1
-        Constants.optionsDTO.stockReminderProperty = 1
         click(main, "btnBarcodeSearch")
         answer("frmKeyboard", "btnOk", "Cola")
         CType(control(main, "cboProduct_BarcodeSearch"), CheckBox).Checked = True
@@ -143,8 +141,6 @@ Public Class OrderScreenTests
         Assert.Single(lines())
         scan(main, "NOSUCH")
         Assert.Single(lines())
-        Constants.optionsDTO.outOfStockReminderProperty = 0
-        Constants.optionsDTO.stockReminderProperty = 0
         main.Dispose()
     End Sub
 

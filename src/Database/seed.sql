@@ -3,9 +3,9 @@
 -- For the jobs no screen can set up: a shift manager (passcode 4744), waiter POS on, a gift voucher,
 -- two shown append extras, and products 6-10 (DELIVERY CHARGE; on the Specials page a Latte with
 -- an option popup, a Margherita pizza, a low-stock Cola with barcode 9300001 and Prawns sold by
--- weight, with the scale on and no port).
+-- weight, with the scale on and no port); the options' stock reminders are on.
 -- dbFieldsDAOImpl grows quickProducts (140 -> 700) and appendItems (122 -> 427) at start.
-INSERT INTO [options] (t_printerName, t_sentToPrinterBar, t_sentToPrinterPizza, t_printerA, t_printerB, t_printerC, t_printerD, t_printerE, t_cashDrawer, alwaysPrint, customerDisplay, isPCEftpos, isTyro, outOfStockReminder, stockReminder, reLogout, staffDiscountNote) VALUES (N'', N'', N'', N'', N'', N'', N'', N'', N'Main Till', 0, 0, 0, 0, 0, 0, 0, 0);
+INSERT INTO [options] (t_printerName, t_sentToPrinterBar, t_sentToPrinterPizza, t_printerA, t_printerB, t_printerC, t_printerD, t_printerE, t_cashDrawer, alwaysPrint, customerDisplay, isPCEftpos, isTyro, outOfStockReminder, stockReminder, reLogout, staffDiscountNote) VALUES (N'', N'', N'', N'', N'', N'', N'', N'', N'Main Till', 0, 0, 0, 0, 1, 1, 0, 0);
 INSERT INTO [invoiceDetails] (t_businessName, t_abn, t_address, t_phone) VALUES (N'JALRATIX Cafe', N'00 000 000 000', N'1 Example Street', N'00 0000 0000');
 INSERT INTO [otherSettings] (t_font, t_orderOrTakeaway, t_page_1, t_page_2, t_page_3, t_page_4, t_restType, t_inside, t_outside, t_upstairs, t_downstairs, t_usuals) VALUES (12, 0, N'Page 1', N'Page 2', N'Page 3', N'Page 4', 0, N'Inside', N'Outside', N'Upstairs', N'Downstairs', 1);
 INSERT INTO [scaleSettings] (isActive, t_port, t_baudRate) VALUES (1, N'', 9600);
