@@ -4,7 +4,10 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Used to enter numbers and letters onto the Name or Number textboxes
     ''' </summary>
-    Private Sub KeyboardClick(ByVal sender As Object, ByVal e As EventArgs) Handles btnKey_A.Click, btnKey_B.Click, btnKey_C.Click, btnKey_D.Click, btnKey_E.Click
+    Private Sub KeyboardClick(ByVal sender As Object, ByVal e As EventArgs) Handles btnKey_A.Click, btnKey_B.Click, btnKey_C.Click, btnKey_D.Click, btnKey_E.Click, btnKey_F.Click, btnKey_G.Click, btnKey_H.Click, btnKey_I.Click, btnKey_J.Click,
+        btnKey_K.Click, btnKey_L.Click, btnKey_M.Click, btnKey_N.Click, btnKey_O.Click, btnKey_P.Click, btnKey_Q.Click, btnKey_R.Click, btnKey_S.Click, btnKey_T.Click,
+        btnKey_U.Click, btnKey_V.Click, btnKey_W.Click, btnKey_X.Click, btnKey_Y.Click, btnKey_Z.Click, btnKey_0.Click, btnKey_1.Click, btnKey_2.Click, btnKey_3.Click,
+        btnKey_4.Click, btnKey_5.Click, btnKey_6.Click, btnKey_7.Click, btnKey_8.Click, btnKey_9.Click, btnKey_SPACE.Click, btnKey_Backspace.Click
         ' While barcodeFlag is 1 this handler always exits. enterKeyPressed() only decides whether
         ' showBarcodeError() is shown before exiting. This same guard is copied into btnGo_Click
         ' and all twelve cover handlers, so any change has to be made in each of them.
@@ -21,8 +24,7 @@ Partial Public Class frmMain
         ' something sets it to a nonzero value.
         If nameOrNumberSelected = Nothing Then Exit Sub
 
-        ' KeyboardClick has no Handles clause, so it only runs if it is attached to the key
-        ' buttons elsewhere. The sender must be a Button, or CType throws InvalidCastException.
+        ' The sender must be a Button, or CType throws InvalidCastException.
         Dim newKey As Button = CType(sender, Button)
 
         ' Matching is on the exact button text. A key whose text matches no branch does nothing.

@@ -16,6 +16,22 @@ Partial Class frmMain
     Friend WithEvents btnCancel_Login As System.Windows.Forms.Button
     Friend WithEvents lblClocksAppIDCaption As System.Windows.Forms.Label
     Friend WithEvents lblClocksPasscodeCaption As System.Windows.Forms.Label
+    Friend WithEvents lblNameNewCustomerCaption As System.Windows.Forms.Label
+    Friend WithEvents lblSurnameCaption As System.Windows.Forms.Label
+    Friend WithEvents lblCompanyCaption As System.Windows.Forms.Label
+    Friend WithEvents lblSalutCaption As System.Windows.Forms.Label
+    Friend WithEvents lblMobileCaption As System.Windows.Forms.Label
+    Friend WithEvents lblPhoneCaption As System.Windows.Forms.Label
+    Friend WithEvents lblEmailCaption As System.Windows.Forms.Label
+    Friend WithEvents lblLoyaltyIDCaption As System.Windows.Forms.Label
+    Friend WithEvents lblLoyaltyDiscountCaption As System.Windows.Forms.Label
+    Friend WithEvents lblAdd1Caption As System.Windows.Forms.Label
+    Friend WithEvents lblCityCaption As System.Windows.Forms.Label
+    Friend WithEvents lblPostcodeCaption As System.Windows.Forms.Label
+    Friend WithEvents lblSuburbCaption As System.Windows.Forms.Label
+    Friend WithEvents lblStreetCaption As System.Windows.Forms.Label
+    Friend WithEvents lblNoCaption As System.Windows.Forms.Label
+    Friend WithEvents lblTypeCaption As System.Windows.Forms.Label
     Friend WithEvents lblClocksBranchCaption As System.Windows.Forms.Label
     Friend WithEvents btn1 As System.Windows.Forms.Button
     Friend WithEvents btnKey_A As System.Windows.Forms.Button
@@ -23,6 +39,39 @@ Partial Class frmMain
     Friend WithEvents btnKey_C As System.Windows.Forms.Button
     Friend WithEvents btnKey_D As System.Windows.Forms.Button
     Friend WithEvents btnKey_E As System.Windows.Forms.Button
+    Friend WithEvents btnKey_F As System.Windows.Forms.Button
+    Friend WithEvents btnKey_G As System.Windows.Forms.Button
+    Friend WithEvents btnKey_H As System.Windows.Forms.Button
+    Friend WithEvents btnKey_I As System.Windows.Forms.Button
+    Friend WithEvents btnKey_J As System.Windows.Forms.Button
+    Friend WithEvents btnKey_K As System.Windows.Forms.Button
+    Friend WithEvents btnKey_L As System.Windows.Forms.Button
+    Friend WithEvents btnKey_M As System.Windows.Forms.Button
+    Friend WithEvents btnKey_N As System.Windows.Forms.Button
+    Friend WithEvents btnKey_O As System.Windows.Forms.Button
+    Friend WithEvents btnKey_P As System.Windows.Forms.Button
+    Friend WithEvents btnKey_Q As System.Windows.Forms.Button
+    Friend WithEvents btnKey_R As System.Windows.Forms.Button
+    Friend WithEvents btnKey_S As System.Windows.Forms.Button
+    Friend WithEvents btnKey_T As System.Windows.Forms.Button
+    Friend WithEvents btnKey_U As System.Windows.Forms.Button
+    Friend WithEvents btnKey_V As System.Windows.Forms.Button
+    Friend WithEvents btnKey_W As System.Windows.Forms.Button
+    Friend WithEvents btnKey_X As System.Windows.Forms.Button
+    Friend WithEvents btnKey_Y As System.Windows.Forms.Button
+    Friend WithEvents btnKey_Z As System.Windows.Forms.Button
+    Friend WithEvents btnKey_0 As System.Windows.Forms.Button
+    Friend WithEvents btnKey_1 As System.Windows.Forms.Button
+    Friend WithEvents btnKey_2 As System.Windows.Forms.Button
+    Friend WithEvents btnKey_3 As System.Windows.Forms.Button
+    Friend WithEvents btnKey_4 As System.Windows.Forms.Button
+    Friend WithEvents btnKey_5 As System.Windows.Forms.Button
+    Friend WithEvents btnKey_6 As System.Windows.Forms.Button
+    Friend WithEvents btnKey_7 As System.Windows.Forms.Button
+    Friend WithEvents btnKey_8 As System.Windows.Forms.Button
+    Friend WithEvents btnKey_9 As System.Windows.Forms.Button
+    Friend WithEvents btnKey_SPACE As System.Windows.Forms.Button
+    Friend WithEvents btnKey_Backspace As System.Windows.Forms.Button
     Friend WithEvents btn_Other_covers As System.Windows.Forms.Button
     Friend WithEvents btnCancel_covers As System.Windows.Forms.Button
     Friend WithEvents btnSkip As System.Windows.Forms.Button
@@ -956,6 +1005,39 @@ Partial Class frmMain
         Me.btnKey_C = New System.Windows.Forms.Button()
         Me.btnKey_D = New System.Windows.Forms.Button()
         Me.btnKey_E = New System.Windows.Forms.Button()
+        Me.btnKey_F = New System.Windows.Forms.Button()
+        Me.btnKey_G = New System.Windows.Forms.Button()
+        Me.btnKey_H = New System.Windows.Forms.Button()
+        Me.btnKey_I = New System.Windows.Forms.Button()
+        Me.btnKey_J = New System.Windows.Forms.Button()
+        Me.btnKey_K = New System.Windows.Forms.Button()
+        Me.btnKey_L = New System.Windows.Forms.Button()
+        Me.btnKey_M = New System.Windows.Forms.Button()
+        Me.btnKey_N = New System.Windows.Forms.Button()
+        Me.btnKey_O = New System.Windows.Forms.Button()
+        Me.btnKey_P = New System.Windows.Forms.Button()
+        Me.btnKey_Q = New System.Windows.Forms.Button()
+        Me.btnKey_R = New System.Windows.Forms.Button()
+        Me.btnKey_S = New System.Windows.Forms.Button()
+        Me.btnKey_T = New System.Windows.Forms.Button()
+        Me.btnKey_U = New System.Windows.Forms.Button()
+        Me.btnKey_V = New System.Windows.Forms.Button()
+        Me.btnKey_W = New System.Windows.Forms.Button()
+        Me.btnKey_X = New System.Windows.Forms.Button()
+        Me.btnKey_Y = New System.Windows.Forms.Button()
+        Me.btnKey_Z = New System.Windows.Forms.Button()
+        Me.btnKey_0 = New System.Windows.Forms.Button()
+        Me.btnKey_1 = New System.Windows.Forms.Button()
+        Me.btnKey_2 = New System.Windows.Forms.Button()
+        Me.btnKey_3 = New System.Windows.Forms.Button()
+        Me.btnKey_4 = New System.Windows.Forms.Button()
+        Me.btnKey_5 = New System.Windows.Forms.Button()
+        Me.btnKey_6 = New System.Windows.Forms.Button()
+        Me.btnKey_7 = New System.Windows.Forms.Button()
+        Me.btnKey_8 = New System.Windows.Forms.Button()
+        Me.btnKey_9 = New System.Windows.Forms.Button()
+        Me.btnKey_SPACE = New System.Windows.Forms.Button()
+        Me.btnKey_Backspace = New System.Windows.Forms.Button()
         Me.xPanel_Trial = New System.Windows.Forms.Panel()
         Me.lnkBuyNow = New System.Windows.Forms.LinkLabel()
         Me.panel_trial_2 = New System.Windows.Forms.TextBox()
@@ -996,6 +1078,22 @@ Partial Class frmMain
         Me.xPanel_Login = New System.Windows.Forms.Panel()
         Me.lblClocksAppIDCaption = New System.Windows.Forms.Label()
         Me.lblClocksPasscodeCaption = New System.Windows.Forms.Label()
+        Me.lblNameNewCustomerCaption = New System.Windows.Forms.Label()
+        Me.lblSurnameCaption = New System.Windows.Forms.Label()
+        Me.lblCompanyCaption = New System.Windows.Forms.Label()
+        Me.lblSalutCaption = New System.Windows.Forms.Label()
+        Me.lblMobileCaption = New System.Windows.Forms.Label()
+        Me.lblPhoneCaption = New System.Windows.Forms.Label()
+        Me.lblEmailCaption = New System.Windows.Forms.Label()
+        Me.lblLoyaltyIDCaption = New System.Windows.Forms.Label()
+        Me.lblLoyaltyDiscountCaption = New System.Windows.Forms.Label()
+        Me.lblAdd1Caption = New System.Windows.Forms.Label()
+        Me.lblCityCaption = New System.Windows.Forms.Label()
+        Me.lblPostcodeCaption = New System.Windows.Forms.Label()
+        Me.lblSuburbCaption = New System.Windows.Forms.Label()
+        Me.lblStreetCaption = New System.Windows.Forms.Label()
+        Me.lblNoCaption = New System.Windows.Forms.Label()
+        Me.lblTypeCaption = New System.Windows.Forms.Label()
         Me.lblClocksBranchCaption = New System.Windows.Forms.Label()
         Me.lblNumberEntered = New System.Windows.Forms.Label()
         Me.lblWrongPass = New System.Windows.Forms.Label()
@@ -2103,18 +2201,18 @@ Partial Class frmMain
         Me.inner_Delivery.Size = New System.Drawing.Size(830, 660)
         Me.inner_Delivery.TabIndex = 0
         'Button104
-        Me.Button104.Location = New System.Drawing.Point(504, 74)
+        Me.Button104.Location = New System.Drawing.Point(508, 76)
         Me.Button104.Name = "Button104"
         Me.Button104.Size = New System.Drawing.Size(114, 54)
         Me.Button104.TabIndex = 0
-        Me.Button104.Text = "Button 104"
+        Me.Button104.Text = "Cancel"
         Me.Button104.UseVisualStyleBackColor = True
         'Button105
-        Me.Button105.Location = New System.Drawing.Point(626, 74)
+        Me.Button105.Location = New System.Drawing.Point(630, 76)
         Me.Button105.Name = "Button105"
         Me.Button105.Size = New System.Drawing.Size(114, 54)
         Me.Button105.TabIndex = 1
-        Me.Button105.Text = "Button 105"
+        Me.Button105.Text = "OK"
         Me.Button105.UseVisualStyleBackColor = True
         'delivery_Button1
         Me.delivery_Button1.Location = New System.Drawing.Point(8, 136)
@@ -2387,43 +2485,46 @@ Partial Class frmMain
         Me.rd4_delivery.Name = "rd4_delivery"
         Me.rd4_delivery.Size = New System.Drawing.Size(120, 26)
         Me.rd4_delivery.TabIndex = 40
-        Me.rd4_delivery.Text = "4"
+        Me.rd4_delivery.Text = "Takeaway"
         Me.rd4_delivery.UseVisualStyleBackColor = True
         't_address4_delivery
-        Me.t_address4_delivery.Location = New System.Drawing.Point(8, 40)
+        Me.t_address4_delivery.Location = New System.Drawing.Point(508, 8)
         Me.t_address4_delivery.Name = "t_address4_delivery"
         Me.t_address4_delivery.Size = New System.Drawing.Size(240, 26)
         Me.t_address4_delivery.TabIndex = 41
         'Label1_delivery
-        Me.Label1_delivery.Location = New System.Drawing.Point(8, 8)
+        Me.Label1_delivery.Location = New System.Drawing.Point(384, 11)
         Me.Label1_delivery.Name = "Label1_delivery"
         Me.Label1_delivery.Size = New System.Drawing.Size(120, 24)
         Me.Label1_delivery.TabIndex = 42
-        Me.Label1_delivery.Text = "Label 1"
+        Me.Label1_delivery.Text = "Phone:"
         'cboStaff_delivery
-        Me.cboStaff_delivery.Location = New System.Drawing.Point(256, 40)
+        Me.cboStaff_delivery.Location = New System.Drawing.Point(132, 76)
         Me.cboStaff_delivery.Name = "cboStaff_delivery"
         Me.cboStaff_delivery.Size = New System.Drawing.Size(240, 26)
         Me.cboStaff_delivery.TabIndex = 43
         'lblDriver_delivery
-        Me.lblDriver_delivery.Location = New System.Drawing.Point(136, 8)
+        Me.lblDriver_delivery.Location = New System.Drawing.Point(8, 79)
         Me.lblDriver_delivery.Name = "lblDriver_delivery"
         Me.lblDriver_delivery.Size = New System.Drawing.Size(120, 24)
         Me.lblDriver_delivery.TabIndex = 44
-        Me.lblDriver_delivery.Text = "Driver"
+        Me.lblDriver_delivery.Text = "Driver:"
         'Label3_delivery
-        Me.Label3_delivery.Location = New System.Drawing.Point(264, 8)
+        Me.Label3_delivery.Location = New System.Drawing.Point(384, 45)
         Me.Label3_delivery.Name = "Label3_delivery"
+        Me.Label3_delivery.Text = "Suburb:"
         Me.Label3_delivery.Size = New System.Drawing.Size(120, 24)
         Me.Label3_delivery.TabIndex = 45
         'Label2_delivery
-        Me.Label2_delivery.Location = New System.Drawing.Point(392, 8)
+        Me.Label2_delivery.Location = New System.Drawing.Point(8, 45)
         Me.Label2_delivery.Name = "Label2_delivery"
+        Me.Label2_delivery.Text = "Address:"
         Me.Label2_delivery.Size = New System.Drawing.Size(120, 24)
         Me.Label2_delivery.TabIndex = 46
         'rd3_delivery
         Me.rd3_delivery.Location = New System.Drawing.Point(256, 364)
         Me.rd3_delivery.Name = "rd3_delivery"
+        Me.rd3_delivery.Text = "Delivery"
         Me.rd3_delivery.Size = New System.Drawing.Size(120, 26)
         Me.rd3_delivery.TabIndex = 47
         Me.rd3_delivery.UseVisualStyleBackColor = True
@@ -2432,33 +2533,34 @@ Partial Class frmMain
         Me.rd2_delivery.Name = "rd2_delivery"
         Me.rd2_delivery.Size = New System.Drawing.Size(120, 26)
         Me.rd2_delivery.TabIndex = 48
-        Me.rd2_delivery.Text = "2"
+        Me.rd2_delivery.Text = "Pick Up"
         Me.rd2_delivery.UseVisualStyleBackColor = True
         'rd1_delivery
         Me.rd1_delivery.Location = New System.Drawing.Point(8, 364)
         Me.rd1_delivery.Name = "rd1_delivery"
         Me.rd1_delivery.Size = New System.Drawing.Size(120, 26)
         Me.rd1_delivery.TabIndex = 49
-        Me.rd1_delivery.Text = "1"
+        Me.rd1_delivery.Text = "Name Only"
         Me.rd1_delivery.UseVisualStyleBackColor = True
         't_address3_delivery
-        Me.t_address3_delivery.Location = New System.Drawing.Point(504, 40)
+        Me.t_address3_delivery.Location = New System.Drawing.Point(508, 42)
         Me.t_address3_delivery.Name = "t_address3_delivery"
         Me.t_address3_delivery.Size = New System.Drawing.Size(240, 26)
         Me.t_address3_delivery.TabIndex = 50
         't_address2_delivery
-        Me.t_address2_delivery.Location = New System.Drawing.Point(8, 74)
+        Me.t_address2_delivery.Location = New System.Drawing.Point(132, 42)
         Me.t_address2_delivery.Name = "t_address2_delivery"
         Me.t_address2_delivery.Size = New System.Drawing.Size(240, 26)
         Me.t_address2_delivery.TabIndex = 51
         't_address1_delivery
-        Me.t_address1_delivery.Location = New System.Drawing.Point(256, 74)
+        Me.t_address1_delivery.Location = New System.Drawing.Point(132, 8)
         Me.t_address1_delivery.Name = "t_address1_delivery"
         Me.t_address1_delivery.Size = New System.Drawing.Size(240, 26)
         Me.t_address1_delivery.TabIndex = 52
         'lbl1_delivery
-        Me.lbl1_delivery.Location = New System.Drawing.Point(520, 8)
+        Me.lbl1_delivery.Location = New System.Drawing.Point(8, 11)
         Me.lbl1_delivery.Name = "lbl1_delivery"
+        Me.lbl1_delivery.Text = "Customer Name:"
         Me.lbl1_delivery.Size = New System.Drawing.Size(120, 24)
         Me.lbl1_delivery.TabIndex = 53
         'delivery_Button43
@@ -2863,21 +2965,21 @@ Partial Class frmMain
         Me.t_search_customer.Size = New System.Drawing.Size(240, 26)
         Me.t_search_customer.TabIndex = 47
         'Label1_customer
-        Me.Label1_customer.Location = New System.Drawing.Point(648, 8)
+        Me.Label1_customer.Location = New System.Drawing.Point(8, 77)
         Me.Label1_customer.Name = "Label1_customer"
         Me.Label1_customer.Size = New System.Drawing.Size(120, 24)
         Me.Label1_customer.TabIndex = 48
-        Me.Label1_customer.Text = "Label 1"
+        Me.Label1_customer.Text = "Search by:"
         'Label2_customer
-        Me.Label2_customer.Location = New System.Drawing.Point(8, 40)
+        Me.Label2_customer.Location = New System.Drawing.Point(8, 43)
         Me.Label2_customer.Name = "Label2_customer"
         Me.Label2_customer.Size = New System.Drawing.Size(120, 24)
         Me.Label2_customer.TabIndex = 49
-        Me.Label2_customer.Text = "Label 2"
+        Me.Label2_customer.Text = "Search:"
         'cboSearchOption_customer
         Me.cboSearchOption_customer.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboSearchOption_customer.Items.AddRange(New Object() {"Name / Phone Number", "Show All", "customer ID"})
-        Me.cboSearchOption_customer.Location = New System.Drawing.Point(384, 40)
+        Me.cboSearchOption_customer.Location = New System.Drawing.Point(136, 74)
         Me.cboSearchOption_customer.Name = "cboSearchOption_customer"
         Me.cboSearchOption_customer.Size = New System.Drawing.Size(240, 26)
         Me.cboSearchOption_customer.TabIndex = 50
@@ -4382,7 +4484,7 @@ Partial Class frmMain
         Me.inner_Information.Size = New System.Drawing.Size(830, 660)
         Me.inner_Information.TabIndex = 0
         'btnCloseInformation
-        Me.btnCloseInformation.Location = New System.Drawing.Point(136, 8)
+        Me.btnCloseInformation.Location = New System.Drawing.Point(136, 96)
         Me.btnCloseInformation.Name = "btnCloseInformation"
         Me.btnCloseInformation.Size = New System.Drawing.Size(177, 54)
         Me.btnCloseInformation.TabIndex = 0
@@ -4391,10 +4493,10 @@ Partial Class frmMain
         'lblInformation
         Me.lblInformation.Location = New System.Drawing.Point(8, 8)
         Me.lblInformation.Name = "lblInformation"
-        Me.lblInformation.Size = New System.Drawing.Size(120, 24)
+        Me.lblInformation.Size = New System.Drawing.Size(812, 80)
         Me.lblInformation.TabIndex = 1
         'btnOkInformation
-        Me.btnOkInformation.Location = New System.Drawing.Point(321, 8)
+        Me.btnOkInformation.Location = New System.Drawing.Point(321, 96)
         Me.btnOkInformation.Name = "btnOkInformation"
         Me.btnOkInformation.Size = New System.Drawing.Size(150, 54)
         Me.btnOkInformation.TabIndex = 2
@@ -5254,19 +5356,19 @@ Partial Class frmMain
         Me.inner_Usuals.Size = New System.Drawing.Size(830, 660)
         Me.inner_Usuals.TabIndex = 0
         'btnCancel_Usuals
-        Me.btnCancel_Usuals.Location = New System.Drawing.Point(384, 8)
+        Me.btnCancel_Usuals.Location = New System.Drawing.Point(384, 56)
         Me.btnCancel_Usuals.Name = "btnCancel_Usuals"
         Me.btnCancel_Usuals.Size = New System.Drawing.Size(100, 54)
         Me.btnCancel_Usuals.TabIndex = 0
         Me.btnCancel_Usuals.Text = "Cancel"
         Me.btnCancel_Usuals.UseVisualStyleBackColor = True
         't_name_Usuals
-        Me.t_name_Usuals.Location = New System.Drawing.Point(136, 8)
+        Me.t_name_Usuals.Location = New System.Drawing.Point(136, 56)
         Me.t_name_Usuals.Name = "t_name_Usuals"
         Me.t_name_Usuals.Size = New System.Drawing.Size(240, 26)
         Me.t_name_Usuals.TabIndex = 1
         'btnSave_Usuals
-        Me.btnSave_Usuals.Location = New System.Drawing.Point(492, 8)
+        Me.btnSave_Usuals.Location = New System.Drawing.Point(492, 56)
         Me.btnSave_Usuals.Name = "btnSave_Usuals"
         Me.btnSave_Usuals.Size = New System.Drawing.Size(100, 54)
         Me.btnSave_Usuals.TabIndex = 2
@@ -5275,7 +5377,7 @@ Partial Class frmMain
         'lblInformation_Usuals
         Me.lblInformation_Usuals.Location = New System.Drawing.Point(8, 8)
         Me.lblInformation_Usuals.Name = "lblInformation_Usuals"
-        Me.lblInformation_Usuals.Size = New System.Drawing.Size(120, 24)
+        Me.lblInformation_Usuals.Size = New System.Drawing.Size(812, 40)
         Me.lblInformation_Usuals.TabIndex = 3
         'xPanel_DiscoutNote
         Me.xPanel_DiscoutNote.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
@@ -6237,51 +6339,67 @@ Partial Class frmMain
         Me.inner_AddCustomer.Controls.Add(Me.t_phone)
         Me.inner_AddCustomer.Controls.Add(Me.t_email)
         Me.inner_AddCustomer.Controls.Add(Me.t_isDeliveryNow)
+        Me.inner_AddCustomer.Controls.Add(Me.lblNameNewCustomerCaption)
+        Me.inner_AddCustomer.Controls.Add(Me.lblSurnameCaption)
+        Me.inner_AddCustomer.Controls.Add(Me.lblCompanyCaption)
+        Me.inner_AddCustomer.Controls.Add(Me.lblSalutCaption)
+        Me.inner_AddCustomer.Controls.Add(Me.lblMobileCaption)
+        Me.inner_AddCustomer.Controls.Add(Me.lblPhoneCaption)
+        Me.inner_AddCustomer.Controls.Add(Me.lblEmailCaption)
+        Me.inner_AddCustomer.Controls.Add(Me.lblLoyaltyIDCaption)
+        Me.inner_AddCustomer.Controls.Add(Me.lblLoyaltyDiscountCaption)
+        Me.inner_AddCustomer.Controls.Add(Me.lblAdd1Caption)
+        Me.inner_AddCustomer.Controls.Add(Me.lblCityCaption)
+        Me.inner_AddCustomer.Controls.Add(Me.lblPostcodeCaption)
+        Me.inner_AddCustomer.Controls.Add(Me.lblSuburbCaption)
+        Me.inner_AddCustomer.Controls.Add(Me.lblStreetCaption)
+        Me.inner_AddCustomer.Controls.Add(Me.lblNoCaption)
+        Me.inner_AddCustomer.Controls.Add(Me.lblTypeCaption)
         Me.inner_AddCustomer.Location = New System.Drawing.Point(0, 0)
         Me.inner_AddCustomer.Name = "inner_AddCustomer"
         Me.inner_AddCustomer.Size = New System.Drawing.Size(830, 660)
         Me.inner_AddCustomer.TabIndex = 0
         'lnkPopulateStreets
-        Me.lnkPopulateStreets.Location = New System.Drawing.Point(8, 8)
+        Me.lnkPopulateStreets.Location = New System.Drawing.Point(370, 216)
         Me.lnkPopulateStreets.Name = "lnkPopulateStreets"
         Me.lnkPopulateStreets.Size = New System.Drawing.Size(138, 20)
         Me.lnkPopulateStreets.TabIndex = 0
         Me.lnkPopulateStreets.Text = "Populate Streets"
         'cboSuburb
-        Me.cboSuburb.Location = New System.Drawing.Point(154, 8)
+        Me.cboSuburb.Location = New System.Drawing.Point(370, 144)
         Me.cboSuburb.Name = "cboSuburb"
-        Me.cboSuburb.Size = New System.Drawing.Size(240, 26)
+        Me.cboSuburb.Size = New System.Drawing.Size(156, 26)
         Me.cboSuburb.TabIndex = 1
         'cboStreet
-        Me.cboStreet.Location = New System.Drawing.Point(402, 8)
+        Me.cboStreet.Location = New System.Drawing.Point(636, 144)
         Me.cboStreet.Name = "cboStreet"
-        Me.cboStreet.Size = New System.Drawing.Size(240, 26)
+        Me.cboStreet.Size = New System.Drawing.Size(156, 26)
         Me.cboStreet.TabIndex = 2
         't_no
-        Me.t_no.Location = New System.Drawing.Point(8, 42)
+        Me.t_no.Location = New System.Drawing.Point(104, 178)
         Me.t_no.Name = "t_no"
-        Me.t_no.Size = New System.Drawing.Size(240, 26)
+        Me.t_no.Size = New System.Drawing.Size(156, 26)
         Me.t_no.TabIndex = 3
         't_postcode
-        Me.t_postcode.Location = New System.Drawing.Point(256, 42)
+        Me.t_postcode.Location = New System.Drawing.Point(104, 144)
         Me.t_postcode.Name = "t_postcode"
-        Me.t_postcode.Size = New System.Drawing.Size(240, 26)
+        Me.t_postcode.Size = New System.Drawing.Size(156, 26)
         Me.t_postcode.TabIndex = 4
         'cboType
         Me.cboType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboType.Items.AddRange(New Object() {"Street", "Road", "Avenue", "Drive", "Court", "Place", "Crescent", "Lane", "Parade", "Way", "Close", "Terrace"})
-        Me.cboType.Location = New System.Drawing.Point(504, 42)
+        Me.cboType.Location = New System.Drawing.Point(370, 178)
         Me.cboType.Name = "cboType"
-        Me.cboType.Size = New System.Drawing.Size(240, 26)
+        Me.cboType.Size = New System.Drawing.Size(156, 26)
         Me.cboType.TabIndex = 5
         'lnkValidate
-        Me.lnkValidate.Location = New System.Drawing.Point(8, 76)
+        Me.lnkValidate.Location = New System.Drawing.Point(104, 216)
         Me.lnkValidate.Name = "lnkValidate"
         Me.lnkValidate.Size = New System.Drawing.Size(100, 20)
         Me.lnkValidate.TabIndex = 6
         Me.lnkValidate.Text = "Validate"
         'LinkLabel1
-        Me.LinkLabel1.Location = New System.Drawing.Point(116, 76)
+        Me.LinkLabel1.Location = New System.Drawing.Point(636, 216)
         Me.LinkLabel1.Name = "LinkLabel1"
         Me.LinkLabel1.Size = New System.Drawing.Size(106, 20)
         Me.LinkLabel1.TabIndex = 7
@@ -6581,66 +6699,146 @@ Partial Class frmMain
         Me.btnDoAddNewCustomer.Text = "Do Add New Customer"
         Me.btnDoAddNewCustomer.UseVisualStyleBackColor = True
         't_company
-        Me.t_company.Location = New System.Drawing.Point(230, 76)
+        Me.t_company.Location = New System.Drawing.Point(636, 8)
         Me.t_company.Name = "t_company"
-        Me.t_company.Size = New System.Drawing.Size(240, 26)
+        Me.t_company.Size = New System.Drawing.Size(156, 26)
         Me.t_company.TabIndex = 50
         't_salut
-        Me.t_salut.Location = New System.Drawing.Point(478, 76)
+        Me.t_salut.Location = New System.Drawing.Point(104, 42)
         Me.t_salut.Name = "t_salut"
-        Me.t_salut.Size = New System.Drawing.Size(240, 26)
+        Me.t_salut.Size = New System.Drawing.Size(156, 26)
         Me.t_salut.TabIndex = 51
         't_loyaltyID
-        Me.t_loyaltyID.Location = New System.Drawing.Point(8, 110)
+        Me.t_loyaltyID.Location = New System.Drawing.Point(370, 76)
         Me.t_loyaltyID.Name = "t_loyaltyID"
-        Me.t_loyaltyID.Size = New System.Drawing.Size(240, 26)
+        Me.t_loyaltyID.Size = New System.Drawing.Size(156, 26)
         Me.t_loyaltyID.TabIndex = 52
         't_add1_1
-        Me.t_add1_1.Location = New System.Drawing.Point(256, 110)
+        Me.t_add1_1.Location = New System.Drawing.Point(104, 110)
         Me.t_add1_1.Name = "t_add1_1"
-        Me.t_add1_1.Size = New System.Drawing.Size(240, 26)
+        Me.t_add1_1.Size = New System.Drawing.Size(156, 26)
         Me.t_add1_1.TabIndex = 53
         't_city_1
-        Me.t_city_1.Location = New System.Drawing.Point(504, 110)
+        Me.t_city_1.Location = New System.Drawing.Point(370, 110)
         Me.t_city_1.Name = "t_city_1"
-        Me.t_city_1.Size = New System.Drawing.Size(240, 26)
+        Me.t_city_1.Size = New System.Drawing.Size(156, 26)
         Me.t_city_1.TabIndex = 54
         't_loyaltyDiscount
-        Me.t_loyaltyDiscount.Location = New System.Drawing.Point(8, 144)
+        Me.t_loyaltyDiscount.Location = New System.Drawing.Point(636, 76)
         Me.t_loyaltyDiscount.Name = "t_loyaltyDiscount"
-        Me.t_loyaltyDiscount.Size = New System.Drawing.Size(240, 26)
+        Me.t_loyaltyDiscount.Size = New System.Drawing.Size(156, 26)
         Me.t_loyaltyDiscount.TabIndex = 55
         't_nameNewCustomer
-        Me.t_nameNewCustomer.Location = New System.Drawing.Point(256, 144)
+        Me.t_nameNewCustomer.Location = New System.Drawing.Point(104, 8)
         Me.t_nameNewCustomer.Name = "t_nameNewCustomer"
-        Me.t_nameNewCustomer.Size = New System.Drawing.Size(240, 26)
+        Me.t_nameNewCustomer.Size = New System.Drawing.Size(156, 26)
         Me.t_nameNewCustomer.TabIndex = 56
         't_surname
-        Me.t_surname.Location = New System.Drawing.Point(504, 144)
+        Me.t_surname.Location = New System.Drawing.Point(370, 8)
         Me.t_surname.Name = "t_surname"
-        Me.t_surname.Size = New System.Drawing.Size(240, 26)
+        Me.t_surname.Size = New System.Drawing.Size(156, 26)
         Me.t_surname.TabIndex = 57
         't_mobile
-        Me.t_mobile.Location = New System.Drawing.Point(8, 178)
+        Me.t_mobile.Location = New System.Drawing.Point(370, 42)
         Me.t_mobile.Name = "t_mobile"
-        Me.t_mobile.Size = New System.Drawing.Size(240, 26)
+        Me.t_mobile.Size = New System.Drawing.Size(156, 26)
         Me.t_mobile.TabIndex = 58
         't_phone
-        Me.t_phone.Location = New System.Drawing.Point(256, 178)
+        Me.t_phone.Location = New System.Drawing.Point(636, 42)
         Me.t_phone.Name = "t_phone"
-        Me.t_phone.Size = New System.Drawing.Size(240, 26)
+        Me.t_phone.Size = New System.Drawing.Size(156, 26)
         Me.t_phone.TabIndex = 59
         't_email
-        Me.t_email.Location = New System.Drawing.Point(504, 178)
+        Me.t_email.Location = New System.Drawing.Point(104, 76)
         Me.t_email.Name = "t_email"
-        Me.t_email.Size = New System.Drawing.Size(240, 26)
+        Me.t_email.Size = New System.Drawing.Size(156, 26)
         Me.t_email.TabIndex = 60
         't_isDeliveryNow
-        Me.t_isDeliveryNow.Location = New System.Drawing.Point(8, 212)
+        Me.t_isDeliveryNow.Location = New System.Drawing.Point(540, 110)
         Me.t_isDeliveryNow.Name = "t_isDeliveryNow"
-        Me.t_isDeliveryNow.Size = New System.Drawing.Size(150, 26)
+        Me.t_isDeliveryNow.Size = New System.Drawing.Size(250, 26)
         Me.t_isDeliveryNow.TabIndex = 61
         Me.t_isDeliveryNow.Text = "Is Delivery Now"
+        'lblNameNewCustomerCaption
+        Me.lblNameNewCustomerCaption.Location = New System.Drawing.Point(8, 11)
+        Me.lblNameNewCustomerCaption.Name = "lblNameNewCustomerCaption"
+        Me.lblNameNewCustomerCaption.Size = New System.Drawing.Size(92, 23)
+        Me.lblNameNewCustomerCaption.Text = "Name"
+        'lblSurnameCaption
+        Me.lblSurnameCaption.Location = New System.Drawing.Point(274, 11)
+        Me.lblSurnameCaption.Name = "lblSurnameCaption"
+        Me.lblSurnameCaption.Size = New System.Drawing.Size(92, 23)
+        Me.lblSurnameCaption.Text = "Surname"
+        'lblCompanyCaption
+        Me.lblCompanyCaption.Location = New System.Drawing.Point(540, 11)
+        Me.lblCompanyCaption.Name = "lblCompanyCaption"
+        Me.lblCompanyCaption.Size = New System.Drawing.Size(92, 23)
+        Me.lblCompanyCaption.Text = "Company"
+        'lblSalutCaption
+        Me.lblSalutCaption.Location = New System.Drawing.Point(8, 45)
+        Me.lblSalutCaption.Name = "lblSalutCaption"
+        Me.lblSalutCaption.Size = New System.Drawing.Size(92, 23)
+        Me.lblSalutCaption.Text = "Salutation"
+        'lblMobileCaption
+        Me.lblMobileCaption.Location = New System.Drawing.Point(274, 45)
+        Me.lblMobileCaption.Name = "lblMobileCaption"
+        Me.lblMobileCaption.Size = New System.Drawing.Size(92, 23)
+        Me.lblMobileCaption.Text = "Mobile"
+        'lblPhoneCaption
+        Me.lblPhoneCaption.Location = New System.Drawing.Point(540, 45)
+        Me.lblPhoneCaption.Name = "lblPhoneCaption"
+        Me.lblPhoneCaption.Size = New System.Drawing.Size(92, 23)
+        Me.lblPhoneCaption.Text = "Phone"
+        'lblEmailCaption
+        Me.lblEmailCaption.Location = New System.Drawing.Point(8, 79)
+        Me.lblEmailCaption.Name = "lblEmailCaption"
+        Me.lblEmailCaption.Size = New System.Drawing.Size(92, 23)
+        Me.lblEmailCaption.Text = "Email"
+        'lblLoyaltyIDCaption
+        Me.lblLoyaltyIDCaption.Location = New System.Drawing.Point(274, 79)
+        Me.lblLoyaltyIDCaption.Name = "lblLoyaltyIDCaption"
+        Me.lblLoyaltyIDCaption.Size = New System.Drawing.Size(92, 23)
+        Me.lblLoyaltyIDCaption.Text = "Loyalty Card"
+        'lblLoyaltyDiscountCaption
+        Me.lblLoyaltyDiscountCaption.Location = New System.Drawing.Point(540, 79)
+        Me.lblLoyaltyDiscountCaption.Name = "lblLoyaltyDiscountCaption"
+        Me.lblLoyaltyDiscountCaption.Size = New System.Drawing.Size(92, 23)
+        Me.lblLoyaltyDiscountCaption.Text = "Discount %"
+        'lblAdd1Caption
+        Me.lblAdd1Caption.Location = New System.Drawing.Point(8, 113)
+        Me.lblAdd1Caption.Name = "lblAdd1Caption"
+        Me.lblAdd1Caption.Size = New System.Drawing.Size(92, 23)
+        Me.lblAdd1Caption.Text = "Address"
+        'lblCityCaption
+        Me.lblCityCaption.Location = New System.Drawing.Point(274, 113)
+        Me.lblCityCaption.Name = "lblCityCaption"
+        Me.lblCityCaption.Size = New System.Drawing.Size(92, 23)
+        Me.lblCityCaption.Text = "City"
+        'lblPostcodeCaption
+        Me.lblPostcodeCaption.Location = New System.Drawing.Point(8, 147)
+        Me.lblPostcodeCaption.Name = "lblPostcodeCaption"
+        Me.lblPostcodeCaption.Size = New System.Drawing.Size(92, 23)
+        Me.lblPostcodeCaption.Text = "Postcode"
+        'lblSuburbCaption
+        Me.lblSuburbCaption.Location = New System.Drawing.Point(274, 147)
+        Me.lblSuburbCaption.Name = "lblSuburbCaption"
+        Me.lblSuburbCaption.Size = New System.Drawing.Size(92, 23)
+        Me.lblSuburbCaption.Text = "Suburb"
+        'lblStreetCaption
+        Me.lblStreetCaption.Location = New System.Drawing.Point(540, 147)
+        Me.lblStreetCaption.Name = "lblStreetCaption"
+        Me.lblStreetCaption.Size = New System.Drawing.Size(92, 23)
+        Me.lblStreetCaption.Text = "Street"
+        'lblNoCaption
+        Me.lblNoCaption.Location = New System.Drawing.Point(8, 181)
+        Me.lblNoCaption.Name = "lblNoCaption"
+        Me.lblNoCaption.Size = New System.Drawing.Size(92, 23)
+        Me.lblNoCaption.Text = "No."
+        'lblTypeCaption
+        Me.lblTypeCaption.Location = New System.Drawing.Point(274, 181)
+        Me.lblTypeCaption.Name = "lblTypeCaption"
+        Me.lblTypeCaption.Size = New System.Drawing.Size(92, 23)
+        Me.lblTypeCaption.Text = "Type"
         Me.t_isDeliveryNow.UseVisualStyleBackColor = True
         'xPanel_InviteSMS
         Me.xPanel_InviteSMS.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
@@ -7742,6 +7940,39 @@ Partial Class frmMain
         Me.xPanel_Tap.Controls.Add(Me.btnKey_C)
         Me.xPanel_Tap.Controls.Add(Me.btnKey_D)
         Me.xPanel_Tap.Controls.Add(Me.btnKey_E)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_F)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_G)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_H)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_I)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_J)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_K)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_L)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_M)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_N)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_O)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_P)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_Q)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_R)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_S)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_T)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_U)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_V)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_W)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_X)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_Y)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_Z)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_0)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_1)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_2)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_3)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_4)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_5)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_6)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_7)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_8)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_9)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_SPACE)
+        Me.xPanel_Tap.Controls.Add(Me.btnKey_Backspace)
         Me.xPanel_Tap.Location = New System.Drawing.Point(5000, 5000)
         Me.xPanel_Tap.Name = "xPanel_Tap"
         Me.xPanel_Tap.Size = New System.Drawing.Size(816, 640)
@@ -7843,38 +8074,269 @@ Partial Class frmMain
         'btnKey_A
         Me.btnKey_A.Location = New System.Drawing.Point(20, 345)
         Me.btnKey_A.Name = "btnKey_A"
-        Me.btnKey_A.Size = New System.Drawing.Size(80, 60)
+        Me.btnKey_A.Size = New System.Drawing.Size(74, 60)
         Me.btnKey_A.TabIndex = 20
         Me.btnKey_A.Text = "A"
         Me.btnKey_A.UseVisualStyleBackColor = True
         'btnKey_B
-        Me.btnKey_B.Location = New System.Drawing.Point(106, 345)
+        Me.btnKey_B.Location = New System.Drawing.Point(98, 345)
         Me.btnKey_B.Name = "btnKey_B"
-        Me.btnKey_B.Size = New System.Drawing.Size(80, 60)
+        Me.btnKey_B.Size = New System.Drawing.Size(74, 60)
         Me.btnKey_B.TabIndex = 21
         Me.btnKey_B.Text = "B"
         Me.btnKey_B.UseVisualStyleBackColor = True
         'btnKey_C
-        Me.btnKey_C.Location = New System.Drawing.Point(192, 345)
+        Me.btnKey_C.Location = New System.Drawing.Point(176, 345)
         Me.btnKey_C.Name = "btnKey_C"
-        Me.btnKey_C.Size = New System.Drawing.Size(80, 60)
+        Me.btnKey_C.Size = New System.Drawing.Size(74, 60)
         Me.btnKey_C.TabIndex = 22
         Me.btnKey_C.Text = "C"
         Me.btnKey_C.UseVisualStyleBackColor = True
         'btnKey_D
-        Me.btnKey_D.Location = New System.Drawing.Point(278, 345)
+        Me.btnKey_D.Location = New System.Drawing.Point(254, 345)
         Me.btnKey_D.Name = "btnKey_D"
-        Me.btnKey_D.Size = New System.Drawing.Size(80, 60)
+        Me.btnKey_D.Size = New System.Drawing.Size(74, 60)
         Me.btnKey_D.TabIndex = 23
         Me.btnKey_D.Text = "D"
         Me.btnKey_D.UseVisualStyleBackColor = True
         'btnKey_E
-        Me.btnKey_E.Location = New System.Drawing.Point(364, 345)
+        Me.btnKey_E.Location = New System.Drawing.Point(332, 345)
         Me.btnKey_E.Name = "btnKey_E"
-        Me.btnKey_E.Size = New System.Drawing.Size(80, 60)
+        Me.btnKey_E.Size = New System.Drawing.Size(74, 60)
         Me.btnKey_E.TabIndex = 24
         Me.btnKey_E.Text = "E"
         Me.btnKey_E.UseVisualStyleBackColor = True
+        'btnKey_F
+        Me.btnKey_F.Location = New System.Drawing.Point(410, 345)
+        Me.btnKey_F.Name = "btnKey_F"
+        Me.btnKey_F.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_F.TabIndex = 25
+        Me.btnKey_F.Text = "F"
+        Me.btnKey_F.UseVisualStyleBackColor = True
+        'btnKey_G
+        Me.btnKey_G.Location = New System.Drawing.Point(488, 345)
+        Me.btnKey_G.Name = "btnKey_G"
+        Me.btnKey_G.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_G.TabIndex = 26
+        Me.btnKey_G.Text = "G"
+        Me.btnKey_G.UseVisualStyleBackColor = True
+        'btnKey_H
+        Me.btnKey_H.Location = New System.Drawing.Point(566, 345)
+        Me.btnKey_H.Name = "btnKey_H"
+        Me.btnKey_H.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_H.TabIndex = 27
+        Me.btnKey_H.Text = "H"
+        Me.btnKey_H.UseVisualStyleBackColor = True
+        'btnKey_I
+        Me.btnKey_I.Location = New System.Drawing.Point(644, 345)
+        Me.btnKey_I.Name = "btnKey_I"
+        Me.btnKey_I.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_I.TabIndex = 28
+        Me.btnKey_I.Text = "I"
+        Me.btnKey_I.UseVisualStyleBackColor = True
+        'btnKey_J
+        Me.btnKey_J.Location = New System.Drawing.Point(722, 345)
+        Me.btnKey_J.Name = "btnKey_J"
+        Me.btnKey_J.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_J.TabIndex = 29
+        Me.btnKey_J.Text = "J"
+        Me.btnKey_J.UseVisualStyleBackColor = True
+        'btnKey_K
+        Me.btnKey_K.Location = New System.Drawing.Point(20, 411)
+        Me.btnKey_K.Name = "btnKey_K"
+        Me.btnKey_K.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_K.TabIndex = 30
+        Me.btnKey_K.Text = "K"
+        Me.btnKey_K.UseVisualStyleBackColor = True
+        'btnKey_L
+        Me.btnKey_L.Location = New System.Drawing.Point(98, 411)
+        Me.btnKey_L.Name = "btnKey_L"
+        Me.btnKey_L.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_L.TabIndex = 31
+        Me.btnKey_L.Text = "L"
+        Me.btnKey_L.UseVisualStyleBackColor = True
+        'btnKey_M
+        Me.btnKey_M.Location = New System.Drawing.Point(176, 411)
+        Me.btnKey_M.Name = "btnKey_M"
+        Me.btnKey_M.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_M.TabIndex = 32
+        Me.btnKey_M.Text = "M"
+        Me.btnKey_M.UseVisualStyleBackColor = True
+        'btnKey_N
+        Me.btnKey_N.Location = New System.Drawing.Point(254, 411)
+        Me.btnKey_N.Name = "btnKey_N"
+        Me.btnKey_N.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_N.TabIndex = 33
+        Me.btnKey_N.Text = "N"
+        Me.btnKey_N.UseVisualStyleBackColor = True
+        'btnKey_O
+        Me.btnKey_O.Location = New System.Drawing.Point(332, 411)
+        Me.btnKey_O.Name = "btnKey_O"
+        Me.btnKey_O.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_O.TabIndex = 34
+        Me.btnKey_O.Text = "O"
+        Me.btnKey_O.UseVisualStyleBackColor = True
+        'btnKey_P
+        Me.btnKey_P.Location = New System.Drawing.Point(410, 411)
+        Me.btnKey_P.Name = "btnKey_P"
+        Me.btnKey_P.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_P.TabIndex = 35
+        Me.btnKey_P.Text = "P"
+        Me.btnKey_P.UseVisualStyleBackColor = True
+        'btnKey_Q
+        Me.btnKey_Q.Location = New System.Drawing.Point(488, 411)
+        Me.btnKey_Q.Name = "btnKey_Q"
+        Me.btnKey_Q.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_Q.TabIndex = 36
+        Me.btnKey_Q.Text = "Q"
+        Me.btnKey_Q.UseVisualStyleBackColor = True
+        'btnKey_R
+        Me.btnKey_R.Location = New System.Drawing.Point(566, 411)
+        Me.btnKey_R.Name = "btnKey_R"
+        Me.btnKey_R.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_R.TabIndex = 37
+        Me.btnKey_R.Text = "R"
+        Me.btnKey_R.UseVisualStyleBackColor = True
+        'btnKey_S
+        Me.btnKey_S.Location = New System.Drawing.Point(644, 411)
+        Me.btnKey_S.Name = "btnKey_S"
+        Me.btnKey_S.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_S.TabIndex = 38
+        Me.btnKey_S.Text = "S"
+        Me.btnKey_S.UseVisualStyleBackColor = True
+        'btnKey_T
+        Me.btnKey_T.Location = New System.Drawing.Point(722, 411)
+        Me.btnKey_T.Name = "btnKey_T"
+        Me.btnKey_T.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_T.TabIndex = 39
+        Me.btnKey_T.Text = "T"
+        Me.btnKey_T.UseVisualStyleBackColor = True
+        'btnKey_U
+        Me.btnKey_U.Location = New System.Drawing.Point(20, 477)
+        Me.btnKey_U.Name = "btnKey_U"
+        Me.btnKey_U.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_U.TabIndex = 40
+        Me.btnKey_U.Text = "U"
+        Me.btnKey_U.UseVisualStyleBackColor = True
+        'btnKey_V
+        Me.btnKey_V.Location = New System.Drawing.Point(98, 477)
+        Me.btnKey_V.Name = "btnKey_V"
+        Me.btnKey_V.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_V.TabIndex = 41
+        Me.btnKey_V.Text = "V"
+        Me.btnKey_V.UseVisualStyleBackColor = True
+        'btnKey_W
+        Me.btnKey_W.Location = New System.Drawing.Point(176, 477)
+        Me.btnKey_W.Name = "btnKey_W"
+        Me.btnKey_W.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_W.TabIndex = 42
+        Me.btnKey_W.Text = "W"
+        Me.btnKey_W.UseVisualStyleBackColor = True
+        'btnKey_X
+        Me.btnKey_X.Location = New System.Drawing.Point(254, 477)
+        Me.btnKey_X.Name = "btnKey_X"
+        Me.btnKey_X.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_X.TabIndex = 43
+        Me.btnKey_X.Text = "X"
+        Me.btnKey_X.UseVisualStyleBackColor = True
+        'btnKey_Y
+        Me.btnKey_Y.Location = New System.Drawing.Point(332, 477)
+        Me.btnKey_Y.Name = "btnKey_Y"
+        Me.btnKey_Y.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_Y.TabIndex = 44
+        Me.btnKey_Y.Text = "Y"
+        Me.btnKey_Y.UseVisualStyleBackColor = True
+        'btnKey_Z
+        Me.btnKey_Z.Location = New System.Drawing.Point(410, 477)
+        Me.btnKey_Z.Name = "btnKey_Z"
+        Me.btnKey_Z.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_Z.TabIndex = 45
+        Me.btnKey_Z.Text = "Z"
+        Me.btnKey_Z.UseVisualStyleBackColor = True
+        'btnKey_0
+        Me.btnKey_0.Location = New System.Drawing.Point(20, 543)
+        Me.btnKey_0.Name = "btnKey_0"
+        Me.btnKey_0.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_0.TabIndex = 46
+        Me.btnKey_0.Text = "0"
+        Me.btnKey_0.UseVisualStyleBackColor = True
+        'btnKey_1
+        Me.btnKey_1.Location = New System.Drawing.Point(98, 543)
+        Me.btnKey_1.Name = "btnKey_1"
+        Me.btnKey_1.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_1.TabIndex = 47
+        Me.btnKey_1.Text = "1"
+        Me.btnKey_1.UseVisualStyleBackColor = True
+        'btnKey_2
+        Me.btnKey_2.Location = New System.Drawing.Point(176, 543)
+        Me.btnKey_2.Name = "btnKey_2"
+        Me.btnKey_2.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_2.TabIndex = 48
+        Me.btnKey_2.Text = "2"
+        Me.btnKey_2.UseVisualStyleBackColor = True
+        'btnKey_3
+        Me.btnKey_3.Location = New System.Drawing.Point(254, 543)
+        Me.btnKey_3.Name = "btnKey_3"
+        Me.btnKey_3.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_3.TabIndex = 49
+        Me.btnKey_3.Text = "3"
+        Me.btnKey_3.UseVisualStyleBackColor = True
+        'btnKey_4
+        Me.btnKey_4.Location = New System.Drawing.Point(332, 543)
+        Me.btnKey_4.Name = "btnKey_4"
+        Me.btnKey_4.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_4.TabIndex = 50
+        Me.btnKey_4.Text = "4"
+        Me.btnKey_4.UseVisualStyleBackColor = True
+        'btnKey_5
+        Me.btnKey_5.Location = New System.Drawing.Point(410, 543)
+        Me.btnKey_5.Name = "btnKey_5"
+        Me.btnKey_5.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_5.TabIndex = 51
+        Me.btnKey_5.Text = "5"
+        Me.btnKey_5.UseVisualStyleBackColor = True
+        'btnKey_6
+        Me.btnKey_6.Location = New System.Drawing.Point(488, 543)
+        Me.btnKey_6.Name = "btnKey_6"
+        Me.btnKey_6.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_6.TabIndex = 52
+        Me.btnKey_6.Text = "6"
+        Me.btnKey_6.UseVisualStyleBackColor = True
+        'btnKey_7
+        Me.btnKey_7.Location = New System.Drawing.Point(566, 543)
+        Me.btnKey_7.Name = "btnKey_7"
+        Me.btnKey_7.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_7.TabIndex = 53
+        Me.btnKey_7.Text = "7"
+        Me.btnKey_7.UseVisualStyleBackColor = True
+        'btnKey_8
+        Me.btnKey_8.Location = New System.Drawing.Point(644, 543)
+        Me.btnKey_8.Name = "btnKey_8"
+        Me.btnKey_8.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_8.TabIndex = 54
+        Me.btnKey_8.Text = "8"
+        Me.btnKey_8.UseVisualStyleBackColor = True
+        'btnKey_9
+        Me.btnKey_9.Location = New System.Drawing.Point(722, 543)
+        Me.btnKey_9.Name = "btnKey_9"
+        Me.btnKey_9.Size = New System.Drawing.Size(74, 60)
+        Me.btnKey_9.TabIndex = 55
+        Me.btnKey_9.Text = "9"
+        Me.btnKey_9.UseVisualStyleBackColor = True
+        'btnKey_SPACE
+        Me.btnKey_SPACE.Location = New System.Drawing.Point(488, 477)
+        Me.btnKey_SPACE.Name = "btnKey_SPACE"
+        Me.btnKey_SPACE.Size = New System.Drawing.Size(152, 60)
+        Me.btnKey_SPACE.TabIndex = 56
+        Me.btnKey_SPACE.Text = "SPACE"
+        Me.btnKey_SPACE.UseVisualStyleBackColor = True
+        'btnKey_Backspace
+        Me.btnKey_Backspace.Location = New System.Drawing.Point(644, 477)
+        Me.btnKey_Backspace.Name = "btnKey_Backspace"
+        Me.btnKey_Backspace.Size = New System.Drawing.Size(152, 60)
+        Me.btnKey_Backspace.TabIndex = 57
+        Me.btnKey_Backspace.Text = "&Backspace"
+        Me.btnKey_Backspace.UseVisualStyleBackColor = True
         'btnGo
         Me.btnGo.Location = New System.Drawing.Point(20, 250)
         Me.btnGo.Name = "btnGo"
@@ -10617,6 +11079,7 @@ Partial Class frmMain
         Me.xPanel_Floor.Controls.Add(Me.btnLogoutFromFloor)
         Me.xPanel_Floor.Controls.Add(Me.dgReservations)
         Me.xPanel_Floor.Controls.Add(Me.btnBackoffice)
+        Me.xPanel_Floor.Controls.Add(Me.btnPOSSettings)
         Me.xPanel_Floor.Controls.Add(Me.lblPrinterLogsRight)
         Me.xPanel_Floor.Controls.Add(Me.btnReservationDown)
         Me.xPanel_Floor.Controls.Add(Me.btnReservationUp)
@@ -11278,6 +11741,13 @@ Partial Class frmMain
         Me.btnBackoffice.TabIndex = 37
         Me.btnBackoffice.Text = "Backoffice"
         Me.btnBackoffice.UseVisualStyleBackColor = True
+        'btnPOSSettings
+        Me.btnPOSSettings.Location = New System.Drawing.Point(774, 508)
+        Me.btnPOSSettings.Name = "btnPOSSettings"
+        Me.btnPOSSettings.Size = New System.Drawing.Size(150, 44)
+        Me.btnPOSSettings.TabIndex = 25
+        Me.btnPOSSettings.Text = "POS Settings"
+        Me.btnPOSSettings.UseVisualStyleBackColor = True
         'lblPrinterLogsRight
         Me.lblPrinterLogsRight.Location = New System.Drawing.Point(1090, 128)
         Me.lblPrinterLogsRight.Name = "lblPrinterLogsRight"
@@ -12488,7 +12958,6 @@ Partial Class frmMain
         Me.xPanel_Main.Controls.Add(Me.btnTillExpenses_Main)
         Me.xPanel_Main.Controls.Add(Me.btnTillReport_Main)
         Me.xPanel_Main.Controls.Add(Me.btnEnablePositionPanel)
-        Me.xPanel_Main.Controls.Add(Me.btnPOSSettings)
         Me.xPanel_Main.Controls.Add(Me.lnkSupportReply)
         Me.xPanel_Main.Controls.Add(Me.btnAddNewCustomer)
         Me.xPanel_Main.Controls.Add(Me.lnkCustomerStatement)
@@ -12736,13 +13205,6 @@ Partial Class frmMain
         Me.btnEnablePositionPanel.TabIndex = 24
         Me.btnEnablePositionPanel.Text = "Enable Position Panel"
         Me.btnEnablePositionPanel.UseVisualStyleBackColor = True
-        'btnPOSSettings
-        Me.btnPOSSettings.Location = New System.Drawing.Point(109, 662)
-        Me.btnPOSSettings.Name = "btnPOSSettings"
-        Me.btnPOSSettings.Size = New System.Drawing.Size(101, 40)
-        Me.btnPOSSettings.TabIndex = 25
-        Me.btnPOSSettings.Text = "POSSettings"
-        Me.btnPOSSettings.UseVisualStyleBackColor = True
         'btnCalculatorEqual
         Me.btnCalculatorEqual.Location = New System.Drawing.Point(8, 630)
         Me.btnCalculatorEqual.Name = "btnCalculatorEqual"
@@ -13500,6 +13962,7 @@ Partial Class frmMain
         Me.Controls.Add(Me.btnClocksApp)
         Me.Controls.Add(Me.lblTrialDays)
         Me.Controls.Add(Me.lnkAddDays)
+        Me.Controls.Add(Me.xPanel_Information)
         Me.Controls.Add(Me.xPanel_Delivery)
         Me.Controls.Add(Me.xPanel_Customer)
         Me.Controls.Add(Me.xPanel_Append)
@@ -13508,7 +13971,6 @@ Partial Class frmMain
         Me.Controls.Add(Me.xPanel_BarcodeSearch)
         Me.Controls.Add(Me.xPanel_Discount)
         Me.Controls.Add(Me.xPanel_PayTakeaway)
-        Me.Controls.Add(Me.xPanel_Information)
         Me.Controls.Add(Me.xPanel_Pizza)
         Me.Controls.Add(Me.xPanel_Usuals)
         Me.Controls.Add(Me.xPanel_DiscoutNote)
