@@ -15,7 +15,12 @@ Public Class frmHeadOffice
     Private Sub frmHeadOffice_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = "Head Office | " & storeName
         lblStore.Text = storeName & " (" & storeIP & If(storePortNumber > 0, ":" & storePortNumber, "") & ")"
+        ' The figures are read from the chosen store's own database, at its address and port (a
+        ' store without a port by its instance name); the DAO takes its connection when it is made.
+        Dim ownConnection As String = JALRATIX.Common.Constants.dbConnectionString
+        JALRATIX.Common.Constants.dbConnectionString = "Data Source=" & storeIP & If(storePortNumber > 0, "," & storePortNumber, "\SIMPLYTOUCH") & ";Initial Catalog=simplyTouch;Persist Security Info=True;User ID=sa;Password=<password>"
         Dim dao As New dashboardDAOImpl
+        JALRATIX.Common.Constants.dbConnectionString = ownConnection
         Dim todaySales = dao.getPage1SalesTop(storeIP, Now.Day, Now.Month, Now.Year)
         If todaySales.Count = 3 Then
             lblSales.Text = "Sales: " & String.Format("{0:C}", CDbl(todaySales(0).t_nameProperty))

@@ -3,9 +3,11 @@
 # JALRATIX_LISTEN=127.0.0.N keeps the SQL Server stand-in on that loopback address and sets
 # serverIP to it (else serverIP "." reaches it through this machine's name). exe_path gets the
 # value the program's own first run writes (checkClientOrServer), so the subscription window holds.
+# The SQL Server stand-in also answers TCP port 43279, where the head office (Other Stores) opens
+# a store's data at its address.
 sqlserver_start() {
   local where="--host-addresses"; [ -n "${JALRATIX_LISTEN:-}" ] && where="--listen $JALRATIX_LISTEN"
-  dotnet stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll --db "$1" $where \
+  dotnet stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll --db "$1" $where --also-port 43279 \
     --init src/Database/schema.sql --init src/Database/seed.sql > "$1.log" 2>&1 &
   SQLSERVER_PID="$!"
   for _ in $(seq 150); do grep -qi ready "$1.log" 2>/dev/null && break; sleep 0.2; done

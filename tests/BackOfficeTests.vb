@@ -111,10 +111,37 @@ Public Class BackOfficeTests
             Dim dashboard As Form = openForm("frmDashboard")
             Assert.True(StartLoginTests.waitFor(Function() dashboard.Text.StartsWith("Dashboard | ")))
             Dim stores As ToolStripMenuItem = CType(back.GetType().GetProperty("MenuStrip1", Flags).GetValue(back), MenuStrip).Items.OfType(Of ToolStripMenuItem)().Last(Function(i) i.Text = "Other Stores")
+            ' This till's own connection leads nowhere: the figures come from the address the store names.
+            Dim own As String = Constants.dbConnectionString
+            Constants.dbConnectionString = "Data Source=" & Constants.serverIP & ",9;Connect Timeout=2;User ID=sa"
             stores.DropDownItems(0).PerformClick()
             Application.DoEvents()
+            Constants.dbConnectionString = own
             Dim store As Form = openForm("frmHeadOffice")
+            Assert.EndsWith(":43279)", control(store, "lblStore").Text)
             Assert.Equal("Sales: " & control(dashboard, "lblSales").Text, control(store, "lblSales").Text)
+        Finally
+            If openForm("frmBack") IsNot Nothing Then openForm("frmBack").Close()
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ResetLeavesEveryTableWithinTheEditorOnItsLevel()
+        Dim main = startProgram()
+        Try
+            Dim editor As Form = floorMapEditor(backOffice(main, "1234"))
+            StartLoginTests.answer("frmError", Sub(f) click(f, "btnOk"))
+            click(editor, "btnReset")
+            Dim map = New JALRATIX.DAO.simplyTouchForTakeaway.simplyTouchDAOImpl().getFloorMap()
+            Assert.Equal(100, map.Count)
+            For i As Integer = 0 To map.Count - 1
+                Assert.InRange(map(i).theXProperty, 0, 551)
+                Assert.InRange(map(i).theYProperty, 0, 452)
+                Assert.Equal(If(i < 50, 1, 2), map(i).t_levelProperty)
+            Next
+            click(editor, "btn2")
+            Assert.True(control(editor, "tbl150").Visible)
         Finally
             If openForm("frmBack") IsNot Nothing Then openForm("frmBack").Close()
             main.Dispose()

@@ -252,11 +252,12 @@ End Module
 
 Module Program
     Function Main(args As String()) As Integer
-        Dim port = 1433, db = "simplyTouch.db", inits As New List(Of String), listen As New List(Of IPAddress)
+        Dim port = 1433, db = "simplyTouch.db", inits As New List(Of String), listen As New List(Of IPAddress), alsoPorts As New List(Of Integer)
         Dim i = 0
         While i < args.Length
             Select Case args(i)
                 Case "--port" : i += 1 : port = CInt(args(i))
+                Case "--also-port" : i += 1 : alsoPorts.Add(CInt(args(i))) ' the same database on another TCP port, e.g. the head office's 43279
                 Case "--db" : i += 1 : db = args(i)
                 Case "--init" : i += 1 : inits.Add(args(i))
                 Case "--listen" : i += 1 : listen.Add(IPAddress.Parse(args(i))) ' another loopback address, e.g. one per test
@@ -270,7 +271,7 @@ Module Program
                         Next
                     Next
                 Case Else
-                    Console.Error.WriteLine("usage: SqlServer [--port N] [--db FILE] [--init FILE]... [--listen ADDRESS]... [--host-addresses] [--trace]")
+                    Console.Error.WriteLine("usage: SqlServer [--port N] [--also-port N]... [--db FILE] [--init FILE]... [--listen ADDRESS]... [--host-addresses] [--trace]")
                     Return 2
             End Select
             i += 1
@@ -297,7 +298,8 @@ Module Program
         Dim addrs = listen.Distinct().ToList()
         Dim udp = Browser.Start(addrs, port)
         Tds.Start(addrs, port)
-        Console.WriteLine($"SqlServer stand-in ready: instance SIMPLYTOUCH, TCP {port} on {String.Join(", ", addrs)}, UDP 1434 on {If(udp.Count = 0, "none", String.Join(", ", udp))}, database {IO.Path.GetFullPath(db)}")
+        For Each p In alsoPorts : Tds.Start(addrs, p) : Next
+        Console.WriteLine($"SqlServer stand-in ready: instance SIMPLYTOUCH, TCP {String.Join(", ", alsoPorts.Prepend(port))} on {String.Join(", ", addrs)}, UDP 1434 on {If(udp.Count = 0, "none", String.Join(", ", udp))}, database {IO.Path.GetFullPath(db)}")
         Threading.Thread.Sleep(Threading.Timeout.Infinite)
         Return 0
     End Function

@@ -468,8 +468,9 @@ Namespace DAO.simplyTouchForTakeaway
         End Function
 
         Function resetTables() As Integer
-            ' Default layout: ten tables a row, 61 px apart, on the first level.
-            Return runNonQuery(New SqlCommand("update floorMap set theX = ((tableNumber - 1) % 10) * 61, theY = ((tableNumber - 1) / 10) * 61, t_level = 1, t_style = 0"), "S28")
+            ' Default layout, as the seed lays it: ten tables a row, 61 px apart, five rows a level,
+            ' tables 1-50 on the first level and 51-100 on the second.
+            Return runNonQuery(New SqlCommand("update floorMap set theX = ((tableNumber - 1) % 10) * 61, theY = (((tableNumber - 1) % 50) / 10) * 61, t_level = (tableNumber - 1) / 50 + 1, t_style = 0"), "S28")
         End Function
 
         Function deleteFloorMap(ByVal mapName As String) As Integer
