@@ -350,7 +350,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub btnHelpCount_TillReport_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnHelpCount_TillReport.Click
         If barcodePending() Then Exit Sub
-        frmInformation.lblInformation.Text = String.Join(vbCrLf, Common.mainFunctions.printTillReport(0, tillFloat(), 1).ToArray())
+        frmInformation.lblInformation.Text = String.Join(vbCrLf, Common.mainFunctions.printTillReport(0, tillFloat(), 1).ToArray()).Replace("\r\n", vbCrLf)
         hideThenShow(1)
     End Sub
 

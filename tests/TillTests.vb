@@ -70,4 +70,19 @@ Public Class TillTests
         main.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub HelpCountShowsTheTillCountLineByLine()
+        Dim main = startProgram()
+        login(main, "1234")
+        Using dialogs As New DialogCloser
+            click(main, "btnGetTakeaway", "btn_pro_1", "btn_show_pay", "btnCash")
+            dialogs.waitFor(Function() JALRATIX.frmMain.cartDTO.Count = 0)
+            click(main, "btnTillReport_Main", "btnHelpCount_TillReport")
+            Dim count As String = dialogs.messages.Last()
+            Assert.DoesNotContain("\r\n", count)
+            Assert.Contains(vbCrLf & "Cash" & vbCrLf, count)
+        End Using
+        main.Dispose()
+    End Sub
+
 End Class
