@@ -342,11 +342,10 @@ Partial Public Class frmMain
                     If Constants.invoiceDTO.t_businessNameProperty.ToUpper().Contains("GARNEREL") Then
                         frmCustomerDisplayTest.Show()
                     Else
-                        Dim customerDisplayform As New frmCustomerDisplay
                         ' The customer display opens on the last screen in AllScreens. With a
                         ' single monitor this is the primary screen, on top of the main form.
-                        customerDisplayform.Location = Screen.AllScreens(UBound(Screen.AllScreens)).Bounds.Location
-                        customerDisplayform.Show()
+                        frmCustomerDisplay.Location = Screen.AllScreens(UBound(Screen.AllScreens)).Bounds.Location
+                        frmCustomerDisplay.Show()
                     End If
 
 

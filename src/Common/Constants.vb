@@ -10,7 +10,7 @@ Public Module Constants
     Public dbConnectionString As String = ""
     Public serverIP As String = ""
     Public isServer As Integer = 0
-    Public softwareName As String = "ELRODEX POS"
+    Public softwareName As String = "Simply POS by Elrodex Front Office"
     ''' <summary>
     ''' A culture name for New CultureInfo(defaultCulture, False). frmMain_Load sets it from the
     ''' thread culture; en-AU is also its fallback there.
