@@ -344,7 +344,6 @@ Partial Public Class frmMain
             theLabel += "1"
             AmountEntered = theLabel
             makeDouble()
-            makeDouble()
         End If
     End Sub
     Private Sub btn_2_Click(ByVal sender As System.Object, _
