@@ -162,10 +162,6 @@ Public Class BackOfficeTests
                                         End If
                                     Next
                                 End Sub
-        ' The code is asked for on the server's own back office (serverIP "."), once the till is connected.
-        Dim key = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\POS Inc.", True)
-        Dim serverIP As Object = key.GetValue("serverIP")
-        key.SetValue("serverIP", ".")
         Try
             Dim back As Form = backOffice(main, "1234")
             Dim dashboard As Form = openForm("frmDashboard")
@@ -178,7 +174,6 @@ Public Class BackOfficeTests
             Assert.True(reveal.Visible)
             Assert.Null(Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\POS Inc.").GetValue("supportCode"))
         Finally
-            key.SetValue("serverIP", serverIP)
             closer.Dispose()
             If openForm("frmBack") IsNot Nothing Then openForm("frmBack").Close()
             main.Dispose()
