@@ -185,9 +185,6 @@ Public Class BackOfficeTests
         Dim main = startProgram()
         Try
             login(main, "1234")
-            frmMain.TableTakeawaySelected = 51
-            main.selectTableTakeaway()
-            Application.DoEvents()
             Dim printer As String = "Printer A " & Now.Ticks
             StartLoginTests.answer("frmOptions", Sub(f)
                                                      CType(CType(control(f, "pgOptions"), PropertyGrid).SelectedObject, JALRATIX.DTO.SimplyTouchForTakeaway.optionsDTO).t_printerAProperty = printer
