@@ -23,8 +23,6 @@ Public Class CustomerDisplayTests
         Dim main = startProgram()
         Try
             login(main, "1234")
-            openTable(main, False)
-            click(main, "btn_2_covers")
             StartLoginTests.answer("frmOptions", Sub(f)
                                                      CType(CType(control(f, "pgOptions"), PropertyGrid).SelectedObject, JALRATIX.DTO.SimplyTouchForTakeaway.optionsDTO).customerDisplayProperty = 1
                                                      click(f, "btnSave")
