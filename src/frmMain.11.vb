@@ -188,7 +188,7 @@ Partial Public Class frmMain
             Dim kitchenDAO As New DAO.KitchenDisplay.kitchenDisplayDAOImpl
             Dim kitchenDTO As New List(Of DTO.Order.kitchenDisplayGetDTO)
 
-            kitchenDTO = kitchenDAO.getKitchenDisplay(theIndex_PrinterLogs, "")
+            kitchenDTO = kitchenDAO.getKitchenDisplay(0, "")
 
             ' i counts from 1, so items are read at i - 1. Leaving at i = 4 caps the list at
             ' three.

@@ -239,6 +239,21 @@ Partial Public Class frmMain
         End If
     End Sub
 
+    ''' <summary>
+    ''' Print on table options prints the bill of the table's open orders and logs it, so the
+    ''' floor shows the table as billed.
+    ''' </summary>
+    Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
+        Dim orderDAO As New DAO.Order.orderDAOImpl
+        Dim orders As New List(Of Integer)
+        For Each o As DTO.Order.paymentRestaurantDTO In orderDAO.getRestaurantTotalOrder("TABLE: " & getTableName(TableTakeawaySelected), 0)
+            orders.Add(CInt(o.OrderIDProperty))
+        Next
+        Common.doPrint.printReceipt_DTO = Common.mainFunctions.printMultiSmallReceipt(0, orders, "", 1, "Inv#: " & String.Join(", ", orders), 1, 0)
+        Common.doPrint.printReceipt()
+        orderDAO.addToPrintLog("TABLE: " & getTableName(TableTakeawaySelected))
+    End Sub
+
     Public Sub populateTableDG(ByVal theDG As List(Of DTO.Product.tableCartDTO))
 
         ' An empty input is replaced by a new empty list, so the grid is still bound and its

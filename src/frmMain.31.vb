@@ -374,6 +374,12 @@ Partial Public Class frmMain
     ''' Moves the clicked item from the main list into the selected bill.
     ''' </summary>
     Private Sub dgSplitMain_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dgSplitMain.CellMouseClick
+        ' The move rebuilds the grid, which Mono's DataGridView still reads after this event, so
+        ' it runs after the click.
+        BeginInvoke(New MethodInvoker(AddressOf moveSplitMainLine))
+    End Sub
+
+    Private Sub moveSplitMainLine()
         ' While barcodeFlag is 1, clicks do nothing; an error shows only if Enter was pressed.
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
@@ -489,6 +495,11 @@ Partial Public Class frmMain
     ''' Moves the clicked item from the selected bill back to the main list.
     ''' </summary>
     Private Sub dgSplitSmall_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dgSplitSmall.CellMouseClick
+        ' As dgSplitMain: the move runs after the click.
+        BeginInvoke(New MethodInvoker(AddressOf moveSplitSmallLine))
+    End Sub
+
+    Private Sub moveSplitSmallLine()
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 Call showBarcodeError()

@@ -212,4 +212,12 @@ Partial Public Class frmMain
     End Sub
 #End Region
 
+    ''' <summary>
+    ''' Refresh on the floor runs the floor refresh of Timer2's worker at once.
+    ''' </summary>
+    Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefresh.Click
+        WorkerDoWork(sender, Nothing)
+        WorkerCompleted(sender, Nothing)
+    End Sub
+
 End Class

@@ -219,9 +219,11 @@ Partial Public Class frmMain
 
 #Region "Tables"
     ''' <summary>
-    ''' The name given to a table in tableNames, else its number.
+    ''' The name given to a table in tableNames, else its number. Level-2 buttons tbl151-tbl200
+    ''' are tables 51-100 on the floor, so 151-200 give the name of 51-100.
     ''' </summary>
     Public Shared Function getTableName(ByVal tableID As Integer) As String
+        If tableID > 150 And tableID <= 200 Then tableID -= 100
         If tableNames Is Nothing OrElse tableNames.Count = 0 Then
             tableNames = New DAO.simplyTouchForTakeaway.simplyTouchDAOImpl().getTableNames()
         End If

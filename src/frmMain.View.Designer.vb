@@ -10400,6 +10400,13 @@ Partial Class frmMain
         Me.btnPayTableOrder.TabIndex = 10
         Me.btnPayTableOrder.Text = "Pay Table Order"
         Me.btnPayTableOrder.UseVisualStyleBackColor = True
+        'btnPrint
+        Me.xPanel_TableOptions.Controls.Add(Me.btnPrint)
+        Me.btnPrint.Location = New System.Drawing.Point(878, 614)
+        Me.btnPrint.Size = New System.Drawing.Size(170, 70)
+        Me.btnPrint.TabIndex = 14
+        Me.btnPrint.Text = "Print Bill"
+        Me.btnPrint.UseVisualStyleBackColor = True
         'Panel1_Login_New
         Me.Panel1_Login_New.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel1_Login_New.Controls.Add(Me.lblLogin_Login_New)

@@ -30,12 +30,13 @@ Namespace DAO.KitchenDisplay
         End Sub
 
         ''' <summary>
-        ''' The four latest logs (of one table when tableName is given); with theIndex above 0 only
+        ''' The four latest logs (of one table when tableName is given, stored as "TABLE: 14" or
+        ''' "TABLE: 14 [ Covers: 3 ]"); with theIndex above 0 only
         ''' logs whose ID is below it, so the caller pages by record ID.
         ''' </summary>
         Function getKitchenDisplay(ByVal theIndex As Integer, ByVal tableName As String) As List(Of DTO.Order.kitchenDisplayGetDTO)
             Dim cmd As New SqlCommand("select top 4 ID, isnull(orderID, 0) as orderID, isnull(tableName, '') as tableName, isnull(orderItems, '') as orderItems, isnull(staffName, '') as staffName, isnull(dateSent, '') as dateSent, isnull(kitchenNumber, 0) as kitchenNumber, t_date from kitchenDisplay " &
-                "where (@index = 0 or ID < @index) and (@table = '' or tableName = @table or tableName = 'TABLE: ' + @table) order by ID desc", DBConnection)
+                "where (@index = 0 or ID < @index) and (@table = '' or tableName = @table or tableName = 'TABLE: ' + @table or tableName like 'TABLE: ' + @table + ' %') order by ID desc", DBConnection)
             cmd.Parameters.AddWithValue("@index", theIndex)
             cmd.Parameters.AddWithValue("@table", If(tableName, ""))
             Dim theList As New List(Of DTO.Order.kitchenDisplayGetDTO)

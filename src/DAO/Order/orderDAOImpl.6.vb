@@ -105,7 +105,7 @@ Partial Public Class orderDAOImpl
                 agurn.t_orderIDProperty = CInt(dataReader("t_orderID"))
                 agurn.t_productIDProperty = CInt(dataReader("t_productID"))
                 agurn.t_qanaProperty = CDbl(dataReader("t_qana"))
-                agurn.t_taxProperty = CDbl(dataReader("totalGST"))
+                agurn.t_taxProperty = CDbl(dataReader("t_tax"))
                 agurn.t_coprProperty = CDbl(dataReader("t_amtaIncGst"))
                 ' Rounds down to a multiple of 0.05 for display, e.g. 12.34 gives 1234 \ 5 = 246,
                 ' and 246 / 20 = 12.30. t_coprProperty keeps the unrounded value.
