@@ -213,11 +213,11 @@ Partial Public Class frmMain
 #End Region
 
     ''' <summary>
-    ''' Refresh on the floor runs the floor refresh of Timer2's worker at once.
+    ''' Refresh on the floor runs at once what the 5-second printer loop (checkStatus_Printing)
+    ''' refreshes: the clock, the docket log and the printers.
     ''' </summary>
     Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefresh.Click
-        WorkerDoWork(sender, Nothing)
-        WorkerCompleted(sender, Nothing)
+        openMeLogin_Printing()
     End Sub
 
 End Class

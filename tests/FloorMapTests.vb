@@ -95,6 +95,18 @@ Public Class FloorMapTests
         Return main
     End Function
 
+    Private Shared ReadOnly Taken As Color = Color.FromArgb(0, 173, 238)
+
+    ''' <summary>Seats a free table from the floor with its covers, touches the buttons (category, products) and sends the order.</summary>
+    Private Shared Sub seatAndSend(ByVal main As Object, ByVal table As String, ByVal covers As Integer, ByVal ParamArray buttons As String())
+        Dim tbl = control(main, "tbl" & table)
+        waitFor(Function() tbl.BackColor = Grey)
+        click(main, "tbl" & table, "btn_" & covers & "_covers")
+        click(main, buttons)
+        click(main, "btnAccount_2")
+        waitFor(Function() control(main, "xPanel_Floor").Visible And tbl.BackColor = Taken)
+    End Sub
+
     <Fact>
     Public Sub FloorMapShowsTablesAtTheirPlacesWithOpenOrdersAndBookings()
         Dim main = loggedIn()
@@ -254,6 +266,109 @@ Public Class FloorMapTests
         Assert.Equal(4.0, CDbl(sql("select t_discount from orders where t_orderID = @p0", first)))
         Assert.Contains("**Loyalty - Ann Loyal : 10%.", CStr(sql("select t_discount_note from orders where t_orderID = @p0", first)))
         closeTables("35")
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub LevelTwoTableShowsTakenAndReopensToItsOptions()
+        Dim main = loggedIn()
+        closeTables("55")
+        click(main, "btn2")
+        seatAndSend(main, "155", 2, "btn_cat_1", "btn_pro_1")
+        Assert.StartsWith("55" & vbCrLf, control(main, "tbl155").Text)
+        Assert.EndsWith("Min.", control(main, "tbl155").Text)
+        click(main, "tbl155")
+        Assert.Equal(New Point(15, 20), control(main, "xPanel_TableOptions").Location)
+        Assert.Equal("TABLE: 55", control(main, "lblTableNumber").Text)
+        closeTables("55")
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub CoversOfATableAreChangedFromItsOptions()
+        Dim main = loggedIn()
+        closeTables("37")
+        seatAndSend(main, "37", 2, "btn_cat_1", "btn_pro_1")
+        click(main, "tbl37")
+        Assert.Equal("Covers: 2", control(main, "btnCovers").Text)
+        onDialog("frmNumberOfPeople", Sub(f)
+                                          f.Controls("txtCovers").Text = "4"
+                                          CType(f.Controls("btnOk"), Button).PerformClick()
+                                      End Sub)
+        click(main, "btnCovers")
+        Assert.Equal("Covers: 4", control(main, "btnCovers").Text)
+        Assert.Equal(4, CInt(sql("select numberOfPeople from orders where t_orderNotes = N'TABLE: 37' and t_show = 1")))
+        closeTables("37")
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub TableOptionsListTheTablesKitchenDockets()
+        Dim main = loggedIn()
+        closeTables("38")
+        JALRATIX.Common.Constants.optionsDTO.T_printerNameProperty = "Kitchen"
+        seatAndSend(main, "38", 3, "btn_cat_2", "btn_pro_1")
+        JALRATIX.Common.Constants.optionsDTO.T_printerNameProperty = ""
+        click(main, "tbl38")
+        Assert.StartsWith("TABLE: 38 [ Covers: 3 ]" & vbCrLf & "=====================" & vbCrLf & vbCrLf & "1X BURGER", control(main, "lblPrinterLogsRightByTable").Text)
+        closeTables("38")
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub FloorListsADocketSentAfterPrinterLogsWereOpened()
+        Dim main = loggedIn()
+        closeTables("39")
+        JALRATIX.Common.Constants.optionsDTO.T_printerNameProperty = "Kitchen"
+        seatAndSend(main, "39", 2, "btn_cat_2", "btn_pro_1")
+        ' The floor's docket log opens Printer Logs; closed, the floor shows the next docket first.
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control(main, "lblPrinterLogsRight"), New Object() {EventArgs.Empty})
+        Assert.Equal(New Point(15, 20), control(main, "xPanel_PrinterLogs").Location)
+        click(main, "btnClose_PrinterLogs", "tbl39", "btnAddToTable", "btn_cat_2", "btn_pro_2", "btnAccount_2")
+        JALRATIX.Common.Constants.optionsDTO.T_printerNameProperty = ""
+        waitFor(Function() control(main, "lblPrinterLogsRight").Text.StartsWith("TABLE: 39 [ Covers: 2 ]" & vbCrLf & "=====================" & vbCrLf & vbCrLf & "1X FRIES"))
+        closeTables("39")
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub RefreshShowsTheLatestDocketAtOnce()
+        Dim main = loggedIn()
+        ' A docket sent from another till: Refresh lists it before the next 5-second refresh.
+        sql("insert into kitchenDisplay (orderID, tableName, orderItems, staffName, dateSent, kitchenNumber, t_date) values (0, N'TABLE: 28', N'2X SOUP\r\n', N'Admin', N'@ 6:00 PM', 0, @p0)", Now)
+        CType(control(main, "btnRefresh"), Button).PerformClick()
+        Assert.StartsWith("TABLE: 28" & vbCrLf & "=====================" & vbCrLf & vbCrLf & "2X SOUP", control(main, "lblPrinterLogsRight").Text)
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub PrintBillPrintsTheTablesBillAndTheFloorShowsItBilled()
+        Dim main = loggedIn()
+        closeTables("40")
+        seatAndSend(main, "40", 2, "btn_cat_1", "btn_pro_1")
+        Dim spool As String = Environment.GetEnvironmentVariable("JALRATIX_SPOOL") & ""
+        Dim start As Date = Now.AddSeconds(-1)
+        click(main, "tbl40", "btnPrint")
+        Dim bill As String = IO.Directory.GetFiles(spool, "*.txt").Where(Function(f) IO.File.GetLastWriteTime(f) >= start).Select(Function(f) IO.File.ReadAllText(f)).Single()
+        Assert.Contains("TABLE: 40", bill)
+        Assert.Contains("1x Coffee", bill)
+        click(main, "btnCancelTableOptions")
+        waitFor(Function() control(main, "tbl40").BackColor = Color.FromArgb(255, 120, 124))
+        Assert.Equal("LEAVING-40", control(main, "tbl40").Text.Replace("&", ""))
+        closeTables("40")
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub TableBillLinesAddUpToTheTotal()
+        Dim main = loggedIn()
+        closeTables("29")
+        seatAndSend(main, "29", 2, "btn_cat_1", "btn_pro_1", "btn_pro_2")
+        click(main, "tbl29", "btnDisplayOrderItems")
+        Dim lines = CType(control(main, "dgTableCart"), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) Double.Parse(CStr(r.Cells("t_totalProperty").Value), Globalization.NumberStyles.Currency)).ToList()
+        Assert.Equal({4.5, 4.0}, lines)
+        Assert.Equal(lines.Sum(), Double.Parse(control(main, "lblTableTotal").Text, Globalization.NumberStyles.Currency))
+        closeTables("29")
         main.Dispose()
     End Sub
 End Class

@@ -121,6 +121,17 @@ Public Class PayTableTests
         Application.DoEvents()
     End Sub
 
+    ' Touches a line of a split grid with the finger: the grid gets the mouse down and up on its row.
+    Private Sub fingerOn(ByVal grid As String, ByVal row As Integer)
+        Dim dg As DataGridView = CType(control(main, grid), DataGridView)
+        Dim cell As Drawing.Rectangle = dg.GetCellDisplayRectangle(1, row, False)
+        Dim at As New MouseEventArgs(MouseButtons.Left, 1, cell.X + 2, cell.Y + 2, 0)
+        For Each m As String In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+            GetType(DataGridView).GetMethod(m, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(dg, {at})
+        Next
+        Application.DoEvents()
+    End Sub
+
     Private Function payments(ByVal id As Integer) As List(Of String)
         Return New orderDAOImpl().getPayments(id).Select(Function(p) p.t_paymentMethodProperty & " " & p.paidProperty.ToString("0.00")).ToList()
     End Function
@@ -175,6 +186,26 @@ Public Class PayTableTests
         click(main, "btnBill_2", "btnVisa_Split")
         Assert.Equal({"Cash 15.00", "Visa 4.50"}, payments(id))
         Assert.Contains("Visa: ", spooled())
+        Assert.True(control(main, "xPanel_Floor").Visible)
+    End Sub
+
+    <Fact>
+    Public Sub WholeBillSplitByTouchingItsLastLinesThenEachBillPaid()
+        Dim id As Integer = tableOrder(46, 3, "Burger", 15, 1, "Coffee", 4.5)
+        openPayTable(46)
+        click(main, "btnSplit")
+        ' The last line to bill 1, the last one left to bill 2, back from bill 2 and to it again.
+        fingerOn("dgSplitMain", 1)
+        click(main, "btnBill_2")
+        fingerOn("dgSplitMain", 0)
+        fingerOn("dgSplitSmall", 0)
+        Assert.Equal(1, CType(control(main, "dgSplitMain"), DataGridView).Rows.Count)
+        fingerOn("dgSplitMain", 0)
+        click(main, "btnBill_1", "btnCASH_Split")
+        Assert.Equal("PAID", control(main, "btnBill_1").Text)
+        answer("frmChangeSimplePayTable", "btnPrint")
+        click(main, "btnBill_2", "btnCASH_Split")
+        Assert.Equal({"Cash 4.50", "Cash 15.00"}, payments(id).OrderBy(Function(p) p.Length).ToArray())
         Assert.True(control(main, "xPanel_Floor").Visible)
     End Sub
 
