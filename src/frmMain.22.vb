@@ -244,6 +244,10 @@ Partial Public Class frmMain
     ''' floor shows the table as billed.
     ''' </summary>
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
+        If barcodeFlag = 1 Then
+            If enterKeyPressed() = 1 Then showBarcodeError()
+            Exit Sub
+        End If
         Dim orderDAO As New DAO.Order.orderDAOImpl
         Dim orders As New List(Of Integer)
         For Each o As DTO.Order.paymentRestaurantDTO In orderDAO.getRestaurantTotalOrder("TABLE: " & getTableName(TableTakeawaySelected), 0)
