@@ -212,4 +212,12 @@ Partial Public Class frmMain
     End Sub
 #End Region
 
+    ''' <summary>
+    ''' Refresh on the floor runs at once what the 5-second printer loop (checkStatus_Printing)
+    ''' refreshes: the clock, the docket log and the printers.
+    ''' </summary>
+    Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefresh.Click
+        openMeLogin_Printing()
+    End Sub
+
 End Class
