@@ -48,6 +48,7 @@ Partial Class frmInformation
         Me.myInnerPanel.Controls.Add(Me.PictureBox1)
         Me.myInnerPanel.Controls.Add(Me.lblInformation)
         Me.myInnerPanel.Controls.Add(Me.btnPrintReport)
+        Me.myInnerPanel.AutoSize = True
         Me.myInnerPanel.Location = New System.Drawing.Point(12, 12)
         Me.myInnerPanel.Name = "myInnerPanel"
         Me.myInnerPanel.Size = New System.Drawing.Size(692, 227)
@@ -84,6 +85,7 @@ Partial Class frmInformation
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoSize = True
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Int32), CType(CType(173, Byte), Int32), CType(CType(238, Byte), Int32))
         Me.ClientSize = New System.Drawing.Size(716, 251)
         Me.Controls.Add(Me.myInnerPanel)
