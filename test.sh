@@ -13,7 +13,7 @@ standins_start "$data"
 export JALRATIX_SPOOL="${JALRATIX_SPOOL:-$data/spool}"
 # One X server for all classes; it picks a free display itself (-displayfd), so no two runs race
 # for one display as xvfb-run -a can.
-Xvfb -displayfd 3 -screen 0 1366x768x24 -nolisten tcp 3>"$data/display" > "$data/xvfb.log" 2>&1 &
+Xvfb -displayfd 3 -noreset -screen 0 1366x768x24 -nolisten tcp 3>"$data/display" > "$data/xvfb.log" 2>&1 &
 XVFB_PID="$!"
 trap 'standins_stop; kill $XVFB_PID 2>/dev/null || true' EXIT
 for _ in $(seq 100); do [ -s "$data/display" ] && break; sleep 0.1; done

@@ -476,9 +476,9 @@ Partial Public Class frmMain
         End If
 
 
-        Dim t_button As New Button
-        ' The pressed button is found by which one has focus. If none of the 35 has focus,
-        ' t_button stays a new Button that is not on the form.
+        ' The pressed button is found by which one has focus. If none of the 35 has focus (after a
+        ' dialog), it is the button that raised the click.
+        Dim t_button As Button = CType(sender, Button)
         If x_btn_pro_1.Focused Then
             t_button = x_btn_pro_1
         ElseIf x_btn_pro_2.Focused Then

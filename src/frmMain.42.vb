@@ -320,10 +320,9 @@ Partial Public Class frmMain
                 showBarcodeError()
             End If
         Else
-            Dim mButtonAppend As New Button
-            ' The pressed button is found by which one has focus, not by sender. If no listed
-            ' button is focused, mButtonAppend stays a new Button with empty Text and Name, and
-            ' CDbl on that Name fails.
+            ' The pressed button is found by which one has focus. If no listed button is focused
+            ' (after a dialog), it is the button that raised the click.
+            Dim mButtonAppend As Button = CType(sender, Button)
             If btn_append_pro_1.Focused = True Then
                 mButtonAppend = btn_append_pro_1
             ElseIf btn_append_pro_2.Focused = True Then

@@ -369,6 +369,7 @@ Partial Public Class frmMain
                     ' Everyone else gets the fixed front-office note.
                     If isShiftManager = 1 Then
                         deletedNote = ""
+                        frmDeleteReason.doLoadDiscountNote()
                         frmDeleteReason.ShowDialog()
 
                         If deletedNote = "" Then

@@ -350,7 +350,12 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub btnHelpCount_TillReport_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnHelpCount_TillReport.Click
         If barcodePending() Then Exit Sub
-        frmInformation.lblInformation.Text = String.Join(vbCrLf, Common.mainFunctions.printTillReport(0, tillFloat(), 1).ToArray()).Replace("\r\n", vbCrLf)
+        Dim lines As List(Of String) = Common.mainFunctions.printTillReport(0, tillFloat(), 1)
+        Dim count As List(Of String) = lines.GetRange(0, lines.Count - 2)
+        For Each row As String() In tillReportRows(lines)
+            count.Add(row(0) & " " & row(1))
+        Next
+        frmInformation.lblInformation.Text = String.Join(vbCrLf, count.ToArray()).Replace("\r\n", vbCrLf)
         hideThenShow(1)
     End Sub
 

@@ -26,17 +26,28 @@ Partial Public Class frmMain
         table.Columns.Add("Till Report")
         table.Columns.Add("Amount")
         For Each part As Integer In If(chkAllReport_TillReport.Checked, New Integer() {1, 2}, New Integer() {partOneOrTwo})
-            Dim lines As List(Of String) = mainFunctions.printTillReport(If(chkAdvanced_TillReport.Checked, 1, 0), tillFloat(), part)
-            Dim amounts() As String = lines(lines.Count - 2).Split(New String() {"\r\n"}, StringSplitOptions.None)
-            Dim labels() As String = lines(lines.Count - 1).Split(New String() {"\r\n"}, StringSplitOptions.None)
-            For i As Integer = 0 To labels.Length - 1
-                table.Rows.Add(labels(i), If(i < amounts.Length, amounts(i), ""))
+            For Each row As String() In tillReportRows(mainFunctions.printTillReport(If(chkAdvanced_TillReport.Checked, 1, 0), tillFloat(), part))
+                table.Rows.Add(row)
             Next
         Next
         dgSales_TillReport.DataSource = table
         dgSales_TillReport.Columns(0).Width = 560
         dgSales_TillReport.Columns(1).Width = 180
     End Sub
+
+    ''' <summary>
+    ''' Pairs each label of a printTillReport list (its last item) with its amount (the item
+    ''' before).
+    ''' </summary>
+    Private Function tillReportRows(ByVal lines As List(Of String)) As List(Of String())
+        Dim amounts() As String = lines(lines.Count - 2).Split(New String() {"\r\n"}, StringSplitOptions.None)
+        Dim labels() As String = lines(lines.Count - 1).Split(New String() {"\r\n"}, StringSplitOptions.None)
+        Dim rows As New List(Of String())
+        For i As Integer = 0 To labels.Length - 1
+            rows.Add(New String() {labels(i), If(i < amounts.Length, amounts(i), "")})
+        Next
+        Return rows
+    End Function
 #End Region
 
 #Region "Open till"

@@ -125,6 +125,24 @@ Public Class OrderScreenTests
     End Sub
 
     <Fact>
+    Public Sub AnOptionAndAnExtraAreAddedAfterTheStockDialogs()
+        Dim main = openTakeaway()
+        special(main, 3)
+        click(main, "btnOkInformation")
+        answer("frmError", "btnOk")
+        special(main, 3)
+        click(main, "btnOkInformation")
+        special(main, 1)
+        ' After a dialog no button has the focus: the clicked one is taken.
+        click(main, "x_btn_pro_2", "x_btn_pro_1", "btnAppend", "btnExtraAppend", "btn_append_pro_1", "btnCancelAppend")
+        Assert.Equal({"Cola", "Cola"}, lines().Take(2))
+        Assert.StartsWith("Latte" & vbNewLine & " • Oat" & vbNewLine & " • Large", lines()(2))
+        Assert.EndsWith("EX: Cheese", lines()(2))
+        Assert.Equal("$14.20", control(main, "lblTotal").Text)
+        main.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub BarcodeSearchAndScanWithStockWarnings()
         Dim main = openTakeaway()
         click(main, "btnBarcodeSearch")

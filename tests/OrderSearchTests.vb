@@ -108,11 +108,16 @@ Public Class OrderSearchTests
         login(main, "4744")
         Dim keep As Integer = newOrder("TABLE: 10")
         Dim gone As Integer = newOrder("TABLE: 11")
+        Dim second As Integer = newOrder("TABLE: 12")
         Dim seen As New List(Of Form)
+        Dim boxes As New List(Of String)
         Using answering(Sub(f)
                             If TypeOf f Is JALRATIX.frmDeleteReason Then
-                                CType(f.Controls.Find("presetDiscount1", True)(0), Button).PerformClick()
-                                CType(f.Controls.Find("btnApply_DiscountNote", True)(0), Button).PerformClick()
+                                Dim reason = CType(control(f, "t_name_DiscountNote"), TextBox)
+                                boxes.Add(f.Text & "|" & reason.SelectedText)
+                                ' A typed reason replaces the selected one.
+                                If boxes.Count = 1 Then CType(control(f, "presetDiscount1"), Button).PerformClick() Else reason.SelectedText = "Wrong table"
+                                CType(control(f, "btnApply_DiscountNote"), Button).PerformClick()
                             Else
                                 pressOk(f)
                             End If
@@ -122,11 +127,16 @@ Public Class OrderSearchTests
             Assert.True(control(main, "btnDeleteOrder_Search").Visible)
             pick(main, gone)
             click(main, "btnDeleteOrder_Search")
+            Assert.Contains("delete Order ID " & gone, control(seen(0), "lblError").Text)
+            click(main, "btnDeleteOrder_Main")
+            pick(main, second)
+            click(main, "btnDeleteOrder_Search")
         End Using
-        Assert.Contains("delete Order ID " & gone, control(seen(0), "lblError").Text)
         Assert.Equal(0, CInt(scalar("select t_show from orders where t_orderID = " & gone)))
         Assert.Equal(1, CInt(scalar("select t_show from orders where t_orderID = " & keep)))
         Assert.Equal("Staff Order", scalar("select t_notes from deletedOrders where orderID = " & gone))
+        Assert.Equal("Shift Manager, please enter a reason, or select a preset favorite.|Staff Order", boxes(1))
+        Assert.Equal("Wrong table", scalar("select t_notes from deletedOrders where orderID = " & second))
         main.Dispose()
     End Sub
 

@@ -78,9 +78,12 @@ Public Class TillTests
             click(main, "btnGetTakeaway", "btn_pro_1", "btn_show_pay", "btnCash")
             dialogs.waitFor(Function() JALRATIX.frmMain.cartDTO.Count = 0)
             click(main, "btnTillReport_Main", "btnHelpCount_TillReport")
-            Dim count As String = dialogs.messages.Last()
-            Assert.DoesNotContain("\r\n", count)
-            Assert.Contains(vbCrLf & "Cash" & vbCrLf, count)
+            Dim count As String() = dialogs.messages.Last().Split(New String() {vbCrLf}, StringSplitOptions.None)
+            Dim grid = CType(CType(control(main, "dgSales_TillReport"), DataGridView).DataSource, DataTable)
+            Assert.Contains(grid.Rows.Cast(Of DataRow), Function(r) r(0).ToString() = "Cash")
+            For Each r As DataRow In grid.Rows
+                Assert.Contains(r(0).ToString() & " " & r(1).ToString(), count)
+            Next
         End Using
         main.Dispose()
     End Sub
