@@ -35,7 +35,7 @@ Public Class doPrint
                 End Try
             End If
 
-            Dim report As New printOrderSmall
+            Using report As New printOrderSmall
             Dim FieldObj1 As CrystalDecisions.CrystalReports.Engine.FieldObject
 
             report.SetDataSource(printReceipt_DTO)
@@ -109,6 +109,7 @@ Public Class doPrint
             ' no PrinterName is set here. No return value is assigned, so callers always receive
             ' 0.
             report.PrintToPrinter(1, False, 0, 2)
+            End Using
         Catch Ex As Exception
             frmInformation.lblInformation.Text = "Error while printing, error: " & Ex.Message & "."
             frmInformation.ShowDialog()
@@ -120,7 +121,7 @@ Public Class doPrint
     Public Shared Function printTillReport() As Integer
         Try
 
-            Dim report As New printTillBalance_Receipt_New
+            Using report As New printTillBalance_Receipt_New
             report.SetDataSource(receiptToPrintTill)
 
             Dim txt6 As CrystalDecisions.CrystalReports.Engine.TextObject = report.ReportDefinition.ReportObjects("txt6")
@@ -129,7 +130,10 @@ Public Class doPrint
             report.DataDefinition.FormulaFields(1).Text = "'" + receiptToPrintTill.Item(0).t_line7Property.Replace("'", "''").Replace("\r\n", "' + chr(10) + '") + "'"
 
             report.PrintToPrinter(1, False, 0, 2)
+            End Using
         Catch Ex As Exception
+            frmInformation.lblInformation.Text = "Error while printing, error: " & Ex.Message & "."
+            frmInformation.ShowDialog()
         End Try
 
     End Function
@@ -142,7 +146,7 @@ Public Class doPrint
                 If Not printReceipt_DTO.Item(0).TheLineProperty = "" Then
 
 
-                    Dim report As New printOrderSmallKitchen
+                    Using report As New printOrderSmallKitchen
 
                     report.SetDataSource(printReceipt_DTO)
                     Dim txt As CrystalDecisions.CrystalReports.Engine.TextObject
@@ -245,6 +249,7 @@ Public Class doPrint
 
                     End If
                     report.PrintToPrinter(1, False, 0, 2)
+                    End Using
                 End If
             End If
 
@@ -268,9 +273,10 @@ Public Class doPrint
     Public Shared Function printTyroSignature(ByVal theText As List(Of productDTO)) As Integer
 
         Try
-            Dim report As New tyroReceipt
+            Using report As New tyroReceipt
             report.SetDataSource(theText)
             report.PrintToPrinter(1, False, 0, 2)
+            End Using
         Catch Ex As Exception
 
         End Try
@@ -281,7 +287,7 @@ Public Class doPrint
 
         Try
 
-            Dim report As New printToZebra
+            Using report As New printToZebra
             report.SetDataSource(theList)
 
             ' Unlike the kitchen routine, the configured name is assigned as is, with no "NETWORK"
@@ -304,6 +310,7 @@ Public Class doPrint
                 report.PrintOptions.PrinterName = Constants.optionsDTO.t_printerEProperty
             End If
             report.PrintToPrinter(1, False, 0, 2)
+            End Using
         Catch Ex As Exception
 
         End Try

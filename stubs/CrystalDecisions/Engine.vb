@@ -15,6 +15,7 @@ Imports System.Reflection
 Namespace CrystalDecisions.CrystalReports.Engine
 
     Public Class ReportDocument
+        Inherits System.ComponentModel.Component
         Private ReadOnly _definition As New ReportDefinition
         Private ReadOnly _data As New DataDefinition
         Private ReadOnly _options As New PrintOptions
