@@ -218,7 +218,8 @@ Partial Public Class mainFunctions
                                     islineComplete = 1
                                 Else
                                     line2 = line2 & "\r\n"
-                                    sline2 = Trim(l)
+                                    l = Trim(l)
+                                    sline2 = l
                                     line1 = line1 & "\r\n  " & Trim(sline2).Substring(0, 31)
                                     l = l.Substring(31, l.Length - (31))
                                 End If
@@ -317,23 +318,24 @@ Partial Public Class mainFunctions
                 If Not orderDiscount = "" Then
                     printDTO.T_adjustmentProperty = "(ETC#: " & orderDiscount & ")"
                 Else
+                    Dim adjustBase As Double = invTotal - tips
                     Try
                         If Constants.invoiceDTO.t_businessNameProperty.ToUpper.Contains("COPPER LANE") Or Constants.invoiceDTO.t_businessNameProperty.ToUpper.Contains("SPICE ROUTE") Then
                             If orderDTO.t_discountProperty < 0 Then
                                 ' A surcharge is stored as a negative discount, so the amount is
                                 ' printed positive, with its percentage.
-                                printDTO.T_adjustmentProperty = isRenverelDiscount(orderDTO.t_discountProperty, invTotal) & " " & getDiscountTotal(orderDTO.t_discountProperty, invTotal) & ": " & String.Format("{0:C}", orderDTO.t_discountProperty * -1)
+                                printDTO.T_adjustmentProperty = isRenverelDiscount(orderDTO.t_discountProperty, adjustBase) & " " & getDiscountTotal(orderDTO.t_discountProperty, adjustBase) & ": " & String.Format("{0:C}", orderDTO.t_discountProperty * -1)
                             Else
-                                printDTO.T_adjustmentProperty = isRenverelDiscount(orderDTO.t_discountProperty, invTotal) & " " & getDiscountTotal(orderDTO.t_discountProperty, invTotal) & ": " & String.Format("{0:C}", orderDTO.t_discountProperty)
+                                printDTO.T_adjustmentProperty = isRenverelDiscount(orderDTO.t_discountProperty, adjustBase) & " " & getDiscountTotal(orderDTO.t_discountProperty, adjustBase) & ": " & String.Format("{0:C}", orderDTO.t_discountProperty)
                             End If
                         ElseIf Constants.invoiceDTO.t_businessNameProperty.ToUpper.Contains("GARTENIX") Then
-                            printDTO.T_adjustmentProperty = isGartenixDiscount(orderDTO.t_discountProperty, invTotal) & ": " & String.Format("{0:C}", orderDTO.t_discountProperty)
+                            printDTO.T_adjustmentProperty = isGartenixDiscount(orderDTO.t_discountProperty, adjustBase) & ": " & String.Format("{0:C}", orderDTO.t_discountProperty)
                         ElseIf Constants.invoiceDTO.t_businessNameProperty.ToUpper.Contains("GOLDEN SPOON") Or Constants.invoiceDTO.t_businessNameProperty.ToUpper.Contains("RIVER GATE") Or Constants.invoiceDTO.t_businessNameProperty.ToUpper.Contains("HARBOUR VIEW ") Then
 
                             If orderDTO.t_discountProperty < 0 Then
-                                printDTO.T_adjustmentProperty = isDraranixDiscount(orderDTO.t_discountProperty, invTotal) & " " & getDiscountTotal(orderDTO.t_discountProperty, invTotal) & ": " & String.Format("{0:C}", orderDTO.t_discountProperty * -1)
+                                printDTO.T_adjustmentProperty = isDraranixDiscount(orderDTO.t_discountProperty, adjustBase) & " " & getDiscountTotal(orderDTO.t_discountProperty, adjustBase) & ": " & String.Format("{0:C}", orderDTO.t_discountProperty * -1)
                             Else
-                                printDTO.T_adjustmentProperty = isDraranixDiscount(orderDTO.t_discountProperty, invTotal) & " " & getDiscountTotal(orderDTO.t_discountProperty, invTotal) & ": " & String.Format("{0:C}", orderDTO.t_discountProperty)
+                                printDTO.T_adjustmentProperty = isDraranixDiscount(orderDTO.t_discountProperty, adjustBase) & " " & getDiscountTotal(orderDTO.t_discountProperty, adjustBase) & ": " & String.Format("{0:C}", orderDTO.t_discountProperty)
                             End If
 
                         Else
@@ -491,9 +493,9 @@ Partial Public Class mainFunctions
                     stringDiscount = "Public Holiday Surcharge"
                 End If
             Else
-                ' Requires exactly 1.5 as a Double; a nearby value falls through to Charge Back.
-                ' Example: a total of 101.5 with discount -1.5 gives exactly 1.5.
-                If percentage = 1.5 Then
+                ' Compared to one decimal, so a 1.5% surcharge rounded to cents matches.
+                ' Example: a total of 33.50 with discount -0.50 gives 1.52, which counts as 1.5.
+                If Math.Round(percentage, 1) = 1.5 Then
                     stringDiscount = "Amex Surcharge"
                 Else
                     stringDiscount = "Charge Back"
