@@ -41,10 +41,10 @@ Namespace Common
             orderDTO = orderDAO.getOrders(orderID)
 
             Dim orderItemsDTO As New List(Of orderItemsDTO)
-            ' Both item lists are read from the same starting item id.
+            ' Each item list is read from its own starting item id.
             orderItemsDTO = orderDAO.getOrderItemsToPrint(orderID, startingFromOrderItemID)
             Dim orderItemsDTO_2 As New List(Of orderItemsDTO)
-            orderItemsDTO_2 = orderDAO.getOrderItems_partTwo(orderID, startingFromOrderItemID)
+            orderItemsDTO_2 = orderDAO.getOrderItems_partTwo(orderID, startingFromOrderItemID_2)
             Try
                 ' The cart categories are copied by position only when both lists have the same
                 ' length, so row i of the cart must match row i of the items. Otherwise the
@@ -508,7 +508,8 @@ Namespace Common
                                         checkForIfTheCarbuSmallerThen48 = 1
                                     Else
                                         styllishCarbu_QTY = styllishCarbu_QTY & "\r\n"
-                                        carbuLine_2 = Trim(line_STEP_3)
+                                        line_STEP_3 = Trim(line_STEP_3)
+                                        carbuLine_2 = line_STEP_3
                                         styllishCarbu = styllishCarbu & "\r\n" & "  " & Trim(carbuLine_2).Substring(0, 31)
                                         line_STEP_3 = line_STEP_3.Substring(31, line_STEP_3.Length - 31)
 
