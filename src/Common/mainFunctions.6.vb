@@ -151,7 +151,7 @@ Partial Public Class mainFunctions
 
                 ' Included tips are kept apart so the cash line in the summary can be shown
                 ' without them.
-                If lst_tillPayments(i).PaymentTypeProperty = "Tips (included)" Then
+                If lst_tillPayments(i).PaymentTypeProperty = "Tips (included)" AndAlso lst_tillPayments(i).ExpectedProperty <> "" Then
                     totalTipsIncl += lst_tillPayments(i).ExpectedProperty
                 End If
 
