@@ -41,7 +41,7 @@ Partial Public Class orderDAOImpl
             While reader.Read()
                 Dim order As orderDTO = New orderDTO()
                 order.t_orderIDProperty = reader.Item("t_orderID")
-                order.t_staffStringProperty = reader.Item("t_customer")
+                order.t_staffStringProperty = reader.Item("t_customer").ToString
                 order.OrderTotalStringProperty = String.Format("{0:C}", CDbl(reader.Item("t_orderTotal")))
                 order.t_givenStringProperty = String.Format("{0:C}", CDbl(reader.Item("remaining")))
                 ' This line fails if any row has a null t_date, which aborts the rest of the list.
@@ -219,6 +219,7 @@ Partial Public Class orderDAOImpl
 
         Catch ex As Exception
             errorDAO.insertError("A11 " & ex.Message)
+            order.t_orderIDProperty = 0
         Finally
             command.Connection.Close()
         End Try
