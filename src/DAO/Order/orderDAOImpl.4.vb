@@ -204,11 +204,13 @@ Partial Public Class orderDAOImpl
     End Function
     Function updateCoversByTable(ByVal tableName As String, ByVal newCovers As Integer) As Integer
         Dim sqlCmd As New SqlCommand()
-        ' This chooses the order the same way as getCoversByTable, except that there is no filter
-        ' for today, so an open order from an earlier day for the same table can be the one
-        ' updated.
-        sqlCmd.CommandText = "update orders set numberOfPeople = " & newCovers & " where t_orderID = (Select top 1 A.t_orderID from (SELECT * FROM orders where t_show = 1 and CAST(t_orderNotes as varchar(250)) = @tableName) A, (Select t_orderID, (t_orderTotal-t_discount) as t_orderTotal from orders) C where A.t_orderID = C.t_orderID and (C.t_orderTotal - (Select isnull(sum(t_paid), 0) as totalPaid from payments where t_paymentMethod <> 'Account' and t_orderID = A.t_orderID)) > 0.5 order by A.t_orderID asc)"
+        ' This chooses the order the same way as getCoversByTable, including the filter for today,
+        ' so the order updated is the one whose covers getCoversByTable returns.
+        sqlCmd.CommandText = "update orders set numberOfPeople = " & newCovers & " where t_orderID = (Select top 1 A.t_orderID from (SELECT * FROM orders where t_show = 1 and CAST(t_orderNotes as varchar(250)) = @tableName and year(t_date) = @year and month(t_date) = @month and day(t_date) = @day) A, (Select t_orderID, (t_orderTotal-t_discount) as t_orderTotal from orders) C where A.t_orderID = C.t_orderID and (C.t_orderTotal - (Select isnull(sum(t_paid), 0) as totalPaid from payments where t_paymentMethod <> 'Account' and t_orderID = A.t_orderID)) > 0.5 order by A.t_orderID asc)"
         sqlCmd.Parameters.AddWithValue("@tableName", If(tableName, ""))
+        sqlCmd.Parameters.AddWithValue("@year", Now.Year)
+        sqlCmd.Parameters.AddWithValue("@month", Now.Month)
+        sqlCmd.Parameters.AddWithValue("@day", Now.Day)
         sqlCmd.Connection = DBConnection
         Try
             DBConnection.Open()
@@ -250,6 +252,7 @@ Partial Public Class orderDAOImpl
             ' returned covers every row inserted.
             StrQry = StrQry & " insert into reprintInvoices (tableID, t_invoice) values (" & tableID & ", " & allInvoices(i) & ");"
         Next
+        If StrQry = "" Then Return 0
         Dim sqlCmd As New SqlCommand
         sqlCmd.CommandText = StrQry
         sqlCmd.Connection = DBConnection
