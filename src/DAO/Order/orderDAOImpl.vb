@@ -336,7 +336,7 @@ Namespace DAO.Order
                     Dim theData As New orderDTO
                     theData.t_orderIDProperty = CInt(theReader("t_orderID"))
                     ' The customer name is carried in the staff-string property for display.
-                    theData.t_staffStringProperty = CStr(theReader("t_customer"))
+                    theData.t_staffStringProperty = theReader("t_customer").ToString
                     ' This t_orderTotal comes from A.*, the stored total before the discount is
                     ' taken off. remaining is computed after the discount.
                     theData.OrderTotalStringProperty = String.Format("{0:C}", CDbl(theReader("t_orderTotal")))
