@@ -1273,7 +1273,7 @@ Namespace DAO.Product
 
         Public Function swapHomepage(ByVal oneDTO As quickProductsDTO, ByVal ID As Integer, ByVal category As Integer) As Integer Implements productDAO.swapHomepage
             Dim rowsAffected As Integer
-            Dim theCommand As String = "update quickProducts set productID_" & category & " = " & oneDTO.productIDProperty & ", description_" & category & " = '" & oneDTO.descriptionProperty.Replace("'", "''") & "', picture_" & category & " = '" & Replace(oneDTO.pictureProperty, "'", "''") & "', color_" & category & " = '" & Replace(oneDTO.colorProperty, "'", "''") & "', t_show_" & category & " = " & oneDTO.t_showProperty & " where ID = " & ID
+            Dim theCommand As String = "update quickProducts set productID_" & category & " = " & oneDTO.productIDProperty & ", description_" & category & " = N'" & oneDTO.descriptionProperty.Replace("'", "''") & "', picture_" & category & " = '" & Replace(oneDTO.pictureProperty, "'", "''") & "', color_" & category & " = '" & Replace(oneDTO.colorProperty, "'", "''") & "', t_show_" & category & " = " & oneDTO.t_showProperty & " where ID = " & ID
             Dim aCommand As New SqlClient.SqlCommand
             aCommand.CommandText = theCommand
             aCommand.Connection = DBConnection
@@ -1402,10 +1402,11 @@ Namespace DAO.Product
                 DBConnection.Open()
                 rowsAffected = theCommand.ExecuteNonQuery()
             Catch ex As SqlClient.SqlException
-
+                errorDAO.insertError("C60 " & ex.Message)
             Finally
                 theCommand.Connection.Close()
             End Try
+            Return rowsAffected
         End Function
 
         Public Function getWaiterPOSPopup(ByVal productID As Integer) As List(Of waiterPOSPopupDTO) Implements productDAO.getWaiterPOSPopup
@@ -1493,6 +1494,7 @@ Namespace DAO.Product
                     newPrice = theReader("t_IncTax_s")
                 End While
             Catch ex As Exception
+                errorDAO.insertError("C64 " & ex.Message)
             Finally
                 theCommand.Connection.Close()
             End Try
@@ -1513,10 +1515,11 @@ Namespace DAO.Product
                 DBConnection.Open()
                 rowsAffected = theCommand.ExecuteNonQuery()
             Catch ex As SqlClient.SqlException
-
+                errorDAO.insertError("C62 " & ex.Message)
             Finally
                 theCommand.Connection.Close()
             End Try
+            Return rowsAffected
         End Function
 
         Public Function getWaiterPOSPopupMore(ByVal productID As Integer) As List(Of waiterPOSPopupDTO) Implements productDAO.getWaiterPOSPopupMore
@@ -1556,6 +1559,7 @@ Namespace DAO.Product
                 DBConnection.Open()
                 rowsAffected = theCommand.ExecuteNonQuery()
             Catch ex As SqlClient.SqlException
+                errorDAO.insertError("C63 " & ex.Message)
             Finally
                 theCommand.Connection.Close()
             End Try
@@ -1564,6 +1568,7 @@ Namespace DAO.Product
             Else
                 MsgBox("An error has occured, please try again.")
             End If
+            Return rowsAffected
         End Function
     End Class
 End Namespace
