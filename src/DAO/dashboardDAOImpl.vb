@@ -87,7 +87,7 @@ Public Class dashboardDAOImpl
 
             While reader.Read
 
-                totalDiscount += reader("totalDiscount")
+                If Not IsDBNull(reader("totalDiscount")) Then totalDiscount += reader("totalDiscount")
 
             End While
 
@@ -149,7 +149,7 @@ Public Class dashboardDAOImpl
         For x = 0 To list.Count - 1
 
             ' The share is a percentage of the grand total. For example, 30 out of 120 gives 25.
-            list(x).t_percentageProperty = list(x).t_salesProperty / grandTotalSales * 100
+            If grandTotalSales <> 0 Then list(x).t_percentageProperty = list(x).t_salesProperty / grandTotalSales * 100
 
         Next
 
