@@ -272,6 +272,7 @@ Partial Public Class frmFloorMap
                     ' is 60x98 and 4 is 120x98. Every non-round style clears Region, so a button
                     ' that was round under an earlier layout shows its full rectangle again. A
                     ' style outside 0 to 4 keeps the previous size and shape.
+                    Dim oldRegion As Region = theTable.Region
                     If maps.Item(i - 1).t_styleProperty = 0 Then
                         theTable.Size = New Point(60, 49)
                         theTable.Region = Nothing
@@ -288,6 +289,7 @@ Partial Public Class frmFloorMap
                         theTable.Size = New Point(120, 98)
                         theTable.Region = Nothing
                     End If
+                    If oldRegion IsNot Nothing AndAlso oldRegion IsNot theTable.Region Then oldRegion.Dispose()
 
                     ' Only the tables whose t_level equals levelSelected are shown. This applies
                     ' only for levels 1, 2, 3, 4 and 6; for any other levelSelected value,
@@ -327,6 +329,7 @@ Partial Public Class frmFloorMap
                 Next
                 ' Runs once, after every row has been applied, so the stored rows for tables 1 to
                 ' maps.Count are rewritten in a single call.
+                roundTableCircle.Dispose()
                 db.updateFloorMap(updateString)
 
             End If
