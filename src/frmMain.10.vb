@@ -359,9 +359,9 @@ skip:
             ' When this setting is 1, the last booking is scrolled into view. Otherwise the grid
             ' returns to the top with no row selected.
             If alwaysScrollReservationsToBottom = 1 Then
-                dgReservations.FirstDisplayedScrollingRowIndex = dgReservations.RowCount - 1
+                If dgReservations.RowCount > 0 Then dgReservations.FirstDisplayedScrollingRowIndex = dgReservations.RowCount - 1
             Else
-                dgReservations.FirstDisplayedScrollingRowIndex = 0
+                If dgReservations.RowCount > 0 Then dgReservations.FirstDisplayedScrollingRowIndex = 0
                 dgReservations.ClearSelection()
             End If
         End If
@@ -384,9 +384,8 @@ skip:
             ' The typed code is kept as a string so that the mask length matches the keys pressed.
             theLabel_Login_New &= "0"
             ' Only the numeric value is used to log in, so leading zeros are lost and "007" logs
-            ' in as 7. More than ten digits can exceed the Integer range, and CInt then throws
-            ' OverflowException.
-            AmountEntered_Login_New = CInt(CDbl(theLabel_Login_New))
+            ' in as 7. A digit that would take the value past the Integer range is not kept.
+            SetAmountEntered_Login_New()
             PopulateLabel_Login_New()
         End If
     End Sub
@@ -398,7 +397,7 @@ skip:
             lblClock_Login_New.Text = ""
             lblWrongPass_Login_New.Visible = False
             theLabel_Login_New &= "1"
-            AmountEntered_Login_New = CInt(CDbl(theLabel_Login_New))
+            SetAmountEntered_Login_New()
             PopulateLabel_Login_New()
         End If
     End Sub
@@ -410,7 +409,7 @@ skip:
             lblClock_Login_New.Text = ""
             lblWrongPass_Login_New.Visible = False
             theLabel_Login_New &= "2"
-            AmountEntered_Login_New = CInt(CDbl(theLabel_Login_New))
+            SetAmountEntered_Login_New()
             PopulateLabel_Login_New()
         End If
     End Sub
@@ -422,7 +421,7 @@ skip:
             lblClock_Login_New.Text = ""
             lblWrongPass_Login_New.Visible = False
             theLabel_Login_New &= "3"
-            AmountEntered_Login_New = CInt(CDbl(theLabel_Login_New))
+            SetAmountEntered_Login_New()
             PopulateLabel_Login_New()
         End If
     End Sub
@@ -434,7 +433,7 @@ skip:
             lblClock_Login_New.Text = ""
             lblWrongPass_Login_New.Visible = False
             theLabel_Login_New &= "4"
-            AmountEntered_Login_New = CInt(CDbl(theLabel_Login_New))
+            SetAmountEntered_Login_New()
             PopulateLabel_Login_New()
         End If
     End Sub
@@ -446,7 +445,7 @@ skip:
             lblClock_Login_New.Text = ""
             lblWrongPass_Login_New.Visible = False
             theLabel_Login_New &= "5"
-            AmountEntered_Login_New = CInt(CDbl(theLabel_Login_New))
+            SetAmountEntered_Login_New()
             PopulateLabel_Login_New()
         End If
     End Sub
@@ -458,7 +457,7 @@ skip:
             lblClock_Login_New.Text = ""
             lblWrongPass_Login_New.Visible = False
             theLabel_Login_New &= "6"
-            AmountEntered_Login_New = CInt(CDbl(theLabel_Login_New))
+            SetAmountEntered_Login_New()
             PopulateLabel_Login_New()
         End If
     End Sub
@@ -470,7 +469,7 @@ skip:
             lblClock_Login_New.Text = ""
             lblWrongPass_Login_New.Visible = False
             theLabel_Login_New &= "7"
-            AmountEntered_Login_New = CInt(CDbl(theLabel_Login_New))
+            SetAmountEntered_Login_New()
             PopulateLabel_Login_New()
         End If
     End Sub
@@ -482,7 +481,7 @@ skip:
             lblClock_Login_New.Text = ""
             lblWrongPass_Login_New.Visible = False
             theLabel_Login_New &= "8"
-            AmountEntered_Login_New = CInt(CDbl(theLabel_Login_New))
+            SetAmountEntered_Login_New()
             PopulateLabel_Login_New()
         End If
     End Sub
@@ -494,7 +493,7 @@ skip:
             lblClock_Login_New.Text = ""
             lblWrongPass_Login_New.Visible = False
             theLabel_Login_New &= "9"
-            AmountEntered_Login_New = CInt(CDbl(theLabel_Login_New))
+            SetAmountEntered_Login_New()
             PopulateLabel_Login_New()
         End If
     End Sub
@@ -526,6 +525,15 @@ skip:
             For x = 0 To theLabel_Login_New.Count - 1
                 lblNumberEntered_Login_New.Text &= "*"
             Next
+        End If
+    End Sub
+
+    Private Sub SetAmountEntered_Login_New()
+        Dim value As Double = CDbl(theLabel_Login_New)
+        If value > Integer.MaxValue Then
+            theLabel_Login_New = theLabel_Login_New.Substring(0, theLabel_Login_New.Length - 1)
+        Else
+            AmountEntered_Login_New = CInt(value)
         End If
     End Sub
 

@@ -51,6 +51,8 @@ Public Class StartLoginTests
             Assert.StartsWith("POS Subscription expires in: ", control(main, "lblTrialDays").Text)
             login(main, "98765")
             Assert.True(control(main, "lblWrongPass_Login_New").Visible)
+            login(main, "11111111111")
+            Assert.True(control(main, "lblWrongPass_Login_New").Visible)
             For Each k As Keys In {Keys.D1, Keys.NumPad2, Keys.D3, Keys.D4}
                 key(main, k)
             Next
