@@ -503,8 +503,8 @@ Partial Public Class frmMain
     Sub createHolidayRegistry()
         Try
             Dim simplyTouchKey As RegistryKey
-            Dim verHoliday As Object = Registry.LocalMachine.OpenSubKey("SOFTWARE\POS Inc.", True).GetValue("isHoliday")
             simplyTouchKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\POS Inc.", True)
+            Dim verHoliday As Object = simplyTouchKey.GetValue("isHoliday")
             simplyTouchKey.SetValue("isHoliday", "0")
             simplyTouchKey.Close()
         Catch ex As Exception
@@ -518,7 +518,9 @@ Partial Public Class frmMain
             ' Only a missing or unopenable key makes this throw: OpenSubKey returns Nothing and
             ' GetValue then fails. A missing isSQL value just returns Nothing, which does not
             ' count as first run.
-            Dim verIsSQL As Object = Registry.LocalMachine.OpenSubKey("Software\POS Inc.", True).GetValue("isSQL")
+            Dim verIsSQLKey As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\POS Inc.", False)
+            Dim verIsSQL As Object = verIsSQLKey.GetValue("isSQL")
+            verIsSQLKey.Close()
         Catch ex As Exception
             isMobile = 1
         End Try
@@ -536,7 +538,8 @@ Partial Public Class frmMain
 
             Dim myKey As RegistryKey
             myKey = Registry.LocalMachine.OpenSubKey("SOFTWARE", True)
-            myKey.CreateSubKey("POS Inc.")
+            myKey.CreateSubKey("POS Inc.").Close()
+            myKey.Close()
 
             myKey = Registry.LocalMachine.OpenSubKey("Software\POS Inc.", True)
             myKey.SetValue("cashDrawer", "Main Till")
@@ -596,7 +599,7 @@ Partial Public Class frmMain
                 isServer = 1
                 serverIP = "203.0.113.10"
             ElseIf serverName = "." Then
-                dbConnectionString = "Data Source=" & System.Environment.UserDomainName.ToString & "\SIMPLYTOUCH;Initial Catalog=simplyTouch;Persist Security Info=True;User ID=sa;Password=<password>"
+                dbConnectionString = "Data Source=" & System.Environment.MachineName.ToString & "\SIMPLYTOUCH;Initial Catalog=simplyTouch;Persist Security Info=True;User ID=sa;Password=<password>"
                 isServer = 0
                 serverIP = "."
             ElseIf serverName <> "" Then
@@ -607,8 +610,8 @@ Partial Public Class frmMain
                 serverNameForBackUp = serverName
                 serverIP = serverName
             Else
-                dbConnectionString = "Data Source=" & System.Environment.UserDomainName.ToString & "\SIMPLYTOUCH;Initial Catalog=simplyTouch;Persist Security Info=True;User ID=sa;Password=<password>"
-                serverIP = System.Environment.UserDomainName.ToString
+                dbConnectionString = "Data Source=" & System.Environment.MachineName.ToString & "\SIMPLYTOUCH;Initial Catalog=simplyTouch;Persist Security Info=True;User ID=sa;Password=<password>"
+                serverIP = System.Environment.MachineName.ToString
             End If
 
             theVerKey.Close()

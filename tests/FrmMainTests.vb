@@ -7,7 +7,7 @@ Public Class FrmMainTests
     Public Sub StartsOnTheLoginScreenAndLogsInToTheFloor()
         Dim key As RegistryKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\POS Inc.")
         Dim address As String = key.GetValue("serverIP")
-        If address = "." Then address = Environment.UserDomainName
+        If address = "." Then address = Environment.MachineName
         key.Close()
         Dim main = startProgram()
         Assert.Equal("Data Source=" & address & "\SIMPLYTOUCH;Initial Catalog=simplyTouch;Persist Security Info=True;User ID=sa;Password=<password>", JALRATIX.Common.Constants.dbConnectionString)

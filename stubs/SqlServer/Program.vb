@@ -263,7 +263,7 @@ Module Program
                 Case "--listen" : i += 1 : listen.Add(IPAddress.Parse(args(i))) ' another loopback address, e.g. one per test
                 Case "--trace" : Engine.Trace = True
                 Case "--host-addresses"
-                    ' Mono resolves the machine's own name (Environment.UserDomainName) to its non-loopback interface addresses.
+                    ' Mono resolves the machine's own name (Environment.MachineName) to its non-loopback interface addresses.
                     For Each ni In NetworkInformation.NetworkInterface.GetAllNetworkInterfaces()
                         If ni.NetworkInterfaceType = NetworkInformation.NetworkInterfaceType.Loopback Then Continue For
                         For Each a In ni.GetIPProperties().UnicastAddresses
