@@ -204,7 +204,9 @@ Partial Public Class frmMain
 
                 ' If the key is missing, this throws and the handler below falls back to type 0.
                 ' Values other than "0" to "3" also give type 0.
-                Dim Value_RestType As Object = Registry.LocalMachine.OpenSubKey("SOFTWARE\POS Inc.", True).GetValue("isMobile")
+                Dim restTypeKey As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\POS Inc.", False)
+                Dim Value_RestType As Object = restTypeKey.GetValue("isMobile")
+                restTypeKey.Close()
 
                 ' A missing value is written back as "0" so later starts find it.
                 If Value_RestType Is Nothing Then
@@ -250,6 +252,7 @@ Partial Public Class frmMain
                 ' Only an exception triggers the fallback. An absent value leaves reportPassword
                 ' as Nothing.
                 Common.Constants.reportPassword = software_key_local.GetValue("report")
+                software_key_local.Close()
 
             Catch ex As Exception
                 Common.Constants.reportPassword = "54321"
@@ -259,6 +262,7 @@ Partial Public Class frmMain
             Try
                 software_key_local = Registry.LocalMachine.OpenSubKey("Software\POS Inc.", False)
                 Common.Constants.iTakeOut = software_key_local.GetValue("iTakeOut")
+                software_key_local.Close()
 
             Catch ex As Exception
                 Common.Constants.iTakeOut = "0"
@@ -266,7 +270,9 @@ Partial Public Class frmMain
 
             Try
                 Common.Constants.isHoliday = 0
-                Dim Value_ishoilday As Object = Registry.LocalMachine.OpenSubKey("SOFTWARE\POS Inc.", True).GetValue("isHoliday")
+                Dim holidayKey As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\POS Inc.", False)
+                Dim Value_ishoilday As Object = holidayKey.GetValue("isHoliday")
+                holidayKey.Close()
 
                 ' A missing or unrecognised value leaves isHoliday at 0.
                 If Value_ishoilday Is Nothing Then
@@ -452,8 +458,10 @@ Partial Public Class frmMain
         For i = 0 To categoryFromDB.Count - 1
 
 
-            columnCount = 0
-            counter = 0
+            If i <= 23 Then
+                columnCount = 0
+                counter = 0
+            End If
             ' Categories from the 24th on all share slot 24 under "Other". For example, i = 23
             ' maps to 24, while i = 5 maps to 6.
             If i >= 23 Then
