@@ -104,7 +104,7 @@ Partial Public Class frmMain
             cartItemDTO.t_categoryProperty = productDTO(0).t_categoryProperty
 
 
-            If UCase(cartItemDTO.t_productProperty) = "MISC. GST FREE" Then
+            If UCase(productDTO(0).t_productProperty) = "MISC. GST FREE" Then
                 cartItemDTO.t_taxProperty = 0
             Else
                 cartItemDTO.t_taxProperty = productDTO(0).t_Tax_sProperty
@@ -216,8 +216,9 @@ Partial Public Class frmMain
 
         Else
 
-            frmError.lblError.Text = "The Product ID you have entered (" & cartItemDTO.t_productIDProperty & ")" & vbCrLf & " doesn't exist in the database!"
+            frmError.lblError.Text = "The Product ID you have entered (" & productID & ")" & vbCrLf & " doesn't exist in the database!"
             frmError.btnCancel.Visible = False
+            frmError.ShowDialog()
 
         End If
 
@@ -360,6 +361,7 @@ Partial Public Class frmMain
                 tempCartDTO.t_indexProperty = iCount + 1
                 tempCartDTO.t_barcodeProperty = cartDTO.Item(iCount).t_barcodeProperty
                 tempCartDTO.t_line1Property = cartDTO.Item(iCount).t_line1Property
+                tempCartDTO.t_categoryProperty = cartDTO.Item(iCount).t_categoryProperty
                 tempCartDTO.t_line2Property = cartDTO.Item(iCount).t_line2Property
                 tempCartDTO.t_productIDProperty = cartDTO.Item(iCount).t_productIDProperty
                 tempCartDTO.t_productProperty = cartDTO.Item(iCount).t_productProperty
