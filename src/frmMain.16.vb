@@ -27,8 +27,8 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Saves the paid order: the header first, then the items, payments, loyalty and voucher use,
     ''' stock and kitchen screen entries, and finally it starts printing. When the header or the
-    ''' items fail to save, an error is shown and the later steps are skipped. The steps already
-    ''' saved stay stored.
+    ''' items fail to save, an error is shown and the later steps are skipped. A payment that fails
+    ''' to save is reported and the order goes on. The steps already saved stay stored.
     ''' </summary>
     Sub createOrder_2()
         Dim orderDTO As New DTO.Order.orderDTO
@@ -367,6 +367,10 @@ Partial Public Class frmMain
                     Else
                         success = orderDAO.addPayment(paymentDTO, "")
                     End If
+                    If success = 0 Then
+                        frmError.lblError.Text = "CRITICAL ERROR. Order was partially entered (3)"
+                        hideThenShow(0)
+                    End If
 
                     ' Loyalty credit is recorded with the amount after trimming.
                     If eftposDTO(counter).paymentTypeProperty = "Loyalty" Then
@@ -375,16 +379,20 @@ Partial Public Class frmMain
                         dalCustomerVoucher.recordTransaction(customerID, orderID, paymentDto.paidProperty)
                         ' For one business name only, a customer with a non-blank email also has
                         ' their remaining credit sent to an external feed, and a confirmation
-                        ' message is shown. This call is not wrapped in a Try.
+                        ' message is shown. A failure of this call is ignored and the order continues.
                         If Common.Constants.invoiceDTO.t_businessNameProperty.ToUpper.Contains("PELDENOR'S") Then
                             Dim dtoCustomer As New List(Of DTO.Customer.customerDTO)
                             dtoCustomer = dalCustomerVoucher.getCustomer(customerID, "customer ID", 0, 0)
                             If dtoCustomer.Count > 0 Then
                                 If dtoCustomer(0).t_emailProperty.Trim <> "" Then
-                                    Dim client As New WebClient
-                                    client.DownloadString("http://orders.example/feed/confirm.php?passp=YOUR_PASSP&passi=YOUR_PASSI&passz=YOUR_PASSZ" & "&" & "email=" & Uri.EscapeDataString(dtoCustomer(0).t_emailProperty.Trim) & "&" & "total_remaining=" & Uri.EscapeDataString(CStr(dalCustomerVoucher.getTotalCreditRemaining(customerID))) & "")
-                                    frmInformation.lblInformation.Text = "Order Up! has also been updated!"
-                                    hideThenShow(1)
+                                    Try
+                                        Dim client As New WebClient
+                                        client.DownloadString("http://orders.example/feed/confirm.php?passp=YOUR_PASSP&passi=YOUR_PASSI&passz=YOUR_PASSZ" & "&" & "email=" & Uri.EscapeDataString(dtoCustomer(0).t_emailProperty.Trim) & "&" & "total_remaining=" & Uri.EscapeDataString(CStr(dalCustomerVoucher.getTotalCreditRemaining(customerID))) & "")
+                                        frmInformation.lblInformation.Text = "Order Up! has also been updated!"
+                                        hideThenShow(1)
+                                    Catch ex As Exception
+
+                                    End Try
                                 End If
                             End If
                         End If
