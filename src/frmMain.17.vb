@@ -132,9 +132,9 @@ Partial Public Class frmMain
             Dim tPrintReceipt_DTO_6 As New List(Of DTO.Printing.printOrderSmallDTO)
             Dim tPrintReceipt_DTO_7 As New List(Of DTO.Printing.printOrderSmallDTO)
 
-            ' One Try covers all eight printers. An exception while building one ticket, such as
+            ' Each printer has its own Try. An exception while building one ticket, such as
             ' givenProperty not converting with CDbl or an empty list being indexed, skips that
-            ' printer and every later one. Their lists then stay empty.
+            ' printer only. Its list then stays empty.
             Try
 
 
@@ -154,7 +154,7 @@ Partial Public Class frmMain
                         tPrintReceipt_DTO_0 = JALRATIX.Common.mainFunctions.printSmallReceiptNetwork(0, theNewOrderID, "Customer Paid: " & String.Format("{0:C}", CDbl(givenProperty)), "", appendOrderItemsLastID, appendOrderItemsLastID_2)
                         If JALRATIX.Common.Constants.isPrinterDisplay(0) = 0 Then
                             ' Indexing (0) assumes printSmallReceiptNetwork returns at least one
-                            ' line. An empty list throws here and stops the rest of this pass.
+                            ' line. An empty list throws here and skips this printer.
                             If tPrintReceipt_DTO_0(0).TheLineProperty <> "" Then
                                 lengthCount += 1
                             End If
@@ -162,6 +162,11 @@ Partial Public Class frmMain
                     End If
 
                 End If
+
+            Catch ex As Exception
+            End Try
+
+            Try
 
 
                 If JALRATIX.Common.Constants.optionsDTO.T_sentToPrinterBarProperty.Trim.Length > 0 Then
@@ -177,6 +182,11 @@ Partial Public Class frmMain
 
                 End If
 
+            Catch ex As Exception
+            End Try
+
+            Try
+
                 If JALRATIX.Common.Constants.optionsDTO.T_sentToPrinterPizzaProperty.Trim.Length > 0 Then
 
                     If Not (UCase(JALRATIX.Common.Constants.optionsDTO.T_sentToPrinterPizzaProperty).ToString.Trim.Contains("ZEBRA") Or UCase(JALRATIX.Common.Constants.optionsDTO.T_sentToPrinterPizzaProperty).ToString.Trim.Contains("ZEBRA1")) Then
@@ -190,6 +200,11 @@ Partial Public Class frmMain
 
                 End If
 
+            Catch ex As Exception
+            End Try
+
+            Try
+
                 If JALRATIX.Common.Constants.optionsDTO.t_printerAProperty.Trim.Length > 0 Then
 
                     If Not (UCase(JALRATIX.Common.Constants.optionsDTO.t_printerAProperty).ToString.Trim.Contains("ZEBRA") Or UCase(JALRATIX.Common.Constants.optionsDTO.t_printerAProperty).ToString.Trim.Contains("ZEBRA1")) Then
@@ -202,6 +217,11 @@ Partial Public Class frmMain
                     End If
 
                 End If
+
+            Catch ex As Exception
+            End Try
+
+            Try
 
                 If JALRATIX.Common.Constants.optionsDTO.t_printerBProperty.Trim.Length > 0 Then
 
@@ -218,6 +238,11 @@ Partial Public Class frmMain
 
                 End If
 
+            Catch ex As Exception
+            End Try
+
+            Try
+
                 If JALRATIX.Common.Constants.optionsDTO.t_printerCProperty.Trim.Length > 0 Then
 
                     If Not (UCase(JALRATIX.Common.Constants.optionsDTO.t_printerCProperty).ToString.Trim.Contains("ZEBRA")) Then
@@ -231,6 +256,11 @@ Partial Public Class frmMain
 
                 End If
 
+            Catch ex As Exception
+            End Try
+
+            Try
+
                 If JALRATIX.Common.Constants.optionsDTO.t_printerDProperty.Trim.Length > 0 Then
 
                     If Not (UCase(JALRATIX.Common.Constants.optionsDTO.t_printerDProperty).ToString.Trim.Contains("ZEBRA")) Then
@@ -243,6 +273,11 @@ Partial Public Class frmMain
                     End If
 
                 End If
+
+            Catch ex As Exception
+            End Try
+
+            Try
 
                 If JALRATIX.Common.Constants.optionsDTO.t_printerEProperty.Trim.Length > 0 Then
 
@@ -322,6 +357,11 @@ Partial Public Class frmMain
 
                 End If
 
+            Catch ex As Exception
+            End Try
+
+            Try
+
                 If JALRATIX.Common.Constants.optionsDTO.T_sentToPrinterBarProperty.Trim.Length > 0 Then
 
                     If Not (UCase(JALRATIX.Common.Constants.optionsDTO.T_sentToPrinterBarProperty).ToString.Trim.Contains("ZEBRA") Or UCase(JALRATIX.Common.Constants.optionsDTO.T_sentToPrinterBarProperty).ToString.Trim.Contains("ZEBRA1")) Then
@@ -362,6 +402,11 @@ Partial Public Class frmMain
 
                 End If
 
+            Catch ex As Exception
+            End Try
+
+            Try
+
                 If JALRATIX.Common.Constants.optionsDTO.T_sentToPrinterPizzaProperty.Trim.Length > 0 Then
 
                     If Not (UCase(JALRATIX.Common.Constants.optionsDTO.T_sentToPrinterPizzaProperty).ToString.Trim.Contains("ZEBRA") Or UCase(JALRATIX.Common.Constants.optionsDTO.T_sentToPrinterPizzaProperty).ToString.Trim.Contains("ZEBRA1")) Then
@@ -400,6 +445,11 @@ Partial Public Class frmMain
                     End If
 
                 End If
+
+            Catch ex As Exception
+            End Try
+
+            Try
 
                 If JALRATIX.Common.Constants.optionsDTO.t_printerAProperty.Trim.Length > 0 Then
 
@@ -441,6 +491,11 @@ Partial Public Class frmMain
 
                 End If
 
+            Catch ex As Exception
+            End Try
+
+            Try
+
 
                 If JALRATIX.Common.Constants.optionsDTO.t_printerBProperty.Trim.Length > 0 Then
 
@@ -480,6 +535,11 @@ Partial Public Class frmMain
                     End If
                 End If
 
+            Catch ex As Exception
+            End Try
+
+            Try
+
                 If JALRATIX.Common.Constants.optionsDTO.t_printerCProperty.Trim.Length > 0 Then
 
                     If Not (UCase(JALRATIX.Common.Constants.optionsDTO.t_printerCProperty).ToString.Trim.Contains("ZEBRA")) Then
@@ -517,6 +577,11 @@ Partial Public Class frmMain
                     End If
                 End If
 
+            Catch ex As Exception
+            End Try
+
+            Try
+
                 If JALRATIX.Common.Constants.optionsDTO.t_printerDProperty.Trim.Length > 0 Then
 
                     If Not (UCase(JALRATIX.Common.Constants.optionsDTO.t_printerDProperty).ToString.Trim.Contains("ZEBRA")) Then
@@ -553,6 +618,11 @@ Partial Public Class frmMain
                         printToZebra(6)
                     End If
                 End If
+
+            Catch ex As Exception
+            End Try
+
+            Try
 
                 If JALRATIX.Common.Constants.optionsDTO.t_printerEProperty.Trim.Length > 0 Then
 
@@ -616,7 +686,7 @@ Partial Public Class frmMain
             Try
 
 
-                lblLastOrderTotal.Text = String.Format("{0:C}", givenProperty)
+                lblLastOrderTotal.Text = String.Format("{0:C}", total)
                 ' Cleared only after every ticket has used it. Clearing it earlier would send 0 to
                 ' the printers built after that point.
                 appendOrderItemsLastID = 0

@@ -72,6 +72,7 @@ Public Class TakeawayPaymentTests
             Dim cashOrder As Integer = CInt(scalar("select max(t_orderID) from orders"))
             Assert.True(cashOrder > lastOrder)
             Assert.Equal(50.0, CDbl(scalar("select t_given from orders where t_orderID = " & cashOrder)))
+            Assert.Equal(String.Format("{0:C}", 34.5), control(main, "lblLastOrderTotal").Text)
             Assert.Equal("Cash 34.5", scalar("select t_paymentMethod + ' ' + cast(t_paid as nvarchar(20)) from payments where t_orderID = " & cashOrder))
             Assert.Equal(3, CInt(scalar("select sum(t_qana) from orderItems where t_orderID = " & cashOrder)))
             Assert.Equal("BURGER 2", scalar("select upper(t_item) + ' ' + cast(cast(sum(t_qty) as int) as nvarchar(9)) from kitchenMonitor where t_monitor = 0 and t_orderID = " & cashOrder & " group by t_item"))
