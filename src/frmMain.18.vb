@@ -92,7 +92,10 @@ Partial Public Class frmMain
 
             ' OpenSubKey returns Nothing when the key itself is missing. GetValue then throws, and
             ' the outer Catch falls back to service mode 0.
-            Dim value As Object = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\POS Inc.", True).GetValue("isMobile")
+            Dim value As Object
+            Using regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\POS Inc.", False)
+                value = regKey.GetValue("isMobile")
+            End Using
 
             ' If the key exists but has no isMobile value, it is created as "0" so later reads
             ' find a setting. This needs write access under LocalMachine, and any failure to write
