@@ -457,6 +457,7 @@ Partial Public Class frmMain
             btn_left_cat_1.BackColor = Color.DimGray
             btn_left_cat_2.BackColor = Color.FromArgb(64, 64, 64)
             btn_left_cat_3.BackColor = Color.FromArgb(64, 64, 64)
+            btn_left_cat_4.BackColor = Color.FromArgb(64, 64, 64)
             ' The page 4 button is coloured Brown only when the t_page_4 setting equals "TAKEOUT",
             ' compared without regard to case.
             If Common.Constants.otherSettings.t_page_4Property.ToUpper = "TAKEOUT" Then
