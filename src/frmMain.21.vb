@@ -217,7 +217,8 @@ Partial Public Class frmMain
                 ' This 200 by 200 blank bitmap means no match was found. The width test below
                 ' relies on it, so a resource exactly 200 pixels wide would be treated as no
                 ' match.
-                Dim image As New Bitmap(200, 200)
+                Dim blankImage As New Bitmap(200, 200)
+                Dim image As Bitmap = blankImage
                 If listOfProducts(prodCount - 1).descriptionProperty.ToUpper.Contains("CARLTON DRAUGHT") Then
                     image = My.Resources.carlton
                 ElseIf listOfProducts(prodCount - 1).descriptionProperty.ToUpper.Contains("CARLTON DRY") Then
@@ -290,10 +291,13 @@ Partial Public Class frmMain
                     button.BackgroundImageLayout = ImageLayout.Center
                     button.Text = ""
                 End If
+                blankImage.Dispose()
             End If
 
             If invoiceDTO.t_businessNameProperty.ToUpper.Contains("THE EAST") Then
-                button.Font = New Font("Segoe UI", 10, FontStyle.Regular)
+                If button.Font.Name <> "Segoe UI" OrElse button.Font.Size <> 10 OrElse button.Font.Style <> FontStyle.Regular Then
+                    button.Font = New Font("Segoe UI", 10, FontStyle.Regular)
+                End If
             End If
 
             ' These venues re-enable every button first, because a button disabled for an olive
