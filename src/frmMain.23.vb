@@ -599,6 +599,8 @@ Partial Public Class frmMain
                         hourDisplay = hourDisplay - 12
                     ElseIf Hour(Now) = 12 Then
                         AMPM = "pm"
+                    ElseIf Hour(Now) = 0 Then
+                        hourDisplay = 12
                     End If
                     If Minute(Now) >= 30 Then
                         minuteDisplay = ".30"
@@ -645,16 +647,20 @@ Partial Public Class frmMain
                             ampm_next30mins = "pm"
                         ElseIf Hour(Now) = 12 Then
                             ampm_next30mins = "pm"
+                        ElseIf Hour(Now) = 0 Then
+                            slotHour = 12
                         End If
                         next30mins = "" & slotHour & ".30 " & ampm_next30mins & ""
                     Else
                         ' + binds tighter than &, so the hour is incremented before it is joined
                         ' to "t_". For example 14 gives "t_15".
-                        next30minsDAO = "t_" & Hour(Now) + 1
+                        next30minsDAO = "t_" & (Hour(Now) + 1) Mod 24
 
                         Dim slotHour As Integer = Hour(Now) + 1
                         Dim ampm_next30mins As String = "am"
-                        If slotHour > 12 Then
+                        If slotHour = 24 Then
+                            slotHour = 12
+                        ElseIf slotHour > 12 Then
                             slotHour = slotHour - 12
                             ampm_next30mins = "pm"
                         ElseIf slotHour = 12 Then
@@ -662,8 +668,9 @@ Partial Public Class frmMain
                         End If
                         next30mins = "" & slotHour & "" & ampm_next30mins & ""
                     End If
-                    ' Reuses available, which is empty when this point is reached.
-                    available = reservDAO.isAvailableNow(topBox, next30minsDAO)
+                    ' Reuses available, which is empty when this point is reached. Bookings are
+                    ' looked up for today only, so the midnight slot after 23:30 is not checked.
+                    If next30minsDAO <> "t_0" Then available = reservDAO.isAvailableNow(topBox, next30minsDAO)
                     If available <> "" Then
                         'this table is booked
                         Me.Enabled = False
