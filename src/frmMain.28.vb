@@ -94,9 +94,9 @@ Partial Public Class frmMain
         Else
             YYDotEntered = YYDotEntered + 1
 
-            ' Only the first dot is appended; further dots are counted but ignored until the count
-            ' is reset after a payment.
-            If YYDotEntered = 1 Then
+            ' Only the first dot is appended, and none when the amount already holds one; further
+            ' dots are counted but ignored until the count is reset after a payment.
+            If YYDotEntered = 1 AndAlso InStr(YYtheLabel, ".") = 0 Then
 
                 YYtheLabel = YYtheLabel + "."
 
