@@ -388,7 +388,7 @@ Partial Public Class frmMain
             Return
         End If
 
-        If dgSplitMain.Rows.IndexOf(dgSplitMain.CurrentRow) > -1 Then
+        If dgSplitMain.Rows.IndexOf(dgSplitMain.CurrentRow) > -1 AndAlso dgSplitMain.SelectedRows.Count > 0 Then
 
             ' Items can't be added to a bill already marked paid.
             If splitLevelSelected = 1 And btnBill_1.Text = "PAID" Then
@@ -507,7 +507,7 @@ Partial Public Class frmMain
             Return
         End If
 
-        If dgSplitSmall.Rows.IndexOf(dgSplitSmall.CurrentRow) > -1 Then
+        If dgSplitSmall.Rows.IndexOf(dgSplitSmall.CurrentRow) > -1 AndAlso dgSplitSmall.SelectedRows.Count > 0 Then
 
             Dim theMain As New List(Of splitTableCartDTO)
             If splitLevelSelected = 1 Then
