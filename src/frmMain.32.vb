@@ -285,6 +285,10 @@ Partial Public Class frmMain
     ''' at once. Terminal paths only start a transaction here.
     ''' </summary>
     Public Sub doSplitPay(ByVal paidBy As String)
+        ' A sub-bill already PAID is not charged again.
+        If (splitLevelSelected = 1 And btnBill_1.Text = "PAID") Or (splitLevelSelected = 2 And btnBill_2.Text = "PAID") Or (splitLevelSelected = 3 And btnBill_3.Text = "PAID") Or (splitLevelSelected = 4 And btnBill_4.Text = "PAID") Then
+            Exit Sub
+        End If
         ' doSplitPayAfterEftpos reads splitBillPaidBy rather than a parameter, so this must be set
         ' before any branch below can reach it.
         splitBillPaidBy = paidBy
@@ -354,34 +358,44 @@ Partial Public Class frmMain
     ''' </summary>
     Public Sub doSplitPayAfterEftpos()
         If splitLevelSelected = 1 Then
-            ' The PAID check stops an already-paid button from being set again. It does not stop
-            ' the payment entry below from being added.
+            ' The PAID check stops an already-paid button from being set again, and stops the
+            ' payment entry below from being added for it.
             If btnBill_1.Text <> "PAID" Then
                 btnBill_1.BackColor = Color.FromArgb(132, 196, 71)
                 btnBill_1.Text = "PAID"
+            Else
+                Exit Sub
             End If
         ElseIf splitLevelSelected = 2 Then
             If btnBill_2.Text <> "PAID" Then
                 btnBill_2.BackColor = Color.FromArgb(132, 196, 71)
                 btnBill_2.Text = "PAID"
+            Else
+                Exit Sub
             End If
         ElseIf splitLevelSelected = 3 Then
             If btnBill_3.Text <> "PAID" Then
                 btnBill_3.BackColor = Color.FromArgb(132, 196, 71)
                 btnBill_3.Text = "PAID"
+            Else
+                Exit Sub
             End If
         ElseIf splitLevelSelected = 4 Then
             If btnBill_4.Text <> "PAID" Then
                 btnBill_4.BackColor = Color.FromArgb(132, 196, 71)
                 btnBill_4.Text = "PAID"
+            Else
+                Exit Sub
             End If
+        Else
+            Exit Sub
         End If
 
         Dim tempSplitpayDTO As New JALRATIX.DTO.Order.splitPayDTO
         tempSplitpayDTO.t_amountProperty = lblSplitSelectedBill.Text
         tempSplitpayDTO.t_paidByProperty = splitBillPaidBy
-        ' An entry is appended on every call, even when the selected button was already PAID or no
-        ' sub-bill is selected. Every entry is later subtracted from the total.
+        ' An entry is appended only when a selected sub-bill has just been marked PAID. Every entry
+        ' is later subtracted from the total.
         splitPay.Add(tempSplitpayDTO)
 
         ' A hidden sub-bill button counts as settled, so an order split into fewer than four bills

@@ -182,6 +182,8 @@ Public Class PayTableTests
         Assert.False(control(main, "btnBill_3").Visible)
         click(main, "btnBill_1", "btnCASH_Split")
         Assert.Equal("PAID", control(main, "btnBill_1").Text)
+        ' Cash again on the paid bill 1 records nothing.
+        click(main, "btnCASH_Split")
         answer("frmChangeSimplePayTable", "btnPrint")
         click(main, "btnBill_2", "btnVisa_Split")
         Assert.Equal({"Cash 15.00", "Visa 4.50"}, payments(id))
