@@ -41,13 +41,11 @@ Partial Public Class frmMain
             ' once, and the card terminal is never called.
             If invoiceDTO.t_businessNameProperty.ToUpper().Contains("DORNERIA") And isServer = 0 Then
 
-                mainFunctions.opendrawer()
-                Call payThisOnly()
+                Call payThisOnly(True)
 
             ElseIf invoiceDTO.t_businessNameProperty.ToUpper().Contains("CASSANDRA") And optionsDTO.T_cashDrawerProperty.ToUpper().Contains("DINE IN ") Then
 
-                mainFunctions.opendrawer()
-                Call payThisOnly()
+                Call payThisOnly(True)
 
             Else
                 Try
@@ -87,8 +85,7 @@ Partial Public Class frmMain
             Dim amt As Integer = Convert.ToInt32(Double.Parse(Me.lblSplitSelectedBill.Text * 100))
             adapter.Purchase(amt, 0)
         Else
-            mainFunctions.opendrawer()
-            Call payThisOnly()
+            Call payThisOnly(True)
         End If
 
 
@@ -96,10 +93,10 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' Saves every item of the selected split (theMainDG1 to theMainDG4) as paid by the tender in
-    ''' payThisOnlyString, then lowers the remaining total. It returns silently when the selected
-    ''' split has no items.
+    ''' payThisOnlyString, then lowers the remaining total and, with openDrawer, opens the cash
+    ''' drawer. It returns silently when the selected split has no items.
     ''' </summary>
-    Public Sub payThisOnly()
+    Public Sub payThisOnly(Optional ByVal openDrawer As Boolean = False)
         ''does actual ordering
         ''check
         If Me.splitLevelSelected = 1 Then
@@ -200,6 +197,7 @@ Partial Public Class frmMain
         If PPs.Count > 0 Then
             Dim payDAO As New orderDAOImpl
             payDAO.addPartialPay(PPs)
+            If openDrawer Then mainFunctions.opendrawer()
 
             ''populate
             YYtheLabel = CDbl(Me.lblSplitSelectedBill.Text)
@@ -261,8 +259,8 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
-        ''login
-        doLogin(AmountEntered_Login)
+        ''login; a PIN past the Integer range is shown as a wrong PIN
+        If AmountEntered_Login <= Integer.MaxValue Then doLogin(AmountEntered_Login) Else lblWrongPass.Visible = True
 
         ''reset
         resetlogin()
