@@ -276,7 +276,7 @@ Partial Public Class frmMain
                 ElseIf btn.Text = "&Backspace" Then
 
                     ' The guard avoids Substring with a negative length on an empty box.
-                    If customize_t_product.Text.Trim() <> "" Then
+                    If customize_t_product.Text <> "" Then
                         customize_t_product.Text = customize_t_product.Text.Substring(0, customize_t_product.Text.Length - 1)
                     End If
 
@@ -567,8 +567,10 @@ Partial Public Class frmMain
 
         Try
 
-            ' The flag is set before the conversions below, so it stays 1 even when a conversion
-            ' throws.
+            ' Price and quantity are converted before the flag is set and the notes are appended,
+            ' so a conversion that throws changes neither.
+            Dim tmpPrice As Double = customize_t_sellingPrice.Text
+            Dim tmpQty As Double = t_qty.Text
             customize_saveButtonClicked = 1
 
 
