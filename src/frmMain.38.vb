@@ -200,6 +200,7 @@ Partial Public Class frmMain
                 t_address4_delivery.Text = deliveryAdd1.Substring(deliveryAdd1.IndexOf("- ") + 2, deliveryAdd1.Length - (deliveryAdd1.IndexOf("- ") + 2))
             Else
                 t_address1_delivery.Text = deliveryAdd1
+                t_address4_delivery.Text = ""
             End If
         Catch ex As Exception
         End Try
