@@ -285,6 +285,7 @@ Partial Public Class frmMain
             panelToHideFloor.Size = New Size(xPanel_Floor.Width, xPanel_Floor.Height)
             xPanel_Floor.Visible = False
             screenField_.ShowDialog()
+            doLoadFloorMap()
 
         ElseIf xPanel_Login.Location = New Point((screenSize / 2) - 408, 63) Then
             xPanel_Login.Location = New Point(5000, 5000)
