@@ -67,11 +67,11 @@ Partial Public Class frmMain
     ''' </summary>
     Public Sub doLoadAppend()
         Me.isSelectedAppend = 1
-        doRefreshAppend()
         Me.xPanel_Main.Enabled = False
         ' The panel is shown and hidden by moving it, not by Visible. This position places it on
         ' screen, and doHideAppend moves it off to 5000, 5000.
         Me.xPanel_Append.Location = New Point(147, 68)
+        doRefreshAppend()
     End Sub
 
     ''' <summary>
