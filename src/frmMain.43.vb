@@ -646,8 +646,8 @@ Partial Public Class frmMain
             Dim customer As New DTO.Customer.customerDTO
 
 
-            ' If copying any field throws, the exception is swallowed and addCustomer still runs
-            ' with whatever fields were set before the failure.
+            ' If copying any field throws, the exception is passed to the outer Catch and
+            ' addCustomer does not run.
             Try
 
 
@@ -711,7 +711,7 @@ Partial Public Class frmMain
 
                 customer.t_accountProperty = 1
             Catch ex As Exception
-
+                Throw
             End Try
 
             Dim result As Integer = 0
@@ -724,14 +724,14 @@ Partial Public Class frmMain
 
                 ' The web feed runs only for the one business whose name contains this text,
                 ' compared in upper case.
+                Try
                 If JALRATIX.Common.Constants.invoiceDTO.t_businessNameProperty.ToUpper.Contains("PELDENOR'S") Then
                     'ADD CUSTOMER ON WEB HERE
                     Dim customer_U As New List(Of DTO.Customer.customerDTO)
 
-                    ' The record sent to the feed is looked up by the form's customerID field, not
-                    ' by the row just inserted. The new row is read further down by
-                    ' getLastCustomer.
-                    customer_U = daoImpl.getCustomer(customerID, "customer ID", 0, 0)
+                    ' The record sent to the feed is the one just inserted. The new row is read
+                    ' back further down by getLastCustomer.
+                    customer_U.Add(customer)
 
                     If customer_U.Count > 0 Then
 
@@ -744,11 +744,11 @@ Partial Public Class frmMain
                             ' total_remaining is always 0 for a new customer.
                             Dim surl As String = "http://orders.example/feed/confirm.php?passp=PASSP_PLACEHOLDER&passi=PASSI_PLACEHOLDER&passz=PASSZ_PLACEHOLDER&" & "email=" & Uri.EscapeDataString(customer_U(0).t_emailProperty.Trim) & "&total_remaining=" & total_remaining & "&fname=" & Uri.EscapeDataString(t_nameNewCustomer.Text) & "&lname=" & Uri.EscapeDataString(t_surname.Text) & "&suite=&building=&level=&street_no=" & Uri.EscapeDataString(t_add1_1.Text) & "&street_nameNewCustomer=&suburb=" & Uri.EscapeDataString(t_city_1.Text) & "&postcode=&state="
 
-                            Dim client_U As WebClient = New WebClient()
-                            ' The response body is ignored. If the request fails it throws to the
-                            ' outer Catch, which skips reloading the customer, refreshing the
-                            ' cache and hiding the panel.
-                            client_U.DownloadString(surl)
+                            Using client_U As WebClient = New WebClient()
+                                ' The response body is ignored. If the request fails the error is
+                                ' logged and the customer is still reloaded and the panel hidden.
+                                client_U.DownloadString(surl)
+                            End Using
 
                             frmInformation.lblInformation.Text = "Order Up! has also been updated!"
                             Me.Hide()
@@ -761,6 +761,9 @@ Partial Public Class frmMain
                     End If
 
                 End If
+                Catch ex As Exception
+                    b_implU.insertError(("G3XSSA " & ex.Message))
+                End Try
 
 
                 Dim customerLast As New DTO.Customer.customerDTO
@@ -795,9 +798,14 @@ Partial Public Class frmMain
             End If
 
         Catch ex As Exception
-            ' Any failure is only logged, with a fixed prefix; staff get no message and the panel
-            ' stays as it was.
+            ' Any failure is logged with a fixed prefix and reported to staff; the panel stays as
+            ' it was.
             b_implU.insertError(("G3XSSA " & ex.Message))
+            xPanel_AddCustomer.Enabled = False
+            frmError.btnCancel.Visible = False
+            frmError.lblError.Text = "An error has occured. Please check the customer list before adding again."
+            frmError.ShowDialog()
+            xPanel_AddCustomer.Enabled = True
         End Try
 
     End Sub
