@@ -65,6 +65,7 @@ Partial Public Class frmMain
                                 ' note1 is set only when the order has notes. The reset clears it
                                 ' each refresh, so a reprint never carries another order's notes.
                                 note1 = "Notes: " & rec(0).t_notesProperty
+                                notes = note1 & vbNewLine
                             End If
                         End If
                         ' Each row adds two lines, quantity and product, then the extras indented
@@ -111,6 +112,7 @@ Partial Public Class frmMain
 
                             If rec(0).t_notesProperty <> "" Then
                                 note2 = "Notes: " & rec(0).t_notesProperty
+                                notes = note2 & vbNewLine
                             End If
                         End If
                         orderList = orderList & rec(j).t_qtyProperty & "* " & rec(j).t_productProperty & vbNewLine & "      " & rec(j).t_productExtrasProperty & vbNewLine
@@ -144,6 +146,7 @@ Partial Public Class frmMain
                             idForBox3 = rec(0).onlineOrderIDProperty
                             If rec(0).t_notesProperty <> "" Then
                                 note3 = "Notes: " & rec(0).t_notesProperty
+                                notes = note3 & vbNewLine
                             End If
                         End If
                         orderList = orderList & rec(j).t_qtyProperty & "* " & rec(j).t_productProperty & vbNewLine & "      " & rec(j).t_productExtrasProperty & vbNewLine
@@ -178,6 +181,7 @@ Partial Public Class frmMain
 
                             If rec(0).t_notesProperty <> "" Then
                                 note4 = "Notes: " & rec(0).t_notesProperty
+                                notes = note4 & vbNewLine
                             End If
                         End If
                         orderList = orderList & rec(j).t_qtyProperty & "* " & rec(j).t_productProperty & vbNewLine & "      " & rec(j).t_productExtrasProperty & vbNewLine
@@ -402,7 +406,7 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' Reprints slot 1 after confirmation. Unlike the automatic print, it records the staff name
-    ''' and the slot's notes, and it does not change the printed flag.
+    ''' and it does not change the printed flag.
     ''' </summary>
     Private Sub btnReprint_1_OnlineLogs_Click(sender As System.Object, e As System.EventArgs) Handles btnReprint_1_OnlineLogs.Click
         If barcodeFlag = 1 Then
@@ -436,16 +440,15 @@ Partial Public Class frmMain
         r.LineGapProperty = ""
         ' Only reprints add a trailing escaped line break after the body.
         r.TheLineProperty = theLabel.Text.Replace(vbNewLine, "\r\n").Replace("'", "''") & "\r\n"
-        ' Carries the notes captured at the last refresh, or an empty string when the order had
-        ' none.
-        r.T_dateProperty = note1
+        ' The notes are already in the label body.
+        r.T_dateProperty = ""
         printList.Add(r)
 
         Common.doPrint.printReceipt_DTO = printList
         Common.doPrint.printReceipt_Kitchen(thePrinterID)
     End Sub
     ''' <summary>
-    ''' Same reprint flow as slot 1, using slot 2's label, printer ID and note2.
+    ''' Same reprint flow as slot 1, using slot 2's label and printer ID.
     ''' </summary>
     Private Sub btnReprint_2_OnlineLogs_Click(sender As System.Object, e As System.EventArgs) Handles btnReprint_2_OnlineLogs.Click
         If barcodeFlag = 1 Then
@@ -474,14 +477,14 @@ Partial Public Class frmMain
         r.T_notesProperty = "Reprinted: " & Now.ToString("HH:mm tt")
         r.LineGapProperty = ""
         r.TheLineProperty = theLabel.Text.Replace(vbNewLine, "\r\n").Replace("'", "''") & "\r\n"
-        r.T_dateProperty = note2
+        r.T_dateProperty = ""
         printList.Add(r)
 
         Common.doPrint.printReceipt_DTO = printList
         Common.doPrint.printReceipt_Kitchen(thePrinterID)
     End Sub
     ''' <summary>
-    ''' Same reprint flow as slot 1, using slot 3's label, printer ID and note3.
+    ''' Same reprint flow as slot 1, using slot 3's label and printer ID.
     ''' </summary>
     Private Sub btnReprint_3_OnlineLogs_Click(sender As System.Object, e As System.EventArgs) Handles btnReprint_3_OnlineLogs.Click
         If barcodeFlag = 1 Then
@@ -510,7 +513,7 @@ Partial Public Class frmMain
         r.T_notesProperty = "Reprinted: " & Now.ToString("HH:mm tt")
         r.LineGapProperty = ""
         r.TheLineProperty = theLabel.Text.Replace(vbNewLine, "\r\n").Replace("'", "''") & "\r\n"
-        r.T_dateProperty = note3
+        r.T_dateProperty = ""
         printList.Add(r)
 
         Common.doPrint.printReceipt_DTO = printList

@@ -146,7 +146,7 @@ Public Class KitchenOnlineTests
         If fields.checkLocalCustomerIDOnlineOrdering = 1 Then fields.createLocalCustomerIDOnlineOrdering()
         If fields.checkDiscountOnlineOrdering = 1 Then fields.createDiscountOnlineOrdering()
         Dim online As String = CStr(CInt(scalar("select isnull(max(ID), 0) from onlineOrders")) + 7001)
-        scalar("insert into onlineOrders (onlineOrderID, t_firstname, t_eta, t_notes, t_onlineDate, t_total, t_discount, t_paid) values ('" & online & "', 'Sam', 'ETA 18:30', '', '15/12 18:00', 36, 0, 'NOT PAID'); " &
+        scalar("insert into onlineOrders (onlineOrderID, t_firstname, t_eta, t_notes, t_onlineDate, t_total, t_discount, t_paid) values ('" & online & "', 'Sam', 'ETA 18:30', 'No nuts', '15/12 18:00', 36, 0, 'NOT PAID'); " &
                "insert into onlineOrderItems (onlineOrderID, t_product, t_productExtras, t_qty, t_printerID) values ('" & online & "', 'Burger', 'no pickles', '2', 1)")
         Dim key As RegistryKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\POS Inc.")
         key.SetValue("iTakeOut", "1")
@@ -159,7 +159,7 @@ Public Class KitchenOnlineTests
             Assert.Equal("Online ID #:" & online, control(main, "lbl_inv_1_OnlineLogs").Text)
             Assert.Contains("2* Burger" & vbNewLine & "      no pickles", control(main, "lbl_1_OnlineLogs").Text)
             Assert.Equal("Kitchen", control(main, "lbl_printer_1_OnlineLogs").Text)
-            Assert.Contains(jobs("Kitchen"), Function(j) j.Contains("2* Burger") And j.Contains("Order ID#: " & online))
+            Assert.Contains(jobs("Kitchen"), Function(j) j.Contains("2* Burger") And j.Contains("Notes: No nuts") And j.Contains("Order ID#: " & online))
             Assert.Equal(1, CInt(scalar("select t_isPrinted from onlineOrders where onlineOrderID = '" & online & "'")))
 
             click(main, "btnPrintOrder_1_OnlineLogs")
