@@ -45,12 +45,12 @@ Partial Public Class frmMain
                 If theLabel_Discount <> "." Then
                     Try
                         theAmount_Discount = CDbl(theLabel_Discount)
+                        makeDouble_Discount()
                     Catch ex As Exception
                         objException = ex
                     End Try
                 End If
             End If
-            makeDouble_Discount()
         End If
     End Sub
 
@@ -415,7 +415,7 @@ Partial Public Class frmMain
                 strCash = Chr(27) & "p" & ControlChars.NullChar & Chr(25) & Chr(250)
 
                 ' get default printer
-                Dim pd As New PrintDialog
+                Using pd As New PrintDialog
                 pd.PrinterSettings = New System.Drawing.Printing.PrinterSettings
 
                 'Initiates the printer name variable
@@ -446,6 +446,7 @@ Partial Public Class frmMain
 
                 'method to send a string to the specified printer
                 RawPrinterHelper.SendStringToPrinter(printerName, strCash)
+                End Using
 
             Catch ex As Exception
             End Try
