@@ -229,7 +229,7 @@ Partial Public Class frmMain
                     paymentMethod = order.getPaymentMethod(dg_Search.SelectedRows(0).Cells(0).Value, 1)
 
                     ' Business names in this list pass 1 instead of 0 as the fourth argument. Any
-                    ' exception in this block is swallowed, so a failed reprint shows nothing.
+                    ' exception in this block shows a message, and nothing is printed.
                     If invoiceDTO.t_businessNameProperty.ToUpper.Contains("BRIO") Or invoiceDTO.t_businessNameProperty.ToUpper.Contains("ZIMZALA") Or invoiceDTO.t_businessNameProperty.ToUpper.Contains("SAGRA") Or invoiceDTO.t_businessNameProperty.ToUpper.Contains("BELGRAVE") Or invoiceDTO.t_businessNameProperty.ToUpper.Contains("BAHBQ") Or invoiceDTO.t_businessNameProperty.ToUpper.Contains("FOYS") Or invoiceDTO.t_businessNameProperty.ToUpper.Contains("AUTENTICO") Or invoiceDTO.t_businessNameProperty.ToUpper.Contains("HAPPY CHEF") Or invoiceDTO.t_businessNameProperty.ToUpper.Contains("THE EAST") Or invoiceDTO.t_businessNameProperty.ToUpper.Contains("NEPTUNE ") Then
 
                         orderDTOList = Common.mainFunctions.printSmallReceipt(dg_Search.SelectedRows(0).Cells(0).Value, paymentMethod, "", 1, 0)
@@ -245,7 +245,7 @@ Partial Public Class frmMain
 
 
                 Catch ex As Exception
-
+                    MsgBox("An error occurred while trying to print the receipt")
                 End Try
 
 
