@@ -134,6 +134,7 @@ Partial Public Class frmMain
 
             Dim regHkey As RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\POS Inc.", False)
             tmp = regHkey.GetValue("isSupport")
+            regHkey.Close()
             If tmp <> "" Then
                 isSupportActivated = CInt(tmp)
 
