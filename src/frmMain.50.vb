@@ -87,27 +87,31 @@ Partial Public Class frmMain
             cartTemp.P20_Property = cartDTO(dgCart.SelectedRows(0).Cells(8).Value - 1).P20_Property
 
             'add to cartDTO and then reload the view
-            cartDTO.RemoveAt(dgCart.SelectedRows(0).Cells(8).Value - 1)
-            ' The rewritten line is appended at the end of the cart rather than put back at its
-            ' old position, so editing a pizza moves it to the bottom.
-            cartDTO.Add(cartTemp)
+            Dim editIndex As Integer = dgCart.SelectedRows(0).Cells(8).Value - 1
+            cartDTO.RemoveAt(editIndex)
+            ' The rewritten line is put back at its old position, so editing a pizza keeps its
+            ' place in the cart.
+            cartDTO.Insert(editIndex, cartTemp)
 
             ' The business name is upper-cased before the match, so this half-and-half pricing
             ' only runs for that one shop whatever the case of its stored name.
             If (invoiceDTO.t_businessNameProperty.ToUpper.Contains("BELLAVISTA") = True) Then
                 Dim count As Integer = 0
+                Dim editOrdinal As Integer = 0
                 For loopIndex As Integer = 0 To cartDTO.Count - 1 'for each item in the list
                     ' This Contains is case-sensitive, so only lines whose text holds exactly
                     ' "Half/Half" are counted.
                     If (cartDTO(loopIndex).t_productProperty.Contains("Half/Half") = True) Then
                         count += 1
+                        If (loopIndex = editIndex) Then editOrdinal = count
                     End If
                 Next
                 Dim splitCount As Integer = 0
                 ' For an even count from 2 to 10, splitCount is count - 2, so the check below
-                ' passes and only the last two matching lines are paired. For example, a count of
-                ' 6 gives splitCount 4, and the 5th and 6th matching lines are compared. An odd
-                ' count, zero, or more than 10 skips the repricing entirely.
+                ' passes and, unless the edited line is half-and-half, the last two matching lines
+                ' are paired. For example, a count of 6 gives splitCount 4, and the 5th and 6th
+                ' matching lines are compared. An odd count, zero, or more than 10 skips the
+                ' repricing entirely.
                 If (count = 2) Then
                     splitCount = 0
                 ElseIf (count = 4) Then
@@ -119,10 +123,10 @@ Partial Public Class frmMain
                 ElseIf (count = 10) Then
                     splitCount = 8
                 End If
-                ' Because the edited line was just appended, if it is a half-and-half line it is
-                ' the last one counted here. It is then paired with the half-and-half line before
-                ' it.
+                ' If the edited line is a half-and-half line, splitCount is moved to the pair it
+                ' belongs to, counting pairs in cart order.
                 If (count = (2 + splitCount)) Then
+                    If (editOrdinal > 0) Then splitCount = ((editOrdinal - 1) \ 2) * 2
                     Dim index1 As Integer
                     Dim index2 As Integer
                     Dim total1 As Double
@@ -144,14 +148,14 @@ Partial Public Class frmMain
                     ' The lower-priced half takes the higher half's total, price and both display
                     ' strings, so both halves charge the higher price. For example, halves at
                     ' 12.00 and 14.00 both become 14.00. Equal prices are left unchanged. The
-                    ' copied total already includes the other line's quantity.
+                    ' total is recomputed with the line's own quantity.
                     If (total1 > total2) Then
-                        cartDTO(index2).t_totalProperty = cartDTO(index1).t_totalProperty
+                        cartDTO(index2).t_totalProperty = cartDTO(index1).t_sellingPriceProperty * cartDTO(index2).t_qtyProperty
                         cartDTO(index2).t_sellingPriceProperty = cartDTO(index1).t_sellingPriceProperty
                         cartDTO(index2).t_sellingPriceStringProperty = cartDTO(index1).t_sellingPriceStringProperty
                         cartDTO(index2).t_totalStringProperty = cartDTO(index1).t_totalStringProperty
                     ElseIf (total2 > total1) Then
-                        cartDTO(index1).t_totalProperty = cartDTO(index2).t_totalProperty
+                        cartDTO(index1).t_totalProperty = cartDTO(index2).t_sellingPriceProperty * cartDTO(index1).t_qtyProperty
                         cartDTO(index1).t_sellingPriceProperty = cartDTO(index2).t_sellingPriceProperty
                         cartDTO(index1).t_sellingPriceStringProperty = cartDTO(index2).t_sellingPriceStringProperty
                         cartDTO(index1).t_totalStringProperty = cartDTO(index2).t_totalStringProperty
