@@ -84,9 +84,9 @@ Partial Public Class frmMain
             ' The day comes from the local machine clock at the moment the screen loads, not from
             ' the order time.
             Dim d = Now()
-            ' "ddd" gives the abbreviated day name in the current culture, so this test matches
-            ' only when that culture abbreviates Tuesday as "Tue" in some casing.
-            If d.ToString("ddd").ToString.ToUpper = "TUE" Then
+            ' DayOfWeek does not depend on the current culture, so this test matches on any
+            ' Tuesday.
+            If d.DayOfWeek = DayOfWeek.Tuesday Then
                 ' The range is inclusive at both ends, 1006 through 1021. All three branches apply
                 ' the same -3. The discount is only displayed in the extra-charges label, and the
                 ' size prices are left unchanged.
@@ -124,9 +124,8 @@ Partial Public Class frmMain
                 If Common.Constants.invoiceDTO.t_businessNameProperty.ToUpper.Contains("131") Then
 
                     Dim d = Now()
-                    ' This test depends on the culture in the same way as the Boonah check, and it
-                    ' reads the clock again on its own.
-                    If d.ToString("ddd").ToString.ToUpper = "TUE" Then
+                    ' DayOfWeek does not depend on the current culture; the clock is read again here.
+                    If d.DayOfWeek = DayOfWeek.Tuesday Then
                         If (Me.t_productID_CustomPizza = 1026 Or Me.t_productID_CustomPizza = 1027 Or Me.t_productID_CustomPizza = 1020 Or Me.t_productID_CustomPizza = 1029 _
                        Or Me.t_productID_CustomPizza = 1021 Or Me.t_productID_CustomPizza = 1033 Or Me.t_productID_CustomPizza = 1034 Or Me.t_productID_CustomPizza = 1035 _
                         Or Me.t_productID_CustomPizza = 1037) Then
@@ -566,10 +565,9 @@ Partial Public Class frmMain
         Next
 
         'Special for 131
-        If Common.Constants.invoiceDTO.t_businessNameProperty.ToUpper.Contains("131") Then
+        If Common.Constants.invoiceDTO.t_businessNameProperty.ToUpper.Contains("131") AndAlso theList.Count > 2 Then
             ' Preselects the third size for 131 stores, the size that carries the Tuesday
-            ' reduction. This runs whether or not the size list had a third entry, so rd3 can end
-            ' up checked while hidden or while still showing text from an earlier product.
+            ' reduction. This runs only when the size list had a third entry for this product.
             Me.rd3_CustomPizza.Checked = True
         End If
 
