@@ -57,6 +57,8 @@ Partial Public Class frmMain
             ' The destination is one pixel wider and taller than the bitmap, so the scaled image
             ' runs past the right and bottom edges and the extra is clipped.
             g.DrawImage(myImage, 0, 0, bmp.Width + 1, bmp.Height + 1)
+            g.Dispose()
+            myImage.Dispose()
             t_picture_CustomPizza.Image = bmp
         Catch ex As Exception
             t_picture_CustomPizza.Image = My.Resources.noPicture
@@ -76,10 +78,10 @@ Partial Public Class frmMain
             ' Both markers must be present. Otherwise nothing is added or removed, but the label
             ' is still reformatted below.
             If rd1_CustomPizza.Text.Contains("($") And rd1_CustomPizza.Text.Contains(").") Then
-                ' The price is the text starting after "($" and ending one character before ").";
-                ' the character just before ")." is left out. For "M ($12.50)." this gives "12.5".
+                ' The price is the text starting after "($" and ending just before ")."
+                ' For "M ($12.50)." this gives "12.50".
                 ' Text that does not convert to a Double throws here, outside any Try.
-                Dim pizzaPrice As Double = rd1_CustomPizza.Text.Substring(rd1_CustomPizza.Text.IndexOf("($") + 2, (rd1_CustomPizza.Text.IndexOf(").") - 1 - (rd1_CustomPizza.Text.IndexOf("($") + 2)))
+                Dim pizzaPrice As Double = rd1_CustomPizza.Text.Substring(rd1_CustomPizza.Text.IndexOf("($") + 2, (rd1_CustomPizza.Text.IndexOf(").") - (rd1_CustomPizza.Text.IndexOf("($") + 2)))
 
                 If rd1_CustomPizza.Checked = True Then
 
@@ -176,8 +178,8 @@ Partial Public Class frmMain
             If enterKeyPressed() = 1 Then showBarcodeError()
         Else
             If rd2_CustomPizza.Text.Contains("($") And rd2_CustomPizza.Text.Contains(").") Then
-                ' The same parsing rule as rd1 applies: the character just before ")." is dropped.
-                Dim pizzaPrice As Double = rd2_CustomPizza.Text.Substring(rd2_CustomPizza.Text.IndexOf("($") + 2, (rd2_CustomPizza.Text.IndexOf(").") - 1 - (rd2_CustomPizza.Text.IndexOf("($") + 2)))
+                ' The same parsing rule as rd1 applies: the price ends just before ")."
+                Dim pizzaPrice As Double = rd2_CustomPizza.Text.Substring(rd2_CustomPizza.Text.IndexOf("($") + 2, (rd2_CustomPizza.Text.IndexOf(").") - (rd2_CustomPizza.Text.IndexOf("($") + 2)))
 
                 If rd2_CustomPizza.Checked = True Then
 
