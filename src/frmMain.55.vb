@@ -34,7 +34,7 @@ Partial Public Class frmMain
                     Else
                         ' The size name is the radio text before "($". IndexOf returns -1 when the
                         ' marker is absent, Substring then throws, and every assignment after this
-                        ' point is skipped by the empty Catch.
+                        ' point is skipped by the Catch.
                         x_returnedCartDTO.t_pizza_sizeProperty = rd1_CustomPizza.Text.Substring(0, rd1_CustomPizza.Text.IndexOf("($"))
                     End If
                 Else
@@ -339,11 +339,12 @@ Partial Public Class frmMain
                 ' Example: $30.00 for qty 2 stores 15.
                 x_returnedCartDTO.t_sellingPriceProperty = CDbl(lblTotal_CustomPizza.Text) / CDbl(cboQty_CustomPizza.Text)
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, "Custom Pizza", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
             End Try
 
-            ' The panel is hidden even when building the DTO failed, leaving the DTO partly filled
-            ' and the product ID as it was.
+            ' When building the DTO fails the panel stays open, so the pizza can be corrected or
+            ' cancelled.
             doHidePizza()
 
         End If
