@@ -395,9 +395,9 @@ Partial Public Class frmMain
             ''Display usual on screen
             For i As Integer = 0 To myUsuals.Count - 1
                 lblProduct_SelectUsual.Text = lblProduct_SelectUsual.Text & myUsuals(i).t_qanaProperty & " * " & myUsuals(i).t_dscaProperty & vbCrLf
-                ' The preview adds a flat 10% to each line amount, while the refill below uses
-                ' each item's own tax rate. Lines of 10 and 5 show 16.50.
-                priceTotal = priceTotal + myUsuals(i).t_amtaProperty * 1.1
+                ' The preview adds each item's own tax rate to its line amount, as the refill
+                ' below does. Lines of 10 and 5 at 10% show 16.50.
+                priceTotal = priceTotal + myUsuals(i).t_amtaProperty * (1 + myUsuals(i).t_taxProperty / 100)
             Next
             ' Formatted with the current culture's currency format.
             lblTotal_SelectUsual.Text = String.Format("{0:C}", priceTotal)
