@@ -102,6 +102,7 @@ Partial Public Class frmMain
         ' The digit comes from whichever button has focus, not from sender, because clicking a
         ' button gives it focus. A 0 is only appended once a digit is already held, since an
         ' Integer cannot keep a leading zero; a PIN can therefore never start with 0.
+        Try
         If btnClocks_0.Focused = True Then
             If Not numberToClockIn <= 0 Then
                 ' The concatenation builds a string that is converted back to Integer, so 12 & "3"
@@ -128,6 +129,8 @@ Partial Public Class frmMain
         ElseIf btnClocks_9.Focused = True Then
             numberToClockIn = numberToClockIn & "9"
         End If
+        Catch ex As OverflowException
+        End Try
 
         ' One star is shown per digit held, from none at 0 up to a maximum of seven for 1000000
         ' and above.
@@ -212,7 +215,13 @@ Partial Public Class frmMain
         l_ClocksApp.InnerChannel.OperationTimeout = New TimeSpan(5, 0, 0)
 
         Dim returnedValue As String = String.Empty
-        returnedValue = l_ClocksApp.doClockInV1(8468135, clocksAppID, clocksBranchID, staffID, "", theChosenLocation, 0, 0)
+        Try
+            returnedValue = l_ClocksApp.doClockInV1(8468135, clocksAppID, clocksBranchID, staffID, "", theChosenLocation, 0, 0)
+        Catch ex As Exception
+            frmError.lblError.Text = "We could not reach ClocksApp. Please try again!"
+            frmError.ShowDialog()
+            Exit Sub
+        End Try
 
         ' Only "NO" keeps the panel open. "OK" and any other reply both close it.
         If returnedValue = "NO" Then
@@ -278,7 +287,13 @@ Partial Public Class frmMain
         l_ClocksApp.InnerChannel.OperationTimeout = New TimeSpan(5, 0, 0)
 
         Dim returnedValue As Integer = 0
-        returnedValue = l_ClocksApp.doClockOutV1(123155, clocksAppID, clocksBranchID, staffID, "", theChosenLocation, 0, 0)
+        Try
+            returnedValue = l_ClocksApp.doClockOutV1(123155, clocksAppID, clocksBranchID, staffID, "", theChosenLocation, 0, 0)
+        Catch ex As Exception
+            frmError.lblError.Text = "We could not reach ClocksApp. Please try again!"
+            frmError.ShowDialog()
+            Exit Sub
+        End Try
 
         ' Only -1 keeps the panel open. Every other result closes it.
         If returnedValue = -1 Then
@@ -331,7 +346,13 @@ Partial Public Class frmMain
 
         Dim l_Branch As clocksappWS.branchDTO = New clocksappWS.branchDTO
         ' The fields are converted again here, which gives the same values already checked above.
-        l_Branch = l_ClocksApp.doCheckBranch(946634, CInt(t_appID.Text.Trim), CInt(t_appPasscode.Text.Trim), CInt(t_branchCode.Text.Trim), "New App v2", "ELRODEX")
+        Try
+            l_Branch = l_ClocksApp.doCheckBranch(946634, CInt(t_appID.Text.Trim), CInt(t_appPasscode.Text.Trim), CInt(t_branchCode.Text.Trim), "New App v2", "ELRODEX")
+        Catch ex As Exception
+            frmInformation.lblInformation.Text = "We could not log you in, please try again!"
+            frmInformation.ShowDialog()
+            Exit Sub
+        End Try
         ' A branch ID above 0 is the only sign that the login succeeded.
         If l_Branch.t_branchIDProperty > 0 Then
             clocksAppID = CInt(t_appID.Text.Trim)
@@ -354,7 +375,12 @@ Partial Public Class frmMain
 
             ' Staff are downloaded only at login in this form, so staff added online later are not
             ' found until the list is loaded again.
-            allStaff = l_ClocksApp.searchStaffV2(clocksAppID, clocksBranchID)
+            Try
+                allStaff = l_ClocksApp.searchStaffV2(clocksAppID, clocksBranchID)
+            Catch ex As Exception
+                frmError.lblError.Text = "We could not download your staff information. Please restart ELRODEX POS!"
+                frmError.ShowDialog()
+            End Try
         Else
             frmInformation.lblInformation.Text = "We could not log you in, please try again!"
             frmInformation.ShowDialog()

@@ -71,6 +71,8 @@ Public Class ReservationClocksAppTests
             clockPin(main, "9", "btnClocks_in")
             Assert.Equal("You are not Clocked in yet!", said(1))
             Assert.StartsWith("We could not clock you in - passcode doesn't exist.", said(2))
+            clockPin(main, "12345678901", "btnClocks_in")
+            Assert.StartsWith("We could not clock you in - passcode doesn't exist.", said.Last())
 
             click(main, "btnLogoutClocksApp")
             Assert.Equal("0", Registry.LocalMachine.OpenSubKey("SOFTWARE\POS Inc.").GetValue("ClocksApp"))
