@@ -301,7 +301,7 @@ Partial Public Class frmMain
                     inner_DiscoutNote.Location = New Point(45, 0)
 
                     xPanel_SelectUsual.Width = 920
-                    inner_DiscoutNote.Location = New Point(45, 0)
+                    inner_SelectUsual.Location = New Point(45, 0)
 
                     xPanel_OnlineLogs.Width = 920
                     inner_OnlineLogs.Location = New Point(45, 0)
