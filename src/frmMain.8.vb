@@ -367,6 +367,7 @@ Partial Public Class frmMain
             ' turns that into iTakeOut = 0.
             Dim theRegistry As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\POS Inc.", False)
             Common.Constants.iTakeOut = theRegistry.GetValue("iTakeOut")
+            theRegistry.Close()
         Catch ex As Exception
             Common.Constants.iTakeOut = 0
         End Try
@@ -426,11 +427,17 @@ Partial Public Class frmMain
             If Now.Minute = 0 Or Now.Minute = 5 Or Now.Minute = 10 Or Now.Minute = 15 Or Now.Minute = 20 Or Now.Minute = 25 Or Now.Minute = 30 Or Now.Minute = 35 Or Now.Minute = 40 Or Now.Minute = 45 Or Now.Minute = 50 Or Now.Minute = 55 Then
                 If Now.Second = 0 Then
                     Dim newElrodexSupportWS As ElrodexSupportWS.ElrodexSupport_WSSoapClient = New ElrodexSupportWS.ElrodexSupport_WSSoapClient
-                    ' The timeout allows up to 5 hours. While the call waits, _worker stays busy
+                    ' The timeout follows the binding's send timeout. While the call waits, _worker stays busy
                     ' and Timer2 starts no other refresh.
-                    newElrodexSupportWS.InnerChannel.OperationTimeout = New TimeSpan(5, 0, 0)
+                    newElrodexSupportWS.InnerChannel.OperationTimeout = newElrodexSupportWS.Endpoint.Binding.SendTimeout
                     Dim response As String = String.Empty
-                    response = newElrodexSupportWS.doCheckReplies(99917, isSupportActivated)
+                    Try
+                        response = newElrodexSupportWS.doCheckReplies(99917, isSupportActivated)
+                        newElrodexSupportWS.Close()
+                    Catch ex As Exception
+                        newElrodexSupportWS.Abort()
+                        Throw
+                    End Try
                     ' Cleared first, so an empty response hides the reply link in WorkerCompleted.
                     supportReply = ""
                     If response <> "" Then

@@ -148,8 +148,9 @@ Public Class KitchenOnlineTests
         Dim online As String = CStr(CInt(scalar("select isnull(max(ID), 0) from onlineOrders")) + 7001)
         scalar("insert into onlineOrders (onlineOrderID, t_firstname, t_eta, t_notes, t_onlineDate, t_total, t_discount, t_paid) values ('" & online & "', 'Sam', 'ETA 18:30', 'No nuts', '15/12 18:00', 36, 0, 'NOT PAID'); " &
                "insert into onlineOrderItems (onlineOrderID, t_product, t_productExtras, t_qty, t_printerID) values ('" & online & "', 'Burger', 'no pickles', '2', 1)")
-        Dim key As RegistryKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\POS Inc.")
-        key.SetValue("iTakeOut", "1")
+        Using key As RegistryKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\POS Inc.")
+            key.SetValue("iTakeOut", "1")
+        End Using
         Try
             Dim main = startProgram()
             login(main, "1234")
@@ -172,8 +173,9 @@ Public Class KitchenOnlineTests
             Assert.Equal(New Drawing.Point(5000, 5000), control(main, "xPanel_PayiTakeOut").Location)
             main.Dispose()
         Finally
-            key.SetValue("iTakeOut", "0")
-            key.Close()
+            Using key As RegistryKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\POS Inc.")
+                key.SetValue("iTakeOut", "0")
+            End Using
         End Try
     End Sub
 
