@@ -160,6 +160,8 @@ Partial Public Class frmMain
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        txt = t_address1_delivery
+        txtAddCustomer = t_no
     End Sub
 
     ''' <summary>
