@@ -298,7 +298,7 @@ Public Class frmMoreWaiterPOSPopups
         t_item_4_1.Select()
     End Sub
     Public Sub clearBoxes()
-        ' Indexes 0 to 12 clear rows 1 to 13. For any other index, t_text and t_extra stay as new
+        ' Indexes 0 to 13 clear rows 1 to 14. For any other index, t_text and t_extra stay as new
         ' TextBoxes that are not on the form.
         For i As Integer = 0 To 16
             Dim t_text As TextBox = New TextBox
@@ -343,6 +343,9 @@ Public Class frmMoreWaiterPOSPopups
             ElseIf i = 12 Then
                 t_text = t_item_4_13
                 t_extra = t_itemExtra_4_13
+            ElseIf i = 13 Then
+                t_text = t_item_4_14
+                t_extra = t_itemExtra_4_14
             End If
 
             t_text.Text = ""
