@@ -590,10 +590,10 @@ Partial Public Class frmPayOrder
             Next
 
             If YYpaid > 0 Then
-                ' Card payments above the shared orderTotal are refused and the keypad entry is
-                ' cleared.
-                If YYpaid > orderTotal Then
-                    frmError.lblError.Text = "Please enter an amount less than: " + String.Format("{0:C}", orderTotal)
+                ' Card payments above the shared orderTotal plus tips are refused and the keypad
+                ' entry is cleared.
+                If YYpaid > orderTotal + CDbl(lblTipsTotal.Text) Then
+                    frmError.lblError.Text = "Please enter an amount less than: " + String.Format("{0:C}", orderTotal + CDbl(lblTipsTotal.Text))
                     Me.Enabled = False
 
                     frmError.ShowDialog()
