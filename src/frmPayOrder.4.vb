@@ -143,7 +143,7 @@ Partial Public Class frmPayOrder
             Me.Enabled = True
 
             ' update change label with the tips
-            lblChange.Text += CDbl(lblChange.Text) + CDbl(lblTipsTotal.Text)
+            lblChange.Text = CDbl(lblChange.Text) + CDbl(lblTipsTotal.Text)
 
             ' come back to the this form
             comeBackHere = 1
