@@ -124,7 +124,7 @@ Public Class printController
 
                 Dim tx4 As CrystalDecisions.CrystalReports.Engine.TextObject
                 tx4 = pr.ReportDefinition.ReportObjects("txt15")
-                pr.DataDefinition.FormulaFields.Item(0).Text = "'" & receiptToPrint(0).TheLinePriceProperty.Replace("\r\n", "' + chr(10) + '") & "'"
+                pr.DataDefinition.FormulaFields.Item(0).Text = "'" & receiptToPrint(0).TheLinePriceProperty.Replace("'", "''").Replace("\r\n", "' + chr(10) + '") & "'"
 
                 Dim tx5 As CrystalDecisions.CrystalReports.Engine.TextObject
                 tx5 = pr.ReportDefinition.ReportObjects("Text3")
@@ -244,8 +244,8 @@ Public Class printController
                 Dim reportPath As String = ""
 
                 ' A relative path resolves against the current working directory, not the
-                ' executable folder. The exception thrown below is swallowed by the outer Catch,
-                ' so a missing file leaves an empty form and no message.
+                ' executable folder. The exception thrown below is caught by the outer Catch,
+                ' so a missing file shows a message and leaves an empty form.
                 reportPath = ".rpt/printTillBalance_Receipt_New.rpt"
 
 
@@ -319,7 +319,7 @@ Public Class printController
                 End If
 
             Catch ex As Exception
-
+                MessageBox.Show("Error while trying to print the till balance: " & ex.Message)
             End Try
         ElseIf formNumber = 88 Then
             Try
@@ -371,7 +371,7 @@ Public Class printController
                 Me.Close()
 
             Catch ex As Exception
-
+                MessageBox.Show("Error while trying to print the till balance: " & ex.Message)
             End Try
 
         ElseIf formNumber = 9 Then
