@@ -125,8 +125,8 @@ Namespace Common
                     cartDtoTip.t_qtyProperty = 1
                     cartDtoTip.t_sellingPriceProperty = orderTips
                     cartDtoTip.t_taxProperty = 0
-                    ' Tips are added to the total, so the printed total, the docket threshold and
-                    ' the discount helpers all include them.
+                    ' Tips are added to the total, so the printed total and the docket threshold
+                    ' include them. The discount helpers are given the total without tips.
                     orderTotal = orderTotal + orderTips
                     cart.Add(cartDtoTip)
                 End If
@@ -345,9 +345,9 @@ Namespace Common
                         ' For these businesses the label comes from the two helpers, and the
                         ' amount is shown as a positive value whatever its sign.
                         If discountsDue < 0 Then
-                            listOfPrintOrderDto.T_adjustmentProperty = isDraranixDiscount(discountsDue, orderSubTotal) & " " & getDiscountTotal(discountsDue, orderSubTotal) & ": " & String.Format("{0:C}", discountsDue * -1)
+                            listOfPrintOrderDto.T_adjustmentProperty = isDraranixDiscount(discountsDue, orderSubTotal - orderTips) & " " & getDiscountTotal(discountsDue, orderSubTotal - orderTips) & ": " & String.Format("{0:C}", discountsDue * -1)
                         Else
-                            listOfPrintOrderDto.T_adjustmentProperty = isDraranixDiscount(discountsDue, orderSubTotal) & " " & getDiscountTotal(discountsDue, orderSubTotal) & ": " & String.Format("{0:C}", discountsDue)
+                            listOfPrintOrderDto.T_adjustmentProperty = isDraranixDiscount(discountsDue, orderSubTotal - orderTips) & " " & getDiscountTotal(discountsDue, orderSubTotal - orderTips) & ": " & String.Format("{0:C}", discountsDue)
                         End If
                     End If
                 Else
