@@ -432,7 +432,7 @@ Partial Public Class frmMain
                     ' The half/half price is parsed from the rd5 label text between "($" and ").";
                     ' the label must keep both markers or the parse throws and the totals are left
                     ' unchanged.
-                    minus_extras = CDbl(rd5_CustomPizza.Text.Substring(rd5_CustomPizza.Text.IndexOf("($") + 2, (rd5_CustomPizza.Text.IndexOf(").") - 1) - (rd5_CustomPizza.Text.IndexOf("($") + 2)))
+                    minus_extras = CDbl(rd5_CustomPizza.Text.Substring(rd5_CustomPizza.Text.IndexOf("($") + 2, rd5_CustomPizza.Text.IndexOf(").") - (rd5_CustomPizza.Text.IndexOf("($") + 2)))
 
                     ' The half-and-half adjustment is minus half of the base price plus half of
                     ' the extras, with the half/half price itself left out of the extras. Example:
@@ -493,7 +493,7 @@ Partial Public Class frmMain
             ' Without both price markers in the label the extras amount is left as is, but it is
             ' still reformatted below.
             If rd5_CustomPizza.Text.Contains("($") = True And rd5_CustomPizza.Text.Contains(").") = True Then
-                splashprice = CDbl(rd5_CustomPizza.Text.Substring(rd5_CustomPizza.Text.IndexOf("($") + 2, (rd5_CustomPizza.Text.IndexOf(").") - 1) - (rd5_CustomPizza.Text.IndexOf("($") + 2)))
+                splashprice = CDbl(rd5_CustomPizza.Text.Substring(rd5_CustomPizza.Text.IndexOf("($") + 2, rd5_CustomPizza.Text.IndexOf(").") - (rd5_CustomPizza.Text.IndexOf("($") + 2)))
 
                 If rd5_CustomPizza.Checked = True Then
                     lblExtraCharges_CustomPizza.Text = CDbl(lblExtraCharges_CustomPizza.Text) + splashprice

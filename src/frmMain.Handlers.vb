@@ -564,7 +564,7 @@ Partial Public Class frmMain
         If barcodePending() Then Exit Sub
         Dim rd As RadioButton = CType(sender, RadioButton)
         If rd.Text.Contains("($") And rd.Text.Contains(").") Then
-            Dim pizzaPrice As Double = rd.Text.Substring(rd.Text.IndexOf("($") + 2, (rd.Text.IndexOf(").") - 1 - (rd.Text.IndexOf("($") + 2)))
+            Dim pizzaPrice As Double = rd.Text.Substring(rd.Text.IndexOf("($") + 2, (rd.Text.IndexOf(").") - (rd.Text.IndexOf("($") + 2)))
             If rd.Checked = True Then
                 lblHalf_CustomPizza.Text = String.Format("{0:C}", 0)
                 lblExtraCharges_CustomPizza.Text += pizzaPrice
