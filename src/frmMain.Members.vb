@@ -682,6 +682,7 @@ Partial Public Class frmMain
             Using g As Graphics = Graphics.FromImage(bmp)
                 g.DrawImage(myImage, 0, 0, bmp.Width, bmp.Height)
             End Using
+            myImage.Dispose()
             button.Image = bmp
             button.ImageAlign = ContentAlignment.TopCenter
         Catch ex As Exception
