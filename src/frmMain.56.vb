@@ -382,7 +382,7 @@ Partial Public Class frmMain
         lblProduct_SelectUsual.Text = ""
         lblTotal_SelectUsual.Text = ""
 
-        If dgAll_SelectUsual.Rows.IndexOf(dgAll_SelectUsual.CurrentRow) > -1 Then
+        If dgAll_SelectUsual.Rows.IndexOf(dgAll_SelectUsual.CurrentRow) > -1 AndAlso dgAll_SelectUsual.SelectedRows.Count > 0 Then
             btnSkip_SelectUsual.Enabled = True
 
             ''get the orderID
@@ -412,9 +412,9 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
-        If dgAll_SelectUsual.Rows.IndexOf(dgAll_SelectUsual.CurrentRow) > -1 Then
-            ' If no row is current, the shared usualID keeps its earlier value, and that value
-            ' still drives the refill below.
+        If dgAll_SelectUsual.Rows.IndexOf(dgAll_SelectUsual.CurrentRow) > -1 AndAlso dgAll_SelectUsual.SelectedRows.Count > 0 Then
+            ' If no row is current and selected, the shared usualID keeps its earlier value, and
+            ' that value still drives the refill below.
             usualID = dgAll_SelectUsual.SelectedRows(0).Cells(2).Value
         End If
 
