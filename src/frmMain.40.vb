@@ -95,9 +95,7 @@ Partial Public Class frmMain
             ElseIf Send.Text = "SPACE" Then
                 t_search_customer.Text = t_search_customer.Text & " "
             ElseIf Send.Text = "&Backspace" Then
-                ' A box holding only spaces counts as empty here, so Backspace does not shorten
-                ' it.
-                If t_search_customer.Text.Trim <> "" Then
+                If t_search_customer.Text <> "" Then
                     t_search_customer.Text = t_search_customer.Text.Substring(0, t_search_customer.Text.Length - 1)
                 End If
             End If

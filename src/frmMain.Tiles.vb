@@ -290,13 +290,13 @@ Partial Public Class frmMain
 
         ElseIf newKey.Text = "&Backspace" Then
             If nameOrNumberSelected = 1 Then
-                ' Text that is empty or only spaces is left unchanged. On empty text, the guard
-                ' also keeps Substring from getting a length of -1, which would throw.
-                If Not t_name.Text.Trim = "" Then
+                ' Empty text is left unchanged. The guard keeps Substring from getting a length
+                ' of -1, which would throw.
+                If Not t_name.Text = "" Then
                     t_name.Text = t_name.Text.Substring(0, t_name.Text.Length - 1)
                 End If
             Else
-                If Not t_number.Text.Trim = "" Then
+                If Not t_number.Text = "" Then
                     t_number.Text = t_number.Text.Substring(0, t_number.Text.Length - 1)
                 End If
             End If
