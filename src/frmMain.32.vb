@@ -444,9 +444,8 @@ Partial Public Class frmMain
                 showBarcodeError()
             End If
         Else
-            Common.mainFunctions.opendrawer()
             payThisOnlyString = "Cash"
-            payThisOnly()
+            payThisOnly(True)
         End If
     End Sub
 
@@ -463,11 +462,9 @@ Partial Public Class frmMain
                 If invoiceDTO.t_businessNameProperty.ToUpper().Contains("DORNERIA") And isServer = 0 Then
                     ' With PC-EFTPOS enabled but these business-name conditions met, the card
                     ' payment is recorded directly and the drawer is opened as for cash.
-                    Common.mainFunctions.opendrawer()
-                    payThisOnly()
+                    payThisOnly(True)
                 ElseIf invoiceDTO.t_businessNameProperty.ToUpper().Contains("ROSEWOOD") And optionsDTO.T_cashDrawerProperty.ToUpper().Contains("DINE IN ") Then
-                    Common.mainFunctions.opendrawer()
-                    payThisOnly()
+                    payThisOnly(True)
                 Else
                     Try
                         ' 9 marks a partial payment, as opposed to 8 for a whole sub-bill.
@@ -501,8 +498,7 @@ Partial Public Class frmMain
                 Else
                     ' With no terminal enabled, card payment here behaves like cash. The drawer
                     ' opens and the payment is recorded at once.
-                    Common.mainFunctions.opendrawer()
-                    payThisOnly()
+                    payThisOnly(True)
                 End If
             End If
         End If
@@ -521,11 +517,9 @@ Partial Public Class frmMain
             payThisOnlyString = "MasterCard"
             If optionsDTO.isPCEftposProperty = 1 Then
                 If invoiceDTO.t_businessNameProperty.ToUpper().Contains("DORNERIA") And isServer = 0 Then
-                    Common.mainFunctions.opendrawer()
-                    payThisOnly()
+                    payThisOnly(True)
                 ElseIf invoiceDTO.t_businessNameProperty.ToUpper().Contains("ROSEWOOD") And optionsDTO.T_cashDrawerProperty.ToUpper().Contains("DINE IN ") Then
-                    Common.mainFunctions.opendrawer()
-                    payThisOnly()
+                    payThisOnly(True)
                 Else
                     Try
                         processIndex = 9
@@ -554,8 +548,7 @@ Partial Public Class frmMain
                     processIndex = 9
                     adapter.Purchase(Convert.ToInt32(Double.Parse(lblSplitSelectedBill.Text * 100)), 0)
                 Else
-                    Common.mainFunctions.opendrawer()
-                    payThisOnly()
+                    payThisOnly(True)
                 End If
             End If
         End If
@@ -573,11 +566,9 @@ Partial Public Class frmMain
             payThisOnlyString = "Amex"
             If optionsDTO.isPCEftposProperty = 1 Then
                 If invoiceDTO.t_businessNameProperty.ToUpper().Contains("DORNERIA") And isServer = 0 Then
-                    Common.mainFunctions.opendrawer()
-                    payThisOnly()
+                    payThisOnly(True)
                 ElseIf invoiceDTO.t_businessNameProperty.ToUpper().Contains("ROSEWOOD") And optionsDTO.T_cashDrawerProperty.ToUpper().Contains("DINE IN ") Then
-                    Common.mainFunctions.opendrawer()
-                    payThisOnly()
+                    payThisOnly(True)
                 Else
                     Try
                         processIndex = 9
@@ -606,8 +597,7 @@ Partial Public Class frmMain
                     processIndex = 9
                     adapter.Purchase(Convert.ToInt32(Double.Parse(lblSplitSelectedBill.Text * 100)), 0)
                 Else
-                    Common.mainFunctions.opendrawer()
-                    payThisOnly()
+                    payThisOnly(True)
                 End If
             End If
         End If
