@@ -208,6 +208,10 @@ Partial Public Class frmMain
                 pdao.paidProperty = eftposDTO.Item(i).paymentTotalProperty
 
                 res = orderDAO.addPayment(pdao, "")
+                If res = 0 Then
+                    frmError.lblError.Text = "CRITICAL ERROR. Order was partially entered (3)"
+                    hideThenShow(0)
+                End If
             Next
 
             'here we try to update the stock numbers

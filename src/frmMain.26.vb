@@ -49,7 +49,10 @@ Partial Public Class frmMain
 
         ' Only positive amounts are written, so a zero part leaves no payment row.
         If tTotal > 0 Then
-            tOrderDAO.addPayment(tPayDTO, voucherID)
+            If tOrderDAO.addPayment(tPayDTO, voucherID) = 0 Then
+                frmError.lblError.Text = "CRITICAL ERROR. Order was partially entered (3)"
+                hideThenShow(0)
+            End If
 
         End If
 

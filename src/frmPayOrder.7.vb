@@ -70,7 +70,10 @@ Partial Public Class frmPayOrder
             Dim left As Double = p.paidProperty
             Do While left > 0.001
                 Dim part As Double = If(j = ids.Count - 1, left, Math.Min(left, owed(j)))
-                orderDAOObject.addPayment(newPayment(ids(j), p.t_paymentMethodProperty, part), "")
+                If orderDAOObject.addPayment(newPayment(ids(j), p.t_paymentMethodProperty, part), "") = 0 Then
+                    frmError.lblError.Text = "CRITICAL ERROR. Order was partially entered (3)"
+                    frmError.ShowDialog()
+                End If
                 owed(j) -= part
                 left -= part
                 totalAmountPaid += part
