@@ -33,6 +33,7 @@ Partial Public Class frmFloorMap
             Dim theTable As Button = tables(i - 1)
             theTable.Name = i
             theTable.Location = New Point(floorMap(i - 1).theXProperty, floorMap(i - 1).theYProperty)
+            Dim oldRegion As Region = theTable.Region
             If floorMap(i - 1).t_styleProperty = 0 Then
                 theTable.Size = New Size(60, 49)
                 theTable.Region = Nothing
@@ -49,8 +50,10 @@ Partial Public Class frmFloorMap
                 theTable.Size = New Size(120, 98)
                 theTable.Region = Nothing
             End If
+            If oldRegion IsNot Nothing AndAlso oldRegion IsNot theTable.Region Then oldRegion.Dispose()
             theTable.Visible = (floorMap(i - 1).t_levelProperty = levelSelected)
         Next
+        roundTableCircle.Dispose()
     End Sub
 
     ''' <summary>

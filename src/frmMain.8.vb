@@ -267,6 +267,7 @@ Partial Public Class frmMain
                 gP.AddEllipse(New Rectangle(New Point(-2, -2), New Size(62, 62)))
                 newButton.Size = New Point(60, 60)
                 newButton.Region = New Region(gP)
+                gP.Dispose()
                 newButton.FlatAppearance.BorderColor = Color.FromArgb(64, 64, 64)
                 newButton.FlatAppearance.BorderSize = 1
             ElseIf floorMapDTOList(i - 1).t_styleProperty = 2 Then
