@@ -83,7 +83,7 @@ Partial Public Class mainFunctions
             ' The name comes from the stored order record, not from the current session.
             myOrder.ServerByProperty = "Deleted by: " & mainOrder.t_staffStringProperty
             myOrder.LineGapProperty = "======================================="
-            myOrder.TheLineProperty = "Order with Inv # " & orderID & " has been DELETED by " & mainOrder.t_staffStringProperty & "!"
+            myOrder.TheLineProperty = "Order with Inv # " & orderID & " has been DELETED by " & mainOrder.t_staffStringProperty.Replace("'", "''") & "!"
             myOrder.LineGap1Property = ""
             myOrder.T_totalProperty = ""
             myOrder.LineGap2Property = ""
