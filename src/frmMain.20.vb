@@ -208,6 +208,10 @@ Partial Public Class frmMain
                 pdao.paidProperty = eftposDTO.Item(i).paymentTotalProperty
 
                 res = orderDAO.addPayment(pdao, "")
+                If res = 0 Then
+                    frmError.lblError.Text = "CRITICAL ERROR. Order was partially entered (3)"
+                    hideThenShow(0)
+                End If
             Next
 
             'here we try to update the stock numbers
@@ -457,6 +461,7 @@ Partial Public Class frmMain
             btn_left_cat_1.BackColor = Color.DimGray
             btn_left_cat_2.BackColor = Color.FromArgb(64, 64, 64)
             btn_left_cat_3.BackColor = Color.FromArgb(64, 64, 64)
+            btn_left_cat_4.BackColor = Color.FromArgb(64, 64, 64)
             ' The page 4 button is coloured Brown only when the t_page_4 setting equals "TAKEOUT",
             ' compared without regard to case.
             If Common.Constants.otherSettings.t_page_4Property.ToUpper = "TAKEOUT" Then

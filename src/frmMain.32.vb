@@ -285,6 +285,10 @@ Partial Public Class frmMain
     ''' at once. Terminal paths only start a transaction here.
     ''' </summary>
     Public Sub doSplitPay(ByVal paidBy As String)
+        ' A sub-bill already PAID is not charged again.
+        If (splitLevelSelected = 1 And btnBill_1.Text = "PAID") Or (splitLevelSelected = 2 And btnBill_2.Text = "PAID") Or (splitLevelSelected = 3 And btnBill_3.Text = "PAID") Or (splitLevelSelected = 4 And btnBill_4.Text = "PAID") Then
+            Exit Sub
+        End If
         ' doSplitPayAfterEftpos reads splitBillPaidBy rather than a parameter, so this must be set
         ' before any branch below can reach it.
         splitBillPaidBy = paidBy
@@ -354,34 +358,44 @@ Partial Public Class frmMain
     ''' </summary>
     Public Sub doSplitPayAfterEftpos()
         If splitLevelSelected = 1 Then
-            ' The PAID check stops an already-paid button from being set again. It does not stop
-            ' the payment entry below from being added.
+            ' The PAID check stops an already-paid button from being set again, and stops the
+            ' payment entry below from being added for it.
             If btnBill_1.Text <> "PAID" Then
                 btnBill_1.BackColor = Color.FromArgb(132, 196, 71)
                 btnBill_1.Text = "PAID"
+            Else
+                Exit Sub
             End If
         ElseIf splitLevelSelected = 2 Then
             If btnBill_2.Text <> "PAID" Then
                 btnBill_2.BackColor = Color.FromArgb(132, 196, 71)
                 btnBill_2.Text = "PAID"
+            Else
+                Exit Sub
             End If
         ElseIf splitLevelSelected = 3 Then
             If btnBill_3.Text <> "PAID" Then
                 btnBill_3.BackColor = Color.FromArgb(132, 196, 71)
                 btnBill_3.Text = "PAID"
+            Else
+                Exit Sub
             End If
         ElseIf splitLevelSelected = 4 Then
             If btnBill_4.Text <> "PAID" Then
                 btnBill_4.BackColor = Color.FromArgb(132, 196, 71)
                 btnBill_4.Text = "PAID"
+            Else
+                Exit Sub
             End If
+        Else
+            Exit Sub
         End If
 
         Dim tempSplitpayDTO As New JALRATIX.DTO.Order.splitPayDTO
         tempSplitpayDTO.t_amountProperty = lblSplitSelectedBill.Text
         tempSplitpayDTO.t_paidByProperty = splitBillPaidBy
-        ' An entry is appended on every call, even when the selected button was already PAID or no
-        ' sub-bill is selected. Every entry is later subtracted from the total.
+        ' An entry is appended only when a selected sub-bill has just been marked PAID. Every entry
+        ' is later subtracted from the total.
         splitPay.Add(tempSplitpayDTO)
 
         ' A hidden sub-bill button counts as settled, so an order split into fewer than four bills
@@ -430,9 +444,8 @@ Partial Public Class frmMain
                 showBarcodeError()
             End If
         Else
-            Common.mainFunctions.opendrawer()
             payThisOnlyString = "Cash"
-            payThisOnly()
+            payThisOnly(True)
         End If
     End Sub
 
@@ -449,11 +462,9 @@ Partial Public Class frmMain
                 If invoiceDTO.t_businessNameProperty.ToUpper().Contains("DORNERIA") And isServer = 0 Then
                     ' With PC-EFTPOS enabled but these business-name conditions met, the card
                     ' payment is recorded directly and the drawer is opened as for cash.
-                    Common.mainFunctions.opendrawer()
-                    payThisOnly()
+                    payThisOnly(True)
                 ElseIf invoiceDTO.t_businessNameProperty.ToUpper().Contains("ROSEWOOD") And optionsDTO.T_cashDrawerProperty.ToUpper().Contains("DINE IN ") Then
-                    Common.mainFunctions.opendrawer()
-                    payThisOnly()
+                    payThisOnly(True)
                 Else
                     Try
                         ' 9 marks a partial payment, as opposed to 8 for a whole sub-bill.
@@ -487,8 +498,7 @@ Partial Public Class frmMain
                 Else
                     ' With no terminal enabled, card payment here behaves like cash. The drawer
                     ' opens and the payment is recorded at once.
-                    Common.mainFunctions.opendrawer()
-                    payThisOnly()
+                    payThisOnly(True)
                 End If
             End If
         End If
@@ -507,11 +517,9 @@ Partial Public Class frmMain
             payThisOnlyString = "MasterCard"
             If optionsDTO.isPCEftposProperty = 1 Then
                 If invoiceDTO.t_businessNameProperty.ToUpper().Contains("DORNERIA") And isServer = 0 Then
-                    Common.mainFunctions.opendrawer()
-                    payThisOnly()
+                    payThisOnly(True)
                 ElseIf invoiceDTO.t_businessNameProperty.ToUpper().Contains("ROSEWOOD") And optionsDTO.T_cashDrawerProperty.ToUpper().Contains("DINE IN ") Then
-                    Common.mainFunctions.opendrawer()
-                    payThisOnly()
+                    payThisOnly(True)
                 Else
                     Try
                         processIndex = 9
@@ -540,8 +548,7 @@ Partial Public Class frmMain
                     processIndex = 9
                     adapter.Purchase(Convert.ToInt32(Double.Parse(lblSplitSelectedBill.Text * 100)), 0)
                 Else
-                    Common.mainFunctions.opendrawer()
-                    payThisOnly()
+                    payThisOnly(True)
                 End If
             End If
         End If
@@ -559,11 +566,9 @@ Partial Public Class frmMain
             payThisOnlyString = "Amex"
             If optionsDTO.isPCEftposProperty = 1 Then
                 If invoiceDTO.t_businessNameProperty.ToUpper().Contains("DORNERIA") And isServer = 0 Then
-                    Common.mainFunctions.opendrawer()
-                    payThisOnly()
+                    payThisOnly(True)
                 ElseIf invoiceDTO.t_businessNameProperty.ToUpper().Contains("ROSEWOOD") And optionsDTO.T_cashDrawerProperty.ToUpper().Contains("DINE IN ") Then
-                    Common.mainFunctions.opendrawer()
-                    payThisOnly()
+                    payThisOnly(True)
                 Else
                     Try
                         processIndex = 9
@@ -592,8 +597,7 @@ Partial Public Class frmMain
                     processIndex = 9
                     adapter.Purchase(Convert.ToInt32(Double.Parse(lblSplitSelectedBill.Text * 100)), 0)
                 Else
-                    Common.mainFunctions.opendrawer()
-                    payThisOnly()
+                    payThisOnly(True)
                 End If
             End If
         End If

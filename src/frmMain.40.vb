@@ -95,9 +95,7 @@ Partial Public Class frmMain
             ElseIf Send.Text = "SPACE" Then
                 t_search_customer.Text = t_search_customer.Text & " "
             ElseIf Send.Text = "&Backspace" Then
-                ' A box holding only spaces counts as empty here, so Backspace does not shorten
-                ' it.
-                If t_search_customer.Text.Trim <> "" Then
+                If t_search_customer.Text <> "" Then
                     t_search_customer.Text = t_search_customer.Text.Substring(0, t_search_customer.Text.Length - 1)
                 End If
             End If
@@ -285,6 +283,7 @@ Partial Public Class frmMain
             panelToHideFloor.Size = New Size(xPanel_Floor.Width, xPanel_Floor.Height)
             xPanel_Floor.Visible = False
             screenField_.ShowDialog()
+            doLoadFloorMap()
 
         ElseIf xPanel_Login.Location = New Point((screenSize / 2) - 408, 63) Then
             xPanel_Login.Location = New Point(5000, 5000)

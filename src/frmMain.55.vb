@@ -34,7 +34,7 @@ Partial Public Class frmMain
                     Else
                         ' The size name is the radio text before "($". IndexOf returns -1 when the
                         ' marker is absent, Substring then throws, and every assignment after this
-                        ' point is skipped by the empty Catch.
+                        ' point is skipped by the Catch.
                         x_returnedCartDTO.t_pizza_sizeProperty = rd1_CustomPizza.Text.Substring(0, rd1_CustomPizza.Text.IndexOf("($"))
                     End If
                 Else
@@ -339,11 +339,12 @@ Partial Public Class frmMain
                 ' Example: $30.00 for qty 2 stores 15.
                 x_returnedCartDTO.t_sellingPriceProperty = CDbl(lblTotal_CustomPizza.Text) / CDbl(cboQty_CustomPizza.Text)
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, "Custom Pizza", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
             End Try
 
-            ' The panel is hidden even when building the DTO failed, leaving the DTO partly filled
-            ' and the product ID as it was.
+            ' When building the DTO fails the panel stays open, so the pizza can be corrected or
+            ' cancelled.
             doHidePizza()
 
         End If
@@ -431,7 +432,7 @@ Partial Public Class frmMain
                     ' The half/half price is parsed from the rd5 label text between "($" and ").";
                     ' the label must keep both markers or the parse throws and the totals are left
                     ' unchanged.
-                    minus_extras = CDbl(rd5_CustomPizza.Text.Substring(rd5_CustomPizza.Text.IndexOf("($") + 2, (rd5_CustomPizza.Text.IndexOf(").") - 1) - (rd5_CustomPizza.Text.IndexOf("($") + 2)))
+                    minus_extras = CDbl(rd5_CustomPizza.Text.Substring(rd5_CustomPizza.Text.IndexOf("($") + 2, rd5_CustomPizza.Text.IndexOf(").") - (rd5_CustomPizza.Text.IndexOf("($") + 2)))
 
                     ' The half-and-half adjustment is minus half of the base price plus half of
                     ' the extras, with the half/half price itself left out of the extras. Example:
@@ -492,7 +493,7 @@ Partial Public Class frmMain
             ' Without both price markers in the label the extras amount is left as is, but it is
             ' still reformatted below.
             If rd5_CustomPizza.Text.Contains("($") = True And rd5_CustomPizza.Text.Contains(").") = True Then
-                splashprice = CDbl(rd5_CustomPizza.Text.Substring(rd5_CustomPizza.Text.IndexOf("($") + 2, (rd5_CustomPizza.Text.IndexOf(").") - 1) - (rd5_CustomPizza.Text.IndexOf("($") + 2)))
+                splashprice = CDbl(rd5_CustomPizza.Text.Substring(rd5_CustomPizza.Text.IndexOf("($") + 2, rd5_CustomPizza.Text.IndexOf(").") - (rd5_CustomPizza.Text.IndexOf("($") + 2)))
 
                 If rd5_CustomPizza.Checked = True Then
                     lblExtraCharges_CustomPizza.Text = CDbl(lblExtraCharges_CustomPizza.Text) + splashprice

@@ -382,7 +382,7 @@ Partial Public Class frmMain
         lblProduct_SelectUsual.Text = ""
         lblTotal_SelectUsual.Text = ""
 
-        If dgAll_SelectUsual.Rows.IndexOf(dgAll_SelectUsual.CurrentRow) > -1 Then
+        If dgAll_SelectUsual.Rows.IndexOf(dgAll_SelectUsual.CurrentRow) > -1 AndAlso dgAll_SelectUsual.SelectedRows.Count > 0 Then
             btnSkip_SelectUsual.Enabled = True
 
             ''get the orderID
@@ -395,9 +395,9 @@ Partial Public Class frmMain
             ''Display usual on screen
             For i As Integer = 0 To myUsuals.Count - 1
                 lblProduct_SelectUsual.Text = lblProduct_SelectUsual.Text & myUsuals(i).t_qanaProperty & " * " & myUsuals(i).t_dscaProperty & vbCrLf
-                ' The preview adds a flat 10% to each line amount, while the refill below uses
-                ' each item's own tax rate. Lines of 10 and 5 show 16.50.
-                priceTotal = priceTotal + myUsuals(i).t_amtaProperty * 1.1
+                ' The preview adds each item's own tax rate to its line amount, as the refill
+                ' below does. Lines of 10 and 5 at 10% show 16.50.
+                priceTotal = priceTotal + myUsuals(i).t_amtaProperty * (1 + myUsuals(i).t_taxProperty / 100)
             Next
             ' Formatted with the current culture's currency format.
             lblTotal_SelectUsual.Text = String.Format("{0:C}", priceTotal)
@@ -412,9 +412,9 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
-        If dgAll_SelectUsual.Rows.IndexOf(dgAll_SelectUsual.CurrentRow) > -1 Then
-            ' If no row is current, the shared usualID keeps its earlier value, and that value
-            ' still drives the refill below.
+        If dgAll_SelectUsual.Rows.IndexOf(dgAll_SelectUsual.CurrentRow) > -1 AndAlso dgAll_SelectUsual.SelectedRows.Count > 0 Then
+            ' If no row is current and selected, the shared usualID keeps its earlier value, and
+            ' that value still drives the refill below.
             usualID = dgAll_SelectUsual.SelectedRows(0).Cells(2).Value
         End If
 
