@@ -95,7 +95,7 @@ Public Class PrintingTests
         Assert.Contains(lines, Function(l) l.StartsWith("Cash: ") AndAlso l.Contains("19.50"))
     End Sub
 
-    ' Opens the pay screen on the order, as frmMain would (culture as at start, frmMain.5.vb:75), and clicks a card button.
+    ' Opens the pay screen on the order, as frmMain would (culture as at start, frmMain.LoadAndSubscription.vb:75), and clicks a card button.
     Private Sub payByCard(ByVal pay As frmPayOrder, ByVal id As Integer, ByVal button As String)
         Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(Constants.defaultCulture, False)

@@ -51,7 +51,7 @@ Public Module Constants
 
     ''' <summary>
     ''' Shop-wide wording and print settings. A class with Shared members, so it can be read as
-    ''' Constants.otherSettings.x and imported by name (frmFloorMap.2.vb).
+    ''' Constants.otherSettings.x and imported by name (frmFloorMap.TableSelectedAndLoad.vb).
     ''' </summary>
     Public Class otherSettings
         Private Shared t_font As Integer = 12

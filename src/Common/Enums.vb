@@ -3,7 +3,7 @@ Public Class Enums
 
     ''' <summary>
     ''' Staff roles as stored in staff.t_admin and held in Constants.isAdmin. Only Manager (1)
-    ''' sees every order; 0, 2 and 3 are the restricted roles (orderDAOImpl.4.vb searchReprint).
+    ''' sees every order; 0, 2 and 3 are the restricted roles (orderDAOImpl.UpdateCoversReprint.vb searchReprint).
     ''' </summary>
     Public Enum User
         Staff = 0

@@ -1,7 +1,7 @@
 Namespace DTO.Customer
 ''' <summary>
 ''' Bound to dgSearchResults: 24 columns (0 to 23), of which 0 (customer ID), 1, 2, 14 and 15 are
-''' shown (frmMain.39.vb clearSearchDG).
+''' shown (frmMain.CustomerSearchPanel.vb clearSearchDG).
 ''' </summary>
 Public Class customerDTO
 

@@ -1,6 +1,6 @@
 Namespace DTO.Product
 ''' <summary>
-''' Bound to dgCart: the property order is the column order that frmMain.7.vb and frmMain.50.vb
+''' Bound to dgCart: the property order is the column order that frmMain.FirstLoadGridStyles.vb and frmMain.PizzaToCartLine.vb
 ''' address by index (1 product, 5 quantity, 6 total shown; 7 tax, 8 1-based index, 9 category,
 ''' 10 product ID, 14 barcode, 15 picture, 16 ignore-stock read back). List properties get no
 ''' column, so 42 columns (0 to 41) need t_costPrice.
