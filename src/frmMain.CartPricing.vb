@@ -299,27 +299,27 @@ Partial Public Class frmMain
             If cartDTO.Item(iCount).t_productIDProperty > 0 Then
                 Try
 
-                    Dim tempCartDTOAbc = New DTO.Product.cartDTO
+                    Dim displayLine = New DTO.Product.cartDTO
 
                     costPrice = cacheDAO.getProductPriceCache(cartDTO.Item(iCount).t_productIDProperty)
 
-                    tempCartDTOAbc.t_indexProperty = iCount + 1
-                    tempCartDTOAbc.t_barcodeProperty = cartDTO.Item(iCount).t_barcodeProperty
-                    tempCartDTOAbc.t_line1Property = cartDTO.Item(iCount).t_line1Property
-                    tempCartDTOAbc.t_categoryProperty = cartDTO.Item(iCount).t_categoryProperty
-                    tempCartDTOAbc.t_line2Property = cartDTO.Item(iCount).t_line2Property
-                    tempCartDTOAbc.t_productIDProperty = cartDTO.Item(iCount).t_productIDProperty
-                    tempCartDTOAbc.t_productProperty = cartDTO.Item(iCount).t_productProperty
-                    tempCartDTOAbc.t_pictureProperty = cartDTO.Item(iCount).t_pictureProperty
-                    tempCartDTOAbc.t_qtyStringProperty = cartDTO.Item(iCount).t_qtyProperty
-                    tempCartDTOAbc.t_sellingPriceStringProperty = String.Format("{0:C}", CDbl(cartDTO.Item(iCount).t_sellingPriceProperty))
-                    tempCartDTOAbc.t_taxProperty = CDbl(cartDTO.Item(iCount).t_taxProperty) & " %"
-                    tempCartDTOAbc.t_totalStringProperty = String.Format("{0:C}", CDbl(cartDTO.Item(iCount).t_totalProperty))
-                    tempCartDTOAbc.t_ignoreStockProperty = cartDTO.Item(iCount).t_ignoreStockProperty
-                    tempCartDTOAbc.t_taxProperty = cartDTO.Item(iCount).t_taxProperty
-                    tempCartDTOAbc.t_itemCategoryProperty = cartDTO.Item(iCount).t_itemCategoryProperty
+                    displayLine.t_indexProperty = iCount + 1
+                    displayLine.t_barcodeProperty = cartDTO.Item(iCount).t_barcodeProperty
+                    displayLine.t_line1Property = cartDTO.Item(iCount).t_line1Property
+                    displayLine.t_categoryProperty = cartDTO.Item(iCount).t_categoryProperty
+                    displayLine.t_line2Property = cartDTO.Item(iCount).t_line2Property
+                    displayLine.t_productIDProperty = cartDTO.Item(iCount).t_productIDProperty
+                    displayLine.t_productProperty = cartDTO.Item(iCount).t_productProperty
+                    displayLine.t_pictureProperty = cartDTO.Item(iCount).t_pictureProperty
+                    displayLine.t_qtyStringProperty = cartDTO.Item(iCount).t_qtyProperty
+                    displayLine.t_sellingPriceStringProperty = String.Format("{0:C}", CDbl(cartDTO.Item(iCount).t_sellingPriceProperty))
+                    displayLine.t_taxProperty = CDbl(cartDTO.Item(iCount).t_taxProperty) & " %"
+                    displayLine.t_totalStringProperty = String.Format("{0:C}", CDbl(cartDTO.Item(iCount).t_totalProperty))
+                    displayLine.t_ignoreStockProperty = cartDTO.Item(iCount).t_ignoreStockProperty
+                    displayLine.t_taxProperty = cartDTO.Item(iCount).t_taxProperty
+                    displayLine.t_itemCategoryProperty = cartDTO.Item(iCount).t_itemCategoryProperty
 
-                    displayCartDTO.Add(tempCartDTOAbc)
+                    displayCartDTO.Add(displayLine)
 
                     orderTotal = orderTotal + (cartDTO.Item(iCount).t_totalProperty)
                     ' The running total is rounded to cents after every line, so the rounding
@@ -328,7 +328,7 @@ Partial Public Class frmMain
 
                     orderTotalAfterDiscount = orderTotal
 
-                    If tempCartDTOAbc.t_categoryProperty <> "RESERVEDSYSPOSID" Then
+                    If displayLine.t_categoryProperty <> "RESERVEDSYSPOSID" Then
                         ' The margin is (selling - cost) * quantity. It is skipped for the
                         ' RESERVEDSYSPOSID category.
                         orderDiscount = orderDiscount + ((cartDTO.Item(iCount).t_sellingPriceProperty - costPrice) * cartDTO.Item(iCount).t_qtyProperty)

@@ -14,24 +14,24 @@ Partial Public Class frmMain
     Sub YYpopulatePayment(ByVal paymentType As String)
 
         'Add payment to payment collection
-        Dim YYListPaymentDTO As paymentDTO
+        Dim paymentEntry As paymentDTO
 
         ' With nothing keyed in, this payment method covers the whole remaining balance and the
         ' balance drops to zero. This branch leaves the total and the already-paid text as they
         ' were.
         If YYAmountEntered = 0 Then
-            YYListPaymentDTO = New paymentDTO
-            YYListPaymentDTO.paidProperty = YYremainingTotal
+            paymentEntry = New paymentDTO
+            paymentEntry.paidProperty = YYremainingTotal
 
-            YYListPaymentDTO.t_paymentMethodProperty = paymentType
-            YYallPayments.Add(YYListPaymentDTO)
+            paymentEntry.t_paymentMethodProperty = paymentType
+            YYallPayments.Add(paymentEntry)
 
             YYremainingTotal = 0
         Else
-            YYListPaymentDTO = New paymentDTO
-            YYListPaymentDTO.paidProperty = YYAmountEntered
-            YYListPaymentDTO.t_paymentMethodProperty = paymentType
-            YYallPayments.Add(YYListPaymentDTO)
+            paymentEntry = New paymentDTO
+            paymentEntry.paidProperty = YYAmountEntered
+            paymentEntry.t_paymentMethodProperty = paymentType
+            YYallPayments.Add(paymentEntry)
 
             ' Can go negative when more is tendered than owed; the block below handles that case.
             YYremainingTotal = YYremainingTotal - YYAmountEntered
@@ -62,9 +62,9 @@ Partial Public Class frmMain
             ' the sale total, and the excess becomes change. Example: 12.00 remaining, 20.00
             ' tendered, remaining -8.00, last payment stored as 12.00 and change 8.00.
             If YYremainingTotal < 0 Then
-                Dim listPaymentDTO As paymentDTO
-                listPaymentDTO = YYallPayments(YYallPayments.Count - 1)
-                listPaymentDTO.paidProperty = listPaymentDTO.paidProperty + YYremainingTotal
+                Dim lastPayment As paymentDTO
+                lastPayment = YYallPayments(YYallPayments.Count - 1)
+                lastPayment.paidProperty = lastPayment.paidProperty + YYremainingTotal
 
                 Try
                     XXchangeFromSplit = YYremainingTotal * -1

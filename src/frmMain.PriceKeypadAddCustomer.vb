@@ -628,7 +628,7 @@ Partial Public Class frmMain
     Public Sub addNewCustomer()
 
         Dim daoImpl As New DAO.Customer.CustomerDAOImpl()
-        Dim b_implU As New DAO.simplyTouchForTakeaway.simplyTouchDAOImpl
+        Dim errorLog As New DAO.simplyTouchForTakeaway.simplyTouchDAOImpl
 
         Try
 
@@ -762,7 +762,7 @@ Partial Public Class frmMain
 
                 End If
                 Catch ex As Exception
-                    b_implU.insertError(("G3XSSA " & ex.Message))
+                    errorLog.insertError(("G3XSSA " & ex.Message))
                 End Try
 
 
@@ -800,7 +800,7 @@ Partial Public Class frmMain
         Catch ex As Exception
             ' Any failure is logged with a fixed prefix and reported to staff; the panel stays as
             ' it was.
-            b_implU.insertError(("G3XSSA " & ex.Message))
+            errorLog.insertError(("G3XSSA " & ex.Message))
             xPanel_AddCustomer.Enabled = False
             frmError.btnCancel.Visible = False
             frmError.lblError.Text = "An error has occured. Please check the customer list before adding again."

@@ -11,11 +11,11 @@ Partial Public Class frmMain
     Public Sub printToZebra(ByVal printerID As Integer)
         For i = 0 To cartDTO.Count - 1 Step 1
             Dim productDAO As New JALRATIX.DAO.Product.ProductDAOImpl()
-            Dim jVals As New List(Of Integer)
+            Dim productPrinters As New List(Of Integer)
             ' The returned list is indexed by printer ID, and a value of 1 means the product goes
             ' to that printer. printerID must be a valid index into this list.
-            jVals = productDAO.getPrinterForProduct(cartDTO(i).t_productIDProperty, cartDTO(i).t_productProperty)
-            If (jVals(printerID) = 1) Then
+            productPrinters = productDAO.getPrinterForProduct(cartDTO(i).t_productIDProperty, cartDTO(i).t_productProperty)
+            If (productPrinters(printerID) = 1) Then
                 Dim printList As New List(Of DTO.Printing.printOrderSmallDTO)
                 Dim item As New DTO.Printing.printOrderSmallDTO
                 If deliveryAdd1.Trim = "" Then

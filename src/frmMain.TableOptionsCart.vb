@@ -111,11 +111,11 @@ Partial Public Class frmMain
 
                 ' Tips and covers are read from the first item only, so they are treated as the
                 ' same for the whole table.
-                Dim tiqP As Double = orderItemsPerTable(0).theTips_Property
-                If tiqP > 0 Then
+                Dim tableTips As Double = orderItemsPerTable(0).theTips_Property
+                If tableTips > 0 Then
                     lblTips.Visible = True
                     lblTipsTotal.Visible = True
-                    lblTipsTotal.Text = String.Format("{0:C}", tiqP)
+                    lblTipsTotal.Text = String.Format("{0:C}", tableTips)
                 Else
                     lblTips.Visible = False
                     lblTipsTotal.Visible = False
@@ -123,7 +123,7 @@ Partial Public Class frmMain
 
                 ' The table total comes from order totals plus tips, not from the per-item amounts
                 ' shown in the grid.
-                lblTableTotal.Text = String.Format("{0:C}", tableTotalAmt + tiqP)
+                lblTableTotal.Text = String.Format("{0:C}", tableTotalAmt + tableTips)
                 lblTableNumber.Text = "TABLE: " & getTableName(TableTakeawaySelected)
                 btnCovers.Text = "Covers: " & orderItemsPerTable(0).numberOfPeople_Property
 

@@ -76,7 +76,7 @@ Namespace Common
 
             'insert cartDTO into list for the printing class
             Dim listOfPrintOrder As New List(Of printOrderSmallDTO)
-            Dim listOfPrintOrderDto As New printOrderSmallDTO
+            Dim multiReceipt As New printOrderSmallDTO
             Dim cart As New List(Of cartDTO)
             Try
                 'loop through each item on each invoice
@@ -132,13 +132,13 @@ Namespace Common
                 End If
                 orderSubTotal = orderTotal
 
-                listOfPrintOrderDto.T_businessNameProperty = invoiceDTO.t_businessNameProperty
-                listOfPrintOrderDto.T_addressProperty = invoiceDTO.t_addressProperty
-                listOfPrintOrderDto.T_phoneProperty = invoiceDTO.t_phoneProperty
-                listOfPrintOrderDto.T_abnProperty = invoiceDTO.t_abnProperty
-                listOfPrintOrderDto.ServerByProperty = allInvoices
-                listOfPrintOrderDto.LineGapProperty = "======================================="
-                Dim kingfsqy As String = ""
+                multiReceipt.T_businessNameProperty = invoiceDTO.t_businessNameProperty
+                multiReceipt.T_addressProperty = invoiceDTO.t_addressProperty
+                multiReceipt.T_phoneProperty = invoiceDTO.t_phoneProperty
+                multiReceipt.T_abnProperty = invoiceDTO.t_abnProperty
+                multiReceipt.ServerByProperty = allInvoices
+                multiReceipt.LineGapProperty = "======================================="
+                Dim itemLines As String = ""
                 Dim theList As String = ""
                 Dim priceList As String = ""
                 Dim theLine As String = ""
@@ -259,35 +259,35 @@ Namespace Common
                                 End If
                             Loop
                         End If
-                        kingfsqy = kingfsqy & theLine & "\r\n"
+                        itemLines = itemLines & theLine & "\r\n"
                         theList = theList & priceList & "\r\n"
                     Next
                 Next
 
-                listOfPrintOrderDto.TheLineProperty = kingfsqy
-                listOfPrintOrderDto.TheLinePriceProperty = theList
+                multiReceipt.TheLineProperty = itemLines
+                multiReceipt.TheLinePriceProperty = theList
                 ' The deduction lowers both the printed total and the subtotal.
                 If deductFromTotal > 0 Then
                     orderSubTotal -= deductFromTotal
                 End If
                 ' The subtotal is the net total plus the summed discounts. Example: net 45.00 with
                 ' discounts of 5.00 prints a subtotal of 50.00.
-                listOfPrintOrderDto.t_subtotalProperty = String.Format("{0:C}", orderSubTotal + discountsDue)
-                listOfPrintOrderDto.LineGap1Property = "========================"
-                listOfPrintOrderDto.T_totalProperty = "TOTAL (inc GST): " & String.Format("{0:C}", orderSubTotal)
+                multiReceipt.t_subtotalProperty = String.Format("{0:C}", orderSubTotal + discountsDue)
+                multiReceipt.LineGap1Property = "========================"
+                multiReceipt.T_totalProperty = "TOTAL (inc GST): " & String.Format("{0:C}", orderSubTotal)
                 ' The ar-SA label replaces the English one. The TIPS line below is appended to
                 ' whichever label is set.
                 If defaultCulture = "ar-SA" Then
-                    listOfPrintOrderDto.T_totalProperty = "الطلب الكلي: " & String.Format("{0:C}", orderSubTotal)
+                    multiReceipt.T_totalProperty = "الطلب الكلي: " & String.Format("{0:C}", orderSubTotal)
                 End If
 
                 If printTip = 1 Then
                     ' Leaves a blank TIPS line to write in. The extra newline in the gap keeps the
                     ' spacing below it.
-                    listOfPrintOrderDto.T_totalProperty += vbNewLine & vbNewLine & "TIPS:                           "
-                    listOfPrintOrderDto.LineGap2Property = vbNewLine & "========================"
+                    multiReceipt.T_totalProperty += vbNewLine & vbNewLine & "TIPS:                           "
+                    multiReceipt.LineGap2Property = vbNewLine & "========================"
                 Else
-                    listOfPrintOrderDto.LineGap2Property = "========================"
+                    multiReceipt.LineGap2Property = "========================"
                 End If
 
                 If payOrView = 0 Then
@@ -302,62 +302,62 @@ Namespace Common
                         changeDue = "Change Due: " & payAccountRemaining
                     End Try
 
-                    listOfPrintOrderDto.T_paymentProperty = cashOrEftpos
+                    multiReceipt.T_paymentProperty = cashOrEftpos
                     If Not changeDue = "" Then
-                        listOfPrintOrderDto.T_paymentProperty &= vbNewLine & changeDue
+                        multiReceipt.T_paymentProperty &= vbNewLine & changeDue
                     End If
-                    listOfPrintOrderDto.T_paymentProperty &= vbNewLine & vbNewLine
+                    multiReceipt.T_paymentProperty &= vbNewLine & vbNewLine
 
                     Try
                         ' If the summary query fails, the payment text prints without the food and
                         ' beverage split.
                         If invoiceDTO.t_businessNameProperty.ToUpper.Contains("DORNERIA") Then 'this business displays Food and Beverage Sales
-                            listOfPrintOrderDto.T_paymentProperty &= vbNewLine & vbNewLine & "Food: " & String.Format("{0:C}", orderDao.getOrderTotalSummary(listOfInvoices, 1, 0)) & ", Beverages: " & String.Format("{0:C}", orderDao.getOrderTotalSummary(listOfInvoices, 0, 0))
+                            multiReceipt.T_paymentProperty &= vbNewLine & vbNewLine & "Food: " & String.Format("{0:C}", orderDao.getOrderTotalSummary(listOfInvoices, 1, 0)) & ", Beverages: " & String.Format("{0:C}", orderDao.getOrderTotalSummary(listOfInvoices, 0, 0))
                         End If
                     Catch ex As Exception
 
                     End Try
                 Else
                     If Not cashOrEftpos = "" Then
-                        listOfPrintOrderDto.T_paymentProperty = cashOrEftpos
+                        multiReceipt.T_paymentProperty = cashOrEftpos
                     Else
-                        listOfPrintOrderDto.T_paymentProperty = ""
+                        multiReceipt.T_paymentProperty = ""
                     End If
                 End If
 
                 ' The date comes from the first invoice in the list.
-                listOfPrintOrderDto.T_dateProperty = "Date: " & Format(orderDate, "dddd, dd MMM yyyy") & " at " & orderDate.ToString("HH:mm") & ""
+                multiReceipt.T_dateProperty = "Date: " & Format(orderDate, "dddd, dd MMM yyyy") & " at " & orderDate.ToString("HH:mm") & ""
 
-                listOfPrintOrderDto.T_gstProperty = "GST: " & String.Format("{0:C}", orderGst)
+                multiReceipt.T_gstProperty = "GST: " & String.Format("{0:C}", orderGst)
 
                 If defaultCulture = "ar-SA" Then
-                    listOfPrintOrderDto.T_gstProperty = "VAT: " & String.Format("{0:C}", orderGst)
+                    multiReceipt.T_gstProperty = "VAT: " & String.Format("{0:C}", orderGst)
                 End If
 
                 If Not discountsDue = 0.0 Then
                     ' A discount note takes precedence over the plain adjustment amount.
                     If Not discounts = "" Then
-                        listOfPrintOrderDto.T_adjustmentProperty = "(ETC#: " & discounts & ")"
+                        multiReceipt.T_adjustmentProperty = "(ETC#: " & discounts & ")"
                     Else
-                        listOfPrintOrderDto.T_adjustmentProperty = "Adjustment: " & String.Format("{0:C}", discountsDue)
+                        multiReceipt.T_adjustmentProperty = "Adjustment: " & String.Format("{0:C}", discountsDue)
                     End If
                     If invoiceDTO.t_businessNameProperty.ToUpper.Contains("HAPPY CHEF") Or invoiceDTO.t_businessNameProperty.ToUpper.Contains("THE EAST") Or invoiceDTO.t_businessNameProperty.ToUpper.Contains("NEPTUNE ") Then
                         ' For these businesses the label comes from the two helpers, and the
                         ' amount is shown as a positive value whatever its sign.
                         If discountsDue < 0 Then
-                            listOfPrintOrderDto.T_adjustmentProperty = isDraranixDiscount(discountsDue, orderSubTotal - orderTips) & " " & getDiscountTotal(discountsDue, orderSubTotal - orderTips) & ": " & String.Format("{0:C}", discountsDue * -1)
+                            multiReceipt.T_adjustmentProperty = isDraranixDiscount(discountsDue, orderSubTotal - orderTips) & " " & getDiscountTotal(discountsDue, orderSubTotal - orderTips) & ": " & String.Format("{0:C}", discountsDue * -1)
                         Else
-                            listOfPrintOrderDto.T_adjustmentProperty = isDraranixDiscount(discountsDue, orderSubTotal - orderTips) & " " & getDiscountTotal(discountsDue, orderSubTotal - orderTips) & ": " & String.Format("{0:C}", discountsDue)
+                            multiReceipt.T_adjustmentProperty = isDraranixDiscount(discountsDue, orderSubTotal - orderTips) & " " & getDiscountTotal(discountsDue, orderSubTotal - orderTips) & ": " & String.Format("{0:C}", discountsDue)
                         End If
                     End If
                 Else
-                    listOfPrintOrderDto.T_adjustmentProperty = ""
+                    multiReceipt.T_adjustmentProperty = ""
                 End If
 
                 If Trim(orderNotes) = "" Then
-                    listOfPrintOrderDto.T_notesProperty = ""
+                    multiReceipt.T_notesProperty = ""
                 Else
-                    listOfPrintOrderDto.T_notesProperty = orderNotes
+                    multiReceipt.T_notesProperty = orderNotes
                 End If
 
                 Try
@@ -365,14 +365,14 @@ Namespace Common
                     Dim dd As New DAO.simplyTouchForTakeaway.simplyTouchDAOImpl
                     ' Defaults are set first, so a failure while reading the offer leaves the
                     ' offer hidden.
-                    listOfPrintOrderDto.t_lineVisibleProperty = 0
-                    listOfPrintOrderDto.t_docketInformationProperty = ""
+                    multiReceipt.t_lineVisibleProperty = 0
+                    multiReceipt.t_docketInformationProperty = ""
                     dockets = dd.getDocketInformation
                     If dockets.isEnabledProperty = 1 Then
                         ' The offer prints only when the net total, after deduction and including
                         ' tips, is strictly above the threshold.
                         If orderSubTotal > dockets.t_valueProperty Then
-                            listOfPrintOrderDto.t_lineVisibleProperty = 1
+                            multiReceipt.t_lineVisibleProperty = 1
 
                             Dim docketOfferMessage As String = dockets.t_messageProperty
                             If dockets.t_expiryProperty > 0 Then
@@ -406,14 +406,14 @@ Namespace Common
 
                             ' The vbNewLine pairs are turned into the same literal "\r\n" marker
                             ' used for item lines.
-                            listOfPrintOrderDto.t_docketInformationProperty = docketOfferMessage.Replace(vbNewLine, "\r\n")
+                            multiReceipt.t_docketInformationProperty = docketOfferMessage.Replace(vbNewLine, "\r\n")
                         End If
                     End If
                 Catch ex As Exception
 
                 End Try
 
-                listOfPrintOrder.Add(listOfPrintOrderDto)
+                listOfPrintOrder.Add(multiReceipt)
 
             Catch ex As Exception
                 ' The receipt is added only after every step succeeds. Any failure is logged with
@@ -427,44 +427,44 @@ Namespace Common
 
         'prints the course away / hurry message on the small receipt
         Public Shared Function printAwayMessage(awayID As Integer, table As String) As List(Of printOrderSmallDTO)
-            Dim listOfPrintOrderDto As New printOrderSmallDTO
+            Dim awayNotice As New printOrderSmallDTO
             Dim barcodeByte As Byte() = Nothing
 
-            listOfPrintOrderDto.T_businessNameProperty = ""
-            listOfPrintOrderDto.T_addressProperty = ""
-            listOfPrintOrderDto.T_phoneProperty = ""
-            listOfPrintOrderDto.T_abnProperty = ""
-            listOfPrintOrderDto.ServerByProperty = ""
+            awayNotice.T_businessNameProperty = ""
+            awayNotice.T_addressProperty = ""
+            awayNotice.T_phoneProperty = ""
+            awayNotice.T_abnProperty = ""
+            awayNotice.ServerByProperty = ""
 
-            listOfPrintOrderDto.LineGapProperty = "======================================="
+            awayNotice.LineGapProperty = "======================================="
             ' An awayID outside 1 to 4 leaves the banner line unset.
             If awayID = 1 Then
-                listOfPrintOrderDto.TheLineProperty = "**** Entree Away ****"
+                awayNotice.TheLineProperty = "**** Entree Away ****"
             ElseIf awayID = 2 Then
-                listOfPrintOrderDto.TheLineProperty = "**** Mains Away ****"
+                awayNotice.TheLineProperty = "**** Mains Away ****"
             ElseIf awayID = 3 Then
-                listOfPrintOrderDto.TheLineProperty = "**** Dessert Away ****"
+                awayNotice.TheLineProperty = "**** Dessert Away ****"
             ElseIf awayID = 4 Then
-                listOfPrintOrderDto.TheLineProperty = "**** Hurry! ****"
+                awayNotice.TheLineProperty = "**** Hurry! ****"
             End If
 
-            listOfPrintOrderDto.TheLinePriceProperty = ""
-            listOfPrintOrderDto.t_subtotalProperty = ""
-            listOfPrintOrderDto.LineGap1Property = ""
-            listOfPrintOrderDto.T_totalProperty = ""
-            listOfPrintOrderDto.LineGap2Property = ""
-            listOfPrintOrderDto.T_paymentProperty = ""
-            listOfPrintOrderDto.T_changeDueProperty = ""
-            listOfPrintOrderDto.T_dateProperty = "Date: " & Format(Now(), "dddd, dd MMM yyyy") & " at " & Now().ToString("HH:mm") & ""
-            listOfPrintOrderDto.T_gstProperty = ""
-            listOfPrintOrderDto.T_adjustmentProperty = ""
+            awayNotice.TheLinePriceProperty = ""
+            awayNotice.t_subtotalProperty = ""
+            awayNotice.LineGap1Property = ""
+            awayNotice.T_totalProperty = ""
+            awayNotice.LineGap2Property = ""
+            awayNotice.T_paymentProperty = ""
+            awayNotice.T_changeDueProperty = ""
+            awayNotice.T_dateProperty = "Date: " & Format(Now(), "dddd, dd MMM yyyy") & " at " & Now().ToString("HH:mm") & ""
+            awayNotice.T_gstProperty = ""
+            awayNotice.T_adjustmentProperty = ""
             ' The table text is printed in the notes slot.
-            listOfPrintOrderDto.T_notesProperty = table
+            awayNotice.T_notesProperty = table
             ' No barcode is printed on this notice.
-            listOfPrintOrderDto.BarcodeByteProperty = barcodeByte
+            awayNotice.BarcodeByteProperty = barcodeByte
 
             Dim list As New List(Of printOrderSmallDTO)
-            list.Add(listOfPrintOrderDto)
+            list.Add(awayNotice)
 
             Return list
 

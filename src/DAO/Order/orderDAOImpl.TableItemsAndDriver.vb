@@ -89,45 +89,45 @@ Partial Public Class orderDAOImpl
         command.Parameters.AddWithValue("@tableName", If(tableName, ""))
         Dim dataReader As SqlDataReader
         Dim returnList As List(Of orderItemsFastDTO) = New List(Of orderItemsFastDTO)
-        Dim agurn As orderItemsFastDTO
+        Dim orderItem As orderItemsFastDTO
 
         Try
             command.Connection.Open()
             dataReader = command.ExecuteReader()
             While dataReader.Read
-                agurn = New orderItemsFastDTO
+                orderItem = New orderItemsFastDTO
                 Try
-                    agurn.t_amtaProperty = CDbl(dataReader("t_amta"))
+                    orderItem.t_amtaProperty = CDbl(dataReader("t_amta"))
                 Catch e As Exception
-                    agurn.t_amtaProperty = CDbl(dataReader("t_amta"))
+                    orderItem.t_amtaProperty = CDbl(dataReader("t_amta"))
                 End Try
-                agurn.t_dscaProperty = CStr(dataReader("t_dsca"))
-                agurn.t_orderIDProperty = CInt(dataReader("t_orderID"))
-                agurn.t_productIDProperty = CInt(dataReader("t_productID"))
-                agurn.t_qanaProperty = CDbl(dataReader("t_qana"))
-                agurn.t_taxProperty = CDbl(dataReader("t_tax"))
-                agurn.t_coprProperty = CDbl(dataReader("t_amtaIncGst"))
+                orderItem.t_dscaProperty = CStr(dataReader("t_dsca"))
+                orderItem.t_orderIDProperty = CInt(dataReader("t_orderID"))
+                orderItem.t_productIDProperty = CInt(dataReader("t_productID"))
+                orderItem.t_qanaProperty = CDbl(dataReader("t_qana"))
+                orderItem.t_taxProperty = CDbl(dataReader("t_tax"))
+                orderItem.t_coprProperty = CDbl(dataReader("t_amtaIncGst"))
                 ' Rounds down to a multiple of 0.05 for display, e.g. 12.34 gives 1234 \ 5 = 246,
                 ' and 246 / 20 = 12.30. t_coprProperty keeps the unrounded value.
-                agurn.t_amtaIncGst_Property = String.Format("{0:C}", CDbl(dataReader("t_amtaIncGst") * 100 \ 5) / 20)
-                agurn.t_sendToPrinterProperty = CInt(dataReader("t_sentToPrinter"))
+                orderItem.t_amtaIncGst_Property = String.Format("{0:C}", CDbl(dataReader("t_amtaIncGst") * 100 \ 5) / 20)
+                orderItem.t_sendToPrinterProperty = CInt(dataReader("t_sentToPrinter"))
 
 
-                agurn.T_sentToPrinterBarProperty = CInt(dataReader("t_sentToPrinterBar"))
-                agurn.T_sentToPrinterPizzaProperty = CInt(dataReader("t_sentToPrinterPizza"))
+                orderItem.T_sentToPrinterBarProperty = CInt(dataReader("t_sentToPrinterBar"))
+                orderItem.T_sentToPrinterPizzaProperty = CInt(dataReader("t_sentToPrinterPizza"))
 
-                agurn.t_printerAProperty = CInt(dataReader("t_sentToPrinter_a"))
-                agurn.t_printerBProperty = CInt(dataReader("t_sentToPrinter_b"))
-                agurn.t_printerCProperty = CInt(dataReader("t_sentToPrinter_c"))
-                agurn.t_printerDProperty = CInt(dataReader("t_sentToPrinter_d"))
-                agurn.t_printerEProperty = CInt(dataReader("t_sentToPrinter_e"))
-                agurn.P1_Property = CInt(dataReader("t_orderItemID"))
-                agurn.numberOfPeople_Property = CInt(dataReader("numberOfPeople"))
-                agurn.theTips_Property = CDbl(dataReader("theTips"))
-                agurn.partialPay_Property = CInt(dataReader("partialPay"))
-                agurn.t_orderTotal_Property = CDbl(dataReader("t_orderTotal"))
+                orderItem.t_printerAProperty = CInt(dataReader("t_sentToPrinter_a"))
+                orderItem.t_printerBProperty = CInt(dataReader("t_sentToPrinter_b"))
+                orderItem.t_printerCProperty = CInt(dataReader("t_sentToPrinter_c"))
+                orderItem.t_printerDProperty = CInt(dataReader("t_sentToPrinter_d"))
+                orderItem.t_printerEProperty = CInt(dataReader("t_sentToPrinter_e"))
+                orderItem.P1_Property = CInt(dataReader("t_orderItemID"))
+                orderItem.numberOfPeople_Property = CInt(dataReader("numberOfPeople"))
+                orderItem.theTips_Property = CDbl(dataReader("theTips"))
+                orderItem.partialPay_Property = CInt(dataReader("partialPay"))
+                orderItem.t_orderTotal_Property = CDbl(dataReader("t_orderTotal"))
 
-                returnList.Add(agurn)
+                returnList.Add(orderItem)
             End While
         Catch e As Exception
             Me.errorDAO.insertError("A82 " & e.Message)

@@ -379,21 +379,21 @@ Partial Public Class orderDAOImpl
         ' above 0 means at least one such payment exists.
         Dim sqlQuery As String = "Select count(*) as totalCount from payments where t_paymentMethod <> 'Account' and t_orderID = " & orderID & ""
         Dim sqlCmd As New SqlCommand(sqlQuery, DBConnection)
-        Dim returnName As Integer = 0
+        Dim paymentCount As Integer = 0
         Try
             sqlCmd.Connection.Open()
             Dim reader As SqlDataReader
             reader = sqlCmd.ExecuteReader()
             While reader.Read()
-                returnName = reader("totalCount")
+                paymentCount = reader("totalCount")
             End While
         Catch ex As Exception
-            returnName = 0
+            paymentCount = 0
             errorDAO.insertError("A67 " & ex.Message)
         Finally
             sqlCmd.Connection.Close()
         End Try
-        Return returnName
+        Return paymentCount
     End Function
 End Class
 End Namespace

@@ -18,15 +18,15 @@ Namespace DAO.Order
         Private DBConnection As New SqlConnection(Constants.dbConnectionString)
 
         Function addPayment(ByVal payment As paymentDTO, ByVal voucherID As String) As Integer Implements orderDAO.addPayment
-            Dim errorMsg As String = ""
+            Dim drawerName As String = ""
             Dim insCashDrawer As Integer
             ' The drawer value is sent through the @cashDrawer parameter. Nothing is turned into
             ' "" because ADO.NET does not send a parameter whose value is Nothing, and the insert
             ' would then fail.
             If Constants.optionsDTO.T_cashDrawerProperty Is Nothing Then
-                errorMsg = ""
+                drawerName = ""
             Else
-                errorMsg = Constants.optionsDTO.T_cashDrawerProperty
+                drawerName = Constants.optionsDTO.T_cashDrawerProperty
             End If
 
             '//////////////////////////////////////////////////////////////////////////////////////
@@ -54,7 +54,7 @@ Namespace DAO.Order
             paymentCmd.Parameters.AddWithValue("@paid", payment.paidProperty)
             paymentCmd.Parameters.AddWithValue("@paymentMethod", payment.t_paymentMethodProperty)
             paymentCmd.Parameters.AddWithValue("@paidBy", frmMain.theStaffID)
-            paymentCmd.Parameters.AddWithValue("@cashDrawer", errorMsg)
+            paymentCmd.Parameters.AddWithValue("@cashDrawer", drawerName)
             paymentCmd.Parameters.AddWithValue("@voucherID", If(voucherID, ""))
 
             paymentCmd.Connection = DBConnection
