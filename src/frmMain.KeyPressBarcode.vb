@@ -290,9 +290,7 @@ Partial Public Class frmMain
 
         ' Closing is only controlled while btn_cat_1 is enabled; otherwise the form closes
         ' normally.
-        Dim guh As Boolean = btn_cat_1.Enabled
-
-        If guh = True Then
+        If btn_cat_1.Enabled Then
             Try
                 ' On the login screen, closing ends the program. From any other screen the close
                 ' is cancelled and the keypad is shown instead.

@@ -250,7 +250,6 @@ Partial Public Class frmMain
     ''' the label as the reset left it. A fromBox outside 1 to 4 writes to an unattached label.
     ''' </summary>
     Public Sub displayPrinter_OnlineLogs(ByVal printerID As Integer, ByVal fromBox As Integer)
-        Dim nonaVal As String
         Dim theLabel As New Label
 
         If fromBox = 1 Then

@@ -270,10 +270,7 @@ Partial Public Class frmMain
                 ' A zero ID in the selected row prints nothing and leaves the search panel open.
                 If dg_Search.SelectedRows(0).Cells(0).Value > 0 Then
 
-                    Dim reprintIDs As New List(Of Integer)
-                    Dim reprintRe As New orderDAOImpl
-
-                    reprintIDs = reprintRe.getReprintByID(dg_Search.SelectedRows(0).Cells(0).Value)
+                    Dim reprintIDs As List(Of Integer) = New orderDAOImpl().getReprintByID(dg_Search.SelectedRows(0).Cells(0).Value)
 
                     Dim idList As String = ""
 

@@ -303,9 +303,7 @@ Partial Public Class frmMain
                         promotionLogDTO.t_itemProperty = orderItemDTO_2.t_dscaProperty.Replace("(Promotion: 1 Free!)", "")
                         promotionLogDTO.t_customerIDProperty = customerID
                         Try
-                            Dim porm As New DTO.Product.promotionDTO
-                            porm = productDAO.getLastPromotion()
-                            promotionLogDTO.t_promotionIDProperty = porm.IDProperty
+                            promotionLogDTO.t_promotionIDProperty = productDAO.getLastPromotion().IDProperty
                         Catch ex As Exception
                             promotionLogDTO.t_promotionIDProperty = 0
                         End Try
@@ -441,8 +439,7 @@ Partial Public Class frmMain
                 ' The stock SQL goes to createIngredientLog together with the order ID. Any
                 ' exception is swallowed, so the kitchen screens and printing still happen.
                 Try
-                    Dim arlst As New List(Of DTO.Ingredients.ingredientLogDTO)
-                    arlst = createIngredientLog(orderID, sql)
+                    createIngredientLog(orderID, sql)
                 Catch ex As Exception
 
                 End Try

@@ -87,7 +87,7 @@ Partial Public Class frmMain
             mainOrderDTO.NumberOfPeopleProperty = numberOfPeople
 
             Dim orderDAO As New DAO.Order.orderDAOImpl
-            Dim pdao As New DTO.Order.paymentDTO
+            Dim paymentEntry As New DTO.Order.paymentDTO
 
             Dim res As Integer = 1
             Dim orderID As Integer = 0
@@ -107,7 +107,7 @@ Partial Public Class frmMain
             Dim orderItemsListDTO1 As New List(Of DTO.Order.orderItemsDTO)()
 
             For zz As Integer = 0 To cartDTO.Count - 1
-                Dim dao As New DTO.Order.orderItemsDTO
+                Dim wasteItem As New DTO.Order.orderItemsDTO
                 ' The starred marker lines are left out of this first item list.
                 If cartDTO.Item(zz).t_productProperty = "***************" Or _
                                     cartDTO.Item(zz).t_productProperty = "****** ENTREE ******" Or _
@@ -128,86 +128,86 @@ Partial Public Class frmMain
                                     cartDTO.Item(zz).t_productProperty = "**** Ignore Kitchen ****" Or _
                                     cartDTO.Item(zz).t_productProperty = "****** Hurry Please ******" Then
                 Else
-                    dao.t_orderIDProperty = orderID
-                    dao.t_productIDProperty = cartDTO.Item(zz).t_productIDProperty
-                    dao.t_dscaProperty = cartDTO.Item(zz).t_productProperty
+                    wasteItem.t_orderIDProperty = orderID
+                    wasteItem.t_productIDProperty = cartDTO.Item(zz).t_productIDProperty
+                    wasteItem.t_dscaProperty = cartDTO.Item(zz).t_productProperty
                     ' Lines tagged as a free promotion are recorded at zero value.
-                    If dao.t_dscaProperty.Contains("(Promotion: 1 Free!)") = True Then
-                        dao.t_amtaProperty = 0
+                    If wasteItem.t_dscaProperty.Contains("(Promotion: 1 Free!)") = True Then
+                        wasteItem.t_amtaProperty = 0
                     Else
                         ' The stored amount excludes tax. A price of 11.00 at 10% tax and qty 2
                         ' gives 11 / 1.1 * 2 = 20.00.
-                        dao.t_amtaProperty = ((cartDTO.Item(zz).t_sellingPriceProperty) / (1 + (cartDTO.Item(zz).t_taxProperty / 100))) * cartDTO.Item(zz).t_qtyProperty
+                        wasteItem.t_amtaProperty = ((cartDTO.Item(zz).t_sellingPriceProperty) / (1 + (cartDTO.Item(zz).t_taxProperty / 100))) * cartDTO.Item(zz).t_qtyProperty
                     End If
 
-                    dao.t_coprProperty = cacheDAO.getProductCostCache(cartDTO.Item(zz).t_productIDProperty)
-                    dao.t_qanaProperty = cartDTO.Item(zz).t_qtyProperty
-                    dao.t_taxProperty = cartDTO.Item(zz).t_taxProperty
-                    orderItemsListDTO.Add(dao)
+                    wasteItem.t_coprProperty = cacheDAO.getProductCostCache(cartDTO.Item(zz).t_productIDProperty)
+                    wasteItem.t_qanaProperty = cartDTO.Item(zz).t_qtyProperty
+                    wasteItem.t_taxProperty = cartDTO.Item(zz).t_taxProperty
+                    orderItemsListDTO.Add(wasteItem)
                 End If
 
                 ' The second item list takes every cart line, including the marker lines, and
                 ' carries the P1 to P20 values that the first list lacks.
-                Dim dao1 As New DTO.Order.orderItemsDTO
-                dao1.t_orderIDProperty = orderID
-                dao1.t_productIDProperty = cartDTO.Item(zz).t_productIDProperty
-                dao1.t_dscaProperty = cartDTO.Item(zz).t_productProperty
-                If dao1.t_dscaProperty.Contains("(Promotion: 1 Free!)") = True Then
-                    dao1.t_amtaProperty = 0
+                Dim positionedItem As New DTO.Order.orderItemsDTO
+                positionedItem.t_orderIDProperty = orderID
+                positionedItem.t_productIDProperty = cartDTO.Item(zz).t_productIDProperty
+                positionedItem.t_dscaProperty = cartDTO.Item(zz).t_productProperty
+                If positionedItem.t_dscaProperty.Contains("(Promotion: 1 Free!)") = True Then
+                    positionedItem.t_amtaProperty = 0
                 Else
-                    dao1.t_amtaProperty = ((cartDTO.Item(zz).t_sellingPriceProperty) / (1 + (cartDTO.Item(zz).t_taxProperty / 100))) * cartDTO.Item(zz).t_qtyProperty
+                    positionedItem.t_amtaProperty = ((cartDTO.Item(zz).t_sellingPriceProperty) / (1 + (cartDTO.Item(zz).t_taxProperty / 100))) * cartDTO.Item(zz).t_qtyProperty
                 End If
-                dao1.t_coprProperty = cacheDAO.getProductCostCache(cartDTO.Item(zz).t_productIDProperty)
-                dao1.t_qanaProperty = cartDTO.Item(zz).t_qtyProperty
-                dao1.t_taxProperty = cartDTO.Item(zz).t_taxProperty
+                positionedItem.t_coprProperty = cacheDAO.getProductCostCache(cartDTO.Item(zz).t_productIDProperty)
+                positionedItem.t_qanaProperty = cartDTO.Item(zz).t_qtyProperty
+                positionedItem.t_taxProperty = cartDTO.Item(zz).t_taxProperty
 
-                dao1.P1_Property = cartDTO.Item(zz).P1_Property
-                dao1.P2_Property = cartDTO.Item(zz).P2_Property
-                dao1.P3_Property = cartDTO.Item(zz).P3_Property
-                dao1.P4_Property = cartDTO.Item(zz).P4_Property
-                dao1.P5_Property = cartDTO.Item(zz).P5_Property
-                dao1.P6_Property = cartDTO.Item(zz).P6_Property
-                dao1.P7_Property = cartDTO.Item(zz).P7_Property
-                dao1.P8_Property = cartDTO.Item(zz).P8_Property
-                dao1.P9_Property = cartDTO.Item(zz).P9_Property
-                dao1.P10_Property = cartDTO.Item(zz).P10_Property
-                dao1.P11_Property = cartDTO.Item(zz).P11_Property
-                dao1.P12_Property = cartDTO.Item(zz).P12_Property
-                dao1.P13_Property = cartDTO.Item(zz).P13_Property
-                dao1.P14_Property = cartDTO.Item(zz).P14_Property
-                dao1.P15_Property = cartDTO.Item(zz).P15_Property
-                dao1.P16_Property = cartDTO.Item(zz).P16_Property
-                dao1.P17_Property = cartDTO.Item(zz).P17_Property
-                dao1.P18_Property = cartDTO.Item(zz).P18_Property
-                dao1.P19_Property = cartDTO.Item(zz).P19_Property
-                dao1.P20_Property = cartDTO.Item(zz).P20_Property
+                positionedItem.P1_Property = cartDTO.Item(zz).P1_Property
+                positionedItem.P2_Property = cartDTO.Item(zz).P2_Property
+                positionedItem.P3_Property = cartDTO.Item(zz).P3_Property
+                positionedItem.P4_Property = cartDTO.Item(zz).P4_Property
+                positionedItem.P5_Property = cartDTO.Item(zz).P5_Property
+                positionedItem.P6_Property = cartDTO.Item(zz).P6_Property
+                positionedItem.P7_Property = cartDTO.Item(zz).P7_Property
+                positionedItem.P8_Property = cartDTO.Item(zz).P8_Property
+                positionedItem.P9_Property = cartDTO.Item(zz).P9_Property
+                positionedItem.P10_Property = cartDTO.Item(zz).P10_Property
+                positionedItem.P11_Property = cartDTO.Item(zz).P11_Property
+                positionedItem.P12_Property = cartDTO.Item(zz).P12_Property
+                positionedItem.P13_Property = cartDTO.Item(zz).P13_Property
+                positionedItem.P14_Property = cartDTO.Item(zz).P14_Property
+                positionedItem.P15_Property = cartDTO.Item(zz).P15_Property
+                positionedItem.P16_Property = cartDTO.Item(zz).P16_Property
+                positionedItem.P17_Property = cartDTO.Item(zz).P17_Property
+                positionedItem.P18_Property = cartDTO.Item(zz).P18_Property
+                positionedItem.P19_Property = cartDTO.Item(zz).P19_Property
+                positionedItem.P20_Property = cartDTO.Item(zz).P20_Property
 
-                orderItemsListDTO1.Add(dao1)
+                orderItemsListDTO1.Add(positionedItem)
             Next
 
             ' Both item lists need the orderID, so they can only be written after createOrder has
             ' returned it.
             res = orderDAO.createOrderItems(orderItemsListDTO, orderItemsListDTO1)
 
-            Dim temp As Double = 0
+            Dim paidSoFar As Double = 0
             For i = 0 To eftposDTO.Count - 1
 
-                temp += eftposDTO.Item(i).paymentTotalProperty
+                paidSoFar += eftposDTO.Item(i).paymentTotalProperty
                 ' The cap is orderTotal minus a negative discount, so it is the total before the
                 ' discount. With 45.00 after a 5.00 discount, the cap is 50.00. With an earlier
                 ' 20.00 payment and the 50.00 Account entry, the running sum reaches 70.00, so the
                 ' Account entry is trimmed by 20.00 to 30.00.
-                If temp > orderTotal - mainOrderDTO.t_discountProperty Then
-                    eftposDTO.Item(i).paymentTotalProperty = eftposDTO.Item(i).paymentTotalProperty - (temp - (orderTotal - mainOrderDTO.t_discountProperty))
+                If paidSoFar > orderTotal - mainOrderDTO.t_discountProperty Then
+                    eftposDTO.Item(i).paymentTotalProperty = eftposDTO.Item(i).paymentTotalProperty - (paidSoFar - (orderTotal - mainOrderDTO.t_discountProperty))
                 End If
                 ' The same paymentDTO instance is refilled and passed to addPayment on every pass,
                 ' so each call sees only the current entry's values.
-                pdao.t_orderIDProperty = orderID
-                pdao.t_datePaidProperty = Now
-                pdao.t_paymentMethodProperty = eftposDTO.Item(i).paymentTypeProperty
-                pdao.paidProperty = eftposDTO.Item(i).paymentTotalProperty
+                paymentEntry.t_orderIDProperty = orderID
+                paymentEntry.t_datePaidProperty = Now
+                paymentEntry.t_paymentMethodProperty = eftposDTO.Item(i).paymentTypeProperty
+                paymentEntry.paidProperty = eftposDTO.Item(i).paymentTotalProperty
 
-                res = orderDAO.addPayment(pdao, "")
+                res = orderDAO.addPayment(paymentEntry, "")
                 If res = 0 Then
                     frmError.lblError.Text = "CRITICAL ERROR. Order was partially entered (3)"
                     hideThenShow(0)
@@ -215,7 +215,7 @@ Partial Public Class frmMain
             Next
 
             'here we try to update the stock numbers
-            Dim ttF1 As String = ""
+            Dim stockUpdateSql As String = ""
             For x = 0 To cartDTO.Count - 1
                 ' Stock changes only for lines whose ignore-stock flag is 0 and that are not
                 ' marker lines.
@@ -244,9 +244,9 @@ Partial Public Class frmMain
                         ' A negative quantity puts stock back. A qty of -2 gives "t_stock+2" and a
                         ' qty of 3 gives "t_stock-3".
                         If cartDTO.Item(x).t_qtyProperty < 0 Then
-                            ttF1 &= "update products set t_stock = t_stock+" & cartDTO.Item(x).t_qtyProperty * -1 & " where t_productID = " & CInt(cartDTO.Item(x).t_productIDProperty) & ";"
+                            stockUpdateSql &= "update products set t_stock = t_stock+" & cartDTO.Item(x).t_qtyProperty * -1 & " where t_productID = " & CInt(cartDTO.Item(x).t_productIDProperty) & ";"
                         Else
-                            ttF1 &= "update products set t_stock = t_stock-" & cartDTO.Item(x).t_qtyProperty & " where t_productID = " & CInt(cartDTO.Item(x).t_productIDProperty) & ";"
+                            stockUpdateSql &= "update products set t_stock = t_stock-" & cartDTO.Item(x).t_qtyProperty & " where t_productID = " & CInt(cartDTO.Item(x).t_productIDProperty) & ";"
                         End If
                     End If
                 End If
@@ -254,19 +254,17 @@ Partial Public Class frmMain
 
             ' All updates are joined with ";" and sent in a single call. Nothing is sent when no
             ' line qualifies.
-            If ttF1 <> "" Then
-                res = orderDAO.updateBulkStock(ttF1)
+            If stockUpdateSql <> "" Then
+                res = orderDAO.updateBulkStock(stockUpdateSql)
             End If
 
             theNewOrderID = orderID
             givenProperty = mainOrderDTO.t_givenProperty
 
-            Dim _pDao As New List(Of DTO.Printing.printOrderSmallDTO)()
             Dim paymentMethod As String = orderDAO.getPaymentMethod(theNewOrderID, 1)
             ' The receipt data is built even when it is not printed, so it is ready for a later
             ' print.
-            _pDao = Common.mainFunctions.printSmallReceipt(theNewOrderID, paymentMethod, "", 0, 0)
-            Common.doPrint.printReceipt_DTO = _pDao
+            Common.doPrint.printReceipt_DTO = Common.mainFunctions.printSmallReceipt(theNewOrderID, paymentMethod, "", 0, 0)
 
             ' The drawer opens either way. The receipt prints only when always-print is set to 1.
             If Common.Constants.optionsDTO.alwaysPrintProperty = 1 Then

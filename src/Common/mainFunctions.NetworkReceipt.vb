@@ -53,8 +53,6 @@ Namespace Common
                     For i = 0 To frmMain.cartDTO.Count - 1
                         orderItemsDTO(i).t_itemCategoryProperty = frmMain.cartDTO(i).t_itemCategoryProperty
                     Next
-                Else
-                    Dim xxxx = orderItemsDTO.Count
                 End If
             Catch ex As Exception
             End Try
