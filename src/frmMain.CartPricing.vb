@@ -63,7 +63,7 @@ Partial Public Class frmMain
                 ' leaves the price as it was.
                 If (invoiceDTO.t_businessNameProperty.ToUpper.Contains("OLD BAR") = True) Then
                     If optionsDTO.T_cashDrawerProperty.ToUpper.Contains("POS-4") = True Then
-                        If productDTO(0).t_categoryProperty.ToString.ToUpper = "RTG" Then
+                        If productDTO(0).t_categoryProperty.ToUpper = "RTG" Then
                             productDTO(0).t_IncTax_sProperty = productDTO(0).t_IncTax_sProperty - 1
 
                             If isHoliday = 1 Then

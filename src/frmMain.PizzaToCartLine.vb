@@ -26,8 +26,8 @@ Partial Public Class frmMain
             Try
                 ' A Regular size on a Standard base adds no suffix to the product text. Any other
                 ' combination adds a "** size | base" line.
-                If (x_returnedCartDTO.t_pizza_sizeProperty.ToString().Trim().ToUpper = "REGULAR" _
-                    And x_returnedCartDTO.t_pizza_BaseProperty.ToString().Trim().ToUpper = "STANDARD") Then
+                If (x_returnedCartDTO.t_pizza_sizeProperty.Trim().ToUpper = "REGULAR" _
+                    And x_returnedCartDTO.t_pizza_BaseProperty.Trim().ToUpper = "STANDARD") Then
                     cartTemp.t_productProperty = dgCart.SelectedRows(0).Cells(1).Value
                 Else
                     cartTemp.t_productProperty = dgCart.SelectedRows(0).Cells(1).Value & vbCrLf & "** " & x_returnedCartDTO.t_pizza_sizeProperty & " | " & x_returnedCartDTO.t_pizza_BaseProperty

@@ -191,12 +191,12 @@ Namespace DAO.Order
         Sub insertTyroTransaction(ByVal tyro As tyroDTO)
             Dim cmd As New SqlCommand("insert into tyroTransactions (t_amount, t_status, t_result, t_auth_code, t_trans_ref, t_card_type, t_gen_trans_id, t_date) values (@amount, @status, @result, @auth, @ref, @card, @id, {fn now()})")
             cmd.Parameters.AddWithValue("@amount", tyro.t_amountProperty)
-            cmd.Parameters.AddWithValue("@status", CStr(If(tyro.t_statusProperty, "")))
-            cmd.Parameters.AddWithValue("@result", CStr(If(tyro.t_resultProperty, "")))
-            cmd.Parameters.AddWithValue("@auth", CStr(If(tyro.t_auth_codeProperty, "")))
-            cmd.Parameters.AddWithValue("@ref", CStr(If(tyro.t_trans_refProperty, "")))
-            cmd.Parameters.AddWithValue("@card", CStr(If(tyro.t_card_typeProperty, "")))
-            cmd.Parameters.AddWithValue("@id", CStr(If(tyro.t_gen_trans_idProperty, "")))
+            cmd.Parameters.AddWithValue("@status", If(tyro.t_statusProperty, ""))
+            cmd.Parameters.AddWithValue("@result", If(tyro.t_resultProperty, ""))
+            cmd.Parameters.AddWithValue("@auth", If(tyro.t_auth_codeProperty, ""))
+            cmd.Parameters.AddWithValue("@ref", If(tyro.t_trans_refProperty, ""))
+            cmd.Parameters.AddWithValue("@card", If(tyro.t_card_typeProperty, ""))
+            cmd.Parameters.AddWithValue("@id", If(tyro.t_gen_trans_idProperty, ""))
             runOrderNonQuery(cmd, "A100")
         End Sub
 
