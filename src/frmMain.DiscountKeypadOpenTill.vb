@@ -389,7 +389,7 @@ Partial Public Class frmMain
                 tillHistoryDTO.staffNameProperty = frmMain.theStaffName
                 tillHistoryDTO.t_reasonProperty = "--"
 
-                If Common.Constants.restType = 0 Then simplyTouchDAO.addTillHistory(tillHistoryDTO)
+                If Common.Constants.restType = Common.Enums.RestType.Table Then simplyTouchDAO.addTillHistory(tillHistoryDTO)
             Else
 
                 Dim simplyTouchDAO As New DAO.simplyTouchForTakeaway.simplyTouchDAOImpl

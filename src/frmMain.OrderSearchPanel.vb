@@ -18,7 +18,7 @@ Partial Public Class frmMain
         If isOrder = 1 Or isOrder = 3 Or isOrder = 4 Then 'THIS GETS THE LIST OF ALL RECORDS
             ' Restricted roles see only today's orders. Mode 4 never matches this test, so moving
             ' an order always lists every order.
-            If (isOrder = 3 Or isOrder = 1) And (isShiftManager = 1 Or isAdmin = 0 Or isAdmin = 2 Or isAdmin = 3) Then
+            If (isOrder = 3 Or isOrder = 1) And (isShiftManager = 1 Or isAdmin = Common.Enums.User.Staff Or isAdmin = Common.Enums.User.StaffWithAllowRights Or isAdmin = Common.Enums.User.NoSale) Then
                 Dim searchDAO As New orderDAOImpl
                 Dim searchResult As New List(Of orderDTO)
 
@@ -317,7 +317,7 @@ Partial Public Class frmMain
                 ' Only isAdmin = 1 may delete at this business. If the check itself throws, the
                 ' delete goes ahead without it.
                 If invoiceDTO.t_businessNameProperty.ToString.ToUpper.Contains("CONCOURSE CAFE") Then
-                    If isAdmin <> 1 Then
+                    If isAdmin <> Common.Enums.User.Manager Then
                         frmError.lblError.Text = "Only managers can perform this task."
                         frmError.ShowDialog()
                         Exit Sub
@@ -337,7 +337,7 @@ Partial Public Class frmMain
 
                 xPanel_Search.Enabled = True
 
-                If isAdmin = 0 Then
+                If isAdmin = Common.Enums.User.Staff Then
                     ' Non-admins (isAdmin = 0) must type a password matching reportPassword,
                     ' except for one fixed reportPassword value that skips the prompt. A mismatch
                     ' exits before anything is logged or deleted.

@@ -561,7 +561,7 @@ Partial Public Class frmMain
             btn50_Discount.Enabled = True
 
             ' An isAdmin value of 0 means not an admin.
-            If Constants.isAdmin = 0 Then
+            If Constants.isAdmin = Common.Enums.User.Staff Then
 
                 btn_Dot_Discount.Enabled = False
                 btn_0_Discount.Enabled = False

@@ -23,7 +23,7 @@ Partial Public Class frmMain
         If btnSelectTable.Text.ToUpper.Contains("TABLE") Then
             btnAccount_2.Text = "&Send" + vbCrLf + "Order!"
 
-            If Constants.restType = 0 Then
+            If Constants.restType = Common.Enums.RestType.Table Then
                 btnSendThenPay.Visible = True
             Else
                 btnSendThenPay.Visible = False

@@ -204,7 +204,7 @@ Partial Public Class frmPayOrder
         ' This parses the formatted total back with CDbl and adds 3 percent, so 45.00 shows 46.35.
         lbl3Percent.Text = (CDbl(txtTotal.Text) * 1.03).ToString("c", New System.Globalization.CultureInfo(Common.Constants.defaultCulture, False))
 
-        If Common.Constants.isAdmin = 0 Then
+        If Common.Constants.isAdmin = Common.Enums.User.Staff Then
             btnDiscount.Enabled = False
         Else
             btnDiscount.Enabled = True

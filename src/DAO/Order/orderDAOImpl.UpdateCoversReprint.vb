@@ -271,7 +271,7 @@ Partial Public Class orderDAOImpl
         If invoiceDTO.t_businessNameProperty.ToUpper().Contains("HAPPY CHEF") Or invoiceDTO.t_businessNameProperty.ToUpper().Contains("THE EAST") Or invoiceDTO.t_businessNameProperty.ToUpper().Contains("NEPTUNE ") Then
             ' For these businesses, the listed roles see only today's reprints, while everyone
             ' else sees the newest 2000 overall.
-            If isShiftManager = 1 Or isAdmin = 0 Or isAdmin = 2 Or isAdmin = 3 Then
+            If isShiftManager = 1 Or isAdmin = Common.Enums.User.Staff Or isAdmin = Common.Enums.User.StaffWithAllowRights Or isAdmin = Common.Enums.User.NoSale Then
                 sqlQuery = "Select top 2000 ID, t_staffName, t_table, t_count, t_date from reprintTable where year(t_date) = " & Now.Year & " and month(t_date) = " & Now.Month & " and day(t_date) = " & Now.Day & " order by ID desc"
 
             Else
