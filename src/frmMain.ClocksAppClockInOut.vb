@@ -103,32 +103,32 @@ Partial Public Class frmMain
         ' button gives it focus. A 0 is only appended once a digit is already held, since an
         ' Integer cannot keep a leading zero; a PIN can therefore never start with 0.
         Try
-        If btnClocks_0.Focused = True Then
-            If Not numberToClockIn <= 0 Then
-                ' The concatenation builds a string that is converted back to Integer, so 12 & "3"
-                ' gives "123" and then 123. A digit that pushes the value past 2,147,483,647 makes
-                ' that conversion throw.
-                numberToClockIn = numberToClockIn & "0"
+            If btnClocks_0.Focused = True Then
+                If Not numberToClockIn <= 0 Then
+                    ' The concatenation builds a string that is converted back to Integer, so 12 & "3"
+                    ' gives "123" and then 123. A digit that pushes the value past 2,147,483,647 makes
+                    ' that conversion throw.
+                    numberToClockIn = numberToClockIn & "0"
+                End If
+            ElseIf btnClocks_1.Focused = True Then
+                numberToClockIn = numberToClockIn & "1"
+            ElseIf btnClocks_2.Focused = True Then
+                numberToClockIn = numberToClockIn & "2"
+            ElseIf btnClocks_3.Focused = True Then
+                numberToClockIn = numberToClockIn & "3"
+            ElseIf btnClocks_4.Focused = True Then
+                numberToClockIn = numberToClockIn & "4"
+            ElseIf btnClocks_5.Focused = True Then
+                numberToClockIn = numberToClockIn & "5"
+            ElseIf btnClocks_6.Focused = True Then
+                numberToClockIn = numberToClockIn & "6"
+            ElseIf btnClocks_7.Focused = True Then
+                numberToClockIn = numberToClockIn & "7"
+            ElseIf btnClocks_8.Focused = True Then
+                numberToClockIn = numberToClockIn & "8"
+            ElseIf btnClocks_9.Focused = True Then
+                numberToClockIn = numberToClockIn & "9"
             End If
-        ElseIf btnClocks_1.Focused = True Then
-            numberToClockIn = numberToClockIn & "1"
-        ElseIf btnClocks_2.Focused = True Then
-            numberToClockIn = numberToClockIn & "2"
-        ElseIf btnClocks_3.Focused = True Then
-            numberToClockIn = numberToClockIn & "3"
-        ElseIf btnClocks_4.Focused = True Then
-            numberToClockIn = numberToClockIn & "4"
-        ElseIf btnClocks_5.Focused = True Then
-            numberToClockIn = numberToClockIn & "5"
-        ElseIf btnClocks_6.Focused = True Then
-            numberToClockIn = numberToClockIn & "6"
-        ElseIf btnClocks_7.Focused = True Then
-            numberToClockIn = numberToClockIn & "7"
-        ElseIf btnClocks_8.Focused = True Then
-            numberToClockIn = numberToClockIn & "8"
-        ElseIf btnClocks_9.Focused = True Then
-            numberToClockIn = numberToClockIn & "9"
-        End If
         Catch ex As OverflowException
         End Try
 

@@ -416,36 +416,36 @@ Partial Public Class frmMain
 
                 ' get default printer
                 Using pd As New PrintDialog
-                pd.PrinterSettings = New System.Drawing.Printing.PrinterSettings
+                    pd.PrinterSettings = New System.Drawing.Printing.PrinterSettings
 
-                'Initiates the printer name variable
-                Dim printerName As String = String.Empty
-
-                printerName = pd.PrinterSettings.PrinterName
-
-                Try
-                    If Common.Constants.invoiceDTO.t_businessNameProperty.ToUpper.Contains("GOLDEN SPOON") Then
-                        Dim getCashDrawer As String = String.Empty
-
-                        Try
-                            Dim key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\POS Inc.", False)
-                            getCashDrawer = key.GetValue("cashDrawer")
-                            key.Close()
-                        Catch ex As Exception
-                        End Try
-
-                        If getCashDrawer = "POS 2" Or getCashDrawer = "POS 3" Then
-                            'setting the printer name
-                            printerName = "Receipt"
-                        End If
-                    End If
-                Catch ex As Exception
                     'Initiates the printer name variable
-                    printerName = pd.PrinterSettings.PrinterName
-                End Try
+                    Dim printerName As String = String.Empty
 
-                'method to send a string to the specified printer
-                RawPrinterHelper.SendStringToPrinter(printerName, strCash)
+                    printerName = pd.PrinterSettings.PrinterName
+
+                    Try
+                        If Common.Constants.invoiceDTO.t_businessNameProperty.ToUpper.Contains("GOLDEN SPOON") Then
+                            Dim getCashDrawer As String = String.Empty
+
+                            Try
+                                Dim key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\POS Inc.", False)
+                                getCashDrawer = key.GetValue("cashDrawer")
+                                key.Close()
+                            Catch ex As Exception
+                            End Try
+
+                            If getCashDrawer = "POS 2" Or getCashDrawer = "POS 3" Then
+                                'setting the printer name
+                                printerName = "Receipt"
+                            End If
+                        End If
+                    Catch ex As Exception
+                        'Initiates the printer name variable
+                        printerName = pd.PrinterSettings.PrinterName
+                    End Try
+
+                    'method to send a string to the specified printer
+                    RawPrinterHelper.SendStringToPrinter(printerName, strCash)
                 End Using
 
             Catch ex As Exception
