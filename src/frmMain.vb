@@ -121,7 +121,7 @@ Partial Public Class frmMain
 
     Private mainFunctions As New mainFunctions()
     Dim str As String = String.Empty
-    Dim txt As TextBox = t_address1_delivery
+    Dim txt As TextBox
     Dim onlineDAO As New JALRATIX.DAO.OnlineOrdering.onlineOrderingDAOImpl()
 
     Private levelSelectedAppend As Integer = 1
@@ -129,7 +129,7 @@ Partial Public Class frmMain
 
     Private theFullAmount As String = ""
 
-    Private txtAddCustomer As TextBox = t_no
+    Private txtAddCustomer As TextBox
 
     Private note1 As String = String.Empty
     Private note2 As String = String.Empty
