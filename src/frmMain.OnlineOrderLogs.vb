@@ -63,7 +63,7 @@ Partial Public Class frmMain
                             idForBox1 = rec(0).onlineOrderIDProperty
                             If rec(0).t_notesProperty <> "" Then
                                 ' note1 is set only when the order has notes. The reset clears it
-                                ' each refresh, so a reprint never carries another order's notes.
+                                ' each refresh, so a slot never shows another order's notes.
                                 note1 = "Notes: " & rec(0).t_notesProperty
                                 notes = note1 & vbNewLine
                             End If
