@@ -561,7 +561,7 @@ Partial Public Class frmMain
     ''' The other pizza sizes, as rd1 and rd2: the size price joins the extra charges while checked.
     ''' </summary>
     Private Sub pizzaSize_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles rd3_CustomPizza.CheckedChanged, rd4_CustomPizza.CheckedChanged, rd6_CustomPizza.CheckedChanged, rd7_CustomPizza.CheckedChanged, rd8_CustomPizza.CheckedChanged, rd9_CustomPizza.CheckedChanged, rd10_CustomPizza.CheckedChanged
-        If barcodePending() Then Exit Sub
+        barcodePending()
         Dim rd As RadioButton = CType(sender, RadioButton)
         If rd.Text.Contains("($") And rd.Text.Contains(").") Then
             Dim pizzaPrice As Double = rd.Text.Substring(rd.Text.IndexOf("($") + 2, (rd.Text.IndexOf(").") - (rd.Text.IndexOf("($") + 2)))

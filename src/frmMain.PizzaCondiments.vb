@@ -13,13 +13,14 @@ Partial Public Class frmMain
     ''' focus, not by sender.
     ''' </summary>
     Private Sub all_condiments_CustomPizza_CheckedChanged(sender As Object, e As EventArgs) Handles chk_condiments_CustomPizza_1.CheckedChanged, chk_condiments_CustomPizza_2.CheckedChanged, chk_condiments_CustomPizza_3.CheckedChanged, chk_condiments_CustomPizza_4.CheckedChanged, chk_condiments_CustomPizza_5.CheckedChanged, chk_condiments_CustomPizza_6.CheckedChanged, chk_condiments_CustomPizza_7.CheckedChanged, chk_condiments_CustomPizza_8.CheckedChanged, chk_condiments_CustomPizza_9.CheckedChanged, chk_condiments_CustomPizza_10.CheckedChanged, chk_condiments_CustomPizza_11.CheckedChanged, chk_condiments_CustomPizza_12.CheckedChanged, chk_condiments_CustomPizza_13.CheckedChanged, chk_condiments_CustomPizza_14.CheckedChanged, chk_condiments_CustomPizza_15.CheckedChanged, chk_condiments_CustomPizza_16.CheckedChanged, chk_condiments_CustomPizza_17.CheckedChanged, chk_condiments_CustomPizza_18.CheckedChanged, chk_condiments_CustomPizza_19.CheckedChanged, chk_condiments_CustomPizza_20.CheckedChanged, chk_condiments_CustomPizza_21.CheckedChanged, chk_condiments_CustomPizza_22.CheckedChanged, chk_condiments_CustomPizza_23.CheckedChanged, chk_condiments_CustomPizza_24.CheckedChanged, chk_condiments_CustomPizza_25.CheckedChanged
-        ' When barcodeFlag is 1 the whole Else is skipped. The box's Checked state has already
-        ' changed by the time CheckedChanged fires, but neither the total nor the size options are
-        ' touched.
+        ' When barcodeFlag is 1 the scan is handled first. The box's Checked state has already
+        ' changed by the time CheckedChanged fires, and enterKeyPressed clears the flag, so the
+        ' second run prices this change as any other.
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then
                 showBarcodeError()
             End If
+            all_condiments_CustomPizza_CheckedChanged(sender, e)
         Else
 
         ' This check reruns on every topping change. It only ever disables the three size options

@@ -71,9 +71,11 @@ Partial Public Class frmMain
     ''' running sum, so every add on check must be matched by a subtract on uncheck.
     ''' </summary>
     Private Sub rd1_CustomPizza_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rd1_CustomPizza.CheckedChanged
-        ' When barcodeFlag is 1, no price, half or topping update is made for this change.
+        ' When barcodeFlag is 1, the scan is handled first. enterKeyPressed clears the flag, so the
+        ' second run makes the price, half and topping update for this change as for any other.
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then showBarcodeError()
+            rd1_CustomPizza_CheckedChanged(sender, e)
         Else
             ' Both markers must be present. Otherwise nothing is added or removed, but the label
             ' is still reformatted below.
@@ -176,6 +178,7 @@ Partial Public Class frmMain
     Private Sub rd2_CustomPizza_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rd2_CustomPizza.CheckedChanged
         If barcodeFlag = 1 Then
             If enterKeyPressed() = 1 Then showBarcodeError()
+            rd2_CustomPizza_CheckedChanged(sender, e)
         Else
             If rd2_CustomPizza.Text.Contains("($") And rd2_CustomPizza.Text.Contains(").") Then
                 ' The same parsing rule as rd1 applies: the price ends just before ")."

@@ -293,6 +293,11 @@ Public Class OrderScreenTests
         Assert.Equal(New Drawing.Point(147, 68), control(main, "xPanel_Pizza").Location)
         Assert.Equal("Olives", control(main, "chk_topping_CustomPizza_1").Text)
         CType(control(main, "rd2_CustomPizza"), RadioButton).Checked = True
+        ' A scanner's "~" starts a code while the size goes back to Regular: the change is priced all
+        ' the same, so choosing Large again adds its $4 once.
+        main.GetType().GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, New Object() {New KeyPressEventArgs("~"c)})
+        CType(control(main, "rd1_CustomPizza"), RadioButton).Checked = True
+        CType(control(main, "rd2_CustomPizza"), RadioButton).Checked = True
         CType(control(main, "rd7_CustomPizza"), RadioButton).Checked = True
         CType(control(main, "chk_topping_CustomPizza_1"), CheckBox).Checked = False
         Dim bacon As CheckBox = CType(control(main, "chk_additional_CustomPizza_1"), CheckBox)
