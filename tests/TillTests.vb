@@ -88,4 +88,38 @@ Public Class TillTests
         main.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub AllTillsSalesCountTheAccountPaymentsOfEveryDrawer()
+        Dim spool As String = Path.Combine(Path.GetTempPath(), "JALRATIX-spool-tills-" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("JALRATIX_SPOOL", spool)
+        ' A second till, whose drawer is "Bar Till", takes an account payment, then this one does.
+        For Each drawer As String In {"Bar Till", "Main Till"}
+            Dim key = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("Software\POS Inc.")
+            key.SetValue("cashDrawer", drawer)
+            key.Close()
+            Dim main = startProgram()
+            login(main, "1234")
+            If drawer = "Bar Till" Then
+                Dim id As Integer = CInt(scalar("insert into customers (t_name, t_surname, t_company, t_phone, t_mobile, t_email, t_loyaltyDiscount, t_account, t_show) values ('TILLS', 'TWO', '', '', '', '', '0', 1, 1); select scope_identity()"))
+                scalar("insert into customerLoyalty (t_invoice, t_customerID, t_total, t_date, t_charge_how, t_charge) values (0, " & id & ", 0, {fn now()}, 'Cash', 50)")
+                Call New JALRATIX.DAO.Cache.cacheDAOImpl().doCustomers()
+            End If
+            Using dialogs As New DialogCloser
+                click(main, "btnGetTakeaway", "btnMyCustomer")
+                control(main, "t_search_customer").Text = "TILLS"
+                Dim dg = CType(control(main, "dgSearchResults"), DataGridView)
+                dg.CurrentCell = dg.Rows(0).Cells(0)
+                click(main, "btnSave_customer", "btn_pro_1", "btn_show_pay", "btnLoyalty")
+                dialogs.waitFor(Function() JALRATIX.frmMain.cartDTO.Count = 0)
+                If drawer = "Main Till" Then
+                    click(main, "btnTillReport_Main", "btnPrintReport_TillReport", "btnDetailed_TillReport")
+                    Dim all As Double = CDbl(scalar("select sum(t_paid) from payments where t_paymentMethod <> 'Account'"))
+                    Dim jobs As String() = Directory.GetFiles(spool).Select(Function(f) File.ReadAllText(f, Text.Encoding.GetEncoding(28591))).ToArray()
+                    Assert.Contains(jobs, Function(j) j.Contains("ALL TILLS") And j.Contains(String.Format("{0:C}", all)))
+                End If
+            End Using
+            main.Dispose()
+        Next
+    End Sub
+
 End Class

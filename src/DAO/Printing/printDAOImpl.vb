@@ -127,22 +127,21 @@ Public Class printDAOImpl
                     talkbackList.Add(aDTO)
                 End If
             End If
-            ' Only loyaltyList(0) is copied. Rows are ordered by cashDrawer, so when loyalty
-            ' payments fall in several drawers, only the first drawer's amount appears. The
-            ' loyalty row is added after the online-orders row and is included in the total.
-            If loyaltyList.Count > 0 Then
+            ' Each drawer's loyalty row is copied, in cashDrawer order. The loyalty rows are
+            ' added after the online-orders row and are included in the total.
+            For i As Integer = 0 To loyaltyList.Count - 1
                 Dim aaDTO As New printTillBalanceDTO
-                aaDTO.t_abnProperty = loyaltyList(0).t_abnProperty
-                aaDTO.t_addressProperty = loyaltyList(0).t_addressProperty
-                aaDTO.t_businessNameProperty = loyaltyList(0).t_businessNameProperty
-                aaDTO.t_phoneProperty = loyaltyList(0).t_phoneProperty
-                aaDTO.TransactionsProperty = loyaltyList(0).TransactionsProperty
-                aaDTO.SessionOpenedProperty = loyaltyList(0).SessionOpenedProperty
+                aaDTO.t_abnProperty = loyaltyList(i).t_abnProperty
+                aaDTO.t_addressProperty = loyaltyList(i).t_addressProperty
+                aaDTO.t_businessNameProperty = loyaltyList(i).t_businessNameProperty
+                aaDTO.t_phoneProperty = loyaltyList(i).t_phoneProperty
+                aaDTO.TransactionsProperty = loyaltyList(i).TransactionsProperty
+                aaDTO.SessionOpenedProperty = loyaltyList(i).SessionOpenedProperty
                 aaDTO.PaymentTypeProperty = "LOYALTY"
-                aaDTO.ExpectedProperty = loyaltyList(0).ExpectedProperty
-                aaDTO.CashDrawerProperty = loyaltyList(0).CashDrawerProperty
+                aaDTO.ExpectedProperty = loyaltyList(i).ExpectedProperty
+                aaDTO.CashDrawerProperty = loyaltyList(i).CashDrawerProperty
                 talkbackList.Add(aaDTO)
-            End If
+            Next
             Dim total_Expected As Double = 0
             For i As Integer = 0 To talkbackList.Count - 1
                 ' The grand total covers every row except "Tips (included)" and rows typed exactly
