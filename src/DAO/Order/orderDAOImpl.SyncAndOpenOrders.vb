@@ -176,7 +176,8 @@ Partial Public Class orderDAOImpl : Implements orderDAO
             sqlCommand.Connection.Open()
             sqlReader = sqlCommand.ExecuteReader
             While sqlReader.Read
-                totalDiscount += (sqlReader("totalDiscount"))
+                ' An order whose discounts are all NULL sums to NULL and adds nothing.
+                If Not IsDBNull(sqlReader("totalDiscount")) Then totalDiscount += (sqlReader("totalDiscount"))
             End While
             ' The result is negative, e.g. discounts of 5 and 3 return -8.
             totalDiscount = totalDiscount * -1

@@ -787,7 +787,7 @@ Public Class printDAOImpl
                 dto.t_phoneProperty = ""
                 dto.CreatedByProperty = frmMain.theStaffName & " (Covers: " & getNumberOfPeopleBetweenID(fromDate, toDate) & ")"
                 If t_option = 0 Then
-                    If DBReader("t_line1") <> "" Then
+                    If DBReader("t_line1").ToString() <> "" Then
                         dto.t_productProperty = (DBReader("t_product").ToString().Replace("'", "''")) + " (" & DBReader("t_line1") & ")"
                     Else
                         dto.t_productProperty = DBReader("t_product").ToString().Replace("'", "''")
